@@ -1,0 +1,113 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmElencoPrenotazioni
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla nell'editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmElencoPrenotazioni))
+        Me.fGrid = New TenTec.Windows.iGridLib.iGrid("YOUR_IGRID_LICENSE_KEY")
+        Me.CmdEsci = New DevComponents.DotNetBar.ButtonX
+        Me.cmdSeleziona = New DevComponents.DotNetBar.ButtonX
+        CType(Me.fGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'fGrid
+        '
+        Me.fGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.fGrid.Appearance = TenTec.Windows.iGridLib.iGControlPaintAppearance.Office2007
+        Me.fGrid.BackColorEvenRows = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.fGrid.BackColorOddRows = System.Drawing.Color.Gainsboro
+        Me.fGrid.BorderColor = System.Drawing.Color.Navy
+        Me.fGrid.BorderStyle = TenTec.Windows.iGridLib.iGBorderStyle.Etched
+        Me.fGrid.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.fGrid.ForeColor = System.Drawing.Color.Navy
+        Me.fGrid.Header.Height = 21
+        Me.fGrid.Location = New System.Drawing.Point(0, 0)
+        Me.fGrid.Name = "fGrid"
+        Me.fGrid.ReadOnly = True
+        Me.fGrid.RowMode = True
+        Me.fGrid.SearchAsType.Mode = TenTec.Windows.iGridLib.iGSearchAsTypeMode.Contains
+        Me.fGrid.SearchAsType.SearchCol = Me.fGrid.RowTextCol
+        Me.fGrid.Size = New System.Drawing.Size(761, 345)
+        Me.fGrid.TabIndex = 80
+        Me.fGrid.TabStop = False
+        '
+        'CmdEsci
+        '
+        Me.CmdEsci.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.CmdEsci.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.CmdEsci.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.CmdEsci.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdEsci.HoverImage = CType(resources.GetObject("CmdEsci.HoverImage"), System.Drawing.Image)
+        Me.CmdEsci.Image = CType(resources.GetObject("CmdEsci.Image"), System.Drawing.Image)
+        Me.CmdEsci.Location = New System.Drawing.Point(0, 351)
+        Me.CmdEsci.Name = "CmdEsci"
+        Me.CmdEsci.Size = New System.Drawing.Size(137, 60)
+        Me.CmdEsci.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.CmdEsci.TabIndex = 154
+        Me.CmdEsci.Text = "ESCI"
+        Me.CmdEsci.TextColor = System.Drawing.Color.Red
+        '
+        'cmdSeleziona
+        '
+        Me.cmdSeleziona.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.cmdSeleziona.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdSeleziona.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.cmdSeleziona.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdSeleziona.HoverImage = CType(resources.GetObject("cmdSeleziona.HoverImage"), System.Drawing.Image)
+        Me.cmdSeleziona.Image = CType(resources.GetObject("cmdSeleziona.Image"), System.Drawing.Image)
+        Me.cmdSeleziona.Location = New System.Drawing.Point(624, 351)
+        Me.cmdSeleziona.Name = "cmdSeleziona"
+        Me.cmdSeleziona.Size = New System.Drawing.Size(137, 60)
+        Me.cmdSeleziona.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.cmdSeleziona.TabIndex = 153
+        Me.cmdSeleziona.Text = "SELEZIONA"
+        Me.cmdSeleziona.TextColor = System.Drawing.Color.Green
+        '
+        'FrmElencoPrenotazioni
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoSize = True
+        Me.ClientSize = New System.Drawing.Size(761, 417)
+        Me.Controls.Add(Me.CmdEsci)
+        Me.Controls.Add(Me.cmdSeleziona)
+        Me.Controls.Add(Me.fGrid)
+        Me.DoubleBuffered = True
+        Me.EnableGlass = False
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FrmElencoPrenotazioni"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Elenco Prenotazioni"
+        CType(Me.fGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Private WithEvents fGrid As TenTec.Windows.iGridLib.iGrid
+    Friend WithEvents CmdEsci As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents cmdSeleziona As DevComponents.DotNetBar.ButtonX
+End Class

@@ -1,0 +1,79 @@
+#Region "Imports"
+
+Imports System
+
+Imports System.Drawing
+Imports System.Windows.Forms
+
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Rendering
+
+
+Imports DBUtility
+Imports StrutCliente
+Imports StrutFornitori
+Imports StrutScFatture
+Imports StrutScFattAcq
+Imports StrutMovimenti
+
+Imports StrutFasiLavoro
+Imports StrutVettori
+Imports StrutDstb
+Imports StrutUtenti
+Imports StrutCategorie
+Imports StrutExpArticoli
+Imports StrutDettRese
+Imports StrutOperatori
+
+Imports ModuleBase
+Imports ModuleTipiPagamento
+Imports database_utility
+Imports StrutScadenzario
+
+
+#End Region
+
+
+Partial Public Class MDIMain
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+#Region "Eventi MDI"
+
+
+#End Region
+#Region "metodi richiamati dagli eventi locali"
+
+    ''' <summary>
+    ''' Closes every running process whose name starts with SUPREMO, in any case, then opens the
+    ''' support file.
+    ''' </summary>
+    Private Sub BntAssistenza_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BntAssistenza.Click
+
+        Dim myP As System.Diagnostics.Process()
+        Dim pp As System.Diagnostics.Process
+        Dim _Generic As FileUtility.Generic
+        myP = Process.GetProcesses()
+        For Each pp In myP
+
+            If pp.ProcessName.ToUpper.StartsWith("SUPREMO") Then
+                Try
+                    pp.Kill()
+                    ' Waiting for exit ensures the tool is gone before the support file opens; a
+                    ' failure is ignored so the remaining processes are still checked.
+                    pp.WaitForExit()
+                Catch ex As Exception
+
+                End Try
+
+            End If
+        Next
+        _Generic = New FileUtility.Generic
+        Try
+            _Generic.ApriFile(ModuleFile.FileDiAssistenza)
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+#End Region
+End Class

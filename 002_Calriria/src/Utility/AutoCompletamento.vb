@@ -1,0 +1,8 @@
+Namespace Utility
+''' <summary>
+''' This class declares no members.
+''' </summary>
+Public Class AutoCompletamento
+
+End Class
+End Namespace
