@@ -222,7 +222,7 @@ Public Class TBL_FATTURAZIONE
     Public Function _GetTotaliPerCliente_asDataTable(ByVal iCodCli As Integer,
                                                      ByVal iFlagEscludiEvasi As Boolean,
                                                      ByRef Err As String) As DataTable
-        Dim QPrenotazioni As New Tbl_Prenotazioni
+        Dim QPrenotazioni As New Query.Tbl_Prenotazioni
         Return QPrenotazioni.GetTotaliCliente(iCodCli, iFlagEscludiEvasi, Err)
     End Function
 
@@ -252,7 +252,7 @@ Public Class TBL_FATTURAZIONE
                                    ByVal iDataOrdine As Date,
                                   ByRef Err As String) As Boolean
 
-        Dim qPrenotazione As New Tbl_Prenotazioni()
+        Dim qPrenotazione As New Query.Tbl_Prenotazioni()
         Return qPrenotazione.ModificaStati(idPrenotazione,
                                           iFkstato,
                                           iStato,
@@ -265,13 +265,13 @@ Public Class TBL_FATTURAZIONE
                                          ByVal iArrayTipi As String(),
                                          ByVal iCondizioneWhere As String,
                                          ByRef Err As String) As Boolean
-        Dim qPrenotazioni As New Tbl_Prenotazioni
+        Dim qPrenotazioni As New Query.Tbl_Prenotazioni
         Return qPrenotazioni.ModificaParametrico(iArrayCampi, iArrayValori, iArrayTipi, iCondizioneWhere, Err)
     End Function
 
     Public Function _ModificaParametricoLibero(ByVal iQuery As String,
                                         ByRef Err As String) As Boolean
-        Dim qPrenotazioni As New Tbl_Prenotazioni
+        Dim qPrenotazioni As New Query.Tbl_Prenotazioni
         Return qPrenotazioni.ModificaParametricoLibero(iQuery, Err)
     End Function
 

@@ -59,7 +59,7 @@ Public Class ANACLI0F
         sSQL &= " ORDER BY CODCLI "
 
         Try
-            dtResult = Popola(sSQL, Err)
+            dtResult = Dbbind.Popola(sSQL, Err)
         Catch ex As Exception
             dtResult = Nothing
         End Try
@@ -76,7 +76,7 @@ Public Class ANACLI0F
         sSQL &= Me.CreateWhereCond(iFilter, IflagLike)
         sSQL &= " ORDER BY Nome "
         Try
-            dtResult = Popola(sSQL, Err)
+            dtResult = Dbbind.Popola(sSQL, Err)
         Catch ex As Exception
             dtResult = Nothing
         End Try
@@ -92,7 +92,7 @@ Public Class ANACLI0F
         sSQL = "SELECT MAX(CODCLI) FROM ANACLI0F  WHERE CODCLI<9999"
         dtResult = Nothing
         Try
-            dtResult = Popola(sSQL, Err)
+            dtResult = Dbbind.Popola(sSQL, Err)
         Catch ex As Exception
             Return False
         End Try

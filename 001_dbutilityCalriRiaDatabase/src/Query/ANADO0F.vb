@@ -391,7 +391,7 @@ Public Class ANADO0F
 
         Try
 
-            Dim strConnectionString As String = Connessione.VarConnectionString
+            Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
             sqlConnection.ConnectionString = strConnectionString
 
             Try
@@ -439,7 +439,7 @@ Public Class ANADO0F
 
         Try
 
-            Dim strConnectionString As String = Connessione.VarConnectionString
+            Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection
 
             sqlConnection.ConnectionString = strConnectionString
@@ -513,7 +513,7 @@ Public Class ANADO0F
 
         Try
 
-            Dim strConnectionString As String = Connessione.VarConnectionString
+            Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection
 
             sqlConnection.ConnectionString = strConnectionString
@@ -566,7 +566,7 @@ Public Class ANADO0F
 
         Try
 
-            Dim strConnectionString As String = Connessione.VarConnectionString
+            Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection
 
             sqlConnection.ConnectionString = strConnectionString
@@ -604,7 +604,7 @@ Public Class ANADO0F
 
         Try
 
-            Dim strConnectionString As String = Connessione.VarConnectionString
+            Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection
 
             sqlConnection.ConnectionString = strConnectionString
@@ -646,7 +646,7 @@ Public Class ANADO0F
 
         Try
 
-            Dim strConnectionString As String = Connessione.VarConnectionString
+            Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
             Dim sqlConnection As New SqlClient.SqlConnection
 
             sqlConnection.ConnectionString = strConnectionString

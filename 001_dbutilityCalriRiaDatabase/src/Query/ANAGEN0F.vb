@@ -67,7 +67,7 @@ Public Class ANAGEN0F
     Public Function InsertMassivo(ByVal dtANAGEN0F As DataTable, ByRef Err As String) As Boolean
         Dim cn As New SqlConnection
         Try
-            cn.ConnectionString = Connessione.VarConnectionString
+            cn.ConnectionString = PublicVariabili.Connessione.VarConnectionString
             Try
                 If cn.State = ConnectionState.Closed Then cn.Open()
             Catch
@@ -146,7 +146,7 @@ Public Class ANAGEN0F
 
 
         Try
-            Dim ConString As String = Connessione.VarConnectionString
+            Dim ConString As String = PublicVariabili.Connessione.VarConnectionString
             Dim cn As New SqlConnection
             cn.ConnectionString = ConString
             Try
@@ -203,7 +203,7 @@ Public Class ANAGEN0F
         End If
 
         Try
-            Dim ConString As String = Connessione.VarConnectionString
+            Dim ConString As String = PublicVariabili.Connessione.VarConnectionString
             Dim cn As New SqlConnection
             cn.ConnectionString = ConString
             Try
@@ -238,7 +238,7 @@ Public Class ANAGEN0F
         End If
 
         Try
-            Dim ConString As String = Connessione.VarConnectionString
+            Dim ConString As String = PublicVariabili.Connessione.VarConnectionString
             Dim cn As New SqlConnection
             cn.ConnectionString = ConString
             Try

@@ -203,7 +203,7 @@ Namespace Query
 
             Try
 
-                Dim strConnectionString As String = Connessione.VarConnectionString
+                Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
                 oConnection.ConnectionString = strConnectionString
 
@@ -263,7 +263,7 @@ Namespace Query
 
             Try
 
-                Dim strConnectionString As String = Connessione.VarConnectionString
+                Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
                 Dim oCn As New SqlConnection
 
                 oCn.ConnectionString = strConnectionString
@@ -431,7 +431,7 @@ Namespace Query
 
             Try
 
-                Dim strConnectionString As String = Connessione.VarConnectionString
+                Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
                 Dim oCn As New SqlConnection
 
                 oCn.ConnectionString = strConnectionString
@@ -494,7 +494,7 @@ Namespace Query
 
             Try
 
-                Dim strConnectionString As String = Connessione.VarConnectionString
+                Dim strConnectionString As String = PublicVariabili.Connessione.VarConnectionString
                 Dim oCn As New SqlConnection
 
                 oCn.ConnectionString = strConnectionString

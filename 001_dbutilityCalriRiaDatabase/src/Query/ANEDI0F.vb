@@ -209,7 +209,7 @@ Public Class ANEDI0F
             iRecord.SCFR6.ToString.Replace(",", ".") & "," & _
             iRecord.SCFR7.ToString.Replace(",", ".") & "," & iRecord.SCCL1.ToString.Replace(",", ".") & "," & iRecord.SCCL2.ToString.Replace(",", ".") & "," & iRecord.SCCL3.ToString.Replace(",", ".") & "," & iRecord.SCCL4.ToString.Replace(",", ".") & "," & iRecord.SCCL5.ToString.Replace(",", ".") & "," & iRecord.SCCL6.ToString.Replace(",", ".") & "," & iRecord.SCCL7.ToString.Replace(",", ".") & ",1)"
         Try
-            Dim ConnString As String = Connessione.VarConnectionString
+            Dim ConnString As String = PublicVariabili.Connessione.VarConnectionString
             Dim Conn As New Data.SqlClient.SqlConnection
             Conn.ConnectionString = ConnString
             Try
@@ -240,7 +240,7 @@ Public Class ANEDI0F
     Public Function InsertMassivo(ByVal idT As DataTable, ByRef Err As String) As Boolean
         Dim Conn As New Data.SqlClient.SqlConnection
         Try
-            Dim ConnString As String = Connessione.VarConnectionString
+            Dim ConnString As String = PublicVariabili.Connessione.VarConnectionString
             Conn.ConnectionString = ConnString
             Try
                 If Conn.State = ConnectionState.Closed Then Conn.Open()
@@ -325,7 +325,7 @@ Public Class ANEDI0F
             ", FlagModificaManuale =" & _
             IIf(iRecord.FlagModificaManuale = True, "1", "0") & " WHERE CODED=" & iRecord.CODED
         Try
-            Dim ConnString As String = Connessione.VarConnectionString
+            Dim ConnString As String = PublicVariabili.Connessione.VarConnectionString
             Dim Conn As New Data.SqlClient.SqlConnection
             Conn.ConnectionString = ConnString
             Try
@@ -350,7 +350,7 @@ Public Class ANEDI0F
         sSQL = "UPDATE ANEDI0F " & _
         "   SET  DISTRIB=" & iCodiceDistributore & " WHERE Coded = " & iCodiceEditore & "   AND FlagModificaManuale=0"
         Try
-            Dim ConnString As String = Connessione.VarConnectionString
+            Dim ConnString As String = PublicVariabili.Connessione.VarConnectionString
             Dim Conn As New Data.SqlClient.SqlConnection
             Conn.ConnectionString = ConnString
             Try
@@ -378,7 +378,7 @@ Public Class ANEDI0F
             sSQL = sSQL & " where coded=" & iRecord.CODED
         End If
         Try
-            Dim ConnString As String = Connessione.VarConnectionString
+            Dim ConnString As String = PublicVariabili.Connessione.VarConnectionString
             Dim Conn As New Data.SqlClient.SqlConnection
             Conn.ConnectionString = ConnString
             Try
@@ -402,7 +402,7 @@ Public Class ANEDI0F
         ' A manually edited row is kept, and the call still returns True when it deletes nothing.
         sSQL = "DELETE  FROM ANEDI0F  WHERE CODED=" & iCoded & "   AND FlagModificaManuale=0"
         Try
-            Dim ConnString As String = Connessione.VarConnectionString
+            Dim ConnString As String = PublicVariabili.Connessione.VarConnectionString
             Dim Conn As New Data.SqlClient.SqlConnection
             Conn.ConnectionString = ConnString
             Try
@@ -428,7 +428,7 @@ Public Class ANEDI0F
         ' InsertMassivo, or rows whose flag Modifica has set to 0, can go.
         sSQL = "DELETE  FROM ANEDI0F  WHERE CODED>100000   AND FlagModificaManuale=0"
         Try
-            Dim ConnString As String = Connessione.VarConnectionString
+            Dim ConnString As String = PublicVariabili.Connessione.VarConnectionString
             Dim Conn As New Data.SqlClient.SqlConnection
             Conn.ConnectionString = ConnString
             Try

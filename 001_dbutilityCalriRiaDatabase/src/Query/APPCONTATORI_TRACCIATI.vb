@@ -25,7 +25,7 @@ Public Class APPCONTATORI_TRACCIATI
               " WHERE ID=1"
 
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString

@@ -20,7 +20,7 @@ Public Class AppFiltriComuniLavoro
         Dim sSQL As String
         sSQL = "Delete  From  App_FiltriComuniLavoro"
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
@@ -54,7 +54,7 @@ Public Class AppFiltriComuniLavoro
                     iFiltriComuniLavoro.Comune.Trim.ToUpper.Replace("'", "''") & "','" & _
                     iFiltriComuniLavoro.Provincia.Trim.ToUpper.Replace("'", "''") & "','" & iFiltriComuniLavoro.Cap.Trim.ToUpper.Replace("'", "''") & "')"
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
@@ -87,7 +87,7 @@ Public Class AppFiltriComuniLavoro
         SSQL = "Update App_Config   SET " & _
               "Path_Scansioni ='" & IPathScansione.Trim.Replace("'", "''") & "'"
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString

@@ -23,7 +23,7 @@ Public Class Appconfig
         SSQL = "Update App_Config   SET " & _
               "Path_Scansioni ='" & IPathScansione.Trim.Replace("'", "''") & "'"
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
@@ -56,7 +56,7 @@ Public Class Appconfig
         SSQL = "Update App_Config   SET " & _
               "PathEsportazioni ='" & IPathEsportazioni.Trim.Replace("'", "''") & "'"
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
@@ -113,7 +113,7 @@ Public Class Appconfig
             SSQL = SSQL & "      ,DataFatt='" & iApp.DataFatt.ToString("yyyyMMdd") & "'"
         End If
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
@@ -147,7 +147,7 @@ Public Class Appconfig
               "AnnoScolastico ='" & Replace(IannoScolastico, "'", "''") & "'" & _
               "     ,[Key] ='" & Replace(IKey, "'", "''") & "'"
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString

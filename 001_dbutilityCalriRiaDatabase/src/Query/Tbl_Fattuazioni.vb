@@ -12,7 +12,7 @@ Public Class Tbl_Fattuazioni
                     "  Where id =" & Codice
         Try
             Dim tbltemp As DataTable
-            tbltemp = Popola(sQuery, Err)
+            tbltemp = Dbbind.Popola(sQuery, Err)
             Return tbltemp
         Catch ex As Exception
             Return Nothing
@@ -24,7 +24,7 @@ Public Class Tbl_Fattuazioni
                     " AND TipoDocumento='" & Replace(iTipoDoc, "'", "''") & "'"
         Try
 
-            Return Popola(sQuery, Err).Rows(0).Item(0)
+            Return Dbbind.Popola(sQuery, Err).Rows(0).Item(0)
         Catch ex As Exception
             Err = ex.ToString
             Return 0
@@ -36,14 +36,14 @@ Public Class Tbl_Fattuazioni
                     "  EXCEPT " & _
                     " Select codisbn,cdpar   From  anlib0f"
         Try
-            Return Popola(sQuery, Err)
+            Return Dbbind.Popola(sQuery, Err)
 
         Catch ex As Exception
             Err = ex.ToString
             Return Nothing
         End Try
     End Function
-    Public Function GetGroupByFiltri(ByVal iPrenotazioni As TBL_PRENOTAZIONI, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
+    Public Function GetGroupByFiltri(ByVal iPrenotazioni As Mapping.TBL_PRENOTAZIONI, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
         Dim sQuery As String = " Select  CodCli,Denominazione , SUM(Quantita) Qta, " & _
                      "       Sum(Totale) Tot,DataOrdine,DataRicevuto,DataConsegna, FkStato,Stato " & _
                      " From Tbl_Prenotazioni   " & _
@@ -59,7 +59,7 @@ Public Class Tbl_Fattuazioni
 
         sQuery &= " Group By CodCli,Denominazione,DataOrdine,DataRicevuto,DataConsegna,FkStato,Stato"
         Try
-            Return Popola(sQuery, Err)
+            Return Dbbind.Popola(sQuery, Err)
         Catch ex As Exception
             Err = ex.ToString
             Return Nothing
@@ -74,7 +74,7 @@ Public Class Tbl_Fattuazioni
         sQuery &= IIf(iPrenotazioni.NumeroDoc.Trim.Length >= 0, " And NumeroDoc='" & iPrenotazioni.NumeroDoc.Replace("'", "''") & "'", "")
         sQuery &= IIf(iPrenotazioni.TipoDocumento.Trim.Length > 0, " And TipoDocumento='" & iPrenotazioni.TipoDocumento.Replace("'", "''") & "'", "")
         Try
-            Return Popola(sQuery, Err)
+            Return Dbbind.Popola(sQuery, Err)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -98,7 +98,7 @@ Public Class Tbl_Fattuazioni
            "ELSE convert(bit,1) " & _
            " END Order by convert(int, NumeroDoc)"
         Try
-            Return Popola(sQuery, iErrore)
+            Return Dbbind.Popola(sQuery, iErrore)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -114,12 +114,12 @@ Public Class Tbl_Fattuazioni
             sQuery &= " And not FkStato=500"
         End If
         Try
-            Return Popola(sQuery, Err)
+            Return Dbbind.Popola(sQuery, Err)
         Catch ex As Exception
             Return Nothing
         End Try
     End Function
-    Public Function GetDistributoriDiPrenotazione(ByVal iPrenotazioni As TBL_PRENOTAZIONI, ByVal iArrayStati() As Int32, ByRef Err As String, ByVal iFlagLike As Boolean, ByVal IflagGropByConEditore As Boolean) As DataTable
+    Public Function GetDistributoriDiPrenotazione(ByVal iPrenotazioni As Mapping.TBL_PRENOTAZIONI, ByVal iArrayStati() As Int32, ByRef Err As String, ByVal iFlagLike As Boolean, ByVal IflagGropByConEditore As Boolean) As DataTable
         Dim sQuery As String = " Select  ANEDI0F.DISTRIB CodDistr,ANADIS0F.DESCRI Distributore," & _
                     "          ANADIS0F.COMUNE,ANADIS0F.PRO Provincia,"
 
@@ -152,13 +152,13 @@ Public Class Tbl_Fattuazioni
         sQuery &= " Order by QtaOrdinare desc"
 
         Try
-            Return Popola(sQuery, Err)
+            Return Dbbind.Popola(sQuery, Err)
 
         Catch ex As Exception
             Return Nothing
         End Try
     End Function
-    Public Function GetElencoPrenotazioniDaRicevere(ByVal iLibri As ANLIB0F, ByVal iArrayStati() As Int32, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
+    Public Function GetElencoPrenotazioniDaRicevere(ByVal iLibri As Mapping.ANLIB0F, ByVal iArrayStati() As Int32, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
         Dim sQuery As String = " Select  Distinct   " & _
                     "        FkANALIB,ANEDI0F.CODED, ANEDI0F.Editore Editore, " & _
                     "        ANEDI0F.DISTRIB CodDistr, ANADIS0F.DESCRI Distributore, isbn,Anlib0F.Titolo Titolo,Anlib0F.Autore, " & _
@@ -193,7 +193,7 @@ Public Class Tbl_Fattuazioni
          "           ANEDI0F.DISTRIB , ANADIS0F.DESCRI ,ANMAT0F.DESCRI , isbn,Anlib0F.EURO   having sum(Quantita) >0" & vbTab & " "
 
         Try
-            Return Popola(sQuery, Err)
+            Return Dbbind.Popola(sQuery, Err)
 
         Catch ex As Exception
             Return Nothing

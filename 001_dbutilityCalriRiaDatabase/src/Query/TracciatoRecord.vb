@@ -43,7 +43,7 @@ Public Class TracciatoRecord
                         " , NomeFile)" & _
                 " VALUES (" & iRecord.CodRed & ",'" & Replace(iRecord.FilePath, "'", "''") & "',1,1,'" & iRecord.NomeFile.Trim.Replace("'", "''") & "')"
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
@@ -75,7 +75,7 @@ Public Class TracciatoRecord
         sSQL = "delete  APP_TRACCIATORECORDS " & _
               " Where  CodRed=" & iRecord.CodRed
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
@@ -107,7 +107,7 @@ Public Class TracciatoRecord
         sSQL = "delete  APP_TRACCIATORECORDS " & _
               " Where  id=" & iid
         Try
-            Dim MyConnectionString As String = Connessione.VarConnectionString
+            Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
             Dim Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
