@@ -1,0 +1,50 @@
+' Stand-in for DevComponents DotNetBar: the form base classes, plain Windows Forms with the designers' extra settings.
+Namespace DevComponents.DotNetBar
+    ''' <summary>A control whose items or buttons have keyboard shortcuts.</summary>
+    Friend Interface IShortcutHost
+        Function ProcessShortcut(ByVal keyData As Keys) As Boolean
+    End Interface
+
+    Friend Module ShortcutDispatch
+        ''' <summary>Offers the key to every shortcut host inside root, not entering child or MDI forms.</summary>
+        Function Dispatch(ByVal root As Control, ByVal keyData As Keys) As Boolean
+            For Each c As Control In root.Controls
+                If TypeOf c Is Form OrElse TypeOf c Is MdiClient Then Continue For
+                If Not c.Visible AndAlso Not TypeOf c Is RibbonPanel Then Continue For
+                Dim h = TryCast(c, IShortcutHost)
+                If h IsNot Nothing AndAlso h.ProcessShortcut(keyData) Then Return True
+                If Dispatch(c, keyData) Then Return True
+            Next
+            Return False
+        End Function
+    End Module
+
+    Public Class Office2007Form
+        Inherits Form
+        Public Property EnableGlass As Boolean
+        Public Property TopLeftCornerSize As Integer
+        Public Property TopRightCornerSize As Integer
+        Public Property BottomLeftCornerSize As Integer
+        Public Property BottomRightCornerSize As Integer
+        Public Property BackgroundImageUnderCaption As Boolean
+        Public Property FlattenMDIBorder As Boolean
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If ShortcutDispatch.Dispatch(Me, keyData) Then Return True
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+    End Class
+
+    Public Class OfficeForm
+        Inherits Office2007Form
+    End Class
+
+    Public Class Office2007RibbonForm
+        Inherits Office2007Form
+    End Class
+End Namespace
+
+Namespace DevComponents.DotNetBar.Metro
+    Public Class MetroForm
+        Inherits Office2007Form
+    End Class
+End Namespace
