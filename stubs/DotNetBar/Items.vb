@@ -145,8 +145,10 @@ Namespace DevComponents.DotNetBar
         Friend Overridable Sub UpdateView()
             If _view Is Nothing Then Return
             If Not TypeOf _view Is ToolStripTextBox Then _view.Text = Markup.Plain(_text)
+            Dim relayout = (_view.Available <> _visible)
             _view.Available = _visible
             _view.Enabled = _enabled
+            If relayout AndAlso _view.Owner IsNot Nothing Then _view.Owner.PerformLayout() : _view.Owner.Invalidate()
             _view.ToolTipText = Markup.Plain(_tooltip)
         End Sub
         Public Sub Refresh()

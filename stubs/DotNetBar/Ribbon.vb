@@ -187,7 +187,7 @@ Namespace DevComponents.DotNetBar
             _selected = sel
             For Each t In Tabs()
                 Dim v = TryCast(t._view, ToolStripMenuItem)
-                If v IsNot Nothing Then v.Checked = (t Is sel)
+                If v IsNot Nothing Then v.Checked = (t Is sel) : v.Font = New Font(v.Font, If(t Is sel, FontStyle.Bold Or FontStyle.Underline, FontStyle.Regular))
                 If t.Panel IsNot Nothing AndAlso t IsNot sel Then t.Panel.Visible = False
             Next
             If sel.Panel IsNot Nothing Then sel.Panel.Visible = True : sel.Panel.BringToFront()
