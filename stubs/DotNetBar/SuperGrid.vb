@@ -379,6 +379,10 @@ Namespace DevComponents.DotNetBar.SuperGrid
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _rows.GetEnumerator()
         End Function
+        ''' <summary>The selected row at index, as T (callers write SelectedRows.Cast(Of Object)(i)).</summary>
+        Public Function Cast(Of T)(ByVal index As Integer) As T
+            Return CType(CObj(_rows(index)), T)
+        End Function
     End Class
 
     ''' <summary>The grid's data and settings: DataSource, Columns, Rows and selection are the DataGridView's.</summary>
@@ -387,7 +391,7 @@ Namespace DevComponents.DotNetBar.SuperGrid
         Private ReadOnly _colMap As New Dictionary(Of DataGridViewColumn, GridColumn)
         Private _dataSource As Object
         Friend Sub New(ByVal grid As DataGridView)
-            Grid = grid
+            Me.Grid = grid
             Columns = New GridColumnCollection(Me)
             Rows = New GridItemsCollection(Me)
         End Sub
