@@ -247,8 +247,11 @@ Namespace DevComponents.DotNetBar
                 If Not value Then
                     _fullSize = Size
                     If horizontal Then Width = _title.Height Else Height = _title.Height
-                ElseIf Not _fullSize.IsEmpty Then
-                    If horizontal Then Width = _fullSize.Width Else Height = _fullSize.Height
+                Else
+                    Dim full = If(ExpandedBounds.IsEmpty, _fullSize, ExpandedBounds.Size)
+                    If Not full.IsEmpty Then
+                        If horizontal Then Width = full.Width Else Height = full.Height
+                    End If
                 End If
                 RaiseEvent ExpandedChanged(Me, New ExpandedChangeEventArgs(value))
             End Set
