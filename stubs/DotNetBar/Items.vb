@@ -88,7 +88,6 @@ Namespace DevComponents.DotNetBar
 
         Public Overridable Property Text As String
             Get
-                If TypeOf _view Is ToolStripTextBox Then Return _view.Text
                 Return _text
             End Get
             Set(ByVal value As String)
@@ -375,8 +374,17 @@ Namespace DevComponents.DotNetBar
         Public Property TextBoxWidth As Integer = 100
         Public Property WatermarkColor As Color
         Public Property TextAlign As HorizontalAlignment
+        Public Overrides Property Text As String
+            Get
+                Return If(_view Is Nothing, MyBase.Text, _view.Text)
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = value
+                If _view IsNot Nothing Then _view.Text = value
+            End Set
+        End Property
         Protected Overrides Function CreateView() As ToolStripItem
-            Return New ToolStripTextBox
+            Return New ToolStripTextBox With {.Text = MyBase.Text}
         End Function
         Friend Overrides Sub UpdateView()
             MyBase.UpdateView()
