@@ -83,6 +83,7 @@ Namespace DevComponents.AdvTree
         Implements ISupportInitialize
         Private ReadOnly _tree As New TreeView With {.Dock = DockStyle.Fill, .HideSelection = False}
         Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             Controls.Add(_tree)
             Nodes = New NodeCollection(Function() _tree.Nodes)
             AddHandler _tree.NodeMouseClick, Sub(s, e) RaiseEvent NodeClick(Me, New TreeNodeMouseEventArgs(TryCast(e.Node.Tag, Node), e.Button))

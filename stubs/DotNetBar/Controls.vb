@@ -412,6 +412,9 @@ Namespace DevComponents.DotNetBar.Controls
     ''' <summary>A horizontal (or vertical) line in the fore colour.</summary>
     Public Class Line
         Inherits Control
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.ResizeRedraw, True)
+        End Sub
         Public Property VerticalLine As Boolean
         Public Property Thickness As Integer = 1
         Public Property DashStyle As Drawing2D.DashStyle
@@ -427,6 +430,9 @@ Namespace DevComponents.DotNetBar.Controls
     ''' <summary>Shows Value as a filled arc (0 to 100).</summary>
     Public Class CircularProgress
         Inherits Control
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.ResizeRedraw, True)
+        End Sub
         Private _value As Integer
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property ProgressColor As Color = Color.SteelBlue

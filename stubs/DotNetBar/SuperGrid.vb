@@ -527,6 +527,7 @@ Namespace DevComponents.DotNetBar.SuperGrid
         Private ReadOnly _caption As New Label With {.Dock = DockStyle.Top, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft, .Visible = False}
         Private _updating As Integer
         Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             Controls.Add(_grid) : Controls.Add(_caption)
             PrimaryGrid = New GridPanel(_grid)
             AddHandler _grid.SelectionChanged, Sub(s, e) If _updating = 0 Then RaiseEvent SelectionChanged(Me, New GridEventArgs)
