@@ -188,7 +188,7 @@ Namespace TenTec.Windows.iGridLib
                     Return
                 End If
                 If Not value.Row.Visible Then Return
-                Dim col As DataGridViewColumn = InnerGrid.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                Dim col As DataGridViewColumn = NextVisibleCol(Nothing)
                 If col IsNot Nothing Then InnerGrid.CurrentCell = value.Row.Cells(col.Index)
             End Set
         End Property
@@ -269,29 +269,46 @@ Namespace TenTec.Windows.iGridLib
                 Return
             End If
             Dim r As Integer = c.RowIndex
-            If rowDelta > 0 Then
-                Dim n As Integer = InnerGrid.Rows.GetNextRow(r, DataGridViewElementStates.Visible)
+            If rowDelta <> 0 Then
+                Dim n As Integer = NextVisibleRow(r, rowDelta)
                 If n >= 0 Then r = n
-            ElseIf rowDelta < 0 Then
-                Dim p As Integer = InnerGrid.Rows.GetPreviousRow(r, DataGridViewElementStates.Visible)
-                If p >= 0 Then r = p
             End If
             Dim col As DataGridViewColumn = InnerGrid.Columns(c.ColumnIndex)
             If colDelta > 0 Then
-                Dim nc As DataGridViewColumn = InnerGrid.Columns.GetNextColumn(col, DataGridViewElementStates.Visible, DataGridViewElementStates.None)
+                Dim nc As DataGridViewColumn = NextVisibleCol(col)
                 If nc IsNot Nothing Then col = nc
             End If
             InnerGrid.CurrentCell = InnerGrid.Rows(r).Cells(col.Index)
         End Sub
 
+        ' The visible row after (step 1) or before (step -1) the given one, or -1.
+        Private Function NextVisibleRow(ByVal from As Integer, ByVal [step] As Integer) As Integer
+            Dim i As Integer = from + Math.Sign([step])
+            While i >= 0 AndAlso i < InnerGrid.Rows.Count
+                If InnerGrid.Rows(i).Visible Then Return i
+                i += Math.Sign([step])
+            End While
+            Return -1
+        End Function
+
+        ' The visible column shown right of the given one (or the leftmost one), or Nothing.
+        Private Function NextVisibleCol(ByVal after As DataGridViewColumn) As DataGridViewColumn
+            Dim best As DataGridViewColumn = Nothing
+            Dim min As Integer = If(after Is Nothing, -1, after.DisplayIndex)
+            For Each c As DataGridViewColumn In InnerGrid.Columns
+                If c.Visible AndAlso c.DisplayIndex > min AndAlso (best Is Nothing OrElse c.DisplayIndex < best.DisplayIndex) Then best = c
+            Next
+            Return best
+        End Function
+
         Private Sub GoToRow(ByVal first As Boolean, ByVal moveCurrent As Boolean)
-            Dim i As Integer = If(first, InnerGrid.Rows.GetFirstRow(DataGridViewElementStates.Visible),
-                                        InnerGrid.Rows.GetLastRow(DataGridViewElementStates.Visible))
+            Dim i As Integer = If(first, NextVisibleRow(-1, 1), NextVisibleRow(InnerGrid.Rows.Count, -1))
             If i < 0 Then Return
             If moveCurrent Then
                 CurRow = Rows(i)
             Else
-                InnerGrid.FirstDisplayedScrollingRowIndex = i
+                If InnerGrid.CurrentCell Is Nothing OrElse Not InnerGrid.Rows(i).Visible Then Return
+                InnerGrid.CurrentCell = InnerGrid.Rows(i).Cells(InnerGrid.CurrentCell.ColumnIndex)
             End If
         End Sub
 
@@ -580,7 +597,7 @@ Namespace TenTec.Windows.iGridLib
 
         Protected Overrides Sub OnBackColorChanged(e As EventArgs)
             MyBase.OnBackColorChanged(e)
-            InnerGrid.BackgroundColor = BackColor
+            If BackColor <> Color.Empty AndAlso BackColor.A = 255 Then InnerGrid.BackgroundColor = BackColor
         End Sub
 
 #End Region
