@@ -314,7 +314,7 @@ Public Class FrmLogin
         If dt Is Nothing Then Exit Sub
 
         For index As Integer = 0 To dt.Rows.Count - 1
-            Dim t As New book.Strutture.TracciatiRecord.Editori.Tracciati
+            Dim t As New Strutture.TracciatiRecord.Editori.Tracciati
             t.id = CInt(dt.Rows(index).Item("id"))
             t.Coded = CInt(dt.Rows(index).Item("Codred"))
             t.PathFile = CStr(dt.Rows(index).Item("FilePath"))

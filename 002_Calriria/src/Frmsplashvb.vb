@@ -1,4 +1,4 @@
-Imports book.Strutture
+Imports Calriria.Strutture
 Imports dbutility.CalriRia.Mconservice.Query
 Imports System.Windows.Forms
 Imports dbutility.CalriRia.Database.Mapping
@@ -53,7 +53,7 @@ Public Class FrmSplashvb
         ControllaPassagioNuovoAnno()
 
         Me.LblMessagging.Text = "Caricamento Tabelle Dizionario.... "
-        Autocompletamento.TabellaComuni.Popola()
+        Utility.AutoCompletamento.TabellaComuni.Popola()
         MDIMain.Show()
         Me.Hide()
 
@@ -282,12 +282,12 @@ Public Class FrmSplashvb
         Application.DoEvents()
         Dim li As Integer = 1
 
-        Dim _Incasso As New TBL_INCASSI
+        Dim _Incasso As New dbutility.CalriRia.Database.Mapping.TBL_INCASSI
         Dim dt As DataTable = _Incasso._GetRecord(_Incasso, _pErrore)
 
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
 
-            Dim _Prenotazione As New TBL_PRENOTAZIONI()
+            Dim _Prenotazione As New dbutility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI()
             _pErrore = ""
             Dim dtprenot As DataTable = _Prenotazione._GetParametrico(" * ", " isnull(caparra1,0)>0 or isnull(caparra2,0)>0 or isnull(caparra3,0)>0", _pErrore)
 
@@ -623,7 +623,7 @@ Public Class FrmSplashvb
 
             If Me.AutoUpdate(PublicFtpServer.remoteUrlHttp, PathFileTemp) = True Then
                 Dim ds As New DataSet
-                ds.ReadXml(PathFileTemp & "Ver.Xml")
+                ds.ReadXml(PathFileTemp & "Ver.xml")
 
                 Dim NuovaVersione As String = ds.Tables("Versione").Rows(0).Item("Ver").ToString.Trim
                 ds.Dispose()
@@ -674,7 +674,7 @@ Public Class FrmSplashvb
             For i = 0 To PublicDataTable.pFiltriComuniLavoro.Rows.Count - 1
                 If PublicDataTable.pFiltriComuniLavoro.Rows(i).Item("IDCOMUNE") < 0 Then
                     flagultimo = True
-                    Dim _comune As New COMUNI
+                    Dim _comune As New dbutility.CalriRia.Database.Mapping.COMUNI
                     _comune.COMUNE = PublicDataTable.pFiltriComuniLavoro.Rows(i).Item("COMUNE")
                     Dim dt As DataTable = _comune.GetRecord_AsDataTable(_comune, _pErrore, False)
                     If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
@@ -712,7 +712,7 @@ Public Class FrmSplashvb
             If filtroComuni.Trim.Length > 0 Then
                 filtroComuni = filtroComuni.Substring(0, filtroComuni.Length - 1)
                 filtroprovincia = filtroprovincia.Substring(0, filtroprovincia.Length - 1)
-                Dim oScuole As New ANSCU0F()
+                Dim oScuole As New dbutility.CalriRia.Database.Mapping.ANSCU0F()
 
                 PublicDataTable.pFiltriScuoleUtilizzate = oScuole.GetEleconByProvincia_AsDataTable(filtroprovincia, _pErrore)
 
@@ -736,7 +736,7 @@ Public Class FrmSplashvb
         Me.LblMessagging.Text = "Inizializzazione Archivi Materie"
 
         Me.LblMessagging.Refresh()
-        Dim _materie As New ANMAT0F()
+        Dim _materie As New dbutility.CalriRia.Database.Mapping.ANMAT0F()
         PublicDataTable.pMaterie = _materie.GetRecord_AsDataTable(_materie, _pErrore, False)
         For Each dr As DataRow In PublicDataTable.pMaterie.Rows
             PublicDataTable.pAutocompletamentoMaterie.Add(dr.Item("DESCRI"))
@@ -806,7 +806,7 @@ Public Class FrmSplashvb
         Application.DoEvents()
         Dim li As Integer = 1
 
-        Dim _prenotazione As New TBL_PRENOTAZIONI
+        Dim _prenotazione As New dbutility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI
         _pErrore = ""
         Dim dt As DataTable = _prenotazione._GetElencoCDPAR_NonCoerenti(_pErrore)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
@@ -844,7 +844,7 @@ Public Class FrmSplashvb
 
                         strSQL += " WHERE isbn='" & Datarow.Item("codisbn").ToString.Replace("'", "''") & "'"
                         _pErrore = ""
-                        Dim _ORDINI As New TBL_ORDINI()
+                        Dim _ORDINI As New dbutility.CalriRia.Database.Mapping.TBL_ORDINI()
 
                         _ORDINI._ModificaParametricoLibero(strSQL, _pErrore)
 

@@ -44,9 +44,6 @@ Partial Public Class MDIMain
         ' Maximised here rather than in Load, so it happens when the window first appears.
         Me.WindowState = FormWindowState.Maximized
 
-        'SCRITTURA FILE CONFIGAPP.XML LETTURA INFORMAZIONI DATABASE
-        LeggiXmlConfig()
-
         ' RICUPERO INFORMAZINI AZIENEDA-RILASCIO
         LeggiInfoAzienda()
 
@@ -69,6 +66,9 @@ Partial Public Class MDIMain
             ' Lets the ribbon paint before the slower service and licence steps that follow.
             Application.DoEvents()
         End If
+
+        'SCRITTURA FILE CONFIGAPP.XML LETTURA INFORMAZIONI DATABASE (dopo l'utente, che va nella barra di stato)
+        LeggiXmlConfig()
 
         ' RICUPERO INFORMAZION SERVIZI -WEBSERVICES
         LeggiServizi()

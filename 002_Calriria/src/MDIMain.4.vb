@@ -223,10 +223,10 @@ Partial Public Class MDIMain
         Dim _Prenotazioni As Integer
         _Prenotazioni = xPrenotazioni._GetCountPrenotazioni_asDataTable(xPrenotazioni, PublicVariabili._pErrore, False)
         If _Prenotazioni = 0 Then
-            BI_ATTENZIONE.Image = Image.FromFile(PublicDir.PathApplicazione & "\Img\Title\ok.png")
+            BI_ATTENZIONE.Image = Image.FromFile(PublicDir.PathApplicazione & "Img/Title/ok.png")
             Me.BI_ATTENZIONE.Tooltip = "NESSUN ALLARME"
         Else
-            BI_ATTENZIONE.Image = Image.FromFile(PublicDir.PathApplicazione & "\Img\Title\Alarm.png")
+            BI_ATTENZIONE.Image = Image.FromFile(PublicDir.PathApplicazione & "Img/Title/Alarm.png")
 
             Dim b1 As New Balloon
             b1.Style = eBallonStyle.Office2007Alert
@@ -244,7 +244,7 @@ Partial Public Class MDIMain
     End Sub
 
     Private Sub ArchiviDaAcquistare()
-        BI_ATTENZIONE.Image = Image.FromFile(PublicDir.PathApplicazione & "\Img\Title\Alarm.png")
+        BI_ATTENZIONE.Image = Image.FromFile(PublicDir.PathApplicazione & "Img/Title/Alarm.png")
 
         Dim b1 As New Balloon
         b1.Style = eBallonStyle.Balloon
