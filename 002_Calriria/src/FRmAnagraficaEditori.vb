@@ -518,7 +518,7 @@ Public Class FRmAnagraficaEditori
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
           oTempTracciti.FilePath = "Zanichelli.xml"
           oTempTracciti.NomeFile = "ZANICH.ord"
-          oTempTracciti._Inserisci(oTempTracciti)
+          oTempTracciti._Inserisci(oTempTracciti, _pErrore)
         End If
       End If
       
@@ -531,7 +531,7 @@ Public Class FRmAnagraficaEditori
         if dt is nothing orelse dt.rows.count = 0 Then
           oTempTracciti.filepath = "ATLAS.xml"
           oTempTracciti.NomeFile="ATLAS.ord"
-          oTempTracciti._Inserisci(oTempTracciti)
+          oTempTracciti._Inserisci(oTempTracciti, _pErrore)
         End If
       End If
       
@@ -544,7 +544,7 @@ Public Class FRmAnagraficaEditori
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
           oTempTracciti.FilePath = "DeAgo.xml"
           oTempTracciti.NomeFile = "DEAGO.Ord"
-          oTempTracciti._Inserisci(oTempTracciti)
+          oTempTracciti._Inserisci(oTempTracciti, _pErrore)
         End If
       End If
 
@@ -558,7 +558,7 @@ Public Class FRmAnagraficaEditori
           oTempTracciti._DeleteByCodRed(oTempTracciti, PublicVariabili._pErrore)
           oTempTracciti.FilePath = "Loesher.xml"
           oTempTracciti.NomeFile = "LOESCHER.Ord"
-          oTempTracciti._Inserisci(oTempTracciti)
+          oTempTracciti._Inserisci(oTempTracciti, _pErrore)
         End If
       End If
 
@@ -571,7 +571,7 @@ Public Class FRmAnagraficaEditori
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
           oTempTracciti.FilePath = "BOOK.xml"
           oTempTracciti.NomeFile = "BOOK.csv"
-          oTempTracciti._Inserisci(oTempTracciti)
+          oTempTracciti._Inserisci(oTempTracciti, _pErrore)
         End If
       End If
     End If
@@ -588,7 +588,7 @@ Public Class FRmAnagraficaEditori
     Dim ApptracciatoreRecord As New APP_TRACCIATORECORD
     Dim dtListaTraciati As DataTable = ApptracciatoreRecord.GetMenu_AsDataTable(ApptracciatoreRecord, _pErrore)
     For index As Integer = 0 To dtListaTraciati.Rows.Count - 1
-      Dim TempEle As New book.Strutture.TracciatiRecord.Editori.Tracciati
+      Dim TempEle As New Strutture.TracciatiRecord.Editori.Tracciati
       TempEle.id = dtListaTraciati.Rows(index)("id")
       TempEle.Coded = dtListaTraciati.Rows(index)("Codred")
       TempEle.PathFile = dtListaTraciati.Rows(index)("FilePath")

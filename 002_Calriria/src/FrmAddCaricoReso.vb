@@ -505,7 +505,7 @@ Public Class FrmAddCaricoReso
         Next
         ' Skips the database call when no row was flagged or every flagged quantity was zero.
         If Not (Me._DtCassaGiornaliera Is Nothing) AndAlso Me._DtCassaGiornaliera.Rows.Count > 0 Then
-            Me._CCassaGiornaliera._InserisciMassivo(Me._DtCassaGiornaliera, Me._pErrore)
+            Me._CCassaGiornaliera._InserisciMassivo(Me._DtCassaGiornaliera, _pErrore)
         End If
 
     End Sub

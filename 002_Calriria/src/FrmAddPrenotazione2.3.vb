@@ -317,8 +317,8 @@ Partial Public Class FrmAddPrenotazione2
         End If
         Me.CP_Caricamento.Value += 1
         Application.DoEvents()
-        Me.iGSubtotalManager.ForeColor = System.Drawing.Color.Black
-        Me.iGSubtotalManager.BackColor = System.Drawing.Color.LightGreen
+        iGSubtotalManager.ForeColor = System.Drawing.Color.Black
+        iGSubtotalManager.BackColor = System.Drawing.Color.LightGreen
         Me.CP_Caricamento.Value += 1
         Application.DoEvents()
         ManipolaSubTotals()
@@ -365,8 +365,8 @@ Partial Public Class FrmAddPrenotazione2
         Me.IGridPrenotazione.FillWithData(_DtPrenotazioniFrontEnd)
 
         LayoutGriglia()
-        Me.iGSubtotalManager.ForeColor = System.Drawing.Color.Black
-        Me.iGSubtotalManager.BackColor = System.Drawing.Color.LightGreen
+        iGSubtotalManager.ForeColor = System.Drawing.Color.Black
+        iGSubtotalManager.BackColor = System.Drawing.Color.LightGreen
         ManipolaSubTotals()
         For Indice As Integer = 0 To Me.IGridPrenotazione.Rows.Count - 1
             If Me.IGridPrenotazione.Rows(Indice).Cells("STATO").Value.ToString.Trim.Length > 0 Then
@@ -391,9 +391,9 @@ Partial Public Class FrmAddPrenotazione2
     ''' subtotal rows. Columns 10 and 13 are summed.
     ''' </summary>
     Private Sub ManipolaSubTotals()
-        Me.iGSubtotalManager.HideSubtotals(Me.IGridPrenotazione)
-        Me.iGSubtotalManager.ShowSubtotalsInCells = True
-        Me.iGSubtotalManager.ShowSubtotals(Me.IGridPrenotazione, New Integer() {10, 13})
+        iGSubtotalManager.HideSubtotals(Me.IGridPrenotazione)
+        iGSubtotalManager.ShowSubtotalsInCells = True
+        iGSubtotalManager.ShowSubtotals(Me.IGridPrenotazione, New Integer() {10, 13})
 
         ' The grid must have at least one row here, because the total is read from the last row.
         Me.dTotPren.Value = Me.IGridPrenotazione.Rows(Me.IGridPrenotazione.Rows.Count - 1).Cells(13).Value

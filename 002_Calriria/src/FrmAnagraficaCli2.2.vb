@@ -11,7 +11,7 @@ Partial Public Class FrmAnagraficaCli2
     Public ObjClienti As New dbutility.CalriRia.Database.Mapping.ANACLI0F
     Private FlagInserimentoEsterno As Boolean = False
     Private TAnagrafica As System.Data.DataTable = New System.Data.DataTable("Clienti")
-    Private _CodiceInserito As Int32 = -1
+    Public _CodiceInserito As Int32 = -1
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

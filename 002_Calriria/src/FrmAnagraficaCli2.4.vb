@@ -1,7 +1,7 @@
 Imports dbutility
 Imports dbutility.CalriRia.Database
 Imports dbutility.CalriRia.Database.Mapping
-Imports book.Strutture
+Imports Calriria.Strutture
 Imports TenTec.Windows.iGridLib
 Partial Public Class FrmAnagraficaCli2
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -2,7 +2,7 @@ Imports System
 Imports System.Data
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
-Imports book.Strutture
+Imports Calriria.Strutture
 Imports System.ComponentModel
 Imports TenTec.Windows.iGridLib
 Imports dbutility.CalriRia

@@ -12,9 +12,9 @@ Partial Public Class FrmAnagraficaCli2
         ' Read the stored amount before the fields are overwritten, because an edit logs a
         ' correcting cash entry of minus this amount.
         Dim ValorePrecedente As Double = 0
-        Dim Incasso As New CalriRia.Database.Mapping.TBL_INCASSI
+        Dim Incasso As New dbutility.CalriRia.Database.Mapping.TBL_INCASSI
         If (_IdIncasso > 0) Then
-            Incasso = New CalriRia.Database.Mapping.TBL_INCASSI(_IdIncasso)
+            Incasso = New dbutility.CalriRia.Database.Mapping.TBL_INCASSI(_IdIncasso)
             ValorePrecedente = Incasso.Incasso
         End If
 
@@ -59,7 +59,7 @@ Partial Public Class FrmAnagraficaCli2
         If (Me.Label_Titolo_Incassi.Text.Split("-")(1).Contains("INS") = True) Then
 
             _pErrore = ""
-            Dim Incassi As New CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
+            Dim Incassi As New dbutility.CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
             Dim DtInsMovimentazione As New System.Data.DataTable("Cassa")
             Incassi._GetSchema(DtInsMovimentazione, _pErrore)
             Dim row1 As DataRow = DtInsMovimentazione.NewRow
@@ -80,7 +80,7 @@ Partial Public Class FrmAnagraficaCli2
 
             Incassi._InserisciMassivo(DtInsMovimentazione, _pErrore)
         Else
-            Dim Incassi As New CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
+            Dim Incassi As New dbutility.CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
             Dim DtInsMovimentazione As New System.Data.DataTable("Cassa")
             Incassi._GetSchema(DtInsMovimentazione, _pErrore)
             Dim row1 As DataRow = DtInsMovimentazione.NewRow

@@ -151,7 +151,7 @@ Public Class FrmAnagraficaGruppoEditori
             _pErrore = ""
             Dim _ANREDI0F As New ANREDI0F(_Coded)
 
-            For Each _CercaTracciati As book.Strutture.TracciatiRecord.Editori.Tracciati In InfoTracciati.ListaTracciati
+            For Each _CercaTracciati As Strutture.TracciatiRecord.Editori.Tracciati In InfoTracciati.ListaTracciati
 
                 ' Only the first entry for this code is used.
                 If _CercaTracciati.Coded = _Coded Then
@@ -624,7 +624,7 @@ Public Class FrmAnagraficaGruppoEditori
 
         For i = 0 To dts1.Rows.Count - 1
 
-            Dim TracciatiRecord As New book.Strutture.TracciatiRecord.Editori.Tracciati
+            Dim TracciatiRecord As New Strutture.TracciatiRecord.Editori.Tracciati
             TracciatiRecord.id = dts1.Rows(i).Item("id")
             TracciatiRecord.Coded = dts1.Rows(i).Item("Codred")
             TracciatiRecord.PathFile = dts1.Rows(i).Item("FilePath")

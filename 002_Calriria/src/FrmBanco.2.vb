@@ -2,7 +2,7 @@ Imports dbutility.CalriRia
 Imports dbutility.CalriRia.Database
 Imports dbutility.CalriRia.Database.Rows
 Imports dbutility.CalriRia.Database.Mapping
-Imports book.CalriRia.Strutture
+Imports Calriria.Strutture
 
 
 Imports DevComponents.DotNetBar.SuperGrid
@@ -113,7 +113,7 @@ Partial Public Class FrmBanco
 
         ' The error text is cleared before each count so it reflects only that call.
         PublicVariabili._pErrore = ""
-        TxtInPrenotazione_InCorso.Text = ObjPrenotazioni._GetCountPrenotazioni_asDataTable(ObjPrenotazioni, PublicVariabili._pErrore)
+        TxtInPrenotazione_InCorso.Text = ObjPrenotazioni._GetCountPrenotazioni_asDataTable(ObjPrenotazioni, PublicVariabili._pErrore, False)
 
         PublicVariabili._pErrore = ""
         TxtOrdinato_incorso.Text = ObjOrdini._GetCountOrdini(Iisbn, 50, ">>", PublicVariabili._pErrore)

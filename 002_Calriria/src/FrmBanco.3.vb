@@ -3,7 +3,7 @@ Option Strict Off
 
 Imports dbUtility
 Imports System.Data.SqlClient
-Imports book.Strutture
+Imports Calriria.Strutture
 Imports TenTec.Windows
 Imports TenTec.Windows.iGridLib
 Imports TenTec.Windows.iGridLib.iGConst

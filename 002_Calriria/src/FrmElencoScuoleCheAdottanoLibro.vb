@@ -5,7 +5,7 @@ Imports dbutility.CalriRia
 Imports DevComponents.DotNetBar.SuperGrid
 Imports DevComponents.DotNetBar
 Imports System.Drawing.Printing
-Imports book.Strutture
+Imports Calriria.Strutture
 
 
 Public Class FrmElencoScuoleCheAdottanoLibro

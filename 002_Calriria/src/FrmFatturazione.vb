@@ -1,7 +1,7 @@
 Imports dbutility
 Public Class FrmFatturazione
 
-    Private objCercaFatture As New CalriRia.Database.Mapping.TBL_FATTURAZIONE
+    Private objCercaFatture As New dbutility.CalriRia.Database.Mapping.TBL_FATTURAZIONE
     Private TFatture As DataTable
     Private DwFatturazione As DataView
 
@@ -201,7 +201,7 @@ Public Class FrmFatturazione
         ' thread.
         Me.lblWait.Refresh()
 
-        Dim objFatt As New CalriRia.Database.Mapping.TBL_FATTURAZIONE
+        Dim objFatt As New dbutility.CalriRia.Database.Mapping.TBL_FATTURAZIONE
         objFatt.NumeroDoc = iNumerodoc
         objFatt.TipoDocumento = itipoDoc
         objFatt._Cancella(objFatt, _pErrore)
@@ -233,7 +233,7 @@ Public Class FrmFatturazione
         Me.lblWait.Visible = True
         Me.lblWait.Refresh()
 
-        Dim objFaReso As New CalriRia.Database.Mapping.TBL_FATTURAZIONE
+        Dim objFaReso As New dbutility.CalriRia.Database.Mapping.TBL_FATTURAZIONE
         objFaReso.NumeroDoc = iNumerodoc
         objFaReso.TipoDocumento = "FATTURA"
         Dim TSchema As DataTable = Nothing
@@ -265,7 +265,7 @@ Public Class FrmFatturazione
 
 
         Dim ds As New DataTable("Carico")
-        Dim objScarico As New CalriRia.Database.Mapping.TBL_CARICO()
+        Dim objScarico As New dbutility.CalriRia.Database.Mapping.TBL_CARICO()
         objScarico._GetSchema(ds, _pErrore)
 
         ' Every stock row of this credit note shares this one document number.
@@ -287,7 +287,7 @@ Public Class FrmFatturazione
             rowDst.Item("DataFattura") = Now
             rowDst.Item("NumeroDoc") = NumDoc
 
-            objFaReso = New CalriRia.Database.Mapping.TBL_FATTURAZIONE(CInt(rowFa("ID")))
+            objFaReso = New dbutility.CalriRia.Database.Mapping.TBL_FATTURAZIONE(CInt(rowFa("ID")))
             objFaReso.RifFattura = "R-" & NumDoc
             objFaReso._Modifica(objFaReso, _pErrore)
 
@@ -296,8 +296,8 @@ Public Class FrmFatturazione
             ' Only lines tied to a booking put items back into stock. The quantity comes from the
             ' booking, as new copies, with used and sample set to 0.
             If CInt(rowFa("fkPrenotazione").ToString) > 0 Then
-                Dim objDistrib As New CalriRia.Database.Mapping.ANLIB0F(rowFa("ISBN").ToString.Trim)
-                Dim objPrenotazione As New CalriRia.Database.Mapping.TBL_PRENOTAZIONI(CInt(rowFa("fkPrenotazione").ToString))
+                Dim objDistrib As New dbutility.CalriRia.Database.Mapping.ANLIB0F(rowFa("ISBN").ToString.Trim)
+                Dim objPrenotazione As New dbutility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI(CInt(rowFa("fkPrenotazione").ToString))
 
                 Dim ecr As DataRow
                 ecr = ds.NewRow()

@@ -189,7 +189,7 @@ Public Class FrmImportAdozioni
         If Not _StructureAdozioni.Rows.Count = 0 Then
             _ANADO0F._InsertMassivo(_StructureAdozioni, _pErrore)
         End If
-        Dim _FileUtility As New Utility
+        Dim _FileUtility As New FileUtility.Utility
         ' Runs after the final insert, so an exception earlier in the import leaves the source
         ' file in place.
         _FileUtility.DeleteFile(TextBoxXPercorso.Text, _pErrore)

@@ -269,7 +269,7 @@ Partial Public Class FrmManutenzioneOrdini
 
                                 _NomeFilePerEsportazione = _TrRed.Rows(0)("NomeFile").ToString.Trim
 
-                                CancellaFileDelGiorno(_NomeFilePerEsportazione)
+                                CancellaFileDelGiorno()
 
                             End If
 
@@ -308,7 +308,7 @@ Partial Public Class FrmManutenzioneOrdini
                                 _NomeFilePerEsportazione = _Trace.Rows(0)("NomeFile").ToString.Trim
                                 _CodDistr = DGvOrdiniConEditore.SelectedRows(0).Cells("CodDistr").Value
 
-                                EsportaFileDistributore(_FilePath, _Distr.CodCli, _NomeFilePerEsportazione, _PathEsportazione, Dt.ToTable, True)
+                                EsportaFile(_FilePath, _Distr.CodCli, _NomeFilePerEsportazione, Dt.ToTable, _PathEsportazione)
 
                             End If
 
@@ -733,7 +733,7 @@ Partial Public Class FrmManutenzioneOrdini
 
                             Dim _Distr As New ANADIS0F(_CodDistr)
 
-                            EsportaFileDistributore(_FilePath, _Distr.CodCli, _NomeFilePerEsportazione, _PathEsportazione, Dt.ToTable, True)
+                            EsportaFile(_FilePath, _Distr.CodCli, _NomeFilePerEsportazione, Dt.ToTable, _PathEsportazione)
 
                         End If
 

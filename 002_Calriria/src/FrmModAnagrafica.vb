@@ -39,14 +39,14 @@ Public Class FrmModAnagrafica
         oCli.TIPO = 0
         oCli = UAnagraficaCli.GetValori(oCli)
         oCli = UIndirizzo.GetValori(oCli)
-        dbutility.PublicVariabili._pErrore = ""
+        PublicVariabili._pErrore = ""
 
         Dim Esito As Boolean
-        Esito = oCli._Modifica(oCli, dbutility.PublicVariabili._pErrore)
+        Esito = oCli._Modifica(oCli, PublicVariabili._pErrore)
         If Esito = False Then
             MessageBox.Show("Attenzione !!! " & vbCrLf & "La modifica di " & oCli.NOME & " non è andato a buon fine" & vbCrLf & "Controllare La connessione al Server ", "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
-        dbutility.PublicVariabili._pErrore = ""
+        PublicVariabili._pErrore = ""
         ' The three arrays are parallel: the field, its new value and its type.
         Dim vCampi() As String = {"Denominazione"}
         Dim vValori() As String = {oCli.NOME}
@@ -54,13 +54,13 @@ Public Class FrmModAnagrafica
         Dim stringaSql As String = " CodCli=" & oCli.CODCLI
 
         Dim oPrenotazioni As New dbutility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI
-        oPrenotazioni._ModificaParametrico(vCampi, vValori, vTipi, stringaSql, dbutility.PublicVariabili._pErrore)
+        oPrenotazioni._ModificaParametrico(vCampi, vValori, vTipi, stringaSql, PublicVariabili._pErrore)
         Dim oOrdini As New dbutility.CalriRia.Database.Mapping.TBL_ORDINI
         stringaSql = " CodiceCliente=" & oCli.CODCLI
         ' Only the field name changes for orders; the value, the type array and the customer
         ' filter by CODCLI stay the same.
         vCampi(0) = "DenominazioneCLiente"
-        oOrdini._ModificaParametrico(vCampi, vValori, vTipi, stringaSql, dbutility.PublicVariabili._pErrore)
+        oOrdini._ModificaParametrico(vCampi, vValori, vTipi, stringaSql, PublicVariabili._pErrore)
         Me.Close()
         Me.Dispose()
     End Sub

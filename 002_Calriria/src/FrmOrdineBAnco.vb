@@ -329,7 +329,7 @@ Public Class FrmOrdineBAnco
         iGSubtotalManager.HideSubtotals(Me.IGridRisultato)
 
         iGSubtotalManager.ShowSubtotalsInCells = True
-        iGSubtotalManager.ShowSubtotals(Me.IGridRisultato, 8, 9)
+        iGSubtotalManager.ShowSubtotals(Me.IGridRisultato, New Integer() {8, 9})
     End Sub
     ''' <summary>
     ''' Columns are matched by their bound header text and then renamed. Run this only once per

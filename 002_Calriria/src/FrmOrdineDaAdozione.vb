@@ -50,7 +50,7 @@ Public Class FrmOrdineDaAdozione
         Dim rCliente As New ANACLI0F(9999)
         If rCliente.CODCLI < 0 Then
             rCliente.CODCLI = 9999
-            rCliente.TIPO = ANACLI0F.TipoCliente.CLIENTE
+            rCliente.TIPO = Strutture.TCliente.Cliente
             rCliente.NOME = InfoAzienda._cAppConfig.RagSoc
             ' If reading or trimming the office phone fails, TEL is left as loaded.
             Try
@@ -59,7 +59,7 @@ Public Class FrmOrdineDaAdozione
             End Try
             rCliente.TEL2 = ""
             rCliente.Fax = InfoAzienda._cAppConfig.TelFax.Trim
-            rCliente._Inserisci(rCliente, dbutility.PublicVariabili._pErrore)
+            rCliente._Inserisci(rCliente, PublicVariabili._pErrore)
         End If
 
     End Sub

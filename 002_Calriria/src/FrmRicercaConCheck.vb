@@ -2,7 +2,7 @@ Imports dbutility.CalriRia
 Imports dbutility.CalriRia.Database.Mapping.Specific
 Imports dbutility.CalriRia.Database.Mapping
 Imports TenTec.Windows.iGridLib
-Imports book.Strutture
+Imports Calriria.Strutture
 Imports DevComponents.DotNetBar
 
 Public Class FrmRicercaConCheck

@@ -1,6 +1,6 @@
 Imports dbutility
 Imports dbutility.CalriRia.Database.Mapping
-Imports Calriria.book.Strutture
+Imports Calriria.Strutture
 Imports Calriria.BookRevolution.CLS_BANCO
 
 Partial Public Class FrmSchedaLibro

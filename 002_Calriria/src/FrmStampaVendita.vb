@@ -1,6 +1,6 @@
-Imports book.Startup
+Imports Calriria.PublicDir
 
-Imports book.MDIContainer
+Imports Calriria.MDIMain
 Imports DevComponents.DotNetBar.Charting
 Imports System.Windows.Forms
 Imports CrystalDecisions

@@ -1,7 +1,7 @@
 Imports TenTec.Windows.iGridLib
 Imports DevComponents.DotNetBar.Controls
 Imports dbutility.CalriRia.Database.Mapping
-Imports book.Strutture
+Imports Calriria.Strutture
 Partial Public Class FrmVenditeMultiple
     Inherits DevComponents.DotNetBar.Office2007Form
 
@@ -66,6 +66,6 @@ Partial Public Class FrmVenditeMultiple
     Private _obJCassaGiornaliera As New TBL_CASSAGIORNALIERA
     Private _InLoading As Boolean = True
     Private _IndiceGrigliaSelezionato As Integer = -1
-    Private _Esito As Boolean = False
+    Public _Esito As Boolean = False
 
 End Class

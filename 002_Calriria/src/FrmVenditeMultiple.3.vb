@@ -8,7 +8,6 @@ Partial Public Class FrmVenditeMultiple
     Inherits Office2007Form
 
 #Region "Variabili Private"
-    Private _totaledocumento As Double = 0.0
 #End Region
 
 #Region "Proprieta Pubbliche"

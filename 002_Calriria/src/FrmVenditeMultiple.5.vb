@@ -222,7 +222,7 @@ Partial Public Class FrmVenditeMultiple
 
         If c.CODCLI < 0 Then
             c.CODCLI = 9999
-            c.TIPO = EnumTipoAnacli.Occasionale
+            c.TIPO = Strutture.TCliente.Cliente
             c.NOME = _cAppConfig.RagSoc
             ' The empty Catch lets the customer be created even when reading the office phone
             ' fails.

@@ -1,5 +1,5 @@
 Imports dbutility.CalriRia.Database.Mapping
-Imports book.Strutture
+Imports Calriria.Strutture
 Imports System.Data.SqlClient
 Imports System
 Imports dbutility.CalriRia.Database.DBTable

@@ -1,6 +1,6 @@
 Imports dbutility.CalriRia.Database.Mapping
 Imports System.Data
-Imports book.Strutture
+Imports Calriria.Strutture
 Namespace Stampe
 Public Class Ordini
     ''' <summary>

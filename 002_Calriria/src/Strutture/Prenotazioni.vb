@@ -1,6 +1,18 @@
 Namespace Strutture
 Public Class Prenotazioni
 
+    ''' <summary>
+    ''' FkStato of a reservation, as the forms write it: 0 booked, 10 booked with a deposit, 100 ordered
+    ''' (+1 partial, +10 with deposit), 200 received, 500 delivered.
+    ''' </summary>
+    Public Enum Stato
+        INSERITO = 0
+        ORDINATO = 10
+        STAMPATO1 = 100
+        RICEVUTO = 200
+        EVASO = 500
+    End Enum
+
     Public Class Aggiornamenti
         Structure Stati
             Dim IdPrenotazione As Integer
