@@ -695,7 +695,7 @@ Public Class FrmAnagraficaGruppoEditori
                     If Not dts Is Nothing AndAlso dts.Rows.Count > 0 Then
                         If MessageBox.Show("Attenzione " + vbCrLf + "l'anagrafica gruppo Editori, presenta forti similituini con altri " & dts.Rows.Count & " Record" +
                                                vbCrLf + "Continuare con l'inserimento ? ", "Anagrafica Simile ",
-                                           MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Return False
+                                           MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then Return False
                     End If
                 End If
 

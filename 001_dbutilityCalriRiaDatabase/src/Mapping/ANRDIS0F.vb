@@ -35,7 +35,7 @@ Public Class ANRDIS0F
         ' by the parameterless constructor.
         If dtm Is Nothing OrElse dtm.Rows.Count = 0 Then Return
 
-        Me.ID = CInt(dtm.Rows(0).Item("UTENTE"))
+        Me.ID = CInt(dtm.Rows(0).Item("ID"))
         ' There is no fallback for any column here. A DBNull or a value that will not convert
         ' throws out of the constructor, since CInt, CDate and CStr all reject DBNull.
         Me.DATA = CDate(dtm.Rows(0).Item("DATA"))

@@ -435,7 +435,7 @@ Public Class ANADO0F
             " (ANN  , NPROG  , CODSCU  , CODLIB  , CODED  , CLASSE  , SEZ " & _
             ", SPE  , ADOZ , PAGINA , EDISCU , TIPO , STAMPATO , RAG , ANNOADO , FLAG " & _
             ", Possesso , Consigliato , Tipologia , IdAdozioni) " & _
-            "VALUES ('" & iRecord.ANN.Replace("'", "''") & "'," & iRecord.NPROG.ToString & "," & iRecord.CODSCU.ToString & "," & iRecord.CODLIB.ToString & "," & iRecord.CODED.ToString & ",'" & iRecord.CLASSE.Replace("'", "''") & "','" & iRecord.SEZ.Replace("'", "''") & "'," & iRecord.SPE.ToString & ",'" & iRecord.ADOZ.Replace("'", "''") & "'," & iRecord.PAGINA.ToString & "," & iRecord.EDISCU.ToString & ",'" & iRecord.TIPO.Replace("'", "''") & "','" & iRecord.STAMPATO.Replace("'", "''") & "','" & iRecord.RAG.Replace("'", "''") & "','" & iRecord.ANNOADO.Replace("'", "''") & "'," & iRecord.FLAG.ToString & ",'" & iRecord.Possesso.Replace("'", "''") & "','" & iRecord.Consigliato.Replace("'", "''") & "','" & iRecord.Tipologia.Replace("'", "''") & "'," & iRecord.IdAdozioni.ToString & ")"
+            "VALUES ('" & iRecord.ANN.Replace("'", "''") & "'," & iRecord.NPROG.ToString & "," & iRecord.CODSCU.ToString & "," & iRecord.CODLIB.ToString & "," & iRecord.CODED.ToString & ",'" & iRecord.CLASSE.Replace("'", "''") & "','" & iRecord.SEZ.Replace("'", "''") & "'," & iRecord.SPE.ToString & ",'" & iRecord.ADOZ.Replace("'", "''") & "'," & iRecord.PAGINA.ToString & "," & iRecord.EDISCU.ToString & ",'" & iRecord.TIPO.Replace("'", "''") & "','" & iRecord.STAMPATO.Replace("'", "''") & "','" & iRecord.RAG.Replace("'", "''") & "','" & iRecord.ANNOADO.Replace("'", "''") & "'," & IIf(iRecord.FLAG, 1, 0) & ",'" & iRecord.Possesso.Replace("'", "''") & "','" & iRecord.Consigliato.Replace("'", "''") & "','" & iRecord.Tipologia.Replace("'", "''") & "'," & iRecord.IdAdozioni.ToString & ")"
 
         Try
 
@@ -491,7 +491,7 @@ Public Class ANADO0F
                 " STAMPATO = '" & iRecord.STAMPATO.Replace("'", "''") & "', " & _
                 " RAG = '" & iRecord.RAG.Replace("'", "''") & "', " & _
                 " ANNOADO = '" & iRecord.ANNOADO.Replace("'", "''") & "', " & _
-                " FLAG = " & iRecord.FLAG.ToString & ", " & _
+                " FLAG = " & IIf(iRecord.FLAG, 1, 0) & ", " & _
                 " Possesso = '" & iRecord.Possesso.Replace("'", "''") & "', " & _
                 " Consigliato = '" & iRecord.Consigliato.Replace("'", "''") & "', " & _
                 " Tipologia = '" & iRecord.Tipologia.Replace("'", "''") & "', " & _

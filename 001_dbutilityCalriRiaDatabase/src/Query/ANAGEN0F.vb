@@ -138,7 +138,7 @@ Public Class ANAGEN0F
 					iRecord.FAX.Replace("'", "''") & "','" & _
 					iRecord.EMAIL.Replace("'", "''") & "','" & _
 					iRecord.FLAG_DG.Replace("'", "''") & "'," & _
-					iRecord.ADOZ.ToString  & ",'" & _
+					iRecord.ADOZ.ToString.Replace(",", ".")  & ",'" & _
 					iRecord.DATA.ToString("yyyy-MM-dd")  & "'," & _
 					iRecord.CODAGG.ToString  & ",'" & _
 					iRecord.INTERNET.Replace("'", "''") & "','" & _
@@ -185,7 +185,7 @@ Public Class ANAGEN0F
 					"', FAX = '" & iRecord.FAX.Replace("'", "''") & _
 					"', EMAIL = '" & iRecord.EMAIL.Replace("'", "''") & _
 					"', FLAG_DG = '" & iRecord.FLAG_DG.Replace("'", "''") & _
-					"', ADOZ = " & iRecord.ADOZ.ToString  & _
+					"', ADOZ = " & iRecord.ADOZ.ToString.Replace(",", ".")  & _
 					", DATA = '" & iRecord.DATA.ToString("yyyy-MM-dd")  & _
 					"', CODAGG = " & iRecord.CODAGG.ToString  & _
 					", INTERNET = '" & iRecord.INTERNET.Replace("'", "''") & _

@@ -190,7 +190,7 @@ Public Class ANEDI0F
         ") VALUES (" & _
         "'" & iRecord.UTENTE.Replace("'", "''") & "'," & _
         "" & iRecord.CODED.ToString & "," & iRecord.CODAGG.ToString & "," & iRecord.CODEDV.ToString & ",'" & iRecord.SIGLA.Replace("'", "''") & "','" & iRecord.EDITORE.Replace("'", "''") & "'," & _
-         IIf(iRecord.GESTITO = True, "1", "0") & "," & iRecord.DISTRIB.ToString & "," & iRecord.AGENTE.ToString & "," & iRecord.CODEDALT.ToString & "," & iRecord.RAGGEDI.ToString & ",'" & iRecord.CODCLI.Replace("'", "''") & "'" & ",'" & iRecord.INDI.Replace("'", "''") & "'" & ",'" & iRecord.COMUNE.Replace("'", "''") & "'" & ",'" & iRecord.CAP.Replace("'", "''") & "'" & ",'" & iRecord.PRO.Replace("'", "''") & "'" & ",'" & iRecord.TEL.Replace("'", "''") & "'" & ",'" & iRecord.TEL2.Replace("'", "''") & "'" & ",'" & iRecord.FAX.Replace("'", "''") & "'" & ",'" & iRecord.INTERNET.Replace("'", "''") & "'" & ",'" & iRecord.EMAIL.Replace("'", "''") & "'" & ",'" & iRecord.MEMO.Replace("'", "''") & "'" & "," & iRecord.ADOZ.ToString & "," & iRecord.NUMLIB.ToString & "," & iRecord.TOTSCE.ToString & "," & iRecord.TOTADO.ToString & ",'" & iRecord.GRUPPO.Replace("'", "''") & "'"
+         IIf(iRecord.GESTITO = True, "1", "0") & "," & iRecord.DISTRIB.ToString.Replace(",", ".") & "," & iRecord.AGENTE.ToString.Replace(",", ".") & "," & iRecord.CODEDALT.ToString & "," & iRecord.RAGGEDI.ToString & ",'" & iRecord.CODCLI.Replace("'", "''") & "'" & ",'" & iRecord.INDI.Replace("'", "''") & "'" & ",'" & iRecord.COMUNE.Replace("'", "''") & "'" & ",'" & iRecord.CAP.Replace("'", "''") & "'" & ",'" & iRecord.PRO.Replace("'", "''") & "'" & ",'" & iRecord.TEL.Replace("'", "''") & "'" & ",'" & iRecord.TEL2.Replace("'", "''") & "'" & ",'" & iRecord.FAX.Replace("'", "''") & "'" & ",'" & iRecord.INTERNET.Replace("'", "''") & "'" & ",'" & iRecord.EMAIL.Replace("'", "''") & "'" & ",'" & iRecord.MEMO.Replace("'", "''") & "'" & "," & iRecord.ADOZ.ToString & "," & iRecord.NUMLIB.ToString & "," & iRecord.TOTSCE.ToString & "," & iRecord.TOTADO.ToString & ",'" & iRecord.GRUPPO.Replace("'", "''") & "'"
         ' Dates are sent as dd/MM/yyyy text, so the server has to read day before month. The
         ' conditions must match the column list above one for one.
         sSQL += IIf(iRecord.CAT_ARR.Year > 1, ", '" & iRecord.CAT_ARR.ToString("dd/MM/yyyy") & "'", "")
@@ -278,8 +278,8 @@ Public Class ANEDI0F
          ", SIGLA = '" & iRecord.SIGLA.Replace("'", "''") & "'" & _
          ", EDITORE = '" & iRecord.EDITORE.Replace("'", "''") & "'" & _
             ", GESTITO = " & IIf(iRecord.GESTITO = True, "1", "0") & _
-            ", DISTRIB = " & iRecord.DISTRIB.ToString & _
-            ", AGENTE = " & iRecord.AGENTE.ToString & _
+            ", DISTRIB = " & iRecord.DISTRIB.ToString.Replace(",", ".") & _
+            ", AGENTE = " & iRecord.AGENTE.ToString.Replace(",", ".") & _
             ", CODEDALT = " & iRecord.CODEDALT.ToString & _
             ", RAGGEDI = " & iRecord.RAGGEDI.ToString & _
             ", CODCLI = '" & iRecord.CODCLI.Replace("'", "''") & "'" & _

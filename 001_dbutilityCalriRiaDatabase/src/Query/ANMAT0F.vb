@@ -53,7 +53,7 @@ Namespace Query
 		End Function
 
 		Public Function GetRecordJoin(ByVal iFilter As Mapping.ANMAT0F, ByRef Err As String, ByVal IflagLike As Boolean) As DataTable
-			Dim oSQL As String = "SELECT COD ,CODAGG ,CODV ,CODMATERIA ,DESCRI       ,UTENTE ,DATA ,ANN ,SIGLA ,PRIORITA   FROM ANGRU0F,ANGRU0F WHERE CODMATERIA=ANGRU0F.COD"
+			Dim oSQL As String = "SELECT COD ,CODAGG ,CODV ,CODMATERIA ,DESCRI       ,UTENTE ,DATA ,ANN ,SIGLA ,PRIORITA   FROM ANMAT0F WHERE CODMATERIA IN (SELECT COD FROM ANGRU0F)"
 			oSQL += CreateWhereCond(iFilter, IflagLike)
 			oSQL += " ORDER BY COD "
 			Try

@@ -139,8 +139,8 @@ Public Class ANREDI0F
     End Function
     Public Function Cancella(ByVal iRecord As Mapping.ANREDI0F, ByVal bDeleteAll As Boolean, ByRef Err As String) As Boolean
         Dim isql As String = "DELETE FROM ANREDI0F "
-        If bDeleteAll Then
-            isql = isql & " AND CODRED" = iRecord.CODRED
+        If Not bDeleteAll Then
+            isql = isql & " WHERE CODRED=" & iRecord.CODRED
         End If
         Try
             Dim strconn As String = PublicVariabili.Connessione.VarConnectionString

@@ -323,8 +323,8 @@ Namespace Query
                                 & "," & "'" & iRecord.CODBAR.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.CODISBN.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.CODROM.Replace("'", "''") & "'" _
-                                & "," & iRecord.PREZZO.ToString & "" _
-                                & "," & iRecord.EURO.ToString & "" _
+                                & "," & iRecord.PREZZO.ToString.Replace(",", ".") & "" _
+                                & "," & iRecord.EURO.ToString.Replace(",", ".") & "" _
                                 & "," & "'" & iRecord.DATA.ToString("yyyy-MM-dd") & "'" _
                                 & "," & "'" & iRecord.VARIATO.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.CONTROLLO.Replace("'", "''") & "'" _
@@ -332,15 +332,15 @@ Namespace Query
                                 & "," & "'" & iRecord.TIPSCU1.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.TIPSCU2.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.TIPSCU3.Replace("'", "''") & "'" _
-                                & "," & iRecord.CL1.ToString & "" _
-                                & "," & iRecord.CL2.ToString & "" _
-                                & "," & iRecord.CL3.ToString & "" _
-                                & "," & iRecord.CL4.ToString & "" _
-                                & "," & iRecord.CL5.ToString & "" _
+                                & "," & IIf(iRecord.CL1, 1, 0) & "" _
+                                & "," & IIf(iRecord.CL2, 1, 0) & "" _
+                                & "," & IIf(iRecord.CL3, 1, 0) & "" _
+                                & "," & IIf(iRecord.CL4, 1, 0) & "" _
+                                & "," & IIf(iRecord.CL5, 1, 0) & "" _
                                 & "," & iRecord.PAGINE.ToString & "" _
                                 & "," & iRecord.PAGINE1.ToString & "" _
                                 & "," & "'" & iRecord.NOVITA.Replace("'", "''") & "'" _
-                                & "," & iRecord.SCONTO.ToString & "" _
+                                & "," & iRecord.SCONTO.ToString.Replace(",", ".") & "" _
                                 & "," & "'" & iRecord.TIPLIB.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.ALIVA.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.ESAURITO.Replace("'", "''") & "'" _
@@ -349,7 +349,7 @@ Namespace Query
                                 & "," & iRecord.SCORTA.ToString & "" _
                                 & "," & iRecord.RIORDI.ToString & "" _
                                 & "," & "'" & iRecord.UBICAZ.Replace("'", "''") & "'" _
-                                & "," & iRecord.ESPORT.ToString & "" _
+                                & "," & IIf(iRecord.ESPORT, 1, 0) & "" _
                                 & ")"
 
             ' Err gets the no-connection message when opening fails and the full exception text
@@ -417,7 +417,7 @@ Namespace Query
                                 & ", PAGINE = " & iRecord.PAGINE.ToString & "" _
                                 & ", PAGINE1 = " & iRecord.PAGINE1.ToString & "" _
                                 & ", NOVITA = '" & iRecord.NOVITA.Replace("'", "''") & "'" _
-                                & ", SCONTO = " & iRecord.SCONTO.ToString & "" _
+                                & ", SCONTO = " & iRecord.SCONTO.ToString.Replace(",", ".") & "" _
                                 & ", TIPLIB = '" & iRecord.TIPLIB.Replace("'", "''") & "'" _
                                 & ", ALIVA = '" & iRecord.ALIVA.Replace("'", "''") & "'" _
                                 & ", ESAURITO = '" & iRecord.ESAURITO.Replace("'", "''") & "'" _

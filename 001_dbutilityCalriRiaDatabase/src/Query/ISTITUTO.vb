@@ -12,7 +12,7 @@ Namespace Query
         End Function
         Public Function GetRecord(ByVal iFilter As Mapping.ISTITUTO, ByRef Err As String, ByVal IflagLike As Boolean) As DataTable
             Dim sSQL As String = "" & _
-                "SELECT * FROM ISTITUTI WHERE (1=1)"
+                "SELECT * FROM ISTITUTO WHERE (1=1)"
             sSQL += CreateWhereCond(iFilter, IflagLike)
             sSQL += " ORDER BY Istituto "
 

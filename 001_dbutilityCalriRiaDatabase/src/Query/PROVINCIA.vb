@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Namespace Query
 Public Class PROVINCIA
     Public Function GetMaxCOD(ByRef iResult As Integer, ByRef Err As String) As Boolean
-        Dim selectSQL As String = "SELECT MAX(IDPROVINCIA) FROM COMUNE"
+        Dim selectSQL As String = "SELECT MAX(IDPROVINCIA) FROM PROVINCIA"
         Dim idt As DataTable = Nothing
         Try
             idt = Dbbind.Popola(selectSQL, Err)

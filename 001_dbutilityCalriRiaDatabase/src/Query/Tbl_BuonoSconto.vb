@@ -53,7 +53,7 @@ Public Class Tbl_BuonoSconto
     Public Function Modifica(ByVal iClasse As Database.Mapping.TBL_BUONOSCONTO, ByVal iErrore As String) As Boolean
         Dim CmpSQL As String
 
-        CmpSQL = "UPDATE TBL_BUONOSCONTO    SET Stampato = " & iClasse.Stampato & ",  DataStampa = getdate(),  Utilizzato = " & iClasse.Utilizzato
+        CmpSQL = "UPDATE TBL_BUONOSCONTO    SET Stampato = " & IIf(iClasse.Stampato, 1, 0) & ",  DataStampa = getdate(),  Utilizzato = " & IIf(iClasse.Utilizzato, 1, 0)
 
         If iClasse.DataUtilizzato.Year > 2000 Then CmpSQL = CmpSQL & " ,DataUtilizzato ='" & iClasse.DataUtilizzato.ToString("yyyyMMdd") & "'"
 

@@ -160,7 +160,7 @@ Namespace Query
                              " VALUES (" & _
                              iRecord.FkOperatore.ToString & "," & _
                              iRecord.FkMenu.ToString & "," & _
-                             iRecord.ContaClick.ToString & ")"
+                             iRecord.ContaClick.ToString.Replace(",", ".") & ")"
 
       Try
          Dim sConnString As String = PublicVariabili.Connessione.VarConnectionString
@@ -204,7 +204,7 @@ Namespace Query
    Public Function Modifica(ByVal iRecord As Mapping.TBL_UTENTIMENU, ByRef Err As String) As Boolean
       Dim sSQLStr As String
       sSQLStr = "UPDATE Tbl_UtentiMenu " & _
-      "SET FkOperatore = " & iRecord.FkOperatore.ToString & ", FkMenu = " & iRecord.FkMenu.ToString & ", ContaClick = " & iRecord.ContaClick.ToString & " "
+      "SET FkOperatore = " & iRecord.FkOperatore.ToString & ", FkMenu = " & iRecord.FkMenu.ToString & ", ContaClick = " & iRecord.ContaClick.ToString.Replace(",", ".") & " "
 
 
       Dim sCondWhere As String = CreateWhereCond(iRecord)

@@ -118,7 +118,7 @@ Namespace Query
             Dim sqlQuery As String = "SELECT Tbl_Ordini.Id,Tbl_Ordini.NumeroOrdine,      isbn,Anlib0F.Autore," & _
             "Anlib0F.Titolo Titolo,ANEDI0F.Editore Editore,ANADIS0F.DESCRI Distributore,Tbl_Ordini.FKPrenotazione,       CodiceCliente, DenominazioneCLiente, Tbl_Ordini.FkAnalib " & _
             ",Tbl_Ordini.FkMat, Tbl_Ordini.CodEd ,       Tbl_Ordini.CodDistr ,Anlib0F.Euro Euro, QtaOrd , QtaRic , QtaOrd - QtaRic QtaDaOrd, " & _
-            "Tbl_Ordini.FKPrenotazione,Tbl_Ordini.DataIns,Tbl_Ordini.DataMod        Anno,DataOrd,DataRic,FKStato,isStampato,Stato,IdUser,0 isModificato  FROM Anlib0F" & _
+            "Tbl_Ordini.FKPrenotazione,Tbl_Ordini.DataIns,Tbl_Ordini.DataMod,        Anno,DataOrd,DataRic,FKStato,isStampato,Stato,IdUser,0 isModificato  FROM Anlib0F" & _
             "  left outer join  ANMAT0F on Anlib0F.CODMAT=ANMAT0F.COD  ,       Tbl_Ordini,ANEDI0F,ANADIS0F " & _
             "        Where Anlib0F.CDPAR=Tbl_Ordini.FKANALIB     AND ANEDI0F.DISTRIB=ANADIS0F.Codice     AND Anlib0F.CODED=ANEDI0F.CODED"
 
