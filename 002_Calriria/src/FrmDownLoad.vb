@@ -111,7 +111,8 @@ Public Class FrmDownLoad
             Select Case sigla1
                 Case "XTR"
                 Case Else
-                    ' Every ".rpt" in the path becomes ".vb", e.g. "R1.rpt" gives "R1.vb".
+                    ' Every ".rpt" in the path becomes ".vb", e.g. "R1.rpt" gives "R1.vb"; the
+                    ' companion comes over HTTP from the same path on the ServerHttp server.
                     Dim remoteFileName2 As String = remoteFileName.Replace(".rpt", ".vb")
                     Dim LocaleFileName2 As String = _ReportLocaleAssoluto.Replace(".rpt", ".vb")
                     remoteFileName2 = remoteFileName2.Replace("\", "/")
@@ -124,7 +125,7 @@ Public Class FrmDownLoad
                     Me.ProgressBarX1.Value = 65
                     ' The result is ignored, so _Stato becomes "OK" even when the companion file
                     ' is not fetched.
-                    AutoUpdate(remoteFileName2, LocaleFileName2)
+                    AutoUpdate(PublicFtpServer.ServerHttp & remoteFileName2, LocaleFileName2)
             End Select
             Me.ProgressBarX1.Value = 100
             Me._Stato = "OK"

@@ -18,7 +18,7 @@ Public Class FrmDownload
 
         ProgressBarX1.Value = 10
         Dim PathUpdate As String
-        PathUpdate = "http://www.calriria.example/BookRev/"
+        PathUpdate = VarUrlAggiornamento
         ProgressBarX1.Value = 15
         Dim settingsApplicazione As String = VarsettingsApplicazione
         ProgressBarX1.Value = 20

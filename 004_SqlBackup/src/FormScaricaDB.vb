@@ -509,7 +509,7 @@ Public Class FormScaricaDB
         Dim sPathDest As String = ""
         If sPathDest.EndsWith("\") = False Then sPathDest &= "\"
         sPathDest &= "CalriRia\SqlBackup\ScaricaDb\"
-        sPathDest = "C:\BackupLANVEZA\"
+        sPathDest = PublicVariabili.VarPathScaricaDb
 
         ' A failure here is ignored. A missing folder then shows up as a FileStream error in
         ' DownloadFile or RunUnzip.
@@ -559,7 +559,7 @@ Public Class FormScaricaDB
         ' The copy and the restore share row 2, because no code 2 is sent between them.
         Dim sNomeFile As String = FileIO.FileSystem.GetFileInfo(sFileDecomp).Name
         Dim sFileDecodificato As String = m_sPathRestore
-        If sFileDecodificato.EndsWith("\") = False Then sFileDecodificato &= "\"
+        If sFileDecodificato.EndsWith(Path.DirectorySeparatorChar) = False Then sFileDecodificato &= Path.DirectorySeparatorChar
         sFileDecodificato &= sNomeFile
 
         Try

@@ -88,7 +88,7 @@ Partial Public Class FrmDownloadFileFTP
     ''' </summary>
     Private Sub FrmDownloadFileFTP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim sFolderDest As String = FileIO.SpecialDirectories.MyDocuments
-        If Not sFolderDest.EndsWith("\") Then sFolderDest = sFolderDest + "\"
+        If Not sFolderDest.EndsWith(Path.DirectorySeparatorChar) Then sFolderDest = sFolderDest + Path.DirectorySeparatorChar
         sFolderDest = sFolderDest + "Downloaded_Files"
         Try
             FileIO.FileSystem.CreateDirectory(sFolderDest)
@@ -267,7 +267,7 @@ Partial Public Class FrmDownloadFileFTP
         For Each sFileName As String In objList
 
             Dim sFileDest As String = Me._sFolderDest
-            If Not sFileDest.EndsWith("\") Then sFileDest = sFileDest + "\"
+            If Not sFileDest.EndsWith(Path.DirectorySeparatorChar) Then sFileDest = sFileDest + Path.DirectorySeparatorChar
             Dim bInFolder As Boolean = False
             Try
                 ' The combined path must resolve under the destination folder. For example "C:\D\"

@@ -283,11 +283,11 @@ Public Class FrmInviaDB
         ' C:\SQL\BACKUP\BCK_Sales_....bak. This only finds the file when the log is named after
         ' the logical data name plus .ldf and the backup folder sits beside DATA.
         whereDir = PhysicalNameLog.Replace(LogicalNameDb + ".ldf", sFileBackup)
-        whereDir = whereDir.Replace("\DATA\", "\BACKUP\")
+        whereDir = whereDir.Replace("\DATA\", "\BACKUP\").Replace("/DATA/", "/BACKUP/")
         ' Only the last path segment is kept, so the zip is written to the application folder.
-        Dim fileToZip As String = Application.StartupPath + "\"
+        Dim fileToZip As String = Application.StartupPath + Path.DirectorySeparatorChar
         'Prendo l'ultimo valore dell'array
-        fileToZip = fileToZip + whereDir.Replace("bak", "zip").Split("\"c).Last()
+        fileToZip = fileToZip + whereDir.Replace("bak", "zip").Split("\"c, "/"c).Last()
 
         ' The package holds a single part named after the zip file itself.
         Dim myPackage As Package = Package.Open(fileToZip, FileMode.OpenOrCreate, FileAccess.ReadWrite)
@@ -326,7 +326,7 @@ Public Class FrmInviaDB
         ' Guarantees exactly one trailing slash, even when m_NomeMaster ends with one or is empty.
         pathOnFtp = pathOnFtp.TrimEnd("/"c) & "/"
 
-        whereZip = pathOnFtp + sFileFTP.Split("\"c).Last()
+        whereZip = pathOnFtp + sFileFTP.Split("\"c, "/"c).Last()
         'CONTROLLO CONNESSIONE SERVER FTP
         Dim ServerFTP As String = PublicFtpServer.ServerFtpEpp
         Dim remoteUrlHttp As String = ServerFTP & "backup.example/public/MASTER/" & Me.m_NomeMaster

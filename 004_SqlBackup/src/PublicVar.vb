@@ -8,6 +8,10 @@ Module PublicVariabili
     Public VarConnectionDatabase As String = String.Empty
     Public VarDataDelete As String = String.Empty
     Public VarSizeFtp As Integer = 4096
+    ''' <summary>
+    ''' Local folder where FormScaricaDB downloads and unpacks a backup (setting BackupCartellaScaricaDb).
+    ''' </summary>
+    Public VarPathScaricaDb As String = If(System.Configuration.ConfigurationManager.AppSettings("BackupCartellaScaricaDb"), "C:\BackupLANVEZA\")
 
 End Module
 
@@ -27,10 +31,10 @@ Module PublicFtpServer
     ''' The trailing slash is needed because folder paths are concatenated straight after this
     ''' value.
     ''' </summary>
-    Public ServerFtpEpp As String = "ftp://ftp.backup.example/"
+    Public ServerFtpEpp As String = If(System.Configuration.ConfigurationManager.AppSettings("BackupServerFtp"), "ftp://ftp.backup.example/")
 
-    Public UserFtp As String = "<FTP_USER>"
-    Public PwdFtp As String = "<FTP_PASSWORD>"
+    Public UserFtp As String = If(System.Configuration.ConfigurationManager.AppSettings("BackupUtenteFtp"), "<FTP_USER>")
+    Public PwdFtp As String = If(System.Configuration.ConfigurationManager.AppSettings("BackupPasswordFtp"), "<FTP_PASSWORD>")
     ''' <summary>
     ''' 21 is the standard FTP control port.
     ''' </summary>
@@ -40,6 +44,12 @@ Module PublicFtpServer
     Public FileLocale As String = "ver.xml"
 
     Public remoteUrlHttp As String = "ftp.backup.example/master/"
+    ''' <summary>
+    ''' Folder on the FTP server (under ServerFtpEpp) and branch code of the backups that Backup
+    ''' Archivi publishes through FormInviaDB (settings BackupCartellaFtp and BackupFiliale).
+    ''' </summary>
+    Public CartellaFtpBackup As String = If(System.Configuration.ConfigurationManager.AppSettings("BackupCartellaFtp"), "")
+    Public CodiceFiliale As String = If(System.Configuration.ConfigurationManager.AppSettings("BackupFiliale"), "")
 
 
 End Module
