@@ -265,11 +265,11 @@ Public Class FormInviaDB
 
         ' The backup was made with a bare file name, so its full path is rebuilt from the data
         ' file's folder, with \DATA swapped for \BACKUP. For example, ...\MSSQL\DATA\x.mdf becomes
-        ' ...\MSSQL\BACKUP\ plus the .bak name (the swap ignores case and takes either separator),
-        ' and RunZip checks it on this machine's file system.
-        m_sResultDb = System.Text.RegularExpressions.Regex.Replace(FileIO.FileSystem.GetFileInfo(sPhysicalNameDb).DirectoryName, "([\\/])DATA", "$1BACKUP", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-        If m_sResultDb.EndsWith(Path.DirectorySeparatorChar) = False Then m_sResultDb &= Path.DirectorySeparatorChar
-        m_sResultDb &= sFileBackup
+        ' ...\MSSQL\BACKUP\ plus the .bak name. The path is uppercased, and RunZip checks it on
+        ' this machine's file system (PercorsoLocale: where this machine keeps that Windows path).
+        m_sResultDb = sPhysicalNameDb.Substring(0, sPhysicalNameDb.LastIndexOf("\")).ToUpper.Replace("\DATA", "\BACKUP")
+        If m_sResultDb.EndsWith("\") = False Then m_sResultDb &= "\"
+        m_sResultDb = PercorsoLocale(m_sResultDb & sFileBackup)
 
         BackgroundWorkerMain.ReportProgress(2)
 

@@ -559,11 +559,11 @@ Public Class FormScaricaDB
         ' The copy and the restore share row 2, because no code 2 is sent between them.
         Dim sNomeFile As String = FileIO.FileSystem.GetFileInfo(sFileDecomp).Name
         Dim sFileDecodificato As String = m_sPathRestore
-        If sFileDecodificato.EndsWith(Path.DirectorySeparatorChar) = False Then sFileDecodificato &= Path.DirectorySeparatorChar
+        If sFileDecodificato.EndsWith("\") = False Then sFileDecodificato &= "\"
         sFileDecodificato &= sNomeFile
 
         Try
-            FileIO.FileSystem.CopyFile(sFileDecomp, sFileDecodificato, True)
+            FileIO.FileSystem.CopyFile(sFileDecomp, PercorsoLocale(sFileDecodificato), True)
         Catch ex As Exception
             e.Cancel = True
             Me.m_sResult = ex.Message

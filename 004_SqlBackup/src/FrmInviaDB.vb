@@ -279,15 +279,14 @@ Public Class FrmInviaDB
             Return False
         End If
         Dim whereDir As String = ""
-        ' For example, a log at C:\SQL\DATA\Sales.ldf with logical data name Sales becomes
-        ' C:\SQL\BACKUP\BCK_Sales_....bak. This only finds the file when the log is named after
-        ' the logical data name plus .ldf and the backup folder sits beside DATA.
-        whereDir = PhysicalNameLog.Replace(LogicalNameDb + ".ldf", sFileBackup)
-        whereDir = whereDir.Replace("\DATA\", "\BACKUP\").Replace("/DATA/", "/BACKUP/")
+        ' For example, a log at C:\SQL\DATA\Sales_log.ldf becomes C:\SQL\BACKUP\BCK_Sales_....bak.
+        ' This only finds the file when the backup folder sits beside DATA.
+        whereDir = PhysicalNameLog.Substring(0, PhysicalNameLog.LastIndexOf("\") + 1) & sFileBackup
+        whereDir = whereDir.Replace("\DATA\", "\BACKUP\")
         ' Only the last path segment is kept, so the zip is written to the application folder.
         Dim fileToZip As String = Application.StartupPath + Path.DirectorySeparatorChar
         'Prendo l'ultimo valore dell'array
-        fileToZip = fileToZip + whereDir.Replace("bak", "zip").Split("\"c, "/"c).Last()
+        fileToZip = fileToZip + whereDir.Replace("bak", "zip").Split("\"c).Last()
 
         ' The package holds a single part named after the zip file itself.
         Dim myPackage As Package = Package.Open(fileToZip, FileMode.OpenOrCreate, FileAccess.ReadWrite)
@@ -296,7 +295,7 @@ Public Class FrmInviaDB
             Dim partUriZip As String = "/" & Path.GetFileName(fileToZip)
             Dim partZip As PackagePart = myPackage.CreatePart(New Uri(partUriZip, UriKind.Relative), zipMIMEType, CompressionOption.Normal)
             ' The whole backup is read into one byte array in memory.
-            Dim bites As Byte() = System.IO.File.ReadAllBytes(whereDir)
+            Dim bites As Byte() = System.IO.File.ReadAllBytes(PercorsoLocale(whereDir))
             partZip.GetStream().Write(bites, 0, bites.Length)
 
             'Close package to free memory

@@ -22,6 +22,28 @@ Module PublicDir
     ''' </summary>
     Public PathApplicazione As String = Application.StartupPath.ToString.Trim & "\"
     Public PathFileTemp As String = Application.StartupPath.ToString.Trim & "\tmpProj\"
+    ''' <summary>
+    ''' Folder of this machine that holds the files SQL Server names by Windows paths (C:\a\b is
+    ''' &lt;folder&gt;/C/a/b), setting SqlServerDisco. Empty: those paths are this machine's own.
+    ''' </summary>
+    Public CartellaDiscoSql As String = If(System.Configuration.ConfigurationManager.AppSettings("SqlServerDisco"), "")
+
+    ''' <summary>
+    ''' The local file of a path that SQL Server reported or was given (BACKUP/RESTORE), matching
+    ''' each folder and file name without regard to case, as Windows does.
+    ''' </summary>
+    Public Function PercorsoLocale(ByVal sPercorso As String) As String
+        If CartellaDiscoSql = "" OrElse sPercorso.Length < 2 OrElse sPercorso(1) <> ":"c Then Return sPercorso
+        Dim sLocale As String = IO.Path.Combine(IO.Path.GetFullPath(CartellaDiscoSql), sPercorso.Substring(0, 1).ToUpper)
+        For Each sNome As String In sPercorso.Substring(2).Split(New Char() {"\"c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim sTrovato As String = Nothing
+            If IO.Directory.Exists(sLocale) Then
+                sTrovato = IO.Directory.GetFileSystemEntries(sLocale).FirstOrDefault(Function(x) String.Equals(IO.Path.GetFileName(x), sNome, StringComparison.OrdinalIgnoreCase))
+            End If
+            sLocale = If(sTrovato, IO.Path.Combine(sLocale, sNome))
+        Next
+        Return sLocale
+    End Function
 
 End Module
 Module PublicFtpServer
