@@ -320,6 +320,7 @@ Namespace TenTec.Windows.iGridLib
             Set(value As Boolean)
                 If value AndAlso Not Grid.InnerGrid.MultiSelect Then Grid.InnerGrid.ClearSelection()
                 Row.Selected = value
+                Grid.SelectionTouched()
             End Set
         End Property
 
@@ -477,6 +478,7 @@ Namespace TenTec.Windows.iGridLib
                 Else
                     If value AndAlso Not mRow.Grid.InnerGrid.MultiSelect Then mRow.Grid.InnerGrid.ClearSelection()
                     Cell.Selected = value
+                    mRow.Grid.SelectionTouched()
                 End If
             End Set
         End Property

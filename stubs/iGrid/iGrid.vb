@@ -47,8 +47,8 @@ Namespace TenTec.Windows.iGridLib
             AddHandler InnerGrid.RowsAdded, Sub(s, e) mSelCache = Nothing
             AddHandler InnerGrid.RowsRemoved, Sub(s, e) mSelCache = Nothing
             AddHandler InnerGrid.Sorted, Sub(s, e) mSelCache = Nothing
-            AddHandler InnerGrid.CellDoubleClick, AddressOf Inner_CellDoubleClick
-            AddHandler InnerGrid.CellMouseClick, AddressOf Inner_CellMouseClick
+            AddHandler InnerGrid.MouseDoubleClick, AddressOf Inner_MouseDoubleClick
+            AddHandler InnerGrid.MouseClick, AddressOf Inner_MouseClick
             AddHandler InnerGrid.CellBeginEdit, AddressOf Inner_CellBeginEdit
             AddHandler InnerGrid.CellValueChanged, AddressOf Inner_CellValueChanged
             AddHandler InnerGrid.CurrentCellDirtyStateChanged, AddressOf Inner_CurrentCellDirtyStateChanged
@@ -167,6 +167,11 @@ Namespace TenTec.Windows.iGridLib
             mInternal += 1
         End Sub
 
+        ' Selection set from code: the selected rows are found again at the next call.
+        Friend Sub SelectionTouched()
+            mSelCache = Nothing
+        End Sub
+
         Friend Sub EndInternal()
             mInternal -= 1
             mSelCache = Nothing
@@ -190,6 +195,7 @@ Namespace TenTec.Windows.iGridLib
                 If Not value.Row.Visible Then Return
                 Dim col As DataGridViewColumn = NextVisibleCol(Nothing)
                 If col IsNot Nothing Then InnerGrid.CurrentCell = value.Row.Cells(col.Index)
+                mSelCache = Nothing
             End Set
         End Property
 
@@ -313,6 +319,7 @@ Namespace TenTec.Windows.iGridLib
         End Sub
 
         Public Sub PerformAction(ByVal action As iGActions)
+            mSelCache = Nothing
             Select Case action
                 Case iGActions.SelectAllRows
                     If InnerGrid.MultiSelect Then
@@ -320,8 +327,10 @@ Namespace TenTec.Windows.iGridLib
                     ElseIf CurRow IsNot Nothing Then
                         CurRow.Selected = True
                     End If
+                    mSelCache = Nothing
                 Case iGActions.ClearSelection, iGActions.ClearSelectionRegion
                     InnerGrid.ClearSelection()
+                    mSelCache = Nothing
                 Case iGActions.ActivateCurrentRow, iGActions.SelectCurrentRow, iGActions.SelectRows,
                      iGActions.SetCurCellSelected, iGActions.CurRowToChecked
                     If CurRow IsNot Nothing Then CurRow.Selected = True
@@ -491,20 +500,29 @@ Namespace TenTec.Windows.iGridLib
             If mInternal = 0 Then RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
 
-        Private Sub Inner_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
-            If e.RowIndex >= 0 Then RaiseEvent CellDoubleClick(Me, New iGCellDoubleClickEventArgs())
+        ' Found by hit test, as the inner grid raises no cell event for every kind of click.
+        Private Sub Inner_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+            Dim hit As DataGridView.HitTestInfo = InnerGrid.HitTest(e.X, e.Y)
+            If hit.Type = DataGridViewHitTestType.Cell AndAlso hit.RowIndex >= 0 Then RaiseEvent CellDoubleClick(Me, New iGCellDoubleClickEventArgs())
         End Sub
 
-        Private Sub Inner_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
-            If e.RowIndex < 0 Then
-                RaiseEvent ColHdrClick(Me, New iGColHdrClickEventArgs(e.ColumnIndex))
-            ElseIf e.Button = MouseButtons.Left Then
-                Dim r As iGRow = Rows(e.RowIndex)
-                If r.Type = iGRowType.AutoGroupRow Then
-                    r.Expanded = Not r.Expanded
-                    ApplyVisibility()
-                End If
-            End If
+        ' A click on a column header (or on the corner left of them, column -1) and on a group row,
+        ' which opens or closes the group.
+        Private Sub Inner_MouseClick(sender As Object, e As MouseEventArgs)
+            Dim hit As DataGridView.HitTestInfo = InnerGrid.HitTest(e.X, e.Y)
+            Select Case hit.Type
+                Case DataGridViewHitTestType.ColumnHeader
+                    RaiseEvent ColHdrClick(Me, New iGColHdrClickEventArgs(hit.ColumnIndex))
+                Case DataGridViewHitTestType.TopLeftHeader
+                    RaiseEvent ColHdrClick(Me, New iGColHdrClickEventArgs(-1))
+                Case DataGridViewHitTestType.Cell
+                    If e.Button <> MouseButtons.Left OrElse hit.RowIndex < 0 Then Return
+                    Dim r As iGRow = Rows(hit.RowIndex)
+                    If r.Type = iGRowType.AutoGroupRow Then
+                        r.Expanded = Not r.Expanded
+                        ApplyVisibility()
+                    End If
+            End Select
         End Sub
 
         Private Function IsEditable(ByVal rowIndex As Integer, ByVal colIndex As Integer) As Boolean
