@@ -12,7 +12,6 @@ Imports System.text
 
 Imports dbutility
 
-Imports CrystalDecisions
 Imports CrystalDecisions.Shared
 
 Imports DevComponents.Editors.DateTimeAdv

@@ -79,7 +79,7 @@ Partial Public Class FrmManutenzioneOrdini
             End With
             ' Releasing the COM reference before the process kill below lets Excel close once no
             ' reference holds it.
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(xlap)
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlap) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlap)
             xlap = Nothing
         Catch ex As Exception
             MessageBox.Show(ex.Message)

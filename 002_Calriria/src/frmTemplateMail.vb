@@ -16,7 +16,7 @@ Public Class FrmTemplateMail
     End Sub
     Private Sub FrmTemplateMail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.docMail = DirectCast(Me.webBrowser1.Document.DomDocument, mshtml.IHTMLDocument2)
+        Me.docMail = New mshtml.HTMLTextDocument(Me.webBrowser1)
 
 
         ' designMode makes the page editable, so the execCommand calls and selection ranges below
