@@ -54,7 +54,7 @@ Namespace Query
 
         Public Function GetRecord(ByVal iFilter As Mapping.TBL_ORDINI, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
             Dim Risultati As DataTable
-            Dim sqlQuery As String = "SELECT Id,NumeroOrdine,CodiceCliente, DenominazioneCLiente,isbn, FkAnalib ,isnull(FkMat,-1) FkMatt, " & _
+            Dim sqlQuery As String = "SELECT Id,NumeroOrdine,CodiceCliente, DenominazioneCLiente,isbn, FkAnalib ,isnull(FkMat,-1) FkMat, " & _
                                           "CodEd ,       CodDistr , QtaOrd , QtaRic ," & _
                                           " FKPrenotazione,DataIns,DataMod,        Anno,DataOrd,DataRic,FKStato," & _
                                           "isStampato,Stato,IdUser FROM  Tbl_Ordini " & _
