@@ -175,7 +175,7 @@ Partial Public Class FrmAddPrenotazione2
         ' A negative _CodCli means the typed customer was not found. Answering No returns before
         ' anything is loaded, so the insert buttons keep their previous state.
         If _CodCli < 0 Then
-            If MessageBox.Show("Attenzione " + vbCrLf + "Il Cliente  risulta " + " non essere presente in archivio" + vbCrLf + "Si desidera inserirlo ?", "Cliente non Presente", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+            If MessageBox.Show("Attenzione " + vbCrLf + "Il Cliente  risulta " + " non essere presente in archivio" + vbCrLf + "Si desidera inserirlo ?", "Cliente non Presente", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
                 Exit Sub
             Else
                 'inserisco cliente anagrafica visto che è nuovo e mancava in anagrafica
@@ -259,7 +259,7 @@ Partial Public Class FrmAddPrenotazione2
         If IGridincassi.SelectedRows.Count = 0 Then
             MessageBox.Show("Selezionare la riga d'incasso che si intentende modificare", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            If MessageBox.Show("Sicuro di voler Cancellare l'incasso selezionato ", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
+            If MessageBox.Show("Sicuro di voler Cancellare l'incasso selezionato ", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
                 Exit Sub
             End If
             ' The payment is loaded before it is deleted, so its amount is still available for the

@@ -112,7 +112,7 @@ Public Class FrmStampePrenotazioni
         If Not ObjUtility.ControllaSeEsisteFile(NomeRpt) Then
             If MessageBox.Show("Attenzione !!! " & vbNewLine _
                                & "Il File di stampa richiesto non è installato sulla vostra macchina " & vbNewLine _
-                               & "si desidera Scaricarlo ?", "File di Stampa Mancante", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+                               & "si desidera Scaricarlo ?", "File di Stampa Mancante", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
                 MessageBox.Show("Si è scelto di non scaricare il file ... L'elaborazione verrà interrotta", "Elaborazione interrotta", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.Dispose()
                 Me.Close()

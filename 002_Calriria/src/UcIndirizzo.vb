@@ -309,7 +309,7 @@ Public Class UcIndirizzo
         ' instance, so they are filled once and reused.
         If PublicDataTable._DtAutoCompletamentoComuni Is Nothing OrElse PublicDataTable._DtAutoCompletamentoComuni.Rows.Count = 0 Then
 
-            Autocompletamento.TabellaComuni.Popola()
+            Utility.Autocompletamento.TabellaComuni.Popola()
         End If
 
         ' SuggestAppend completes the typed prefix inline and also shows the list of matching
