@@ -3,6 +3,7 @@ Imports TenTec.Windows.iGridLib
 Imports DevComponents.DotNetBar
 Imports dbutility.CalriRia.Database
 
+Imports CrystalDecisions
 Imports DevComponents.Editors
 
 Imports System.Data.SqlClient

@@ -3,6 +3,7 @@ Imports Calriria.PublicDir
 Imports Calriria.MDIMain
 Imports DevComponents.DotNetBar.Charting
 Imports System.Windows.Forms
+Imports CrystalDecisions
 Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Windows.Forms
