@@ -5,6 +5,8 @@ set -u
 cd "$(dirname "$0")/.."
 dotnet build Calriria.slnx -nologo -v:q || exit 1
 export MONO_IOMAP=all
+source scripts/services.sh
+trap stop_services EXIT
 mkdir -p run
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 x=""; [ -z "${DISPLAY:-}" ] && x="xvfb-run -a"
