@@ -1,0 +1,82 @@
+Imports dbutility.CalriRia.Database
+Imports dbutility.CalriRia.Database.Query
+
+''' <summary>The data-layer reads of the program's start, against the SQL Server stand-in and the schema script.</summary>
+<Collection("SqlServer")>
+Public Class DbAvvioTests
+    Inherits DbTestBase
+
+    Public Sub New(server As SqlServerFixture)
+        MyBase.New(server)
+    End Sub
+
+    <Fact>
+    Public Sub ConnessioneTest_ApreIlDatabase()
+        Dim err As String = ""
+        Assert.True(Connessione.Test(Server.ConnectionString(), err), err)
+    End Sub
+
+    <Fact>
+    Public Sub AppConfig_AnnoScolasticoEInstallazioneNonRegistrata()
+        Dim err As String = ""
+        Dim cfg As New Mapping.APP_CONFIG(True, err)
+        Assert.Equal("2026/2027", cfg.AnnoScolastico)
+        Assert.Equal("", cfg.CodiceSblocco)
+        Assert.Equal("", cfg.CodiceMacchina)
+    End Sub
+
+    <Fact>
+    Public Sub Comuni_LettoPerId()
+        Dim err As String = ""
+        Assert.True(New EseguiComando().EseguiScript("INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (51002, 51, 'Arezzo', 'A390', '52100')", err), err)
+        Dim c As New Mapping.COMUNI(51002)
+        Assert.Equal("Arezzo", c.COMUNE.Trim())
+        Assert.Equal("52100", c.CAP.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub Materie_InseritaELettaPerCodice()
+        Dim err As String = ""
+        Dim m As New Mapping.ANMAT0F()
+        m.COD = 7 : m.DESCRI = "Matematica" : m.SIGLA = "MAT" : m.UTENTE = "admin" : m.ANN = "26" : m.PRIORITA = "1"
+        Assert.True(New Query.ANMAT0F().Inserisci(m, err), err)
+        Dim letta As New Mapping.ANMAT0F(7)
+        Assert.Equal("MATEMATICA", letta.DESCRI.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub Incassi_InseritoConOraELetto()
+        Dim err As String = ""
+        Dim inc As New Mapping.TBL_INCASSI()
+        inc.FkCliente = 12 : inc.FkPrenotazione = 3 : inc.Incasso = 15.5 : inc.DataIncasso = New Date(2026, 12, 14, 10, 30, 5) : inc.Note = "caparra"
+        Assert.True(inc._insirisci(inc, ":", err), err)
+        Dim filtro As New Mapping.TBL_INCASSI()
+        filtro.FkCliente = 12
+        Dim dt = filtro._GetRecord(filtro, err)
+        Assert.NotNull(dt)
+        Assert.Equal(15.5, CDbl(dt.Rows(0)("Incasso")))
+        Assert.Equal(New Date(2026, 12, 14, 10, 30, 5), CDate(dt.Rows(0)("DataIncasso")))
+    End Sub
+
+    <Fact>
+    Public Sub Prenotazioni_InseriteInBloccoELetteConGetParametrico()
+        Dim err As String = ""
+        Dim p As New Mapping.TBL_PRENOTAZIONI()
+        Dim dt As DataTable = Nothing
+        Assert.True(p._GetSchema(dt, err), err)
+        dt.Rows.Add(0, 12, "Rossi Mario", "9788800000017", 5, 7, "Matematica", 2, 10.5, 0, 21, New Date(2026, 12, 1), DBNull.Value, DBNull.Value, DBNull.Value, 5, New Date(2026, 12, 1), 0, DBNull.Value, 0, DBNull.Value, 0, "Inserito")
+        Assert.True(p._InserisciMassivo(dt, err), err)
+        Dim letti = p._GetParametrico(" * ", " isnull(caparra1,0)>0 or isnull(caparra2,0)>0 or isnull(caparra3,0)>0", err)
+        Assert.NotNull(letti)
+        Dim riga = letti.Rows.Cast(Of DataRow)().Single(Function(r) r("Isbn").ToString() = "9788800000017")
+        Assert.Equal(5.0, CDbl(riga("Caparra1")))
+        Assert.Equal(New Date(2026, 12, 1), CDate(riga("DataPrenotazione")))
+    End Sub
+
+    <Fact>
+    Public Sub ColonnaMancante_ErroreDiSqlServerNelMessaggio()
+        Dim err As String = ""
+        Assert.Null(New Mapping.TBL_PRENOTAZIONI()._GetParametrico(" * ", " ColonnaCheNonCe = 1", err))
+        Assert.Contains("Invalid column name 'ColonnaCheNonCe'", err)
+    End Sub
+End Class
