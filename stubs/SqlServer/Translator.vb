@@ -184,7 +184,9 @@ Public Module Translator
                         cont = Not (i + 2 < toks.Count AndAlso toks(i + 1).IsName AndAlso (toks(i + 2).Isw("AS") OrElse toks(i + 2).IsOp("(")))
                     Case "DROP"
                         cont = (first = "ALTER")
-                    Case "BEGIN", "ELSE"
+                    Case "ELSE"
+                        cont = caseDepth > 0
+                    Case "BEGIN"
                         cont = False
                 End Select
                 If Not cont Then
