@@ -7,6 +7,7 @@ Public Class Session
     Private ReadOnly _client As TcpClient
     Private ReadOnly _ctx As SqlContext
     Private _tranId As Long = 0
+    Private _loginDb As String
     Private Shared _nextTran As Long = 1
 
     Public Sub New(client As TcpClient, engine As Engine)
@@ -20,6 +21,12 @@ Public Class Session
             Do
                 Dim m = _ch.ReadMessage()
                 If m Is Nothing Then Exit Do
+                ' a pooled connection taken again: back to the login's database, as sp_reset_connection does
+                If (m.Status And &H18) <> 0 AndAlso _loginDb IsNot Nothing Then
+                    If _ctx.InTran Then _ctx.RollbackTran()
+                    If Not _ctx.DbName.Equals(_loginDb, StringComparison.OrdinalIgnoreCase) Then _ctx.Use(_loginDb)
+                    _ctx.FmtOnly = False
+                End If
                 Select Case m.Type
                     Case &H12 : Prelogin()
                     Case &H10 : Login(m.Data)
@@ -92,6 +99,7 @@ Public Class Session
             Done(w, &HFD, DoneError, 0, 0)
             Send(w) : Return
         End Try
+        _loginDb = _ctx.DbName
         EnvChange(w, 1, _ctx.DbName, "master")
         Message(w, &HAB, 5701, 0, "Changed database context to '" & _ctx.DbName & "'.", Engine.ServerName)
         EnvChangeBytes(w, 7, Tokens.Collation, New Byte() {})

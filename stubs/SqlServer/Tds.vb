@@ -30,10 +30,10 @@ Public Class TdsChannel
     Public Function ReadMessage() As TdsMessage
         Dim ms As New MemoryStream
         Dim hdr(7) As Byte
-        Dim typ As Byte, st As Byte
+        Dim typ As Byte, st As Byte, all As Byte = 0
         Do
             If Not ReadExact(hdr, 8) Then Return Nothing
-            typ = hdr(0) : st = hdr(1)
+            typ = hdr(0) : st = hdr(1) : all = all Or st
             Dim len = (CInt(hdr(2)) << 8) Or hdr(3)
             If len > 8 Then
                 Dim body(len - 9) As Byte
@@ -41,7 +41,7 @@ Public Class TdsChannel
                 ms.Write(body, 0, len - 8)
             End If
         Loop Until (st And 1) = 1
-        Return New TdsMessage With {.Type = typ, .Status = st, .Data = ms.ToArray()}
+        Return New TdsMessage With {.Type = typ, .Status = all, .Data = ms.ToArray()}
     End Function
 
     Public Sub Send(type As Byte, data As Byte())
