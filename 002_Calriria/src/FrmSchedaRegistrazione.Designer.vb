@@ -57,6 +57,7 @@ Partial Class FrmSchedaRegistrazione
         'Dati dell'azienda: un'etichetta e una casella per riga
         '
         Dim campi As TextBox() = {TxtRagSoc, TxtIndirizzo, TxtCap, TxtCitta, TxtProvincia, TxtPartIva, TxtTelUff1, TxtTelUff2, TxtTelFax, TxtEmail, TxtSito}
+        Dim nomi As String() = {"TxtRagSoc", "TxtIndirizzo", "TxtCap", "TxtCitta", "TxtProvincia", "TxtPartIva", "TxtTelUff1", "TxtTelUff2", "TxtTelFax", "TxtEmail", "TxtSito"}
         Dim etichette As String() = {"Ragione Sociale", "Indirizzo", "Cap", "Comune", "Provincia", "Partita Iva", "Telefono 1", "Telefono 2", "Fax", "E-mail", "Sito"}
         For i As Integer = 0 To campi.Length - 1
             Dim lbl As New Label
@@ -64,6 +65,7 @@ Partial Class FrmSchedaRegistrazione
             lbl.Location = New System.Drawing.Point(12, 15 + i * 27)
             lbl.Size = New System.Drawing.Size(110, 20)
             Me.Controls.Add(lbl)
+            campi(i).Name = nomi(i)
             campi(i).Location = New System.Drawing.Point(125, 12 + i * 27)
             campi(i).Size = New System.Drawing.Size(260, 20)
             Me.Controls.Add(campi(i))
@@ -81,18 +83,22 @@ Partial Class FrmSchedaRegistrazione
         Me.TxtComuneLavoro.Name = "TxtComuneLavoro"
         Me.CmdAggiungiComune.Location = New System.Drawing.Point(612, 37)
         Me.CmdAggiungiComune.Size = New System.Drawing.Size(80, 24)
+        Me.CmdAggiungiComune.Name = "CmdAggiungiComune"
         Me.CmdAggiungiComune.Text = "Aggiungi"
         Me.LstComuniLavoro.Location = New System.Drawing.Point(405, 66)
         Me.LstComuniLavoro.Size = New System.Drawing.Size(200, 212)
         Me.LstComuniLavoro.Name = "LstComuniLavoro"
         Me.CmdRimuoviComune.Location = New System.Drawing.Point(612, 66)
         Me.CmdRimuoviComune.Size = New System.Drawing.Size(80, 24)
+        Me.CmdRimuoviComune.Name = "CmdRimuoviComune"
         Me.CmdRimuoviComune.Text = "Rimuovi"
         Me.CmdSalva.Location = New System.Drawing.Point(512, 312)
         Me.CmdSalva.Size = New System.Drawing.Size(85, 28)
+        Me.CmdSalva.Name = "CmdSalva"
         Me.CmdSalva.Text = "Salva"
         Me.CmdEsci.Location = New System.Drawing.Point(607, 312)
         Me.CmdEsci.Size = New System.Drawing.Size(85, 28)
+        Me.CmdEsci.Name = "CmdEsci"
         Me.CmdEsci.Text = "Esci"
         Me.Controls.Add(Me.TxtComuneLavoro)
         Me.Controls.Add(Me.CmdAggiungiComune)
