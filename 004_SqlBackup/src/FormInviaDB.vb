@@ -266,10 +266,10 @@ Public Class FormInviaDB
         ' The backup was made with a bare file name, so its full path is rebuilt from the data
         ' file's folder, with \DATA swapped for \BACKUP. For example, ...\MSSQL\DATA\x.mdf becomes
         ' ...\MSSQL\BACKUP\ plus the .bak name. The path is uppercased, and RunZip checks it on
-        ' this machine's file system.
-        m_sResultDb = FileIO.FileSystem.GetFileInfo(sPhysicalNameDb).DirectoryName.ToUpper.Replace("\DATA", "\BACKUP")
+        ' this machine's file system (PercorsoLocale: where this machine keeps that Windows path).
+        m_sResultDb = sPhysicalNameDb.Substring(0, sPhysicalNameDb.LastIndexOf("\")).ToUpper.Replace("\DATA", "\BACKUP")
         If m_sResultDb.EndsWith("\") = False Then m_sResultDb &= "\"
-        m_sResultDb &= sFileBackup
+        m_sResultDb = PercorsoLocale(m_sResultDb & sFileBackup)
 
         BackgroundWorkerMain.ReportProgress(2)
 
@@ -474,8 +474,8 @@ Public Class FormInviaDB
         sFileDest &= ".zip"
 
         Dim sFileTmpDir As String = FileIO.SpecialDirectories.Temp
-        If sFileTmpDir.EndsWith("\") = False Then sFileTmpDir &= "\"
-        sFileTmpDir &= "CalriRia\SqlManage\FtpSource\"
+        If sFileTmpDir.EndsWith(Path.DirectorySeparatorChar) = False Then sFileTmpDir &= Path.DirectorySeparatorChar
+        sFileTmpDir &= Path.Combine("CalriRia", "SqlManage", "FtpSource") & Path.DirectorySeparatorChar
 
         Try
             FileIO.FileSystem.CreateDirectory(sFileTmpDir)

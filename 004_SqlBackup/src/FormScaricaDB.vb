@@ -509,7 +509,7 @@ Public Class FormScaricaDB
         Dim sPathDest As String = ""
         If sPathDest.EndsWith("\") = False Then sPathDest &= "\"
         sPathDest &= "CalriRia\SqlBackup\ScaricaDb\"
-        sPathDest = "C:\BackupLANVEZA\"
+        sPathDest = PublicVariabili.VarPathScaricaDb
 
         ' A failure here is ignored. A missing folder then shows up as a FileStream error in
         ' DownloadFile or RunUnzip.
@@ -563,7 +563,7 @@ Public Class FormScaricaDB
         sFileDecodificato &= sNomeFile
 
         Try
-            FileIO.FileSystem.CopyFile(sFileDecomp, sFileDecodificato, True)
+            FileIO.FileSystem.CopyFile(sFileDecomp, PercorsoLocale(sFileDecodificato), True)
         Catch ex As Exception
             e.Cancel = True
             Me.m_sResult = ex.Message

@@ -54,7 +54,7 @@ Namespace Query
 
         Public Function GetRecord(ByVal iFilter As Mapping.TBL_ORDINI, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
             Dim Risultati As DataTable
-            Dim sqlQuery As String = "SELECT Id,NumeroOrdine,CodiceCliente, DenominazioneCLiente,isbn, FkAnalib ,isnull(FkMat,-1) FkMatt, " & _
+            Dim sqlQuery As String = "SELECT Id,NumeroOrdine,CodiceCliente, DenominazioneCLiente,isbn, FkAnalib ,isnull(FkMat,-1) FkMat, " & _
                                           "CodEd ,       CodDistr , QtaOrd , QtaRic ," & _
                                           " FKPrenotazione,DataIns,DataMod,        Anno,DataOrd,DataRic,FKStato," & _
                                           "isStampato,Stato,IdUser FROM  Tbl_Ordini " & _
@@ -118,7 +118,7 @@ Namespace Query
             Dim sqlQuery As String = "SELECT Tbl_Ordini.Id,Tbl_Ordini.NumeroOrdine,      isbn,Anlib0F.Autore," & _
             "Anlib0F.Titolo Titolo,ANEDI0F.Editore Editore,ANADIS0F.DESCRI Distributore,Tbl_Ordini.FKPrenotazione,       CodiceCliente, DenominazioneCLiente, Tbl_Ordini.FkAnalib " & _
             ",Tbl_Ordini.FkMat, Tbl_Ordini.CodEd ,       Tbl_Ordini.CodDistr ,Anlib0F.Euro Euro, QtaOrd , QtaRic , QtaOrd - QtaRic QtaDaOrd, " & _
-            "Tbl_Ordini.FKPrenotazione,Tbl_Ordini.DataIns,Tbl_Ordini.DataMod        Anno,DataOrd,DataRic,FKStato,isStampato,Stato,IdUser,0 isModificato  FROM Anlib0F" & _
+            "Tbl_Ordini.FKPrenotazione,Tbl_Ordini.DataIns,Tbl_Ordini.DataMod,        Anno,DataOrd,DataRic,FKStato,isStampato,Stato,IdUser,0 isModificato  FROM Anlib0F" & _
             "  left outer join  ANMAT0F on Anlib0F.CODMAT=ANMAT0F.COD  ,       Tbl_Ordini,ANEDI0F,ANADIS0F " & _
             "        Where Anlib0F.CDPAR=Tbl_Ordini.FKANALIB     AND ANEDI0F.DISTRIB=ANADIS0F.Codice     AND Anlib0F.CODED=ANEDI0F.CODED"
 
