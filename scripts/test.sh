@@ -4,7 +4,7 @@
 set -u
 cd "$(dirname "$0")/.."
 dotnet build Calriria.slnx -nologo -v:q || exit 1
-export MONO_IOMAP=all
+export MONO_IOMAP=all LANG=it_IT.UTF-8
 source scripts/services.sh
 trap stop_services EXIT
 mkdir -p run
