@@ -139,7 +139,7 @@ Public Class ANAGEN0F
 					iRecord.EMAIL.Replace("'", "''") & "','" & _
 					iRecord.FLAG_DG.Replace("'", "''") & "'," & _
 					iRecord.ADOZ.ToString.Replace(",", ".")  & ",'" & _
-					iRecord.DATA.ToString("yyyy-MM-dd")  & "'," & _
+					iRecord.DATA.ToString("yyyyMMdd")  & "'," & _
 					iRecord.CODAGG.ToString  & ",'" & _
 					iRecord.INTERNET.Replace("'", "''") & "','" & _
 					iRecord.MEMO.Replace("'", "''") & "')"
@@ -186,7 +186,7 @@ Public Class ANAGEN0F
 					"', EMAIL = '" & iRecord.EMAIL.Replace("'", "''") & _
 					"', FLAG_DG = '" & iRecord.FLAG_DG.Replace("'", "''") & _
 					"', ADOZ = " & iRecord.ADOZ.ToString.Replace(",", ".")  & _
-					", DATA = '" & iRecord.DATA.ToString("yyyy-MM-dd")  & _
+					", DATA = '" & iRecord.DATA.ToString("yyyyMMdd")  & _
 					"', CODAGG = " & iRecord.CODAGG.ToString  & _
 					", INTERNET = '" & iRecord.INTERNET.Replace("'", "''") & _
 					"', MEMO = '" & iRecord.MEMO.Replace("'", "''") & "'"

@@ -99,9 +99,9 @@ Namespace Query
                 .AddWithValue("@LOCFI", If(iRecord.LOCFI, ""))
                 .AddWithValue("@CAPFI", iRecord.CAPFI)
                 .AddWithValue("@PROFI", If(iRecord.PROFI, ""))
-                ' Dates go to the server as text in yyyy-MM-dd form, whatever the current culture.
+                ' Dates go to the server as text in yyyyMMdd form, whatever the current culture.
                 ' The time of day is dropped.
-                .AddWithValue("@DATANAS", iRecord.DATANAS.ToString("yyyy-MM-dd"))
+                .AddWithValue("@DATANAS", iRecord.DATANAS.ToString("yyyyMMdd"))
                 .AddWithValue("@LUOGONAS", If(iRecord.LUOGONAS, ""))
                 .AddWithValue("@PROVNAS", If(iRecord.PROVNAS, ""))
                 .AddWithValue("@CODFIS", If(iRecord.CODFIS, ""))
@@ -113,14 +113,14 @@ Namespace Query
                 .AddWithValue("@NPRMC", iRecord.NPRMC)
                 .AddWithValue("@PAGLG", iRecord.PAGLG)
                 .AddWithValue("@RIGALG", iRecord.RIGALG)
-                .AddWithValue("@DATALG", iRecord.DATALG.ToString("yyyy-MM-dd"))
+                .AddWithValue("@DATALG", iRecord.DATALG.ToString("yyyyMMdd"))
                 .AddWithValue("@PROGLG", iRecord.PROGLG)
                 .AddWithValue("@NMOV", iRecord.NMOV)
                 .AddWithValue("@NCODCLIFO", iRecord.NCODCLIFO)
                 .AddWithValue("@IE", If(iRecord.IE, ""))
                 .AddWithValue("@RAPCOGN", If(iRecord.RAPCOGN, ""))
                 .AddWithValue("@RAPNOM", If(iRecord.RAPNOM, ""))
-                .AddWithValue("@RAPDATANAS", iRecord.RAPDATANAS.ToString("yyyy-MM-dd"))
+                .AddWithValue("@RAPDATANAS", iRecord.RAPDATANAS.ToString("yyyyMMdd"))
                 .AddWithValue("@RAPLUOGONA", If(iRecord.RAPLUOGONA, ""))
                 .AddWithValue("@RAPCODFIS", If(iRecord.RAPCODFIS, ""))
                 .AddWithValue("@RAPINDAN", If(iRecord.RAPINDAN, ""))

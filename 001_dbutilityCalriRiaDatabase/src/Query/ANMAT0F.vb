@@ -92,7 +92,7 @@ Namespace Query
 
 		Public Function Modifica(ByVal iRecord As Mapping.ANMAT0F, ByRef Err As String) As Boolean
 			Dim sSQL As String
-			sSQL = "UPDATE ANMAT0F SET UTENTE = '" & iRecord.UTENTE.Replace("'", "''") & "', DATA = '" & iRecord.DATA.ToString("yyyy-MM-dd") & "', ANN = '" & iRecord.ANN.Replace("'", "''") & "', CODAGG = " & iRecord.CODAGG.ToString & ", CODV = " & iRecord.CODV.ToString & ", CODMATERIA = " & iRecord.CODMATERIA.ToString & ", SIGLA = '" & iRecord.SIGLA.Replace("'", "''") & "', DESCRI = '" & iRecord.DESCRI.Replace("'", "''") & "', PRIORITA = '" & iRecord.PRIORITA.Replace("'", "''") & "'WHERE COD = " & iRecord.COD
+			sSQL = "UPDATE ANMAT0F SET UTENTE = '" & iRecord.UTENTE.Replace("'", "''") & "', DATA = '" & iRecord.DATA.ToString("yyyyMMdd") & "', ANN = '" & iRecord.ANN.Replace("'", "''") & "', CODAGG = " & iRecord.CODAGG.ToString & ", CODV = " & iRecord.CODV.ToString & ", CODMATERIA = " & iRecord.CODMATERIA.ToString & ", SIGLA = '" & iRecord.SIGLA.Replace("'", "''") & "', DESCRI = '" & iRecord.DESCRI.Replace("'", "''") & "', PRIORITA = '" & iRecord.PRIORITA.Replace("'", "''") & "'WHERE COD = " & iRecord.COD
 			Try
 				Dim sConnection As String = PublicVariabili.Connessione.VarConnectionString
 				Dim iDbConnection As New SqlConnection()

@@ -58,7 +58,7 @@ Namespace Query
 		End Function
 		Public Function Inserisci(ByVal iRecord As Mapping.ANRDIS0F, ByRef Err As String) As Boolean
 			Dim sSQL As String
-			sSQL = "INSERT INTO ANRDIS0F ( ID  , DATA  , CODED  , CODICE  , TIPSCU  , IDPROVINCIA  , DISPRO ) VALUES (" & iRecord.ID.ToString & ",'" & iRecord.DATA.ToString("yyyy-MM-dd") & "'," & iRecord.CODED.ToString & "," & iRecord.CODICE.ToString & ",'" & iRecord.TIPSCU.Replace("'", "''") & "'," & iRecord.IDPROVINCIA.ToString & ",'" & iRecord.DISPRO.Replace("'", "''") & "')"
+			sSQL = "INSERT INTO ANRDIS0F ( ID  , DATA  , CODED  , CODICE  , TIPSCU  , IDPROVINCIA  , DISPRO ) VALUES (" & iRecord.ID.ToString & ",'" & iRecord.DATA.ToString("yyyyMMdd") & "'," & iRecord.CODED.ToString & "," & iRecord.CODICE.ToString & ",'" & iRecord.TIPSCU.Replace("'", "''") & "'," & iRecord.IDPROVINCIA.ToString & ",'" & iRecord.DISPRO.Replace("'", "''") & "')"
 			Try
 				Dim sConnection As String = PublicVariabili.Connessione.VarConnectionString
 				Dim iDbConnection As New SqlConnection()
@@ -116,7 +116,7 @@ Namespace Query
 		End Function
 		Public Function Modifica(ByVal iRecord As Mapping.ANRDIS0F, ByRef Err As String) As Boolean
 			Dim sSQL As String
-			sSQL = "UPDATE ANRDIS0F SET ID = " & iRecord.ID.ToString & ", DATA = '" & iRecord.DATA.ToString("yyyy-MM-dd") & "', CODED = " & iRecord.CODED.ToString & ", CODICE = " & iRecord.CODICE.ToString & ", TIPSCU = '" & iRecord.TIPSCU.Replace("'", "''") & "', IDPROVINCIA = " & iRecord.IDPROVINCIA.ToString & ", DISPRO = '" & iRecord.DISPRO.Replace("'", "''") & "'"
+			sSQL = "UPDATE ANRDIS0F SET ID = " & iRecord.ID.ToString & ", DATA = '" & iRecord.DATA.ToString("yyyyMMdd") & "', CODED = " & iRecord.CODED.ToString & ", CODICE = " & iRecord.CODICE.ToString & ", TIPSCU = '" & iRecord.TIPSCU.Replace("'", "''") & "', IDPROVINCIA = " & iRecord.IDPROVINCIA.ToString & ", DISPRO = '" & iRecord.DISPRO.Replace("'", "''") & "'"
 			Dim sWhere As String = CreateWhereCond(iRecord)
 			If Not String.IsNullOrEmpty(sWhere) Then
 				sSQL += "WHERE ((ID = ID) "

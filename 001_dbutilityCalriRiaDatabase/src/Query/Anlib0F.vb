@@ -239,8 +239,7 @@ Namespace Query
         End Function
 
         Public Sub EseguiPulisciCDPAR()
-            ' The keyword is appended directly, so VarConnectionString must end with ";".
-            Dim connString As String = VarConnectionString & "Asynchronous Processing=true"
+            Dim connString As String = VarConnectionString
             Dim conn As New SqlConnection()
             conn.ConnectionString = connString
             Try
@@ -325,7 +324,7 @@ Namespace Query
                                 & "," & "'" & iRecord.CODROM.Replace("'", "''") & "'" _
                                 & "," & iRecord.PREZZO.ToString.Replace(",", ".") & "" _
                                 & "," & iRecord.EURO.ToString.Replace(",", ".") & "" _
-                                & "," & "'" & iRecord.DATA.ToString("yyyy-MM-dd") & "'" _
+                                & "," & "'" & iRecord.DATA.ToString("yyyyMMdd") & "'" _
                                 & "," & "'" & iRecord.VARIATO.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.CONTROLLO.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.TIPSCU.Replace("'", "''") & "'" _
@@ -345,7 +344,7 @@ Namespace Query
                                 & "," & "'" & iRecord.ALIVA.Replace("'", "''") & "'" _
                                 & "," & "'" & iRecord.ESAURITO.Replace("'", "''") & "'" _
                                 & "," & iRecord.ADOZ.ToString & "" _
-                                & "," & "'" & iRecord.DATPRE.ToString("yyyy-MM-dd") & "'" _
+                                & "," & "'" & iRecord.DATPRE.ToString("yyyyMMdd") & "'" _
                                 & "," & iRecord.SCORTA.ToString & "" _
                                 & "," & iRecord.RIORDI.ToString & "" _
                                 & "," & "'" & iRecord.UBICAZ.Replace("'", "''") & "'" _
