@@ -6,6 +6,13 @@ mkdir -p "$RUN_DIR"
 SERVICE_PIDS=""
 
 # --- SQL Server stand-in (stubs/SqlServer) ---
+# Keeps the databases under <run>/sqldata; on first run it creates DbBookRev from 001's schema script.
+SQL_PORT=${SQL_PORT:-1433}
+_root="$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)"
+dotnet "$_root/stubs/SqlServer/bin/Debug/SqlServer.dll" --port $SQL_PORT --data "$RUN_DIR/sqldata" \
+  --init "$_root/001_dbutilityCalriRiaDatabase/sql/DbBookRev.sql" > "$RUN_DIR/sqlserver.log" 2>&1 &
+SERVICE_PIDS="$SERVICE_PIDS $!"
+for _i in $(seq 100); do grep -q "listening" "$RUN_DIR/sqlserver.log" 2>/dev/null && break; sleep 0.2; done
 
 # --- FTP server (python3-pyftpdlib) ---
 # Root <run>/ftp, user bookrev/bookrev (002's App.config names them); NLST takes a wildcard in the
