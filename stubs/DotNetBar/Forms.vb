@@ -28,6 +28,11 @@ Namespace DevComponents.DotNetBar
         Public Property BottomRightCornerSize As Integer
         Public Property BackgroundImageUnderCaption As Boolean
         Public Property FlattenMDIBorder As Boolean
+        ' An MDI child sizes with its parent: Mono's MDI repaints an auto-sized one's frame without end.
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            If IsMdiChild Then AutoSize = False
+            MyBase.OnLoad(e)
+        End Sub
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             If ShortcutDispatch.Dispatch(Me, keyData) Then Return True
             Return MyBase.ProcessCmdKey(msg, keyData)

@@ -132,7 +132,7 @@ Namespace DevComponents.DotNetBar
     Public Class RibbonControl
         Inherits Panel
         Implements IShortcutHost
-        Private ReadOnly _strip As New MenuStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+        Private ReadOnly _strip As New MenuStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .LayoutStyle = ToolStripLayoutStyle.Flow}
         Private _selected As RibbonTabItem
         Public Sub New()
             Items = New SubItemsCollection(Nothing) With {.Changed = AddressOf Rebuild}
