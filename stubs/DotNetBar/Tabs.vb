@@ -32,6 +32,11 @@ Namespace DevComponents.DotNetBar
             MyBase.OnControlAdded(e)
             If e.Control IsNot Strip Then Strip.SendToBack() : ShowSelected()
         End Sub
+        ' The designer attaches the pages to their tabs after adding them: show the selected one once built.
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            ShowSelected()
+        End Sub
         Protected Sub RebuildStrip()
             Strip.Items.Clear()
             For i = 0 To TabCount() - 1
