@@ -67,9 +67,9 @@ Public Class FrmFatturazione
         DGVFatture.Columns("isPagata").HeaderText = "Pagata"
         DGVFatture.Columns("isPagata").AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
 
-        DGVFatture.Columns("tipoDocumento").Visible = True
-        DGVFatture.Columns("tipoDocumento").HeaderText = "T. Documento"
-        DGVFatture.Columns("tipoDocumento").AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
+        DGVFatture.Columns("TipoDocumento").Visible = True
+        DGVFatture.Columns("TipoDocumento").HeaderText = "T. Documento"
+        DGVFatture.Columns("TipoDocumento").AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
 
         DGVFatture.Columns("Reso").Visible = True
         DGVFatture.Columns("Reso").HeaderText = "Nota Credito"

@@ -488,7 +488,9 @@ Namespace DevComponents.DotNetBar.SuperGrid
                 Return Grid.DataMember
             End Get
             Set(ByVal value As String)
-                Grid.DataMember = value
+                ' A DataTable source named by its own table name binds the table itself.
+                Dim t = TryCast(_dataSource, DataTable)
+                Grid.DataMember = If(t IsNot Nothing AndAlso String.Equals(t.TableName, value, StringComparison.OrdinalIgnoreCase), "", value)
             End Set
         End Property
         Public ReadOnly Property SelectedRows As SelectedElementCollection
