@@ -867,7 +867,7 @@ Public Class FrmNuovoOrdineRiassortimento
         If objDatiTabAnagraficaDistri Is Nothing OrElse objDatiTabAnagraficaDistri.Rows.Count = 0 Then
 
             Dim iNew As DataRow = objDatiTabAnagraficaDistri.NewRow()
-            iNew("CODED") = -1
+            iNew("CODICE") = -1
             iNew("Descri") = "Nessuna Distributore presente"
             objDatiTabAnagraficaDistri.Rows.InsertAt(iNew, 0)
             _InLoading = False

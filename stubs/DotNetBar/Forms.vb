@@ -33,6 +33,15 @@ Namespace DevComponents.DotNetBar
             If IsMdiChild Then AutoSize = False
             MyBase.OnLoad(e)
         End Sub
+        ' A dialog that hides itself ends ShowDialog; Mono then leaves the forms it disabled disabled.
+        Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+            Dim endsDialog = Not value AndAlso Modal
+            MyBase.SetVisibleCore(value)
+            If Not endsDialog OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f IsNot Me AndAlso f.Modal AndAlso f.Visible) Then Return
+            For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                If f IsNot Me AndAlso Not f.Enabled Then f.Enabled = True
+            Next
+        End Sub
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
             If ShortcutDispatch.Dispatch(Me, keyData) Then Return True
             Return MyBase.ProcessCmdKey(msg, keyData)
