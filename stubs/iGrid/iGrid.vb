@@ -497,6 +497,9 @@ Namespace TenTec.Windows.iGridLib
 
         Private Sub Inner_SelectionChanged(sender As Object, e As EventArgs)
             mSelCache = Nothing
+            ' A click first clears the inner selection, then selects the cell and then the row clicked: only the last change is the grid's.
+            Dim noRow = If(InnerGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect, InnerGrid.SelectedRows.Count, InnerGrid.SelectedCells.Count) = 0
+            If noRow AndAlso Control.MouseButtons <> MouseButtons.None Then Return
             If mInternal = 0 Then RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
 
