@@ -1,0 +1,97 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Calriria
+Imports dbutility.CalriRia.Database
+
+''' <summary>
+''' The program's start (issue 7): the splash through AvviaCaricamento to MDIMain as the demo, and the
+''' registration card that stores the company data and the working comuni.
+''' </summary>
+<Collection("SqlServer")>
+Public Class StartTests
+    Inherits DbTestBase
+
+    Private ReadOnly _cartella As String = Path.Combine(Path.GetTempPath(), "bookrev-start-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New(server As SqlServerFixture)
+        MyBase.New(server)
+    End Sub
+
+    ''' <summary>Settings files and program folder of a start against the stand-in.</summary>
+    Private Sub PreparaAvvio()
+        Directory.CreateDirectory(Path.Combine(_cartella, "Img", "Title"))
+        Dim radice = AppDomain.CurrentDomain.BaseDirectory
+        While Not File.Exists(Path.Combine(radice, "Calriria.slnx"))
+            radice = Path.GetDirectoryName(radice.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        For Each png In {"ok.png", "Alarm.png"}
+            File.Copy(Path.Combine(radice, "002_Calriria", "src", "Img", "Title", png), Path.Combine(_cartella, "Img", "Title", png))
+        Next
+        ModuleFile.VarSettingsPathFile = Path.Combine(_cartella, "config_aut.Xml")
+        ModuleFile.VarSettingsPathFileVer = Path.Combine(_cartella, "ver.xml")
+        ModuleFile.VarSettingsPathFileInfoApplicazione = Path.Combine(_cartella, "InfoApplicazione.xml")
+        File.WriteAllText(ModuleFile.VarSettingsPathFile, "<Settaggi><ConnessioneSql><SqlServer>Data Source=127.0.0.1\SQL2005," & Server.Port &
+                          ";Initial Catalog=DbBookRev;User ID=@u;Password=@p</SqlServer></ConnessioneSql><Explorer><Path>Export</Path></Explorer></Settaggi>")
+        File.WriteAllText(ModuleFile.VarSettingsPathFileVer, "<Versioni><Versione><Ver>1.0.0.0</Ver></Versione></Versioni>")
+        PublicDir.PathApplicazione = _cartella & Path.DirectorySeparatorChar
+        PublicDir.PathFileTemp = Path.Combine(_cartella, "tmpProj") & Path.DirectorySeparatorChar
+    End Sub
+
+    <Fact>
+    Public Sub Avvio_DallaSplashAMDIMainComeDemo()
+        PreparaAvvio()
+        Dim splash As New FrmSplashvb()
+        splash.Show()
+        Dim mdi As Form = Nothing
+        Dim fine = Now.AddSeconds(90)
+        While Now < fine
+            Application.DoEvents()
+            mdi = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "MDIMain" AndAlso f.Visible)
+            If mdi IsNot Nothing AndAlso Etichetta(mdi, "TDataBase").Length > 1 Then Exit While
+            Threading.Thread.Sleep(50)
+        End While
+        Try
+            Assert.NotNull(mdi)
+            Assert.False(splash.Visible)
+            Assert.True(InfoAzienda.FlagVersioneDemo)
+            Assert.Equal("@DbBookRev", Etichetta(mdi, "TDataBase"))
+            Assert.Equal("@127.0.0.1", Etichetta(mdi, "TServer"))
+            Assert.Equal("Utente Collegato: Amministratore", Etichetta(mdi, "ToolUtente"))
+            Assert.Equal("2026/2027", Etichetta(mdi, "T_Anno"))
+        Finally
+            If mdi IsNot Nothing Then mdi.Dispose()
+            splash.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SchedaRegistrazione_SalvaAziendaEComuniDiLavoroSenzaSbloccare()
+        Dim err As String = ""
+        Assert.True(New Query.EseguiComando().EseguiScript("INSERT INTO PROVINCIA (IDPROVINCIA, IDREGIONE, PROVINCIA, NOMEPROVINCIA, CapoluogoProvincia) VALUES (51, 9, 'AR', 'Arezzo', 'Arezzo')", err), err)
+        Assert.True(New Query.EseguiComando().EseguiScript("INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (51001, 51, 'CORTONA', 'D077', '52044')", err), err)
+        InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, err)
+        Utility.AutoCompletamento.TabellaComuni.Popola()
+
+        Using f As New FrmSchedaRegistrazione()
+            f.Show()
+            Application.DoEvents()
+            f.Controls("TxtRagSoc").Text = "Libreria Etruria"
+            f.Controls("TxtComuneLavoro").Text = "Cortona"
+            CType(f.Controls("CmdAggiungiComune"), Button).PerformClick()
+            CType(f.Controls("CmdSalva"), Button).PerformClick()
+        End Using
+
+        Assert.Equal("CORTONA", PublicDataTable.pFiltriComuniLavoro.Rows(0)("Comune").ToString.Trim)
+        Assert.Equal("AR", PublicDataTable.pFiltriComuniLavoro.Rows(0)("Provincia").ToString.Trim)
+        Assert.Equal("51001", InfoAzienda.IdComuniLavoro)
+        Dim salvato As New Mapping.APP_CONFIG(True, err)
+        Assert.Equal("Libreria Etruria", salvato.RagSoc)
+        Assert.Equal("", salvato.CodiceSblocco)
+        Assert.Equal(0, salvato.IdCliente)
+    End Sub
+
+    Private Shared Function Etichetta(mdi As Form, nome As String) As String
+        Dim barra = CType(mdi.Controls.Find("StatusStrip", True)(0), StatusStrip)
+        Return barra.Items(nome).Text
+    End Function
+End Class
