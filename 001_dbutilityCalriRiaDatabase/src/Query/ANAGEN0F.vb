@@ -138,8 +138,8 @@ Public Class ANAGEN0F
 					iRecord.FAX.Replace("'", "''") & "','" & _
 					iRecord.EMAIL.Replace("'", "''") & "','" & _
 					iRecord.FLAG_DG.Replace("'", "''") & "'," & _
-					iRecord.ADOZ.ToString  & ",'" & _
-					iRecord.DATA.ToString("yyyy-MM-dd")  & "'," & _
+					iRecord.ADOZ.ToString.Replace(",", ".")  & ",'" & _
+					iRecord.DATA.ToString("yyyyMMdd")  & "'," & _
 					iRecord.CODAGG.ToString  & ",'" & _
 					iRecord.INTERNET.Replace("'", "''") & "','" & _
 					iRecord.MEMO.Replace("'", "''") & "')"
@@ -185,8 +185,8 @@ Public Class ANAGEN0F
 					"', FAX = '" & iRecord.FAX.Replace("'", "''") & _
 					"', EMAIL = '" & iRecord.EMAIL.Replace("'", "''") & _
 					"', FLAG_DG = '" & iRecord.FLAG_DG.Replace("'", "''") & _
-					"', ADOZ = " & iRecord.ADOZ.ToString  & _
-					", DATA = '" & iRecord.DATA.ToString("yyyy-MM-dd")  & _
+					"', ADOZ = " & iRecord.ADOZ.ToString.Replace(",", ".")  & _
+					", DATA = '" & iRecord.DATA.ToString("yyyyMMdd")  & _
 					"', CODAGG = " & iRecord.CODAGG.ToString  & _
 					", INTERNET = '" & iRecord.INTERNET.Replace("'", "''") & _
 					"', MEMO = '" & iRecord.MEMO.Replace("'", "''") & "'"
