@@ -6,7 +6,7 @@
 set -u
 cd "$(dirname "$0")/.."
 root=$PWD
-[ -f bin/BookRevolution/BookRevolution.exe ] || dotnet build Calriria.slnx -nologo -v:q || exit 1
+{ [ -f bin/BookRevolution/BookRevolution.exe ] && [ -f stubs/SqlServer/bin/Debug/SqlServer.dll ]; } || dotnet build Calriria.slnx -nologo -v:q || exit 1
 source scripts/services.sh "$root/run"
 trap stop_services EXIT
 export MONO_IOMAP=all
