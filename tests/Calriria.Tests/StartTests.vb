@@ -35,6 +35,7 @@ Public Class StartTests
         File.WriteAllText(ModuleFile.VarSettingsPathFileVer, "<Versioni><Versione><Ver>1.0.0.0</Ver></Versione></Versioni>")
         PublicDir.PathApplicazione = _cartella & Path.DirectorySeparatorChar
         PublicDir.PathFileTemp = Path.Combine(_cartella, "tmpProj") & Path.DirectorySeparatorChar
+        PublicDir.PathVarReport = Path.Combine(_cartella, "Report") & Path.DirectorySeparatorChar
     End Sub
 
     <Fact>
@@ -61,6 +62,7 @@ Public Class StartTests
         Finally
             If mdi IsNot Nothing Then mdi.Dispose()
             splash.Dispose()
+            Directory.Delete(_cartella, True)
         End Try
     End Sub
 
