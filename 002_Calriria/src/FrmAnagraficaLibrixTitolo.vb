@@ -142,7 +142,7 @@ Public Class FrmAnagraficaLibrixTitolo
                     ' The file must exist under the startup folder. Image.FromFile throws
                     ' otherwise, and the exception leaves the layout loop with the remaining
                     ' columns unset.
-                    Me.DgvLibri.PrimaryGrid.Columns(icolonna).CellStyles.Default.Image = Image.FromFile(Application.StartupPath & "\Img\GrigliaShared\Euro16_green.png")
+                    Me.DgvLibri.PrimaryGrid.Columns(icolonna).CellStyles.Default.Image = Image.FromFile(Application.StartupPath & "/Img/GrigliaShared/Euro16_green.png")
                     Me.DgvLibri.PrimaryGrid.Columns(icolonna).CellStyles.Default.ImageAlignment = DevComponents.DotNetBar.SuperGrid.Style.Alignment.MiddleLeft
                     Me.DgvLibri.PrimaryGrid.Columns(icolonna).CellStyles.Default.Alignment = DevComponents.DotNetBar.SuperGrid.Style.Alignment.MiddleRight
                     Me.DgvLibri.PrimaryGrid.Columns(icolonna).ResizeMode = DevComponents.DotNetBar.SuperGrid.ColumnResizeMode.Exact

@@ -130,7 +130,7 @@ Partial Public Class FrmBanco
                     DgvLibri.PrimaryGrid.Columns(i).AutoSizeMode = DevComponents.DotNetBar.SuperGrid.ColumnAutoSizeMode.NotSet
                     DgvLibri.PrimaryGrid.Columns(i).DisplayIndex = 4
                     DgvLibri.PrimaryGrid.Columns(i).CellStyles.Default.Font = New Font("Tahoma", 9.75!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-                    DgvLibri.PrimaryGrid.Columns(i).CellStyles.Default.Image = Image.FromFile(Application.StartupPath & "\Img\GrigliaShared\Euro16_green.png")
+                    DgvLibri.PrimaryGrid.Columns(i).CellStyles.Default.Image = Image.FromFile(Application.StartupPath & "/Img/GrigliaShared/Euro16_green.png")
                     DgvLibri.PrimaryGrid.Columns(i).CellStyles.Default.ImageAlignment = DevComponents.DotNetBar.SuperGrid.Style.Alignment.MiddleLeft
                     DgvLibri.PrimaryGrid.Columns(i).CellStyles.Default.Alignment = DevComponents.DotNetBar.SuperGrid.Style.Alignment.MiddleRight
                     DgvLibri.PrimaryGrid.Columns(i).ResizeMode = CType(1, DevComponents.DotNetBar.SuperGrid.ColumnResizeMode)

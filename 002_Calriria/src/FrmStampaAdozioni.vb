@@ -34,7 +34,7 @@ Public Class FrmStampaAdozioni
         Select Case _TipoStampa
             Case "ADOZIONIPERCLASSI"
                 PathNelProgetto &= "Sk_Rpt_AdozioniPerClassi.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Adozioni\RptAdozioniPerClassi_V4.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Adozioni/RptAdozioniPerClassi_V4.rpt"
                 Dim myStampeAdozioni As New Stampe.Adozioni()
                 ' PathNelProgetto now ends with this print's XSD file name.
                 _DtStampe = myStampeAdozioni.CaricaSchema(True, PathNelProgetto, _DtStampe, _CodScuola, _Specializzazione)
@@ -55,8 +55,8 @@ Public Class FrmStampaAdozioni
                 ' ...\Adozioni\RptAdozioniPerClassi_V4.rpt gives
                 ' Adozioni/RptAdozioniPerClassi_V4.rpt. NomeRpt needs at least one backslash, or
                 ' index -1 throws.
-                Dim IndexLast As Integer = NomeRpt.Split("\").Length - 1
-                NomeFileRemoto = NomeRpt.Split("\")(IndexLast - 1) & "/" & NomeRpt.Split("\").Last
+                Dim IndexLast As Integer = NomeRpt.Split("/").Length - 1
+                NomeFileRemoto = NomeRpt.Split("/")(IndexLast - 1) & "/" & NomeRpt.Split("/").Last
                 Dim fd As New FrmDownLoad(NomeRpt, NomeFileRemoto)
                 fd.ShowDialog()
                 ' Read the result before the dialog is disposed. "X" marks a failed download.

@@ -40,7 +40,7 @@ Public Class FrmStampaFatture
             Case "FATTURACLIENTE"
 
                 PathNelProgetto &= "Sk_Rpt_StampaFattura_CLI.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Prenotazioni\rpt_fattura_v6.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Prenotazioni/rpt_fattura_v6.rpt"
                 'ttenzione ad inserire l'anno stampake viene dal mask
                 'caricare dtstampe con mystampefatturazione.caricaschemafatturazione()
                 Dim myStampe As New Stampe.Fatturazione()
@@ -65,8 +65,8 @@ Public Class FrmStampaFatture
                 ' The remote name is the last folder plus the file name. For example,
                 ' ...\Prenotazioni\rpt_fattura_v6.rpt gives Prenotazioni/rpt_fattura_v6.rpt.
                 ' NomeRpt needs at least one backslash, or index -1 throws.
-                Dim IndexLast As Integer = NomeRpt.Split("\").Length - 1
-                NomeFileRemoto = NomeRpt.Split("\")(IndexLast - 1) & "/" & NomeRpt.Split("\").Last
+                Dim IndexLast As Integer = NomeRpt.Split("/").Length - 1
+                NomeFileRemoto = NomeRpt.Split("/")(IndexLast - 1) & "/" & NomeRpt.Split("/").Last
                 Dim fd As New FrmDownLoad(NomeRpt, NomeFileRemoto)
                 fd.ShowDialog()
                 ' Read the result before the dialog is disposed. "X" marks a failed download.

@@ -53,7 +53,7 @@ Public Class FrmStampaVendita
         Select Case _TipoStampa
             Case "VENDITABANCO"
                 percorsoXsd += "Sk_Rpt_StampaVenditaAlBanco.Xsd"
-                NomeRpt = PathVarReport.Trim + "Vendita\Rpt_ElencoVendita_v6.rpt"
+                NomeRpt = PathVarReport.Trim + "Vendita/Rpt_ElencoVendita_v6.rpt"
                 Dim ObjStampa As New Stampe.Vendita
                 ' The table passed in is both an input and the target, and it is replaced by the
                 ' loaded result.
@@ -71,9 +71,9 @@ Public Class FrmStampaVendita
             Else
                 Dim PathDown As String = ""
                 ' This takes the last folder plus the file name. For example
-                ' "...\Vendita\Rpt_ElencoVendita_v6.rpt" gives "Vendita/Rpt_ElencoVendita_v6.rpt".
-                Dim NDir As Integer = NomeRpt.Split("\").Length - 1
-                PathDown = NomeRpt.Split("\")(NDir - 1) + "/" + NomeRpt.Split("\").Last
+                ' ".../Vendita/Rpt_ElencoVendita_v6.rpt" gives "Vendita/Rpt_ElencoVendita_v6.rpt".
+                Dim NDir As Integer = NomeRpt.Split("/").Length - 1
+                PathDown = NomeRpt.Split("/")(NDir - 1) + "/" + NomeRpt.Split("/").Last
 
                 Dim Fdown As New FrmDownLoad(NomeRpt, PathDown)
                 Fdown.ShowDialog()

@@ -60,39 +60,39 @@ Public Class FrmStampeOrdini
             ' as given, so it must already fit the layout.
             Case "BUONOSCONTO"
                 PathNelProgetto &= "sk_Rpt_BuonoSconto.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Vendita\Rpt_BuonoSconto.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Vendita/Rpt_BuonoSconto.rpt"
             Case "RESODAMAGAZINO"
                 PathNelProgetto &= "Sk_Rpt_StampaResoDaMagazzino.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Magazzino\RptMagazzinoReso_V3.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Magazzino/RptMagazzinoReso_V3.rpt"
                 Dim myStampe As New Stampe.Magazzino
                 _DtStampe = myStampe.CaricaSchemaPerReso(False, PathNelProgetto, _DtStampe)
             Case "RESODACLIENTE"
                 PathNelProgetto &= "Sk_Rpt_StampaResoDaCliente.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Magazzino\RptMagazzinoResoDAcliente_V2.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Magazzino/RptMagazzinoResoDAcliente_V2.rpt"
                 Dim myStampe As New Stampe.Magazzino
                 _DtStampe = myStampe.CaricaSchemaPerResoDACliente(False, PathNelProgetto, _DtStampe)
             ' This uses the same XSD and layout as RESODACLIENTE, but fills the table with a
             ' different loader.
             Case "DOCUEMENTODICARICO" 'dovrebbe essere equiparato al documento di carico
                 PathNelProgetto &= "Sk_Rpt_StampaResoDaCliente.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Magazzino\RptMagazzinoResoDAcliente_V2.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Magazzino/RptMagazzinoResoDAcliente_V2.rpt"
                 Dim myStampe As New Stampe.Magazzino
                 _DtStampe = myStampe.CaricaSchemaPerDocumentoDiCarico(False, PathNelProgetto, _DtStampe)
             Case "STAMPAORDINEPEREDITORE"
                 PathNelProgetto &= "Sk_Rpt_StampaOrdiniPerEditore.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Ordini\RptOrdiniPerDistributore_V9.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Ordini/RptOrdiniPerDistributore_V9.rpt"
                 Dim myStampe As New Stampe.Ordini
                 _DtStampe = myStampe.CaricaSchemaPerEditore(False, PathNelProgetto, _DtStampe, _CodiceDistributore, _DataOrdine, _Indice, _CheckAncheGiaEvase, _isStampaDefinitiva)
             ' This shares its XSD and layout with STAMPAORDINEPEREDITORE. Only the loader differs.
             Case "STAMPAORDINETUTTELERIGHE"
                 PathNelProgetto &= "Sk_Rpt_StampaOrdiniPerEditore.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Ordini\RptOrdiniPerDistributore_V9.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Ordini/RptOrdiniPerDistributore_V9.rpt"
                 Dim myStampe As New Stampe.Ordini
                 _DtStampe = myStampe.CaricaSchemaTutteLeRighe(False, PathNelProgetto, _DtStampe, _CodiceDistributore, _DataOrdine, _Indice, _CheckAncheGiaEvase, _isStampaDefinitiva)
             Case "RIEPILOGOORDINI"
 
                 PathNelProgetto &= "Sk_Rpt_RiepilogoOrdini.Xsd"
-                NomeRpt = PublicDir.PathVarReport.Trim() & "Ordini\RtpRiepilogoOrdine_V7.rpt"
+                NomeRpt = PublicDir.PathVarReport.Trim() & "Ordini/RtpRiepilogoOrdine_V7.rpt"
 
                 Dim myStampe As New Stampe.Ordini
                 ' Only the order date is passed here. Distributor, index and the evaded flag are
@@ -113,8 +113,8 @@ Public Class FrmStampeOrdini
                 ' The remote name is the last folder plus the file name. For example,
                 ' ...\Ordini\RtpRiepilogoOrdine_V7.rpt gives Ordini/RtpRiepilogoOrdine_V7.rpt.
                 ' NomeRpt needs at least one backslash, or index -1 throws.
-                Dim IndexLast As Integer = NomeRpt.Split("\").Length - 1
-                NomeFileRemoto = NomeRpt.Split("\")(IndexLast - 1) & "/" & NomeRpt.Split("\").Last
+                Dim IndexLast As Integer = NomeRpt.Split("/").Length - 1
+                NomeFileRemoto = NomeRpt.Split("/")(IndexLast - 1) & "/" & NomeRpt.Split("/").Last
                 Dim fd As New FrmDownLoad(NomeRpt, NomeFileRemoto)
                 fd.ShowDialog()
                 ' Read the result before the dialog is disposed. "X" marks a failed download.

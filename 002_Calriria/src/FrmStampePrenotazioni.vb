@@ -83,13 +83,13 @@ Public Class FrmStampePrenotazioni
         Select Case _TipoStampa
             Case "SCHEDAPRENOTAZIONECLIENTE"
                 percorsoXsd += "Sk_Rpt_StampaSchedaCliente.Xsd"
-                NomeRpt = PathVarReport.Trim + "Prenotazioni\RptRiepilogoPrenotazione_V6.rpt"
+                NomeRpt = PathVarReport.Trim + "Prenotazioni/RptRiepilogoPrenotazione_V6.rpt"
                 Dim ObjStampa As New Stampe.Prenotazioni
                 _DtStampe = ObjStampa.CaricaSchema_Per_Riepilogo(False, _CodCli, percorsoXsd)
 
             Case "TUTTELEPRENOTAZIONI_GROUPBYCLI"
                 percorsoXsd += "Sk_Rpt_StampaTutteLePrenotazioni_CLI.Xsd"
-                NomeRpt = PathVarReport.Trim + "Prenotazioni\RptElencoPrenotazioniCLI_v2.rpt"
+                NomeRpt = PathVarReport.Trim + "Prenotazioni/RptElencoPrenotazioniCLI_v2.rpt"
                 Dim ObjStampa As New Stampe.Prenotazioni
                 ' The three grouped lists differ only in this first flag, the XSD and the report
                 ' file.
@@ -97,13 +97,13 @@ Public Class FrmStampePrenotazioni
 
             Case "TUTTELEPRENOTAZIONI_GROUPBYEDI"
                 percorsoXsd += "Sk_Rpt_StampaTutteLePrenotazioni_EDI.Xsd"
-                NomeRpt = PathVarReport.Trim + "Prenotazioni\RptElencoPrenotazioniEDI_v2.rpt"
+                NomeRpt = PathVarReport.Trim + "Prenotazioni/RptElencoPrenotazioniEDI_v2.rpt"
                 Dim ObjStampa As New Stampe.Prenotazioni
                 _DtStampe = ObjStampa.CaricaSchema(False, _ArrayStati, _DenominazioneFiltro, _DataDa, _dataA, percorsoXsd)
 
             Case "TUTTELEPRENOTAZIONI_GROUPBYLIBRO"
                 percorsoXsd += "Sk_Rpt_StampaTutteLePrenotazioni_LIB.Xsd"
-                NomeRpt = PathVarReport.Trim + "Prenotazioni\RptElencoPrenotazioniLIB_v5.rpt"
+                NomeRpt = PathVarReport.Trim + "Prenotazioni/RptElencoPrenotazioniLIB_v5.rpt"
                 Dim ObjStampa As New Stampe.Prenotazioni
                 _DtStampe = ObjStampa.CaricaSchema(False, _ArrayStati, _DenominazioneFiltro, _DataDa, _dataA, percorsoXsd)
 
@@ -120,11 +120,11 @@ Public Class FrmStampePrenotazioni
             Else
                 Dim PathDown As String = ""
                 ' NDir is the index of the last path part, so NDir - 1 is its folder. For example
-                ' "...\Prenotazioni\RptElencoPrenotazioniCLI_v2.rpt" gives
+                ' ".../Prenotazioni/RptElencoPrenotazioniCLI_v2.rpt" gives
                 ' "Prenotazioni/RptElencoPrenotazioniCLI_v2.rpt". The path needs at least one
-                ' backslash.
-                Dim NDir As Integer = NomeRpt.Split("\").Length - 1
-                PathDown = NomeRpt.Split("\")(NDir - 1) + "/" + NomeRpt.Split("\").Last
+                ' slash.
+                Dim NDir As Integer = NomeRpt.Split("/").Length - 1
+                PathDown = NomeRpt.Split("/")(NDir - 1) + "/" + NomeRpt.Split("/").Last
 
                 Dim Fdown As New FrmDownLoad(NomeRpt, PathDown)
                 Fdown.ShowDialog()

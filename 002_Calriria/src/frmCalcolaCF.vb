@@ -135,14 +135,14 @@ Public Class frmCalcolaCF
         If OpUomo.Checked Then
 
             Try
-                LblSessoSel.Image = Image.FromFile(PathStati & "\Anagrafica\Uomo.png")
+                LblSessoSel.Image = Image.FromFile(PathStati & "/Anagrafica/Uomo.png")
             Catch ex As Exception
                 LblSessoSel.Image = Nothing
             End Try
 
         Else
             Try
-                LblSessoSel.Image = Image.FromFile(PathStati & "\Anagrafica\Donna.png")
+                LblSessoSel.Image = Image.FromFile(PathStati & "/Anagrafica/Donna.png")
             Catch ex As Exception
                 LblSessoSel.Image = Nothing
             End Try
@@ -154,10 +154,10 @@ Public Class frmCalcolaCF
 
     Private Sub opDonna_CheckedChanged(sender As Object, e As EventArgs) Handles opDonna.CheckedChanged
         If OpUomo.Checked Then
-            LblSessoSel.Image = Image.FromFile(PathStati & "\Anagrafica\Uomo.png")
+            LblSessoSel.Image = Image.FromFile(PathStati & "/Anagrafica/Uomo.png")
         Else
 
-            LblSessoSel.Image = Image.FromFile(PathStati & "\Anagrafica\Donna.png")
+            LblSessoSel.Image = Image.FromFile(PathStati & "/Anagrafica/Donna.png")
 
         End If
     End Sub
