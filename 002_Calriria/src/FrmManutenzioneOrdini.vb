@@ -70,7 +70,7 @@ Partial Public Class FrmManutenzioneOrdini
     Dim _Fkstato As Integer
     Dim _DataSelezionata As String
 
-    Dim _ObjOrdini As TBL_ORDINI
+    Dim _ObjOrdini As New TBL_ORDINI
 
     'aggiunto come variabile del form, compilato quando si carica il form stesso
     Dim _DtOrdini As DataTable
