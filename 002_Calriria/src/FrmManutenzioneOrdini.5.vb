@@ -219,10 +219,11 @@ Partial Public Class FrmManutenzioneOrdini
             If arrayFileTMP.Length > 0 Then
                 For Fi As Integer = 0 To arrayFileTMP.Length - 1
                     Dim ictesto As String = utlity.LeggiFile(arrayFileTMP(Fi))
-                    ' Split receives only the first character of vbCrLf, so each line after the
-                    ' first keeps a leading line feed; the trims in trasfomaInExcel remove it from
-                    ' the stored text values.
-                    Dim arraytesto() As String = ictesto.Split(vbCrLf)
+                    ' Split receives only the first character of the new line the file was written
+                    ' with (CR on Windows, LF under Mono), so on Windows each line after the first
+                    ' keeps a leading line feed; the trims in trasfomaInExcel remove it from the
+                    ' stored text values.
+                    Dim arraytesto() As String = ictesto.Split(Environment.NewLine)
                     trasfomaInExcel(arraytesto, Fi, arrayFileTMP(Fi))
                     _pErrore = ""
                     utlity.DeleteFile(arrayFileTMP(Fi), _pErrore)

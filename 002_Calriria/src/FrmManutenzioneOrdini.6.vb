@@ -341,9 +341,10 @@ Partial Public Class FrmManutenzioneOrdini
 
                     fileLetto = _Utility.LeggiFile(Fi(i))
 
-                    ' Lines are split on CR only, so with CRLF endings every element after the
-                    ' first still starts with the LF.
-                    Dim vettoreLinee As String() = fileLetto.Split(Chr(13))
+                    ' Lines are split on the first character of the platform's new line (CR on
+                    ' Windows, LF under Mono), so with CRLF endings every element after the first
+                    ' still starts with the LF.
+                    Dim vettoreLinee As String() = fileLetto.Split(Environment.NewLine)
 
                     trasfomaInExcel(vettoreLinee, i, Fi(i))
 
@@ -885,7 +886,7 @@ Partial Public Class FrmManutenzioneOrdini
 
                     fileLetto = _Utility.LeggiFile(Fi(i))
 
-                    Dim vettoreLinee As String() = fileLetto.Split(Chr(13))
+                    Dim vettoreLinee As String() = fileLetto.Split(Environment.NewLine)
 
                     trasfomaInExcel(vettoreLinee, i, Fi(i))
 
