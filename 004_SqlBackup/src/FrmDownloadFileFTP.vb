@@ -217,7 +217,7 @@ Partial Public Class FrmDownloadFileFTP
             ' RUNSYNC makes the finish button, relabelled "Avvia", start the download.
             Me.m_sCurrentOp = "RUNSYNC"
             Me.PanelExError.Visible = False
-            Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.False
+            Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.True
             Me.WizardMain.FinishButtonText = "Avvia"
         End If
     End Sub
@@ -445,7 +445,7 @@ Partial Public Class FrmDownloadFileFTP
             Return False
         End Try
         Dim objNetReader As StreamReader = New StreamReader(objNetStream)
-        Dim arrRigaLetta() As String = objNetReader.ReadToEnd.Split(Environment.NewLine)
+        Dim arrRigaLetta() As String = objNetReader.ReadToEnd.Split(vbCr)
         For Each sRiga As String In arrRigaLetta
             If Not String.IsNullOrEmpty(sRiga) Then
                 Dim sFileInfos() As String = sRiga.Replace(" ", ";").Split(";")

@@ -24,7 +24,8 @@ Module PublicDir
     Public PathFileTemp As String = Application.StartupPath.ToString.Trim & "\tmpProj\"
     ''' <summary>
     ''' Folder of this machine that holds the files SQL Server names by Windows paths (C:\a\b is
-    ''' &lt;folder&gt;/C/a/b), setting SqlServerDisco. Empty: those paths are this machine's own.
+    ''' &lt;folder&gt;/C/a/b), setting SqlServerDisco (relative to the program's folder). Empty: those
+    ''' paths are this machine's own.
     ''' </summary>
     Public CartellaDiscoSql As String = If(System.Configuration.ConfigurationManager.AppSettings("SqlServerDisco"), "")
 
@@ -34,7 +35,7 @@ Module PublicDir
     ''' </summary>
     Public Function PercorsoLocale(ByVal sPercorso As String) As String
         If CartellaDiscoSql = "" OrElse sPercorso.Length < 2 OrElse sPercorso(1) <> ":"c Then Return sPercorso
-        Dim sLocale As String = IO.Path.Combine(IO.Path.GetFullPath(CartellaDiscoSql), sPercorso.Substring(0, 1).ToUpper)
+        Dim sLocale As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CartellaDiscoSql)), sPercorso.Substring(0, 1).ToUpper)
         For Each sNome As String In sPercorso.Substring(2).Split(New Char() {"\"c}, StringSplitOptions.RemoveEmptyEntries)
             Dim sTrovato As String = Nothing
             If IO.Directory.Exists(sLocale) Then
