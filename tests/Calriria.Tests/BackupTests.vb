@@ -1,0 +1,225 @@
+Imports System.IO
+Imports System.Net
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports SqlBackup
+Imports SqlBackup.Utilities.FTP
+
+' Part 004 against the SQL Server stand-in and the local FTP server (scripts/services.sh), with the
+' settings of 002's App.config. Each test works on a database of its own.
+Public Class BackupTests
+
+    Private Const Server As String = "127.0.0.1"
+    Private Const Utente As String = "sa"
+    Private Const Password As String = "<DB_PASSWORD>"
+    Private Const Ftp As String = "ftp://127.0.0.1:2121/"
+    Private Const UtenteFtp As String = "bookrev"
+    Private Const PasswordFtp As String = "bookrev"
+
+    <Fact>
+    Public Sub BackupArchivi_PubblicaIlBackupSulServerFtp()
+        Dim sDb As String = NuovoDb()
+        Dim oBackup As New Backup()
+        Dim sErr As String = ""
+        Assert.True(oBackup.Connect(Server, sDb, Utente, Password, sErr), sErr)
+        Dim sMsg As String = ""
+        Dim bEsito As Boolean = False
+        Pilota.Esegui(Sub() bEsito = oBackup.EseguiBackup(sMsg, sErr), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1), Clicca("Chiudi"))
+        Assert.True(bEsito, sMsg)
+        Assert.Contains(ListaFtp("backup").ToList(), Function(n) n.StartsWith("BCK_" & sDb & "_01_") AndAlso n.EndsWith(".bak.zip"))
+    End Sub
+
+    <Fact>
+    Public Sub ScaricaDB_RipristinaIlBackupDellaFilialeComeNuovoDatabase()
+        Dim sDb As String = NuovoDb()
+        Dim sCodice As String = "F" & Date.Now.ToString("HHmmssfff")
+        Esegui(sDb, "INSERT INTO Tbl_DecodificaFiliali (CodiceFiliale, NomeFiliale) VALUES (@c, @n)", New SqlParameter("@c", sCodice), New SqlParameter("@n", "Filiale di prova"))
+        Dim oSql As New SqlManage(Server, sDb, Utente, Password)
+        Dim oInvia As New FormInviaDB(oSql, "", sCodice, Ftp, "backup", UtenteFtp, PasswordFtp)
+        Pilota.Esegui(Sub() oInvia.ShowDialog(), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1), Clicca("Chiudi"))
+        Assert.True(oInvia.Esito, oInvia.Result)
+
+        Dim oScarica As New FormScaricaDB(oSql, "", "", Ftp, "backup", UtenteFtp, PasswordFtp, "C:\SqlRestore\")
+        Pilota.Esegui(Sub() oScarica.ShowDialog(), Clicca("Avanti >"), ScegliFiliale(sCodice), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1), Clicca("Chiudi"))
+        Assert.True(oScarica.Esito, oScarica.Result)
+        Assert.Equal(Conta(sDb, "TBL_ORDINI"), Conta(sDb.ToUpper & "_" & sCodice, "TBL_ORDINI"))
+        Assert.Equal(2, Conta(sDb.ToUpper & "_" & sCodice, "TBL_ORDINI"))
+    End Sub
+
+    <Fact>
+    Public Sub NuovoAnno_TieneLaCopiaDellAnnoPassatoESvuotaLeTabelleScelte()
+        Dim sDb As String = NuovoDb()
+        Dim oBackup As New Backup()
+        Dim sErr As String = ""
+        Assert.True(oBackup.Connect(Server, sDb, Utente, Password, sErr), sErr)
+        Dim bEsito As Boolean = False
+        Pilota.Esegui(Sub() bEsito = oBackup.EseguiNuovoAnno(sErr, {"TBL_ORDINI"}))
+        Assert.True(bEsito, sErr)
+        Assert.Equal(2, Conta(sDb & "_" & (Date.Now.Year - 1).ToString, "TBL_ORDINI"))
+        ' Only the orders of the past year go; this year's stay.
+        Assert.Equal(1, Conta(sDb, "TBL_ORDINI"))
+    End Sub
+
+    <Fact>
+    Public Sub ScaricoFileCliente_ScaricaIFileDelFiltro()
+        Dim sCartella As String = "clienti" & Date.Now.ToString("HHmmssfff")
+        Dim oFtp As New FTPclient(Ftp, UtenteFtp, PasswordFtp)
+        Assert.True(oFtp.FtpCreateDirectory(sCartella))
+        Dim sLocale As String = Path.Combine(Path.GetTempPath(), sCartella)
+        Directory.CreateDirectory(Path.Combine(sLocale, "invio"))
+        For Each sNome As String In {"ordine1.txt", "ordine2.txt", "listino.dat"}
+            File.WriteAllText(Path.Combine(sLocale, "invio", sNome), sNome)
+            Assert.True(oFtp.Upload(New FileInfo(Path.Combine(sLocale, "invio", sNome)), sCartella & "/" & sNome, ""))
+        Next
+        Dim sDest As String = Path.Combine(sLocale, "scaricati")
+        Directory.CreateDirectory(sDest)
+
+        Dim oForm As New FrmDownloadFileFTP("Rossi", Ftp, sCartella, UtenteFtp, PasswordFtp, ".txt", "")
+        Pilota.Esegui(Sub() oForm.ShowDialog(), Clicca("Avanti >"), Scrivi("TextBoxXSource", sDest), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1), Chiudi())
+        Assert.True(oForm.Esito, oForm.Result)
+        Assert.Equal({"ordine1.txt", "ordine2.txt"}, Directory.GetFiles(sDest).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub InviaDB_InviaGliArchiviAlMaster()
+        Dim sDb As String = NuovoDb()
+        Dim sMaster As String = "Centrale" & Date.Now.ToString("HHmmssfff")
+        Dim oForm As New FrmInviaDB(New SqlManage(Server, sDb, Utente, Password), sMaster, "01")
+        Pilota.Esegui(Sub() oForm.ShowDialog())
+        Assert.True(oForm.Esito, oForm.Result)
+        Assert.Contains(ListaFtp("backup.example/public/MASTER/" & sMaster).ToList(), Function(n) n.StartsWith("BCK_" & sDb & "_01_") AndAlso n.EndsWith(".zip"))
+    End Sub
+
+#Region " database and FTP of the tests "
+
+    ' A database with orders of last year and of this year, and the branches table FormScaricaDB reads.
+    Private Shared Function NuovoDb() As String
+        Dim sDb As String = "BkProva" & Date.Now.ToString("HHmmssfff")
+        Esegui("master", "CREATE DATABASE [" & sDb & "]")
+        Esegui(sDb, "CREATE TABLE TBL_ORDINI (id INT IDENTITY(1,1) PRIMARY KEY, DataIns DATETIME, Titolo NVARCHAR(50))")
+        Esegui(sDb, "CREATE TABLE Tbl_DecodificaFiliali (id INT IDENTITY(1,1) PRIMARY KEY, CodiceFiliale NVARCHAR(20), NomeFiliale NVARCHAR(50))")
+        For Each dData As Date In {New Date(Date.Now.Year - 1, 11, 5), New Date(Date.Now.Year, 1, 2)}
+            Esegui(sDb, "INSERT INTO TBL_ORDINI (DataIns, Titolo) VALUES (@d, @t)", New SqlParameter("@d", dData), New SqlParameter("@t", "Ordine del " & dData.ToShortDateString()))
+        Next
+        Return sDb
+    End Function
+
+    Private Shared Function Connessione(ByVal sDb As String) As SqlConnection
+        Dim oConn As New SqlConnection("Data Source=" & Server & ";Initial Catalog=" & sDb & ";User ID=" & Utente & ";Password=" & Password)
+        oConn.Open()
+        Return oConn
+    End Function
+
+    Private Shared Sub Esegui(ByVal sDb As String, ByVal sSql As String, ByVal ParamArray aParametri As SqlParameter())
+        Using oConn As SqlConnection = Connessione(sDb), oCmd As New SqlCommand(sSql, oConn)
+            oCmd.Parameters.AddRange(aParametri)
+            oCmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Conta(ByVal sDb As String, ByVal sTabella As String) As Integer
+        Using oConn As SqlConnection = Connessione(sDb), oCmd As New SqlCommand("SELECT COUNT(*) FROM " & sTabella, oConn)
+            Return CInt(oCmd.ExecuteScalar())
+        End Using
+    End Function
+
+    Private Shared Function ListaFtp(ByVal sCartella As String) As String()
+        Dim oRequest As FtpWebRequest = CType(WebRequest.Create(Ftp & sCartella & "/"), FtpWebRequest)
+        oRequest.Method = WebRequestMethods.Ftp.ListDirectory
+        oRequest.Credentials = New NetworkCredential(UtenteFtp, PasswordFtp)
+        Using oResponse As WebResponse = oRequest.GetResponse(), oReader As New StreamReader(oResponse.GetResponseStream())
+            Return oReader.ReadToEnd().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
+
+#End Region
+
+#Region " the user at the forms "
+
+    ' Plays the user of a modal form of 004: a timer takes the steps in turn (each step returns True
+    ' once done) and closes the message boxes the form shows; after 60 s it closes what is open.
+    Private Class Pilota
+        Private ReadOnly m_Passi As New Queue(Of Func(Of Form, Pilota, Boolean))
+        Private WithEvents m_Timer As New Timer With {.Interval = 200}
+        Private ReadOnly m_Inizio As Date = Date.Now
+        Public Messaggi As Integer
+
+        Public Shared Sub Esegui(ByVal oApri As Action, ByVal ParamArray aPassi As Func(Of Form, Pilota, Boolean)())
+            Dim oPilota As New Pilota()
+            For Each oPasso In aPassi
+                oPilota.m_Passi.Enqueue(oPasso)
+            Next
+            oPilota.m_Timer.Start()
+            Try
+                oApri()
+            Finally
+                oPilota.m_Timer.Stop()
+            End Try
+        End Sub
+
+        Private Sub m_Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_Timer.Tick
+            Dim aAperte As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
+            For Each oForm As Form In aAperte
+                If oForm.GetType().Name = "MessageBoxForm" Then
+                    Messaggi += 1
+                    oForm.Close()
+                    Return
+                End If
+            Next
+            Dim oModulo As Form = aAperte.LastOrDefault(Function(f) f.Visible AndAlso f.GetType().Assembly Is GetType(Backup).Assembly)
+            If Date.Now.Subtract(m_Inizio).TotalSeconds > 60 Then
+                If oModulo IsNot Nothing Then oModulo.Close()
+                Return
+            End If
+            If oModulo Is Nothing OrElse m_Passi.Count = 0 Then Return
+            If m_Passi.Peek()(oModulo, Me) Then m_Passi.Dequeue()
+        End Sub
+    End Class
+
+    Private Shared Function Clicca(ByVal sTesto As String) As Func(Of Form, Pilota, Boolean)
+        Return Function(oForm, oPilota)
+                   Dim oBottone As Button = Controlli(oForm).OfType(Of Button)().FirstOrDefault(Function(b) b.Text = sTesto AndAlso b.Visible AndAlso b.Enabled)
+                   If oBottone Is Nothing Then Return False
+                   oBottone.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    Private Shared Function Scrivi(ByVal sNome As String, ByVal sTesto As String) As Func(Of Form, Pilota, Boolean)
+        Return Function(oForm, oPilota)
+                   Dim oCampo As Control = Controlli(oForm).FirstOrDefault(Function(c) c.Name = sNome AndAlso c.Visible)
+                   If oCampo Is Nothing Then Return False
+                   oCampo.Text = sTesto
+                   Return True
+               End Function
+    End Function
+
+    ' Picks the branch in the FormScaricaDB drop-down (a DotNetBar ButtonX whose items carry the code).
+    Private Shared Function ScegliFiliale(ByVal sCodice As String) As Func(Of Form, Pilota, Boolean)
+        Return Function(oForm, oPilota)
+                   Dim oPulsante As Object = Controlli(oForm).First(Function(c) c.Name = "ButtonXFiliale")
+                   For Each oVoce As Object In oPulsante.SubItems
+                       If sCodice.Equals(oVoce.Tag) Then oVoce.PerformClick() : Return True
+                   Next
+                   Return False
+               End Function
+    End Function
+
+    Private Shared Function Messaggio(ByVal iQuanti As Integer) As Func(Of Form, Pilota, Boolean)
+        Return Function(oForm, oPilota) oPilota.Messaggi >= iQuanti
+    End Function
+
+    Private Shared Function Chiudi() As Func(Of Form, Pilota, Boolean)
+        Return Function(oForm, oPilota)
+                   oForm.Close()
+                   Return True
+               End Function
+    End Function
+
+    Private Shared Function Controlli(ByVal oPadre As Control) As IEnumerable(Of Control)
+        Return oPadre.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controlli(c)))
+    End Function
+
+#End Region
+
+End Class
