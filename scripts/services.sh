@@ -61,7 +61,7 @@ HTTP_ROOT="$RUN_DIR/http"
 mkdir -p "$HTTP_ROOT/BookRev"
 [ -e "$HTTP_ROOT/calriria.net" ] || ln -s "$FTP_ROOT/calriria.net" "$HTTP_ROOT/calriria.net"
 if [ ! -f "$HTTP_ROOT/BookRev/Ver.xml" ]; then
-  _ver=$(grep -ohP 'Versione As String = "\K[0-9.]+' "$(dirname "${BASH_SOURCE[0]}")"/../002_Calriria/src/*.vb 2>/dev/null | head -1)
+  _ver=$(grep -rohP --include=*.vb 'Public Versione As String = "\K[0-9.]+' "$(dirname "${BASH_SOURCE[0]}")/../002_Calriria/src" 2>/dev/null | head -1)
   printf '<?xml version="1.0" standalone="yes"?>\n<NewDataSet>\n  <Versione>\n    <Ver>%s</Ver>\n  </Versione>\n</NewDataSet>\n' "${_ver:-1.0.0}" > "$HTTP_ROOT/BookRev/Ver.xml"
   printf 'Novita.txt' > "$HTTP_ROOT/BookRev/file.Dat"
   printf 'Book Revolution: note di aggiornamento.\n' > "$HTTP_ROOT/BookRev/Novita.txt"
