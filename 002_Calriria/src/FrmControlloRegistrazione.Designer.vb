@@ -34,7 +34,7 @@ Partial Class FrmControlloRegistrazione
         '
         Me.cmdVerifica.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdVerifica.ForeColor = System.Drawing.Color.Green
-        Me.cmdVerifica.Location = New System.Drawing.Point(330, 110)
+        Me.cmdVerifica.Location = New System.Drawing.Point(330, 115)
         Me.cmdVerifica.Name = "cmdVerifica"
         Me.cmdVerifica.Size = New System.Drawing.Size(138, 45)
         Me.cmdVerifica.TabIndex = 1
@@ -44,7 +44,7 @@ Partial Class FrmControlloRegistrazione
         '
         Me.cmdAnnulla.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdAnnulla.ForeColor = System.Drawing.Color.Red
-        Me.cmdAnnulla.Location = New System.Drawing.Point(186, 110)
+        Me.cmdAnnulla.Location = New System.Drawing.Point(186, 115)
         Me.cmdAnnulla.Name = "cmdAnnulla"
         Me.cmdAnnulla.Size = New System.Drawing.Size(138, 45)
         Me.cmdAnnulla.TabIndex = 2
@@ -52,9 +52,8 @@ Partial Class FrmControlloRegistrazione
         '
         'FrmControlloRegistrazione
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 14.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(480, 167)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(480, 180)
         Me.ControlBox = False
         Me.Controls.Add(Me.LblStato)
         Me.Controls.Add(Me.cmdVerifica)

@@ -15,6 +15,7 @@ Public Class FrmControlloRegistrazione
         _LicenzaSblocco.idAnagrafica = InfoAzienda._cAppConfig.IdCliente
         _LicenzaSblocco.Anno = Now.Year
         _LicenzaSblocco.CodiceKey = InfoAzienda._cAppConfig.CodiceMacchina
+        If _LicenzaSblocco.CodiceKey.Trim.Length = 0 Then _LicenzaSblocco.CodiceKey = "@@@"
         _LicenzaSblocco.CodiceComunicato = InfoAzienda._cAppConfig.CodiceSblocco
         Dim uErrore As String = ""
         Try
