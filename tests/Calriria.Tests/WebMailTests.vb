@@ -24,6 +24,8 @@ Public Class WebMailTests
     <Fact>
     Public Sub ServizioLicenze_RifiutaLicenzaRegistrazioneEDati()
         Dim ws As New Calriria.WS_BOOK1.Service()
+        Dim porta As String = Environment.GetEnvironmentVariable("LICENCE_PORT")
+        If Not String.IsNullOrEmpty(porta) Then ws.Url = "http://127.0.0.1:" & porta & "/Service.asmx"
         Dim ls As New Calriria.WS_BOOK1.LicenzeSblocco_Book With {.idAnagrafica = 7, .Anno = Now.Year, .CodiceKey = "@@@"}
         Dim err As String = ""
         Dim dt As DataTable = ws.BOOKREV_GetLicenzeSblocchi("pwd", ls, err)
