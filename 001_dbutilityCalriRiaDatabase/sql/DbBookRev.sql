@@ -886,7 +886,7 @@ INSERT INTO APP_CONFIG (id, RagSoc, RagSoc1, Indirizzo, Cap, Citta, Provincia, P
     IdCliente, CodiceMacchina, CodiceSblocco, Anno, rete, UserSmtp, PwdSmtp, PortSmtp, ServerSmtp, Path_Scansioni)
 VALUES (1, 'Libreria', '', '', '', '', '', '', '', '', '', '', '',
     '', '', '', NULL, '', '', 0, '2026/2027', 0, '',
-    0, '', '', 2026, 0, '', '', 25, '127.0.0.1', '')
+    0, '', '', 2026, 0, 'libreria@localhost', 'libreria', 8025, '127.0.0.1', '')
 INSERT INTO APP_CONTATORI_TRACCIATI (id, PEARSON) VALUES (1, 0)
 INSERT INTO TBL_LOGIN (Denominazione, Login, Pass, DataCreazione, DataUltimoAccesso, TipoUtente, Mail, Tel, AutoLogin)
 VALUES ('Amministratore', 'admin', 'admin', '20260901', NULL, 'Admin', '', '', 0)
