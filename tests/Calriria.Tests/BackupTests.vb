@@ -5,23 +5,45 @@ Imports System.Windows.Forms
 Imports SqlBackup
 Imports SqlBackup.Utilities.FTP
 
-' Part 004 against the SQL Server stand-in and the local FTP server (scripts/services.sh), with the
-' settings of 002's App.config. Each test works on a database of its own.
+''' <summary>
+''' Part 004 against the SQL Server stand-in and the local FTP server of scripts/services.sh. Each test
+''' works on a database of its own.
+''' </summary>
+<Collection("SqlServer")>
 Public Class BackupTests
+    Inherits DbTestBase
 
-    Private Const Server As String = "127.0.0.1"
     Private Const Utente As String = "sa"
-    Private Const Password As String = "<DB_PASSWORD>"
+    Private Const Password As String = "sa"
     Private Const Ftp As String = "ftp://127.0.0.1:2121/"
     Private Const UtenteFtp As String = "bookrev"
     Private Const PasswordFtp As String = "bookrev"
+    Private Shared m_sIstanza As String
+
+    ' 004's settings (Friend modules, read from the program's App.config) are set through reflection:
+    ' the FTP server of Backup Archivi and FrmInviaDB, and the stand-in's folder of the Windows paths.
+    Public Sub New(server As SqlServerFixture)
+        MyBase.New(server)
+        m_sIstanza = "127.0.0.1," & server.Port
+        Imposta("PublicFtpServer", "ServerFtpEpp", Ftp)
+        Imposta("PublicFtpServer", "UserFtp", UtenteFtp)
+        Imposta("PublicFtpServer", "PwdFtp", PasswordFtp)
+        Imposta("PublicFtpServer", "CartellaFtpBackup", "backup")
+        Imposta("PublicFtpServer", "CodiceFiliale", "01")
+        Imposta("PublicDir", "CartellaDiscoSql", Path.Combine(server.DataDir, "disk"))
+        Imposta("PublicVariabili", "VarPathScaricaDb", Path.Combine(Path.GetTempPath(), "BackupLANVEZA") & Path.DirectorySeparatorChar)
+    End Sub
+
+    Private Shared Sub Imposta(ByVal sModulo As String, ByVal sCampo As String, ByVal oValore As Object)
+        GetType(Backup).Assembly.GetType("SqlBackup." & sModulo).GetField(sCampo).SetValue(Nothing, oValore)
+    End Sub
 
     <Fact>
     Public Sub BackupArchivi_PubblicaIlBackupSulServerFtp()
         Dim sDb As String = NuovoDb()
         Dim oBackup As New Backup()
         Dim sErr As String = ""
-        Assert.True(oBackup.Connect(Server, sDb, Utente, Password, sErr), sErr)
+        Assert.True(oBackup.Connect(m_sIstanza, sDb, Utente, Password, sErr), sErr)
         Dim sMsg As String = ""
         Dim bEsito As Boolean = False
         Pilota.Esegui(Sub() bEsito = oBackup.EseguiBackup(sMsg, sErr), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1), Clicca("Chiudi"))
@@ -34,7 +56,7 @@ Public Class BackupTests
         Dim sDb As String = NuovoDb()
         Dim sCodice As String = "F" & Date.Now.ToString("HHmmssfff")
         Esegui(sDb, "INSERT INTO Tbl_DecodificaFiliali (CodiceFiliale, NomeFiliale) VALUES (@c, @n)", New SqlParameter("@c", sCodice), New SqlParameter("@n", "Filiale di prova"))
-        Dim oSql As New SqlManage(Server, sDb, Utente, Password)
+        Dim oSql As New SqlManage(m_sIstanza, sDb, Utente, Password)
         Dim oInvia As New FormInviaDB(oSql, "", sCodice, Ftp, "backup", UtenteFtp, PasswordFtp)
         Pilota.Esegui(Sub() oInvia.ShowDialog(), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1), Clicca("Chiudi"))
         Assert.True(oInvia.Esito, oInvia.Result)
@@ -51,7 +73,7 @@ Public Class BackupTests
         Dim sDb As String = NuovoDb()
         Dim oBackup As New Backup()
         Dim sErr As String = ""
-        Assert.True(oBackup.Connect(Server, sDb, Utente, Password, sErr), sErr)
+        Assert.True(oBackup.Connect(m_sIstanza, sDb, Utente, Password, sErr), sErr)
         Dim bEsito As Boolean = False
         Pilota.Esegui(Sub() bEsito = oBackup.EseguiNuovoAnno(sErr, {"TBL_ORDINI"}))
         Assert.True(bEsito, sErr)
@@ -84,7 +106,7 @@ Public Class BackupTests
     Public Sub InviaDB_InviaGliArchiviAlMaster()
         Dim sDb As String = NuovoDb()
         Dim sMaster As String = "Centrale" & Date.Now.ToString("HHmmssfff")
-        Dim oForm As New FrmInviaDB(New SqlManage(Server, sDb, Utente, Password), sMaster, "01")
+        Dim oForm As New FrmInviaDB(New SqlManage(m_sIstanza, sDb, Utente, Password), sMaster, "01")
         Pilota.Esegui(Sub() oForm.ShowDialog())
         Assert.True(oForm.Esito, oForm.Result)
         Assert.Contains(ListaFtp("backup.example/public/MASTER/" & sMaster).ToList(), Function(n) n.StartsWith("BCK_" & sDb & "_01_") AndAlso n.EndsWith(".zip"))
@@ -105,7 +127,7 @@ Public Class BackupTests
     End Function
 
     Private Shared Function Connessione(ByVal sDb As String) As SqlConnection
-        Dim oConn As New SqlConnection("Data Source=" & Server & ";Initial Catalog=" & sDb & ";User ID=" & Utente & ";Password=" & Password)
+        Dim oConn As New SqlConnection("Data Source=" & m_sIstanza & ";Initial Catalog=" & sDb & ";User ID=" & Utente & ";Password=" & Password)
         oConn.Open()
         Return oConn
     End Function
