@@ -9,8 +9,9 @@ root=$PWD
 { [ -f bin/BookRevolution/BookRevolution.exe ] && [ -f stubs/SqlServer/bin/Debug/SqlServer.dll ]; } || dotnet build Calriria.slnx -nologo -v:q || exit 1
 source scripts/services.sh "$root/run"
 trap stop_services EXIT
-export MONO_IOMAP=all
+export MONO_IOMAP=all LANG=it_IT.UTF-8
 x=""; [ -z "${DISPLAY:-}" ] && x="xvfb-run -a"
 # The program looks for BookRevolution.exe.zip and .config in its working folder.
 cd bin/BookRevolution
-$x mono BookRevolution.exe "$@"
+# When a newer version is published the program starts the updater and ends: wait for it before the servers stop.
+$x bash -c 'mono BookRevolution.exe "$@"; while pgrep -f Aggiornamento.exe >/dev/null; do sleep 1; done' start "$@"

@@ -888,6 +888,7 @@ VALUES (1, 'Libreria', '', '', '', '', '', '', '', '', '', '', '',
     '', '', '', NULL, '', '', 0, '2026/2027', 0, '',
     0, '', '', 2026, 0, 'libreria@localhost', 'libreria', 8025, '127.0.0.1', '')
 INSERT INTO APP_CONTATORI_TRACCIATI (id, PEARSON) VALUES (1, 0)
+INSERT INTO Tbl_DecodificaFiliali (CodiceFiliale, NomeFiliale) VALUES ('01', 'Sede')
 INSERT INTO TBL_LOGIN (Denominazione, Login, Pass, DataCreazione, DataUltimoAccesso, TipoUtente, Mail, Tel, AutoLogin)
 VALUES ('Amministratore', 'admin', 'admin', '20260901', NULL, 'Admin', '', '', 0)
 INSERT INTO DIZ_STATIPRENOTAZIONE (id, Descrizione) VALUES (0, 'Inserito')

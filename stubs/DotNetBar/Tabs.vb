@@ -367,6 +367,7 @@ Namespace DevComponents.DotNetBar
         Private Sub PagesChanged()
             For Each p In WizardPages
                 p.Owner = Me
+                If Not Controls.Contains(p) Then Controls.Add(p)
             Next
             If _index < 0 AndAlso WizardPages.Count > 0 Then _index = 0
             ShowPage()
