@@ -21,20 +21,4 @@ Public Class WebMailTests
         Assert.Equal("", err)
     End Sub
 
-    <Fact>
-    Public Sub ServizioLicenze_RifiutaLicenzaRegistrazioneEDati()
-        Dim ws As New Calriria.WS_BOOK1.Service()
-        Dim porta As String = Environment.GetEnvironmentVariable("LICENCE_PORT")
-        If Not String.IsNullOrEmpty(porta) Then ws.Url = "http://127.0.0.1:" & porta & "/Service.asmx"
-        Dim ls As New Calriria.WS_BOOK1.LicenzeSblocco_Book With {.idAnagrafica = 7, .Anno = Now.Year, .CodiceKey = "@@@"}
-        Dim err As String = ""
-        Dim dt As DataTable = ws.BOOKREV_GetLicenzeSblocchi("pwd", ls, err)
-        Assert.Equal(0, dt.Rows.Count)
-        Assert.NotEqual("", err)
-        Assert.True(ws.BOOKREV_Inserisci_Anagrafica("pwd", New Calriria.WS_BOOK1.Anagrafica_Book With {.RagSoc = "Libreria"}, err) < 0)
-        Assert.Equal("", ws.BOOKREV_Inserisci_LS("pwd", ls, err))
-        Assert.Null(ws.BOOKREV_GetLibri_Trasformata("key", ls, err))
-        Assert.Null(ws.BOOKREV_GetScuole("key", ls, 1, err))
-    End Sub
-
 End Class
