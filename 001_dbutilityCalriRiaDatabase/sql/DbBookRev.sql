@@ -723,7 +723,7 @@ CREATE TABLE [dbo].[TBL_ORDINI] (
     [DataOrd] datetime,
     [DataRic] datetime,
     [DataInvio] datetime,
-    [Istampato] bit,
+    [isStampato] bit,
     [FKStato] int,
     [Stato] varchar(255),
     [IdUser] int
@@ -889,6 +889,7 @@ VALUES (1, 'Libreria', '', '', '', '', '', '', '', '', '', '', '',
     0, '', '', 2026, 0, 'libreria@localhost', 'libreria', 8025, '127.0.0.1', '')
 INSERT INTO APP_CONTATORI_TRACCIATI (id, PEARSON) VALUES (1, 0)
 INSERT INTO Tbl_DecodificaFiliali (CodiceFiliale, NomeFiliale) VALUES ('01', 'Sede')
+INSERT INTO TBL_TEMPLATE_MAIL (AZIONE, Oggetto, MailContent, MailSendTO, MailSentCC) VALUES ('RICEVUTO', '', '', '', '')
 INSERT INTO TBL_LOGIN (Denominazione, Login, Pass, DataCreazione, DataUltimoAccesso, TipoUtente, Mail, Tel, AutoLogin)
 VALUES ('Amministratore', 'admin', 'admin', '20260901', NULL, 'Admin', '', '', 0)
 INSERT INTO DIZ_STATIPRENOTAZIONE (id, Descrizione) VALUES (0, 'Inserito')
