@@ -497,9 +497,10 @@ Namespace TenTec.Windows.iGridLib
 
         Private Sub Inner_SelectionChanged(sender As Object, e As EventArgs)
             mSelCache = Nothing
-            ' A click first clears the inner selection, then selects the cell and then the row clicked: only the last change is the grid's.
+            ' A click or a key moving the current cell first clears the inner selection, then selects the cell and then
+            ' its row: only the last change is the grid's.
             Dim noRow = If(InnerGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect, InnerGrid.SelectedRows.Count, InnerGrid.SelectedCells.Count) = 0
-            If noRow AndAlso Control.MouseButtons <> MouseButtons.None Then Return
+            If noRow AndAlso (Control.MouseButtons <> MouseButtons.None OrElse InnerGrid.CurrentCell IsNot Nothing) Then Return
             If mInternal = 0 Then RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
 
@@ -555,7 +556,9 @@ Namespace TenTec.Windows.iGridLib
             If mInternal > 0 OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             Dim c As DataGridViewCell = InnerGrid.CurrentCell
             If c Is Nothing OrElse c.RowIndex <> e.RowIndex OrElse c.ColumnIndex <> e.ColumnIndex Then Return
-            RaiseEvent AfterCommitEdit(Me, New iGAfterCommitEditEventArgs(e.RowIndex, e.ColumnIndex))
+            ' Raised once the inner grid has finished its commit, so that a handler may refill the grid.
+            Dim args As New iGAfterCommitEditEventArgs(e.RowIndex, e.ColumnIndex)
+            BeginInvoke(New Action(Sub() RaiseEvent AfterCommitEdit(Me, args)))
         End Sub
 
         Private Sub Inner_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
