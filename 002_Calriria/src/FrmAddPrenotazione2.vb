@@ -83,7 +83,7 @@ Partial Public Class FrmAddPrenotazione2
     ''' Hashtable keys and values are stored as Object. A boxed Integer 5 and a boxed Long 5 are
     ''' different keys, so lookups must use the same numeric type as the insert.
     ''' </summary>
-    Private _HashIdLibri As Hashtable
+    Private _HashIdLibri As New Hashtable
 
 
 #End Region
