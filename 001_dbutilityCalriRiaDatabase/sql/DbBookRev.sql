@@ -723,7 +723,7 @@ CREATE TABLE [dbo].[TBL_ORDINI] (
     [DataOrd] datetime,
     [DataRic] datetime,
     [DataInvio] datetime,
-    [Istampato] bit,
+    [isStampato] bit,
     [FKStato] int,
     [Stato] varchar(255),
     [IdUser] int
@@ -889,6 +889,7 @@ VALUES (1, 'Libreria', '', '', '', '', '', '', '', '', '', '', '',
     0, '', '', 2026, 0, 'libreria@localhost', 'libreria', 8025, '127.0.0.1', '')
 INSERT INTO APP_CONTATORI_TRACCIATI (id, PEARSON) VALUES (1, 0)
 INSERT INTO Tbl_DecodificaFiliali (CodiceFiliale, NomeFiliale) VALUES ('01', 'Sede')
+INSERT INTO TBL_TEMPLATE_MAIL (AZIONE, Oggetto, MailContent, MailSendTO, MailSentCC) VALUES ('RICEVUTO', '', '', '', '')
 INSERT INTO TBL_LOGIN (Denominazione, Login, Pass, DataCreazione, DataUltimoAccesso, TipoUtente, Mail, Tel, AutoLogin)
 VALUES ('Amministratore', 'admin', 'admin', '20260901', NULL, 'Admin', '', '', 0)
 INSERT INTO DIZ_STATIPRENOTAZIONE (id, Descrizione) VALUES (0, 'Inserito')
@@ -911,4 +912,37 @@ INSERT INTO DIZ_PROVENIENZAMAGAZZINO (ID, Descrizione, subTipo) VALUES (2, 'Clie
 INSERT INTO DIZ_SCONTI (Denominazione, sconto1, SCONTO2, SCONTO3) VALUES ('Nessuno', 0, 0, 0)
 INSERT INTO DIZ_COLLANA (Codice, Descrizione) VALUES (1, 'Nessuna')
 INSERT INTO DIZ_TIPOSTAMPEDISTRIBUTORE (Codice, Descrizione) VALUES ('N', 'Normale')
+-- The menus MDIMain's LeggiServizi shows, all granted to the administrator (TBL_LOGIN id 1).
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (1, 'Banco', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (2, 'ArchivioClienti', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (3, 'ArchivioEnti', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (4, 'ArchivioMaterie', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (5, 'ArchivioDistributori', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (6, 'ArchivioEditori', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (7, 'ArchivioLibri', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (8, 'ArchivioScuole', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (9, 'Magazzino', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (10, 'Gestione Vendite', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (11, 'Gestione Sconti', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (12, 'Riassortimento', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (13, 'Prenotazioni', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (14, 'Ordini', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (15, 'Adozioni', 1, 0)
+INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (16, 'Fatturazione', 1, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 1, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 2, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 3, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 4, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 5, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 6, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 7, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 8, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 9, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 10, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 11, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 12, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 13, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 14, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 15, 0)
+INSERT INTO TBL_UTENTIMENU (FkOperatore, FkMenu, ContaClick) VALUES (1, 16, 0)
 GO
