@@ -481,6 +481,8 @@ Namespace DevComponents.DotNetBar.SuperGrid
                 _colMap.Clear()
                 If Grid.BindingContext Is Nothing Then Grid.BindingContext = New BindingContext
                 Grid.DataSource = value
+                ' Bound rows start unselected: the first click on a row selects it.
+                Grid.ClearSelection()
             End Set
         End Property
         Public Property DataMember As String
