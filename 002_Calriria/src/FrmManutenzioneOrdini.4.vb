@@ -43,7 +43,7 @@ Partial Public Class FrmManutenzioneOrdini
         lDocString = New System.Text.StringBuilder
         ' If today's file already exists, the new rows are appended to it. In that case the header
         ' is not written again and the Pearson counter is not advanced.
-        If File.Exists(iDirectoryLocaleExportFile & "\" & InomeFile) Then
+        If File.Exists(iDirectoryLocaleExportFile & "/" & InomeFile) Then
             lAppendOrdini = True
         End If
         ' Unlike the Select above, this one is case-sensitive, so only the exact spellings listed
@@ -60,7 +60,7 @@ Partial Public Class FrmManutenzioneOrdini
                 ' Each branch writes straight away when appending. A new file is written once, at
                 ' the end of the method.
                 If lAppendOrdini = True Then
-                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "\" & InomeFile, True)
+                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "/" & InomeFile, True)
                     sw.Write(lDocString)
                     sw.Close()
                 End If
@@ -71,7 +71,7 @@ Partial Public Class FrmManutenzioneOrdini
                     lDocString.AppendLine()
                 Next
                 If lAppendOrdini = True Then
-                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "\" & InomeFile, True)
+                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "/" & InomeFile, True)
                     sw.Write(lDocString)
                     sw.Close()
                 End If
@@ -91,7 +91,7 @@ Partial Public Class FrmManutenzioneOrdini
                     lDocString.AppendLine()
                 Next
                 If lAppendOrdini = True Then
-                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "\" & InomeFile, True)
+                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "/" & InomeFile, True)
                     sw.Write(lDocString)
                     sw.Close()
                 End If
@@ -111,7 +111,7 @@ Partial Public Class FrmManutenzioneOrdini
                     lDocString.AppendLine()
                 Next
                 If lAppendOrdini = True Then
-                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "\" & InomeFile, True)
+                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "/" & InomeFile, True)
                     sw.Write(lDocString)
                     sw.Close()
                 Else
@@ -140,7 +140,7 @@ Partial Public Class FrmManutenzioneOrdini
                     lDocString.AppendLine()
                 Next
                 If lAppendOrdini = True Then
-                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "\" & InomeFile, True)
+                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "/" & InomeFile, True)
                     sw.Write(lDocString)
                     sw.Close()
                 End If
@@ -166,15 +166,15 @@ Partial Public Class FrmManutenzioneOrdini
                     lDocString.AppendLine()
                 Next
                 If lAppendOrdini = True Then
-                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "\" & InomeFile, True)
+                    Dim sw As New StreamWriter(iDirectoryLocaleExportFile & "/" & InomeFile, True)
                     sw.Write(lDocString)
                     sw.Close()
                 End If
         End Select
-        Dim mPathElab = iDirectoryLocaleExportFile & "\" & InomeFile
+        Dim mPathElab = iDirectoryLocaleExportFile & "/" & InomeFile
         ' Only a new file needs the folder. Appending already implies the folder exists.
-        If Not System.IO.Directory.Exists(iDirectoryLocaleExportFile & "\") Then
-            System.IO.Directory.CreateDirectory(iDirectoryLocaleExportFile & "\")
+        If Not System.IO.Directory.Exists(iDirectoryLocaleExportFile & "/") Then
+            System.IO.Directory.CreateDirectory(iDirectoryLocaleExportFile & "/")
         End If
         Dim mEsportato As Boolean = False
         Dim mcont As Integer = 1
@@ -185,7 +185,7 @@ Partial Public Class FrmManutenzioneOrdini
             While mEsportato <> True
                 If IO.File.Exists(mPathElab) = True Then
                     mNomeFile = mcont.ToString & "_" & InomeFile
-                    mPathElab = iDirectoryLocaleExportFile & "\" & mNomeFile
+                    mPathElab = iDirectoryLocaleExportFile & "/" & mNomeFile
                     mcont += 1
                 Else
                     mEsportato = True
@@ -207,7 +207,7 @@ Partial Public Class FrmManutenzioneOrdini
         Dim mNomeFileDaCancellare As String = ""
         Dim mPathFileDaCancellare As String = ""
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_ORDINE_ZANICHELLI.ORD"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             ' File.Delete does not throw for a missing file. Other errors are swallowed, so one
             ' failure does not stop the remaining deletions.
@@ -217,7 +217,7 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
 
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_ORDINE_ATLAS.ORD"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             IO.File.Delete(mPathFileDaCancellare)
         Catch ex As Exception
@@ -225,7 +225,7 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
 
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_ORDINE_LOESCHER.ORD"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             IO.File.Delete(mPathFileDaCancellare)
         Catch ex As Exception
@@ -233,7 +233,7 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
 
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_ORDINE_PEARSON.txt"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             IO.File.Delete(mPathFileDaCancellare)
         Catch ex As Exception
@@ -241,7 +241,7 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
 
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_ORDINE_LeaWeb.txt"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             IO.File.Delete(mPathFileDaCancellare)
         Catch ex As Exception
@@ -249,7 +249,7 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
 
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_ORDINE_RCS.CSV"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             IO.File.Delete(mPathFileDaCancellare)
         Catch ex As Exception
@@ -257,7 +257,7 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
 
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_ORDINE_EDUMOND.CSV"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             IO.File.Delete(mPathFileDaCancellare)
         Catch ex As Exception
@@ -265,7 +265,7 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
 
         mNomeFileDaCancellare = Now.Year.ToString & Now.Month.ToString.PadLeft(2, "0") & Now.Day.ToString.PadLeft(2, "0") & "_DEAGO.ORD"
-        mPathFileDaCancellare = _PathEsportazione & "\" & mNomeFileDaCancellare
+        mPathFileDaCancellare = _PathEsportazione & "/" & mNomeFileDaCancellare
         Try
             IO.File.Delete(mPathFileDaCancellare)
         Catch ex As Exception
