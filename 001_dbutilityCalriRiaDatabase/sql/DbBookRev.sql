@@ -723,7 +723,7 @@ CREATE TABLE [dbo].[TBL_ORDINI] (
     [DataOrd] datetime,
     [DataRic] datetime,
     [DataInvio] datetime,
-    [isStampato] bit,
+    [isStampato] bit DEFAULT 0,
     [FKStato] int,
     [Stato] varchar(255),
     [IdUser] int
@@ -746,11 +746,11 @@ CREATE TABLE [dbo].[TBL_PRENOTAZIONI] (
     [DataOrdine] datetime,
     [DataRicevuto] datetime,
     [DataConsegna] datetime,
-    [Caparra1] float,
+    [Caparra1] float DEFAULT 0,
     [DataCaparra1] datetime,
-    [Caparra2] float,
+    [Caparra2] float DEFAULT 0,
     [DataCaparra2] datetime,
-    [Caparra3] float,
+    [Caparra3] float DEFAULT 0,
     [DataCaparra3] datetime,
     [FKSTATO] int,
     [STATO] varchar(255)

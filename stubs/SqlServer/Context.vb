@@ -825,21 +825,23 @@ Partial Public Class SqlContext
         Dim own = Not InTran
         If own Then ExecRaw("BEGIN")
         Try
-            Using cmd = Conn.CreateCommand()
-                Dim ps = Enumerable.Range(0, BulkCols.Count).Select(Function(i) "$p" & i).ToList()
-                cmd.CommandText = "INSERT INTO [" & real & "] (" & String.Join(", ", BulkCols.Select(Function(c) "[" & c & "]")) & ") VALUES (" & String.Join(", ", ps) & ")"
-                For Each p In ps
-                    cmd.Parameters.Add(New SqliteParameter(p, DBNull.Value))
-                Next
-                For Each row In rows
-                    For i = 0 To ps.Count - 1
+            ' As SQL Server's bulk load without KEEPNULLS: a null takes the column's default, so a null
+            ' column is left out of its row's INSERT.
+            For Each row In rows
+                Using cmd = Conn.CreateCommand()
+                    Dim cols As New List(Of String)
+                    For i = 0 To BulkCols.Count - 1
                         Dim v = If(i < row.Length, row(i), Nothing)
+                        If v Is Nothing OrElse TypeOf v Is DBNull Then Continue For
                         If TypeOf v Is Date Then v = CanonOf(CDate(v))
-                        cmd.Parameters(i).Value = If(v, DBNull.Value)
+                        cols.Add("[" & BulkCols(i) & "]")
+                        cmd.Parameters.Add(New SqliteParameter("$p" & cmd.Parameters.Count, v))
                     Next
+                    cmd.CommandText = "INSERT INTO [" & real & "] " & If(cols.Count = 0, "DEFAULT VALUES",
+                        "(" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", Enumerable.Range(0, cols.Count).Select(Function(i) "$p" & i)) & ")")
                     cmd.ExecuteNonQuery()
-                Next
-            End Using
+                End Using
+            Next
             If own Then ExecRaw("COMMIT")
         Catch
             If own Then ExecRaw("ROLLBACK")

@@ -583,6 +583,11 @@ Namespace TenTec.Windows.iGridLib
                 Else
                     mGrid.InnerGrid.Rows.Insert(index, r)
                 End If
+                ' A row inserted between data rows (the subtotal rows) reads as empty text, not Nothing:
+                ' its callers test Value.ToString on every row.
+                For Each c As DataGridViewCell In mGrid.InnerGrid.Rows(index).Cells
+                    If TypeOf c Is DataGridViewTextBoxCell Then c.Value = ""
+                Next
                 Dim row As iGRow = Item(index)
                 row.ApplyPattern(pattern)
                 Return row

@@ -74,6 +74,20 @@ Public Class DbAvvioTests
     End Sub
 
     <Fact>
+    Public Sub Prenotazione_InseritaInBloccoSenzaCaparra_SiCaricaPerId()
+        Dim err As String = ""
+        Dim p As New Mapping.TBL_PRENOTAZIONI()
+        Dim dt As DataTable = Nothing
+        Assert.True(p._GetSchema(dt, err), err)
+        dt.Rows.Add(0, 12, "Rossi Mario", "9788800000024", 5, 7, "Matematica", 1, 10.5, 0, 10.5, New Date(2026, 12, 1), DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, DBNull.Value, 0, "Inserito")
+        Assert.True(p._InserisciMassivo(dt, err), err)
+        Dim id = CInt(p._GetParametrico(" id ", " Isbn = '9788800000024'", err).Rows(0)(0))
+        Dim letta As New Mapping.TBL_PRENOTAZIONI(id)
+        Assert.Equal(0.0, CDbl(letta.Caparra1))
+        Assert.Equal("9788800000024", letta.Isbn)
+    End Sub
+
+    <Fact>
     Public Sub ColonnaMancante_ErroreDiSqlServerNelMessaggio()
         Dim err As String = ""
         Assert.Null(New Mapping.TBL_PRENOTAZIONI()._GetParametrico(" * ", " ColonnaCheNonCe = 1", err))
