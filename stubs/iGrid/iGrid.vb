@@ -501,7 +501,8 @@ Namespace TenTec.Windows.iGridLib
             ' its row: only the last change is the grid's.
             Dim noRow = If(InnerGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect, InnerGrid.SelectedRows.Count, InnerGrid.SelectedCells.Count) = 0
             If noRow AndAlso (Control.MouseButtons <> MouseButtons.None OrElse InnerGrid.CurrentCell IsNot Nothing) Then Return
-            If mInternal = 0 Then RaiseEvent SelectionChanged(Me, EventArgs.Empty)
+            ' A grid being disposed empties its rows: that is no selection by the user.
+            If mInternal = 0 AndAlso Not (Disposing OrElse InnerGrid.Disposing) Then RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
 
         ' Found by hit test, as the inner grid raises no cell event for every kind of click.
