@@ -151,10 +151,6 @@ Public Class FrmAddFatturazione
             MessageBox.Show("Attenzione !!!" & Chr(13) & Chr(10) & "il numero di fattura immesso è gia presente in Archivio ", "Dato Errato", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return False
         End If
-        If DtFattura.Rows.Count = 0 Then
-            MessageBox.Show("Attenzione !!!" & Chr(13) & Chr(10) & "E' necessario inserire dei dettagli Articoli per poter validare la stampa della fattura ", "Dato Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Return False
-        End If
 
         If DOGGI.Value = Nothing OrElse DOGGI.Value.Year < Now.Year Then
             MessageBox.Show("Attenzione !!!" & Chr(13) & Chr(10) & "La data di fatturazione non è valida", "DAto Errato", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -269,8 +265,8 @@ Public Class FrmAddFatturazione
 
 
         DGVElencoClienti.Columns("QTA").HeaderText = "Q.ta"
-        DGVElencoClienti.Columns("Iva").HeaderText = "Iva(%)"
-        DGVElencoClienti.Columns("Iva").Width = 60
+        DGVElencoClienti.Columns("IVA").HeaderText = "Iva(%)"
+        DGVElencoClienti.Columns("IVA").Width = 60
         DGVElencoClienti.Columns("Importo").HeaderText = "Costo Un (€)"
         DGVElencoClienti.Columns("Importo").Width = 70
         DGVElencoClienti.Columns("Scont").HeaderText = "Sconto (%)"
@@ -279,7 +275,7 @@ Public Class FrmAddFatturazione
         DGVElencoClienti.Columns("Datains").Visible = False
         DGVElencoClienti.Columns("DataFattura").Visible = False
         DGVElencoClienti.Columns("isPagata").Visible = False
-        DGVElencoClienti.Columns("note").Visible = False
+        DGVElencoClienti.Columns("NOTE").Visible = False
 
     End Sub
     Private Sub CmdElabora_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdElabora.Click
