@@ -37,7 +37,13 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
             Dim endsDialog = Not value AndAlso Modal
             MyBase.SetVisibleCore(value)
-            If Not endsDialog OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f IsNot Me AndAlso f.Modal AndAlso f.Visible) Then Return
+            If Not endsDialog Then Return
+            ' Over another dialog, the dialog beneath (the last one opened) gets its input back.
+            Dim beneath = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f IsNot Me AndAlso f.Modal AndAlso f.Visible)
+            If beneath IsNot Nothing Then
+                beneath.Enabled = True
+                Return
+            End If
             For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                 If f IsNot Me AndAlso Not f.Enabled Then f.Enabled = True
             Next
