@@ -287,7 +287,7 @@ Public Class FrmCercaGenerico
     End Sub
 
     ''' <summary>
-    ''' Exit closes rather than disposes, and clears the results so _Selezionato False marks a
+    ''' Exit hides rather than disposes, and clears the results so _Selezionato False marks a
     ''' cancel.
     ''' </summary>
     Private Sub CmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
@@ -298,7 +298,7 @@ Public Class FrmCercaGenerico
         Me._Descrizione3 = ""
         Me._Selezionato = False
         Me._ErroreSearch = ""
-        Me.Close()
+        Me.Hide()
     End Sub
 
     Private Sub fTextBoxSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fTextBoxSearch.TextChanged
@@ -348,6 +348,6 @@ Public Class FrmCercaGenerico
             Catch ex As Exception
             End Try
         End If
-        Me.Close()
+        Me.Hide()
     End Sub
 End Class
