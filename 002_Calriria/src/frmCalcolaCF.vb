@@ -47,7 +47,7 @@ Public Class frmCalcolaCF
 
     Private Sub CmdEsci_Click(sender As Object, e As EventArgs) Handles CmdEsci.Click
         oCf = "X"
-        Me.Close()
+        Me.Hide()
     End Sub
 
     Private Sub cmdSeleziona_Click(sender As Object, e As EventArgs) Handles cmdSeleziona.Click
@@ -91,8 +91,8 @@ Public Class frmCalcolaCF
         oDataNascita = iDataNascita
         oComuneNascista = iComune
         oDenominazione = TXTCognome.Text.Trim & " " & TxtNome.Text.Trim
-        ' Close ends ShowDialog and keeps the form (only Dispose frees it), so the caller can still read the public fields.
-        Me.Close()
+        ' Hide ends ShowDialog and keeps the form, so the caller can still read the public fields.
+        Me.Hide()
 
     End Sub
     Private Function ControllaCampi() As Boolean
