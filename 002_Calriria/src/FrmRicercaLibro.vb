@@ -357,7 +357,7 @@ Public Class FrmRicercaLibro
     Private Sub CmdEsciTS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
         ' Nothing tells the calling form that the search was abandoned without a selection.
         _oSetLibriSel = Nothing
-        Me.Close()
+        Me.Hide()
     End Sub
 
     Private Sub CmdCerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCerca.Click
@@ -557,7 +557,7 @@ Public Class FrmRicercaLibro
     Private Sub tEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tEsci.Click
         ' Same exit contract as CmdEsci: Nothing means no selection.
         _oSetLibriSel = Nothing
-        Me.Close()
+        Me.Hide()
     End Sub
 
     Private Sub TIndietro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TIndietro.Click
