@@ -88,9 +88,9 @@ Public Class FrmRicercaLibro
         System.Threading.Thread.Sleep(100)
         Application.DoEvents()
         Me.Enabled = True
-        ' Close on a dialog keeps the instance alive (only Dispose frees it), so the caller can read
+        ' Hide rather than Close keeps the instance alive, so the calling form can still read
         ' _oSetLibriSel.
-        Me.Close()
+        Me.Hide()
     End Sub
 
     ''' <summary>
