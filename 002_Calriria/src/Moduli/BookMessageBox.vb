@@ -9,7 +9,7 @@ Public Class BookMessageBox
 
     ''' <summary>FrmMessageBox non ha un tipo errore: l'errore si mostra come avviso.</summary>
     Public Shared Function ShowError(ByVal Titolo As String, ByVal Messaggio As String) As DialogResult
-        Return Mostra(New FrmMessageBox(Titolo, Messaggio, "ALERT_BOX"))
+        Return ShowAlert(Titolo, Messaggio)
     End Function
 
     Public Shared Function ShowInformation(ByVal Titolo As String, ByVal Messaggio As String) As DialogResult

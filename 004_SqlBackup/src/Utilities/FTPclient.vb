@@ -71,6 +71,26 @@ Namespace Utilities.FTP
             Return True
         End Function
 
+        ''' <summary>
+        ''' Fetches sRemoteFile (a path from the server root, e.g. "/dir/a.rpt") into sLocalFile.
+        ''' An existing local file is replaced only when bPermitOverwrite is True. Returns False on any failure.
+        ''' </summary>
+        Public Function Download(ByVal sRemoteFile As String, ByVal sLocalFile As String, ByVal bPermitOverwrite As Boolean) As Boolean
+            If File.Exists(sLocalFile) AndAlso Not bPermitOverwrite Then Return False
+            Try
+                Using objResponse As FtpWebResponse = CType(GetRequest(sRemoteFile, WebRequestMethods.Ftp.DownloadFile).GetResponse(), FtpWebResponse)
+                    Using objStream As Stream = objResponse.GetResponseStream()
+                        Using objFile As New FileStream(sLocalFile, FileMode.Create)
+                            objStream.CopyTo(objFile)
+                        End Using
+                    End Using
+                End Using
+            Catch ex As Exception
+                Return False
+            End Try
+            Return True
+        End Function
+
         Private Function GetRequest(ByVal sPath As String, ByVal sMethod As String) As FtpWebRequest
             If Not sPath.StartsWith("/") Then sPath = "/" & sPath
             Dim objRequest As FtpWebRequest = CType(WebRequest.Create(m_sHostname & sPath), FtpWebRequest)
