@@ -80,6 +80,28 @@ Public MustInherit Class DbTestBase
         m.GetField("VarConnectionString").SetValue(Nothing, connectionString)
     End Sub
 
+    ''' <summary>Runs a statement on the test database, its values as parameters @p0, @p1 …</summary>
+    Protected Sub Esegui(sql As String, ParamArray valori As Object())
+        Using cn As New SqlClient.SqlConnection(Server.ConnectionString()), cmd As New SqlClient.SqlCommand(sql, cn)
+            For i = 0 To valori.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valori(i))
+            Next
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The first column of the first row of a query on the test database (a count, mostly).</summary>
+    Protected Function Conta(sql As String, ParamArray valori As Object()) As Integer
+        Using cn As New SqlClient.SqlConnection(Server.ConnectionString()), cmd As New SqlClient.SqlCommand(sql, cn)
+            For i = 0 To valori.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valori(i))
+            Next
+            cn.Open()
+            Return CInt(cmd.ExecuteScalar())
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         UsaDatabase("")
     End Sub
