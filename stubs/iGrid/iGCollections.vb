@@ -27,6 +27,7 @@ Namespace TenTec.Windows.iGridLib
         End Sub
 
         Public Property Key As String
+        Friend DefaultCellValue As Object
 
         Public ReadOnly Property Index As Integer
             Get
@@ -241,6 +242,7 @@ Namespace TenTec.Windows.iGridLib
                 If p.MinWidth > 2 Then c.Column.MinimumWidth = p.MinWidth
                 c.Width = p.Width
                 c.Visible = p.Visible
+                c.DefaultCellValue = p.DefaultCellValue
                 If p.CellStyle IsNot Nothing Then c.CellStyle = p.CellStyle
                 If p.ColHdrStyle IsNot Nothing Then c.ColHdrStyle = p.ColHdrStyle
             Next
@@ -410,9 +412,7 @@ Namespace TenTec.Windows.iGridLib
 
         Public Property Value As Object
             Get
-                Dim v As Object = If(IsRowText, mRow.RowText, Cell.Value)
-                If TypeOf v Is DBNull Then Return Nothing
-                Return v
+                Return If(IsRowText, mRow.RowText, Cell.Value)
             End Get
             Set(value As Object)
                 If IsRowText Then

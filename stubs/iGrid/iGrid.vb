@@ -16,6 +16,7 @@ Namespace TenTec.Windows.iGridLib
         Private mRowMode As Boolean
         Private mSelectionMode As iGSelectionMode = iGSelectionMode.One
         Private mSelCache As List(Of iGRow)
+        Private mCommitted As iGAfterCommitEditEventArgs
 
         Public Event SelectionChanged As EventHandler
         Public Event CellDoubleClick(ByVal sender As Object, ByVal e As iGCellDoubleClickEventArgs)
@@ -89,8 +90,9 @@ Namespace TenTec.Windows.iGridLib
             End Get
         End Property
 
-        ' One column per DataTable column (key and text are the column name) and one row per data row.
-        ' With useExistingCols the grid keeps its columns and fills those whose key names a DataTable column.
+        ' One column per DataTable column (key and text are the column name, default cell value DBNull) and one
+        ' row per data row, its cells holding the data's values, DBNull included. With useExistingCols the grid
+        ' keeps its columns and fills those whose key names a DataTable column; the others get their default.
         Public Sub FillWithData(ByVal data As DataTable, Optional ByVal useExistingCols As Boolean = False)
             BeginInternal()
             Try
@@ -101,7 +103,7 @@ Namespace TenTec.Windows.iGridLib
                 If Not useExistingCols Then
                     Cols.Clear()
                     For Each dc As DataColumn In data.Columns
-                        Cols.Add(dc.ColumnName, dc.ColumnName, dc.DataType)
+                        Cols.Add(dc.ColumnName, dc.ColumnName, dc.DataType).DefaultCellValue = DBNull.Value
                     Next
                 End If
                 Dim map(InnerGrid.Columns.Count - 1) As Integer
@@ -113,7 +115,7 @@ Namespace TenTec.Windows.iGridLib
                     If dr.RowState = DataRowState.Deleted Then Continue For
                     Dim vals(map.Length - 1) As Object
                     For c As Integer = 0 To map.Length - 1
-                        If map(c) >= 0 AndAlso Not dr.IsNull(map(c)) Then vals(c) = dr(map(c))
+                        vals(c) = If(map(c) >= 0, dr(map(c)), Cols(c).DefaultCellValue)
                     Next
                     list.Add(NewRow(vals))
                 Next
@@ -130,9 +132,11 @@ Namespace TenTec.Windows.iGridLib
             FillWithData(view.ToTable(), useExistingCols)
         End Sub
 
+        ' A new row without values (a group row too) holds each column's DefaultCellValue.
         Friend Function NewRow(ByVal values As Object()) As DataGridViewRow
             Dim r As New DataGridViewRow()
-            If values Is Nothing Then r.CreateCells(InnerGrid) Else r.CreateCells(InnerGrid, values)
+            If values Is Nothing Then values = Enumerable.Range(0, Cols.Count).Select(Function(c) Cols(c).DefaultCellValue).ToArray()
+            r.CreateCells(InnerGrid, values)
             If DefaultRow.Height > 0 Then r.Height = DefaultRow.Height
             Return r
         End Function
@@ -340,6 +344,7 @@ Namespace TenTec.Windows.iGridLib
                     If InnerGrid.CurrentCell IsNot Nothing Then InnerGrid.BeginEdit(True)
                 Case iGActions.EndEdit
                     InnerGrid.EndEdit()
+                    RaiseAfterCommitEdit()
                 Case iGActions.CancelEdit
                     InnerGrid.CancelEdit()
                     InnerGrid.EndEdit()
@@ -557,9 +562,16 @@ Namespace TenTec.Windows.iGridLib
             If mInternal > 0 OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             Dim c As DataGridViewCell = InnerGrid.CurrentCell
             If c Is Nothing OrElse c.RowIndex <> e.RowIndex OrElse c.ColumnIndex <> e.ColumnIndex Then Return
-            ' Raised once the inner grid has finished its commit, so that a handler may refill the grid.
-            Dim args As New iGAfterCommitEditEventArgs(e.RowIndex, e.ColumnIndex)
-            BeginInvoke(New Action(Sub() RaiseEvent AfterCommitEdit(Me, args)))
+            ' Raised once the inner grid has finished its commit, so that a handler may refill the grid: by the key
+            ' or click that ends the edit before it moves the current cell (iGInnerGrid), else just after.
+            mCommitted = New iGAfterCommitEditEventArgs(e.RowIndex, e.ColumnIndex)
+            BeginInvoke(New Action(AddressOf RaiseAfterCommitEdit))
+        End Sub
+
+        Friend Sub RaiseAfterCommitEdit()
+            Dim args As iGAfterCommitEditEventArgs = mCommitted
+            mCommitted = Nothing
+            If args IsNot Nothing Then RaiseEvent AfterCommitEdit(Me, args)
         End Sub
 
         Private Sub Inner_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
@@ -590,6 +602,19 @@ Namespace TenTec.Windows.iGridLib
                 Return
             End If
             Dim ex As iGCellExtra = TryCast(r.Row.Cells(e.ColumnIndex).Tag, iGCellExtra)
+            ' Mono's grid draws no text whose line is taller than the cell (a column font larger than the rows were
+            ' sized for); iGrid draws it, clipped to the cell.
+            Dim txt As String = TryCast(e.FormattedValue, String)
+            If txt <> "" AndAlso (ex Is Nothing OrElse ex.ImageIndex < 0) AndAlso TextRenderer.MeasureText(txt, e.CellStyle.Font).Height > e.CellBounds.Height - 6 Then
+                e.Paint(e.ClipBounds, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ContentForeground)
+                Dim al As DataGridViewContentAlignment = e.CellStyle.Alignment
+                Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or
+                    If(al.ToString().EndsWith("Right"), TextFormatFlags.Right, If(al.ToString().EndsWith("Center"), TextFormatFlags.HorizontalCenter, TextFormatFlags.Left))
+                Dim fore As Color = If((e.State And DataGridViewElementStates.Selected) <> 0, e.CellStyle.SelectionForeColor, e.CellStyle.ForeColor)
+                TextRenderer.DrawText(e.Graphics, txt, e.CellStyle.Font, e.CellBounds, fore, flags)
+                e.Handled = True
+                Return
+            End If
             If ex Is Nothing OrElse ex.ImageIndex < 0 OrElse ImageList Is Nothing OrElse ex.ImageIndex >= ImageList.Images.Count Then Return
             e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
             Dim img As Image = ImageList.Images(ex.ImageIndex)
@@ -700,6 +725,8 @@ Namespace TenTec.Windows.iGridLib
     End Class
 
     ' The DataGridView inside iGrid: Enter reaches the program's KeyPress handlers instead of moving down a row.
+    ' Enter, Tab or a click on another cell first ends the edit and raises AfterCommitEdit, the edited cell
+    ' still current, and only then moves the current cell (if the handler left one).
     Friend Class iGInnerGrid
         Inherits DataGridView
 
@@ -707,15 +734,43 @@ Namespace TenTec.Windows.iGridLib
             DoubleBuffered = True
         End Sub
 
+        ' Enter or Tab in a cell being edited.
+        Private Function EndsEdit(ByVal keyData As Keys) As Boolean
+            Dim k As Keys = keyData And Not Keys.Shift
+            Return IsCurrentCellInEditMode AndAlso (k = Keys.Enter OrElse k = Keys.Tab)
+        End Function
+
+        Private Sub CommitFirst()
+            EndEdit()
+            DirectCast(Parent, iGrid).RaiseAfterCommitEdit()
+        End Sub
+
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If EndsEdit(keyData) Then
+                CommitFirst()
+                Return CurrentCell Is Nothing OrElse MyBase.ProcessDialogKey(keyData)
+            End If
             If keyData = Keys.Enter AndAlso Not IsCurrentCellInEditMode Then Return False
             Return MyBase.ProcessDialogKey(keyData)
         End Function
 
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If EndsEdit(e.KeyData) Then
+                CommitFirst()
+                Return CurrentCell Is Nothing OrElse MyBase.ProcessDataGridViewKey(e)
+            End If
             If e.KeyData = Keys.Enter AndAlso Not IsCurrentCellInEditMode Then Return False
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Dim hit As HitTestInfo = HitTest(e.X, e.Y)
+            If IsCurrentCellInEditMode AndAlso hit.RowIndex >= 0 AndAlso hit.ColumnIndex >= 0 AndAlso
+               (hit.RowIndex <> CurrentCell.RowIndex OrElse hit.ColumnIndex <> CurrentCell.ColumnIndex) Then
+                CommitFirst()
+            End If
+            MyBase.OnMouseDown(e)
+        End Sub
     End Class
 
 End Namespace

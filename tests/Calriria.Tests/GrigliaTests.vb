@@ -1,0 +1,97 @@
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports Calriria
+Imports dbutility.CalriRia.Database
+
+''' <summary>Jobs on the program's grids: the restock order (Ordini, Riassortimento), the bookings list and a booking.</summary>
+<Collection("SqlServer")>
+Public Class GrigliaTests
+    Inherits DbTestBase
+
+    Public Sub New(server As SqlServerFixture)
+        MyBase.New(server)
+        If Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = 8181") = 0 Then
+            Esegui("INSERT INTO ANEDI0F (CODED, EDITORE, DISTRIB) VALUES (8181, 'EDITRICE GRIGLIA', 0)")
+            For Each l In {New Object() {818101, "9788800818101", "ALGEBRA UNO", 12.5}, New Object() {818102, "9788800818102", "GEOMETRIA DUE", 20.0}}
+                Esegui("INSERT INTO ANLIB0F (CDPAR, AUTORE, TITOLO, CODMAT, CODED, CODISBN, EURO, ESPORT) VALUES (@p0, 'ROSSI', @p2, 0, 8181, @p1, @p3, 0)", l)
+            Next
+            Esegui("INSERT INTO ANACLI0F (CODCLI, CODENT, NOME, TEL, TEL2, Fax, INDI, COMUNE, PRO, CAP, CODFIS, PIVA, SCONTO, TIPOPAG, TIPOCLI, NOTE, TIPO, SPESEFATT, SPESERESO, INTERNET, EMAIL) " &
+                   "VALUES (8181, 0, 'GRIGI ADA', '011', '', '', 'Via Po 3', 'TORINO', 'TO', '10100', '', '', 0, '', '', '', '0', 0, 0, '', '')")
+            Esegui("INSERT INTO TBL_PRENOTAZIONI (CODCLI, DENOMINAZIONE, Isbn, FkANALIB, FkMat, Materia, Quantita, PzzoUnitario, Sconto, Totale, DataPrenotazione, FKSTATO, STATO, Caparra1, Caparra2, Caparra3) " &
+                   "VALUES (8181, 'GRIGI ADA', '9788800818101', 818101, 0, '', 1, 12.5, 0, 12.5, @p0, 200, 'Ricevuto', 0, 0, 0)", Date.Today)
+            Esegui("INSERT INTO TBL_INCASSI (FkCliente, FkPrenotazione, Incasso, DataIncasso, Note) VALUES (8181, 0, 20.0, @p0, '')", Date.Today)
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub Riassortimento_QuantitaDigitateConInvioETab_SalvaIlRiassortimentoDeiDueLibri()
+        InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
+        Using frm As New FrmNuovoOrdineRiassortimento
+            frm.Show()
+            Imposta(frm, "TabFiltri", "SelectedTabIndex", 1)
+            Imposta(frm, "CkEditore_LibriAdottati", "Checked", False)
+            Imposta(frm, "ComboEditore", "SelectedValue", 8181)
+            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            ' Row 0 is the publisher's group row, the two books follow.
+            Digita(Griglia(frm, "iGridRisultato"), 1, "Qta", "2", Keys.Enter)
+            Digita(Griglia(frm, "iGridRisultato"), 2, "Qta", "3", Keys.Tab)
+            Pilota.Esegui(Sub() Chiama(frm, "cmdSalva_Click", Nothing, EventArgs.Empty), ChiudiAvviso())
+        End Using
+        Assert.Equal(2, Conta("SELECT Quantita FROM TBL_PRENOTAZIONI WHERE CODCLI = 9999 AND Isbn = '9788800818101'"))
+        Assert.Equal(3, Conta("SELECT Quantita FROM TBL_PRENOTAZIONI WHERE CODCLI = 9999 AND Isbn = '9788800818102'"))
+    End Sub
+
+    <Fact>
+    Public Sub ElencoPrenotazioni_FatturazioneSullaTestataDiGruppo_AvvisaEResta()
+        Using frm As New FrmPrenotazioni
+            frm.Show()
+            Chiama(frm, "TPrimo_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(-1, CInt(Chiama(frm, "SelezionaRiga", -1)))
+            Pilota.Esegui(Sub() Chiama(frm, "T_Fatturazione_Click", Nothing, EventArgs.Empty))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Prenotazione_MostraLAccontoEContaLaQuantitaDigitata()
+        Using frm As New FrmAddPrenotazione2(8181)
+            frm.Show()
+            Application.DoEvents()
+            Dim incassi As DataGridView = Griglia(frm, "IGridincassi")
+            Using bmp As New Bitmap(incassi.Width, incassi.Height)
+                incassi.DrawToBitmap(bmp, New Rectangle(Point.Empty, incassi.Size))
+                Dim r As Rectangle = incassi.GetCellDisplayRectangle(incassi.Columns("Incasso").Index, 0, False)
+                Assert.Contains(Enumerable.Range(r.Left, r.Width), Function(x) Enumerable.Range(r.Top, r.Height).Any(Function(y) bmp.GetPixel(x, y).G < 60))
+            End Using
+            Digita(Griglia(frm, "IGridPrenotazione"), 0, "Quantita", "3", Keys.Enter)
+            Assert.Equal(37.5, CDbl(Controllo(frm, "dTotPren").Value))
+        End Using
+    End Sub
+
+    Private Shared Function Controllo(frm As Form, nome As String) As Object
+        Return frm.GetType().GetProperty(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(frm)
+    End Function
+
+    ' The DataGridView inside one of the form's iGrids.
+    Private Shared Function Griglia(frm As Form, nome As String) As DataGridView
+        Return CType(CType(Controllo(frm, nome), Control).Controls(0), DataGridView)
+    End Function
+
+    ' Types in a cell as a user does: the cell made current, the text in its editor, then the key through the message loop's path.
+    Private Shared Sub Digita(g As DataGridView, riga As Integer, colonna As String, testo As String, tasto As Keys)
+        g.CurrentCell = g.Rows(riga).Cells(colonna)
+        g.BeginEdit(True)
+        g.EditingControl.Text = testo
+        Dim m As Message = Message.Create(g.EditingControl.Handle, &H100, New IntPtr(tasto), IntPtr.Zero)
+        g.EditingControl.PreProcessMessage(m)
+        Application.DoEvents()
+    End Sub
+
+    ' Closes the program's own message box (FrmMessageBox) once it shows.
+    Private Shared Function ChiudiAvviso() As Func(Of Form, Pilota, Boolean)
+        Return Function(f, p)
+                   If f.GetType().Name <> "FrmMessageBox" Then Return False
+                   f.Close()
+                   Return True
+               End Function
+    End Function
+End Class
