@@ -1,6 +1,6 @@
 ' Stand-in for the in-house SupportManage library's SupportManage.Excel.Export.CExportExcel, which
 ' the customers' export (FrmAnagraficaCli2.4.vb) uses: Sorgente takes a DataTable and SaveToExcel
-' writes it, a header row of column names and a row per data row, to an .xlsx file (ClosedXML) in
+' writes it, a header row of column captions and a row per data row, to an .xlsx file (ClosedXML) in
 ' the program's temp folder, Path.GetTempPath()/<program name>/, and returns the file name.
 
 Imports System.IO
@@ -23,7 +23,7 @@ Namespace SupportManage.Excel.Export
             Using wb As New XLWorkbook()
                 Dim ws As IXLWorksheet = wb.Worksheets.Add("Foglio1")
                 For c As Integer = 0 To Sorgente.Columns.Count - 1
-                    ws.Cell(1, c + 1).Value = Sorgente.Columns(c).ColumnName
+                    ws.Cell(1, c + 1).Value = Sorgente.Columns(c).Caption
                 Next
                 Dim r As Integer = 1
                 For Each dr As DataRow In Sorgente.Rows

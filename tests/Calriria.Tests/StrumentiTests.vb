@@ -1,0 +1,184 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Windows.Forms
+Imports Calriria
+
+''' <summary>
+''' Strumenti and the other small jobs (issues 20 and 21): remote assistance, registration check, machine code,
+''' the customers' Excel export, a print's report file fetched by FTP and the version check with its updater,
+''' against the servers of scripts/services.sh (run folder $RUN_DIR, default run/ of the repository).
+''' </summary>
+<Collection("SqlServer")>
+Public Class StrumentiTests
+    Inherits DbTestBase
+
+    Private Shared ReadOnly Radice As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    Private Shared ReadOnly CartellaRun As String = If(Environment.GetEnvironmentVariable("RUN_DIR"), Path.Combine(Radice, "run"))
+    Private Shared ReadOnly Ftp As Type = GetType(FrmDownLoad).Assembly.GetType("Calriria.PublicFtpServer")
+    Private ReadOnly _cartella As String = Path.Combine(Path.GetTempPath(), "bookrev-strumenti-" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+
+    Public Sub New(server As SqlServerFixture)
+        MyBase.New(server)
+    End Sub
+
+    ''' <summary>Runs a handler as the user's click runs it, closing the message boxes it shows; returns their titles.</summary>
+    Private Shared Function Titoli(azione As Action) As List(Of String)
+        Dim aTitoli As New List(Of String)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToArray()
+                                       aTitoli.Add(f.Text)
+                                       f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            azione()
+        End Using
+        Return aTitoli
+    End Function
+
+    ''' <summary>The processes started from the file (Mono runs a program as "mono-sgen file"), waiting up to 30 s for one.</summary>
+    Private Shared Function Avviati(file As String) As Process()
+        Dim fine = Now.AddSeconds(30)
+        Do
+            Dim aTrovati = Process.GetProcesses().Where(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso
+                                                            IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(file)).ToArray()
+            If aTrovati.Length > 0 OrElse Now > fine Then Return aTrovati
+            Threading.Thread.Sleep(200)
+        Loop
+    End Function
+
+    <Fact>
+    Public Sub LanciaAssistenza_AvviaIlProgrammaDiAssistenza()
+        Dim predefinito = ModuleFile.FileDiAssistenza
+        ModuleFile.FileDiAssistenza = Path.Combine(Radice, "bin", "BookRevolution", "Supremo.exe")
+        Try
+            Using mdi As New MDIMain()
+                Chiama(mdi, "BntAssistenza_Click", mdi, EventArgs.Empty)
+            End Using
+            Dim assistenza = Avviati(ModuleFile.FileDiAssistenza)
+            Assert.NotEmpty(assistenza)
+            Array.ForEach(assistenza, Sub(p) p.Kill())
+        Finally
+            ModuleFile.FileDiAssistenza = predefinito
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CodiceMacchina_MostratoECopiato()
+        Clipboard.SetText("nessun codice")
+        Using mdi As New MDIMain()
+            Assert.Equal({"Codice Macchina"}, Titoli(Sub() Chiama(mdi, "ButtonItem1_Click", mdi, EventArgs.Empty)))
+        End Using
+        Assert.Equal(Utility.Hardware.GetHddID(), Clipboard.GetText())
+    End Sub
+
+    ''' <summary>The licence service stand-in finds no customer with the VAT number and refuses the registration.</summary>
+    <Fact>
+    Public Sub VerificaRegistrazione_RifiutataLaChiaveRestaVuota()
+        Dim piva = "IT" & Guid.NewGuid().ToString("N").Substring(0, 11)
+        Esegui("UPDATE APP_CONFIG SET Part_Iva = @p0, CodiceSblocco = '' WHERE id = 1", piva)
+        Dim err As String = ""
+        InfoAzienda._cAppConfig = New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err)
+        Using mdi As New MDIMain()
+            Assert.Equal({"ok"}, Titoli(Sub() Chiama(mdi, "BI_IntegraCat2011_Click", mdi, EventArgs.Empty)))
+        End Using
+        Assert.Equal("", New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err).CodiceSblocco)
+        Dim chiamate = File.ReadAllLines(Path.Combine(CartellaRun, "licence.log")).Where(Function(r) r.Contains(piva)).Select(Function(r) r.Split(" "c)(1))
+        Assert.Equal({"BOOKREV_VerificaPartitaIVa", "BOOKREV_Inserisci_Anagrafica"}, chiamate)
+    End Sub
+
+    <Fact>
+    Public Sub EsportaClientiInExcel_IntestazioniSonoLeDidascalie()
+        Dim nome = "ABATE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        Esegui("DELETE FROM ANACLI0F WHERE CODCLI = 7301")
+        Esegui("INSERT INTO ANACLI0F (CODCLI, CODENT, NOME, TEL, TEL2, Fax, EMAIL, TIPO, SCONTO) VALUES (7301, 0, @p0, '3330007301', '', '', '', '0', 0)", nome)
+        Dim inizio = Now.AddSeconds(-1)
+        Using f As New FrmAnagraficaCli2()
+            f.Show()
+            Application.DoEvents()
+            Chiama(f, "TEsportaExcel_Click", f, EventArgs.Empty)
+        End Using
+        ' The export writes into the temp folder of the running program (the stand-in's folder when there is none).
+        Dim cartella = Path.Combine(Path.GetTempPath(), If(Reflection.Assembly.GetEntryAssembly()?.GetName().Name, "SupportManage"))
+        Dim zipFile = Reflection.Assembly.Load("System.IO.Compression.FileSystem, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089").GetType("System.IO.Compression.ZipFile")
+        Dim stringhe = Directory.GetFiles(cartella, "*.xlsx").Where(Function(x) File.GetLastWriteTime(x) >= inizio).Select(
+            Function(x)
+                Using zip As IDisposable = CType(zipFile.GetMethod("OpenRead").Invoke(Nothing, {x}), IDisposable)
+                    Return New StreamReader(CType(CObj(zip).GetEntry("xl/sharedStrings.xml").Open(), Stream)).ReadToEnd()
+                End Using
+            End Function).Single(Function(s) s.Contains(nome))
+        For Each didascalia In {"Nominativo", "Telefono", "Indirizzo", "Tot. Prenotati"}
+            Assert.Contains(">" & didascalia & "<", stringhe)
+        Next
+        Assert.DoesNotContain(">NOME<", stringhe)
+    End Sub
+
+    ''' <summary>A print whose report file is missing opens FrmDownLoad with the local file and its path below the reports.</summary>
+    <Fact>
+    Public Sub StampaSenzaReport_FileScaricatoDallFtp()
+        Dim relativo = "Vendita/Rpt_Prova_" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".rpt"
+        Dim remoto = Path.Combine(CartellaRun, "ftp", "calriria.net", "BOOKREV", relativo)
+        Directory.CreateDirectory(Path.GetDirectoryName(remoto))
+        File.WriteAllText(remoto, "report scaricato")
+        File.WriteAllText(remoto.Replace(".rpt", ".vb"), "immagine scaricata")
+        Ftp.GetField("ServerFtp").SetValue(Nothing, "127.0.0.1:" & If(Environment.GetEnvironmentVariable("FTP_PORT"), "2121"))
+        Ftp.GetField("UserFtp").SetValue(Nothing, "bookrev")
+        Ftp.GetField("PwdFtp").SetValue(Nothing, "bookrev")
+        Ftp.GetField("ServerHttp").SetValue(Nothing, "http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("HTTP_PORT"), "8180"))
+        Dim predefinito = PublicDir.PathVarReport
+        PublicDir.PathVarReport = _cartella
+        Directory.CreateDirectory(_cartella)
+        Try
+            Using fd As New FrmDownLoad(PublicDir.PathVarReport & relativo, relativo)
+                Assert.Equal({"Stampa"}, Titoli(Sub() fd.ShowDialog()))
+                Assert.Equal("OK", fd._Stato)
+            End Using
+            Assert.Equal("report scaricato", File.ReadAllText(_cartella & relativo))
+            Assert.Equal("immagine scaricata", File.ReadAllText(_cartella & relativo.Replace(".rpt", ".vb")))
+        Finally
+            PublicDir.PathVarReport = predefinito
+            Directory.Delete(_cartella, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The splash's version check offers the version that the HTTP server publishes (Ver.xml, here newer than the
+    ''' program's); answered Yes it starts the updater beside the program and ends, so the updater is started here as it
+    ''' starts it, from a copy, and fetches the files that file.Dat lists.
+    ''' </summary>
+    <Fact>
+    Public Sub ControlloVersione_OffreLAggiornamentoCheScaricaIFile()
+        Dim versione = PublicVariabili.Versione
+        Dim applicazione = PublicDir.PathApplicazione
+        Dim temp = PublicDir.PathFileTemp
+        Ftp.GetField("remoteUrlHttp").SetValue(Nothing, "http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("HTTP_PORT"), "8180") & "/BookRev/Ver.xml")
+        PublicDir.PathFileTemp = _cartella
+        PublicDir.PathApplicazione = _cartella
+        PublicVariabili.Versione = "0.0.0.0"
+        Directory.CreateDirectory(_cartella)
+        Try
+            Using splash As New FrmSplashvb()
+                Assert.StartsWith("Aggiornamento ", Titoli(Sub() Chiama(splash, "ConnettiFTP")).Single())
+            End Using
+            Dim bin = Path.Combine(Radice, "bin", "BookRevolution")
+            For Each f In Directory.GetFiles(bin).Where(Function(n) n.EndsWith(".dll") OrElse n.Contains("Aggiornamento.exe"))
+                File.Copy(f, _cartella & Path.GetFileName(f))
+            Next
+            Dim aggiornamento = PublicDir.PathApplicazione & "Aggiornamento.exe"
+            Call New FileUtility.Generic().ApriFile(aggiornamento)
+            Dim fine = Now.AddSeconds(30)
+            While Not File.Exists(_cartella & "Novita.txt") AndAlso Now < fine
+                Threading.Thread.Sleep(200)
+            End While
+            Array.ForEach(Avviati(aggiornamento), Sub(p) p.Kill())
+            Assert.Equal(File.ReadAllText(Path.Combine(CartellaRun, "http", "BookRev", "Novita.txt")), File.ReadAllText(_cartella & "Novita.txt"))
+        Finally
+            PublicVariabili.Versione = versione
+            PublicDir.PathApplicazione = applicazione
+            PublicDir.PathFileTemp = temp
+            Directory.Delete(_cartella, True)
+        End Try
+    End Sub
+
+End Class
