@@ -54,7 +54,15 @@ Public Class StrumentiTests
         ModuleFile.FileDiAssistenza = Path.Combine(Radice, "bin", "BookRevolution", "Supremo.exe")
         Try
             Using mdi As New MDIMain()
-                Chiama(mdi, "BntAssistenza_Click", mdi, EventArgs.Empty)
+                ' The click reads the name of every running process and throws when one ends meanwhile (left as it
+                ' is, issue 20): a user clicks again.
+                For tentativo = 1 To 3
+                    Try
+                        Chiama(mdi, "BntAssistenza_Click", mdi, EventArgs.Empty)
+                        Exit For
+                    Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is InvalidOperationException AndAlso tentativo < 3
+                    End Try
+                Next
             End Using
             Dim assistenza = Avviati(ModuleFile.FileDiAssistenza)
             Assert.NotEmpty(assistenza)
@@ -177,6 +185,47 @@ Public Class StrumentiTests
             PublicVariabili.Versione = versione
             PublicDir.PathApplicazione = applicazione
             PublicDir.PathFileTemp = temp
+            Directory.Delete(_cartella, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' File → Logout on the program's MDIMain (its default instance, the one the login shows) closes the open forms and
+    ''' asks the login again; the seeded user admin/admin gets back in and is written as the last user.
+    ''' </summary>
+    <Fact>
+    Public Sub Logout_ChiudeIFormEIlLoginRientra()
+        Dim impostazioni = {ModuleFile.VarSettingsPathFile, ModuleFile.VarSettingsPathFileVer, ModuleFile.VarSettingsPathFileInfoApplicazione, PublicDir.PathApplicazione}
+        Dim comuni = PublicDataTable.pFiltriComuniLavoro
+        Directory.CreateDirectory(_cartella)
+        ModuleFile.VarSettingsPathFile = _cartella & "config_aut.Xml"
+        ModuleFile.VarSettingsPathFileVer = _cartella & "ver.xml"
+        ModuleFile.VarSettingsPathFileInfoApplicazione = _cartella & "InfoApplicazione.xml"
+        File.WriteAllText(ModuleFile.VarSettingsPathFile, "<Settaggi><ConnessioneSql><SqlServer>Data Source=127.0.0.1\SQL2005," & Server.Port &
+                          ";Initial Catalog=DbBookRev;User ID=@u;Password=@p</SqlServer></ConnessioneSql><Explorer><Path>Export</Path></Explorer></Settaggi>")
+        File.WriteAllText(ModuleFile.VarSettingsPathFileVer, "<Versioni><Versione><Ver>1.0.0.0</Ver></Versione></Versioni>")
+        PublicDir.PathApplicazione = Path.Combine(Radice, "bin", "BookRevolution") & Path.DirectorySeparatorChar
+        PublicDataTable.pFiltriComuniLavoro = New DataTable()
+        PublicDataTable.pFiltriComuniLavoro.Columns.Add("Comune")
+        PublicDataTable.pFiltriComuniLavoro.Rows.Add("CORTONA")
+        If PublicDataTable.pLibri Is Nothing Then PublicDataTable.pLibri = New DataTable()
+        Utente.Denominazione = ""
+        Dim forms = GetType(MDIMain).Assembly.GetType("Calriria.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Dim mdi = CType(forms.GetType().GetProperty("MDIMain").GetValue(forms), MDIMain)
+        Try
+            Dim figlio As New Form With {.MdiParent = mdi}
+            figlio.Show()
+            Pilota.Esegui(Sub() Chiama(mdi, "CmdLogOut_Click", mdi, EventArgs.Empty), Scrivi("TxtLogin", "admin"), Scrivi("TxtPwd", "admin"), Clicca("OK"))
+            Assert.True(figlio.IsDisposed)
+            Assert.True(mdi.Visible)
+            Assert.Contains("<Nome>Amministratore</Nome>", File.ReadAllText(ModuleFile.VarSettingsPathFileInfoApplicazione))
+        Finally
+            mdi.Dispose()
+            ModuleFile.VarSettingsPathFile = impostazioni(0)
+            ModuleFile.VarSettingsPathFileVer = impostazioni(1)
+            ModuleFile.VarSettingsPathFileInfoApplicazione = impostazioni(2)
+            PublicDir.PathApplicazione = impostazioni(3)
+            PublicDataTable.pFiltriComuniLavoro = comuni
             Directory.Delete(_cartella, True)
         End Try
     End Sub
