@@ -41,9 +41,14 @@ Public Class StrumentiTests
     Private Shared Function Avviati(file As String) As Process()
         Dim fine = Now.AddSeconds(30)
         Do
-            Dim aTrovati = Process.GetProcesses().Where(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso
-                                                            IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(file)).ToArray()
-            If aTrovati.Length > 0 OrElse Now > fine Then Return aTrovati
+            Dim aTrovati As New List(Of Process)
+            For Each p In Process.GetProcesses()
+                Try
+                    If IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(file) Then aTrovati.Add(p)
+                Catch ex As IOException
+                End Try
+            Next
+            If aTrovati.Count > 0 OrElse Now > fine Then Return aTrovati.ToArray()
             Threading.Thread.Sleep(200)
         Loop
     End Function
