@@ -326,7 +326,7 @@ GO
 -- subject groups
 CREATE TABLE [dbo].[ANGRU0F] (
     [UTENTE] varchar(255),
-    [DATA] datetime,
+    [DATA] datetime DEFAULT getdate(),
     [COD] int,
     [CODAGG] int,
     [DESCRI] varchar(255)

@@ -232,7 +232,7 @@ Public Class FRmAnagraficaEditori
     Dim oEditore As New ANEDI0F(IdEditore)
     TxtDenominazione.Text = oEditore.EDITORE
     ' A DISTRIB value missing from the combo table does not match any item.
-    ComboDistriburori.SelectedValue = oEditore.DISTRIB
+    ComboDistriburori.SelectedValue = CInt(oEditore.DISTRIB)
 
     UIndirizzo.popola(oEditore)
     UExtra.popola(oEditore)
@@ -280,11 +280,7 @@ Public Class FRmAnagraficaEditori
     'NOTE 
     If FlagAggiornaNote Then
       ' This writes to SelectedRows(0), so a row must be selected when FlagAggiornaNote is True.
-      If oEditore.MEMO.ToString.Trim.Length > 0 Then
-        DGVEditori.PrimaryGrid.SelectedRows(0).Cells("imgNote").Value = GestoreForm.Controlli.imgBox.GetBytesFromFile(PathNote & "Note.png")
-      Else
-        DGVEditori.PrimaryGrid.SelectedRows(0).Cells("imgNote").Value = GestoreForm.Controlli.imgBox.GetBytesFromFile(PathNote & "Empty.png")
-      End If
+      DGVEditori.PrimaryGrid.SelectedRows(0).Cells("MEMO").Value = oEditore.MEMO
     End If
     Return IdEditore
   End Function
@@ -751,15 +747,15 @@ Public Class FRmAnagraficaEditori
     SelezionaRiga(0)
   End Sub
 
-  Private Sub DGVEditori_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub DGVEditori_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVEditori.DoubleClick
     ' Recupero il codEd Selezionato
     Dim icoded As Integer = -1
     icoded = SelezionaRiga(0)
     Dim oEditore As New ANEDI0F(icoded)
     Dim frmnote As New FrmNote(oEditore.EDITORE, icoded, oEditore.MEMO.ToUpper, "TIPO_EDITORE")
     frmnote.ShowDialog()
-    ' When the notes were saved, the record is reread with FlagAggiornaNote set, so the imgNote
-    ' icon reflects whether MEMO is now empty.
+    ' When the notes were saved, the record is reread with FlagAggiornaNote set, so the grid's
+    ' Note column shows the new MEMO.
     If frmnote._Aggiornato Then icoded = SelezionaRiga(icoded, True)
     frmnote.Close()
     frmnote.Dispose()

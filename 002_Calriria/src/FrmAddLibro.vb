@@ -157,8 +157,8 @@ Public Class FrmAddLibro
             cmbEditore.AutoCompleteMode = AutoCompleteMode.Suggest
             cmbEditore.AutoCompleteSource = AutoCompleteSource.CustomSource
             cmbEditore.AutoCompleteCustomSource = autoListEditore
-            cmbEditore.DataSource = _DtEditori
         End If
+        cmbEditore.DataSource = _DtEditori
 
     End Sub
     Private Sub ConnettiComboMaterie()
@@ -188,8 +188,8 @@ Public Class FrmAddLibro
             CmbMateria.AutoCompleteSource = AutoCompleteSource.CustomSource
             CmbMateria.AutoCompleteCustomSource = autoListMateria
 
-            CmbMateria.DataSource = _DtMatere
         End If
+        CmbMateria.DataSource = _DtMatere
 
     End Sub
     Private Sub ConnettiTipoCollana()

@@ -261,14 +261,10 @@ Public Class FrmAnagraficaDistributore
             UOrari.popola(idgrossisiDist)
             UTipoSoggetto.popola(idgrossisiDist)
 
-            ' Only the icon cell of the selected row is updated, so the grid does not have to be
-            ' reloaded after a note changes. The grid must have an imgNote column.
+            ' Only the MEMO cell of the selected row is updated, so the grid does not have to be
+            ' reloaded after a note changes.
             If FlagAggiornaNote Then
-                If idgrossisiDist.MEMO.ToString.Trim.Length > 0 Then
-                    DGVGrossisti.PrimaryGrid.SelectedRows(0).Cells("imgNote").Value = Calriria.GestoreForm.Controlli.imgBox.GetBytesFromFile(PathNote & "Note.png")
-                Else
-                    DGVGrossisti.PrimaryGrid.SelectedRows(0).Cells("imgNote").Value = Calriria.GestoreForm.Controlli.imgBox.GetBytesFromFile(PathNote & "Empty.png")
-                End If
+                DGVGrossisti.PrimaryGrid.SelectedRows(0).Cells("MEMO").Value = idgrossisiDist.MEMO
             End If
         End If
         Return p
@@ -623,7 +619,7 @@ Public Class FrmAnagraficaDistributore
 
     End Sub
 
-    Private Sub DGVGrossisti_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DGVGrossisti_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVGrossisti.DoubleClick
         Dim CODICEgrossist As Integer = -1
         CODICEgrossist = SelezionaRiga()
 

@@ -27,6 +27,7 @@ Public Class FrmAnagraficaMaterie
     Private Sub FrmAnagraficaMaterie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'do i riferimenti al controllo usere che file leggere
         UMaterie.SetInterfaccia = "TIPO_MATERIE"
+        UAltridatiMaterie.SetInterfaccia = "TIPO_MATERIE"
         ' In external insert mode the grid is never loaded, so Nrecord stays 0.
         If FlagInserimentoEsterno Then
             StatoForm = "INSERIMENTO"

@@ -1015,7 +1015,6 @@ Partial Class MDIMain
         Me.BI_AnaMaterie.ImageFixedSize = New System.Drawing.Size(20, 20)
         Me.BI_AnaMaterie.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
         Me.BI_AnaMaterie.Name = "BI_AnaMaterie"
-        Me.BI_AnaMaterie.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlM)
         Me.BI_AnaMaterie.SplitButton = True
         Me.BI_AnaMaterie.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.BI_GruppiMaterie, Me.BI_Materie})
         Me.BI_AnaMaterie.SubItemsExpandWidth = 14
@@ -1039,6 +1038,7 @@ Partial Class MDIMain
         Me.BI_Materie.Image = CType(resources.GetObject("BI_Materie.Image"), System.Drawing.Image)
         Me.BI_Materie.ImageFixedSize = New System.Drawing.Size(16, 16)
         Me.BI_Materie.Name = "BI_Materie"
+        Me.BI_Materie.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlM)
         Me.BI_Materie.Text = "Materie  (CTRL + M)"
         '
         'LI_Sep1

@@ -20,6 +20,7 @@ Namespace GestoreForm.Controlli
                         ' only then is the found form restored, leaving it the sole restored
                         ' child.
                         MinimizzaTuttiForm(MDIMain)
+                        f.Show()
                         ' FrmDistributoriEditoriAuto is restored to normal size; any other form is
                         ' maximized.
                         Select Case nomeForm

@@ -1,0 +1,94 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Calriria
+
+''' <summary>
+''' The registries (issue 19 items 1-5, issue 16 item 3): publishers (J5), distributors (J6), subjects and
+''' subject groups (J7), each walked through its form's own handlers.
+''' </summary>
+<Collection("SqlServer")>
+Public Class AnagraficheTests
+    Inherits DbTestBase
+
+    Public Sub New(server As SqlServerFixture)
+        MyBase.New(server)
+    End Sub
+
+    <Fact>
+    Public Sub Editori_InserisciConDistributore_RilettoModificatoEConNota()
+        InserisciDistributore(9501, "CARTOVENETA J5")
+        Using frm As New FRmAnagraficaEditori()
+            frm.Show()
+            Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty)
+            Imposta(frm, "TxtDenominazione", "Text", "ZETA LIBRI J5")
+            Imposta(frm, "ComboDistriburori", "SelectedValue", 9501)
+            Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
+            Dim iCoded = Conta("SELECT CODED FROM ANEDI0F WHERE EDITORE = 'ZETA LIBRI J5'")
+            ' the publisher read again shows its distributor; Modifica, Salva keeps it
+            Chiama(frm, "SelezionaRiga", iCoded, False)
+            Assert.Equal(9501, Campo(Campo(frm, "ComboDistriburori"), "SelectedValue"))
+            Chiama(frm, "TModifica_Click", Nothing, EventArgs.Empty)
+            Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(9501, Conta("SELECT DISTRIB FROM ANEDI0F WHERE CODED = @p0", iCoded))
+            DoppioClicSullaRiga(frm, "DGVEditori", "CODED", iCoded, "SCONTO 15")
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = @p0 AND MEMO = 'SCONTO 15'", iCoded))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Distributori_NotaDaDoppioClic()
+        InserisciDistributore(9601, "GROSSISTA ALPINO J6")
+        Using frm As New FrmAnagraficaDistributore()
+            frm.Show()
+            Application.DoEvents()
+            DoppioClicSullaRiga(frm, "DGVGrossisti", "CODICE", 9601, "CONSEGNA MARTEDI")
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANADIS0F WHERE CODICE = 9601 AND MEMO = 'CONSEGNA MARTEDI'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GruppiMaterie_SalvaUnGruppo()
+        Using frm As New FrmAnagraficaGruppiMaterie()
+            frm.Show()
+            Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty)
+            Imposta(Campo(frm, "UGruppoMaterie"), "TxtDenominazione", "Text", "GEOGRAFIA ASTRALE J7")
+            Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANGRU0F WHERE DESCRI = 'GEOGRAFIA ASTRALE J7' AND DATA IS NOT NULL"))
+    End Sub
+
+    ' The subject's Raggruppamento lists the groups; Chiudi hides the form and the ribbon's check shows it again.
+    <Fact>
+    Public Sub Materie_RaggruppamentoElencaIGruppi_ChiudiERiapri()
+        Esegui("INSERT INTO ANGRU0F (UTENTE, COD, CODAGG, DESCRI) VALUES ('T', 9701, 0, 'SCIENZE CELESTI J7')")
+        Using frm As New FrmAnagraficaMaterie()
+            frm.Show()
+            Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty)
+            Imposta(Campo(frm, "UMaterie"), "TxtDenominazione", "Text", "ASTRONOMIA J7")
+            Dim oGruppi = CType(Campo(Campo(frm, "UAltridatiMaterie"), "BGruppoMat"), DevComponents.DotNetBar.ButtonX)
+            CType(oGruppi.SubItems("BGruppoMat_9701"), DevComponents.DotNetBar.ButtonItem).PerformClick()
+            Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(9701, Conta("SELECT CODMATERIA FROM ANMAT0F WHERE DESCRI = 'ASTRONOMIA J7'"))
+            Chiama(frm, "TEsci_Click", Nothing, EventArgs.Empty)
+            Assert.True(GestoreForm.Controlli.Finestra.VerificaFormAperto(frm.Name, False, False))
+            Assert.True(frm.Visible)
+        End Using
+        GetType(MDIMain).Assembly.GetType("Calriria.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing).MDIMain = Nothing
+    End Sub
+
+    ''' <summary>Selects the grid's row of the code and double-clicks it; the note form opened gets the text and Salva.</summary>
+    Private Sub DoppioClicSullaRiga(frm As Form, sGriglia As String, sColonna As String, iCodice As Integer, sNota As String)
+        Dim oGriglia = Controlli(CType(Campo(frm, sGriglia), Control)).OfType(Of DataGridView)().First()
+        oGriglia.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(sColonna).Value) = iCodice).Selected = True
+        Pilota.Esegui(Sub() Chiama(oGriglia, "OnDoubleClick", EventArgs.Empty), Scrivi("TxtMemo", sNota), Clicca("Salva"))
+    End Sub
+
+    ' A distributor as the form's own insert writes it (the note form reads every opening day and ADOZ).
+    Private Sub InserisciDistributore(iCodice As Integer, sNome As String)
+        Esegui("INSERT INTO ANADIS0F (CODICE, DESCRI, MEMO, ADOZ, GGAPER1, GGAPER2, GGAPER3, GGAPER4, GGAPER5, GGAPER6, GGAPER7) VALUES (@p0, @p1, '', 0, 0, 0, 0, 0, 0, 0, 0)", iCodice, sNome)
+    End Sub
+
+    Private Shared Function Campo(o As Object, sNome As String) As Object
+        Return o.GetType().GetProperty(sNome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(o)
+    End Function
+End Class
