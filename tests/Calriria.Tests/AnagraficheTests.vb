@@ -36,6 +36,25 @@ Public Class AnagraficheTests
     End Sub
 
     <Fact>
+    Public Sub GruppiEditori_NuovoGruppoConUnEditore()
+        Esegui("INSERT INTO ANEDI0F (CODED, EDITORE, DISTRIB, RAGGEDI, GESTITO, FlagModificaManuale) VALUES (9551, 'OMEGA EDIZIONI J5', 0, 0, 0, 0)")
+        Using frm As New FrmAnagraficaGruppoEditori()
+            frm.Show()
+            Application.DoEvents()
+            Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty)
+            Imposta(frm, "TxtDenominazione", "Text", "GRUPPO OMEGA J5")
+            Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
+            Campo(frm, "IGridGruppoEditori").CurRow = Riga(Campo(frm, "IGridGruppoEditori"), "RAGGEDIT", "GRUPPO OMEGA J5")
+            Pilota.Esegui(Sub() Chiama(frm, "T_AddEditore_Click", Nothing, EventArgs.Empty),
+                          Function(f, p)
+                              Campo(f, "fGrid").CurRow = Riga(Campo(f, "fGrid"), "CodEd", 9551)
+                              Return True
+                          End Function, Clicca("SELEZIONA"))
+        End Using
+        Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F e JOIN ANREDI0F g ON e.RAGGEDI = g.CODRED WHERE e.CODED = 9551 AND g.RAGGEDIT = 'GRUPPO OMEGA J5'"))
+    End Sub
+
+    <Fact>
     Public Sub Distributori_NotaDaDoppioClic()
         InserisciDistributore(9601, "GROSSISTA ALPINO J6")
         Using frm As New FrmAnagraficaDistributore()
@@ -87,6 +106,10 @@ Public Class AnagraficheTests
     Private Sub InserisciDistributore(iCodice As Integer, sNome As String)
         Esegui("INSERT INTO ANADIS0F (CODICE, DESCRI, MEMO, ADOZ, GGAPER1, GGAPER2, GGAPER3, GGAPER4, GGAPER5, GGAPER6, GGAPER7) VALUES (@p0, @p1, '', 0, 0, 0, 0, 0, 0, 0, 0)", iCodice, sNome)
     End Sub
+
+    Private Shared Function Riga(oGriglia As TenTec.Windows.iGridLib.iGrid, sColonna As String, oValore As Object) As TenTec.Windows.iGridLib.iGRow
+        Return oGriglia.Rows.Cast(Of TenTec.Windows.iGridLib.iGRow)().First(Function(r) Object.Equals(r.Cells(sColonna).Value.ToString(), oValore.ToString()))
+    End Function
 
     Private Shared Function Campo(o As Object, sNome As String) As Object
         Return o.GetType().GetProperty(sNome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(o)
