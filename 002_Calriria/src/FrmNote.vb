@@ -36,12 +36,12 @@ Public Class FrmNote
             Exit Sub
         End If
         _Aggiornato = True
-        ' Hide, not Close, so the caller can still read _Aggiornato.
-        Me.Hide()
+        ' A dialog shown modally is not disposed by Close: the caller can still read _Aggiornato.
+        Me.Close()
     End Sub
 
     Private Sub CmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
 End Class
