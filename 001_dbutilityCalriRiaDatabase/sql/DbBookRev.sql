@@ -3,7 +3,8 @@
 -- _InsertMassivo bulk copy fills columns by position); the tables only 002 and 004 name carry the
 -- columns their SQL uses. Run it batch by batch at the GO lines, starting in master:
 --   the SQL Server stand-in runs it on its first start: SqlServer --data DIR --init DbBookRev.sql
--- The install stays unregistered: APP_CONFIG has no serial, key, machine code or unlock code.
+-- The install stays unregistered: APP_CONFIG has no serial, machine code or unlock code; IdCliente -1 and
+-- Key 'N' (not bought) make the first start offer the purchase and open the registration card.
 CREATE DATABASE DbBookRev
 GO
 USE DbBookRev
@@ -879,14 +880,14 @@ BEGIN
 END
 GO
 
--- Seed rows the start needs. The school year 2026/2027: the splash asks for the year change only when
--- the current year equals the second year.
+-- Seed rows the start needs. The school year starts in the year the database is created (year/year+1):
+-- the splash asks for the year change only when the current year equals the second year.
 INSERT INTO APP_CONFIG (id, RagSoc, RagSoc1, Indirizzo, Cap, Citta, Provincia, Part_Iva, TelUff1, TelUff2, TelFax, Email, Sito,
     Seriale, Fornitore, NumFatt, DataFatt, [Key], Pacchetto, TipoLicenza, AnnoScolastico, FlagVisualizzaAllarmi, PathEsportazioni,
     IdCliente, CodiceMacchina, CodiceSblocco, Anno, rete, UserSmtp, PwdSmtp, PortSmtp, ServerSmtp, Path_Scansioni)
 VALUES (1, 'Libreria', '', '', '', '', '', '', '', '', '', '', '',
-    '', '', '', NULL, '', '', 0, '2026/2027', 0, '',
-    0, '', '', 2026, 0, 'libreria@localhost', 'libreria', 8025, '127.0.0.1', '')
+    '', '', '', NULL, 'N', '', 0, CONVERT(varchar(4), YEAR(GETDATE())) + '/' + CONVERT(varchar(4), YEAR(GETDATE()) + 1), 0, '',
+    -1, '', '', YEAR(GETDATE()), 0, 'libreria@localhost', 'libreria', 8025, '127.0.0.1', '')
 INSERT INTO APP_CONTATORI_TRACCIATI (id, PEARSON) VALUES (1, 0)
 INSERT INTO Tbl_DecodificaFiliali (CodiceFiliale, NomeFiliale) VALUES ('01', 'Sede')
 INSERT INTO TBL_TEMPLATE_MAIL (AZIONE, Oggetto, MailContent, MailSendTO, MailSentCC) VALUES ('RICEVUTO', '', '', '', '')
@@ -912,6 +913,41 @@ INSERT INTO DIZ_PROVENIENZAMAGAZZINO (ID, Descrizione, subTipo) VALUES (2, 'Clie
 INSERT INTO DIZ_SCONTI (Denominazione, sconto1, SCONTO2, SCONTO3) VALUES ('Nessuno', 0, 0, 0)
 INSERT INTO DIZ_COLLANA (Codice, Descrizione) VALUES (1, 'Nessuna')
 INSERT INTO DIZ_TIPOSTAMPEDISTRIBUTORE (Codice, Descrizione) VALUES ('N', 'Normale')
+-- Provinces and towns (ISTAT ids, cadastral codes, CAP): COMUNE and PROVINCIA for addresses, schools and the
+-- working towns, TBL_COMUNI (the same towns) for the fiscal code.
+INSERT INTO PROVINCIA (IDPROVINCIA, IDREGIONE, PROVINCIA, NOMEPROVINCIA, CapoluogoProvincia) VALUES (1, 1, 'TO', 'Torino', 'Torino')
+INSERT INTO PROVINCIA (IDPROVINCIA, IDREGIONE, PROVINCIA, NOMEPROVINCIA, CapoluogoProvincia) VALUES (15, 3, 'MI', 'Milano', 'Milano')
+INSERT INTO PROVINCIA (IDPROVINCIA, IDREGIONE, PROVINCIA, NOMEPROVINCIA, CapoluogoProvincia) VALUES (51, 9, 'AR', 'Arezzo', 'Arezzo')
+INSERT INTO PROVINCIA (IDPROVINCIA, IDREGIONE, PROVINCIA, NOMEPROVINCIA, CapoluogoProvincia) VALUES (58, 12, 'RM', 'Roma', 'Roma')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (1272, 1, 'TORINO', 'L219', '10121')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (1156, 1, 'MONCALIERI', 'F335', '10024')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (1125, 1, 'IVREA', 'E379', '10015')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (15146, 15, 'MILANO', 'F205', '20121')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (15182, 15, 'RHO', 'H264', '20017')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (15209, 15, 'SESTO SAN GIOVANNI', 'I690', '20099')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (51002, 51, 'AREZZO', 'A390', '52100')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (51017, 51, 'CORTONA', 'D077', '52044')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (51025, 51, 'MONTEVARCHI', 'F656', '52025')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (58091, 58, 'ROMA', 'H501', '00118')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (58104, 58, 'TIVOLI', 'L182', '00019')
+INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (58039, 58, 'FRASCATI', 'D773', '00044')
+INSERT INTO TBL_COMUNI (Id, Cod, Prov, Citta, cap, regione, Prefisso)
+SELECT COMUNE.IDCOMUNE, COMUNE.CodiceComuneDiNascita, PROVINCIA.PROVINCIA, COMUNE.COMUNE, COMUNE.CAP, '', ''
+FROM COMUNE INNER JOIN PROVINCIA ON PROVINCIA.IDPROVINCIA = COMUNE.IDPROVINCIA
+-- Institute types (the ministry's codes); the form that lists them has no insert.
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('AA', 'SCUOLA DELL''INFANZIA', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('EE', 'SCUOLA PRIMARIA', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('MM', 'SCUOLA SECONDARIA DI PRIMO GRADO', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('PC', 'LICEO CLASSICO', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('PS', 'LICEO SCIENTIFICO', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('PM', 'LICEO DELLE SCIENZE UMANE', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('SL', 'LICEO ARTISTICO', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('TD', 'ISTITUTO TECNICO ECONOMICO', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('TF', 'ISTITUTO TECNICO TECNOLOGICO', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('RH', 'ISTITUTO PROFESSIONALE ALBERGHIERO', '')
+INSERT INTO ISTITUTO (Tipo, Istituto, OrdTipiScu) VALUES ('IS', 'ISTITUTO DI ISTRUZIONE SUPERIORE', '')
+-- The specialisation 0 that adoptions without one are saved with.
+INSERT INTO ANASPE0F (Cod, SPE, sperimentazione, specializzazione, Descri) VALUES (0, '', '', '', 'NESSUNA')
 -- The menus MDIMain's LeggiServizi shows, all granted to the administrator (TBL_LOGIN id 1).
 INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (1, 'Banco', 1, 0)
 INSERT INTO APP_MENU (id, NomeMenu, Livello, Padre) VALUES (2, 'ArchivioClienti', 1, 0)

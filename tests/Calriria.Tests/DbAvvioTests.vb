@@ -20,17 +20,17 @@ Public Class DbAvvioTests
     Public Sub AppConfig_AnnoScolasticoEInstallazioneNonRegistrata()
         Dim err As String = ""
         Dim cfg As New Mapping.APP_CONFIG(True, err)
-        Assert.Equal("2026/2027", cfg.AnnoScolastico)
+        Assert.Equal(Now.Year & "/" & (Now.Year + 1), cfg.AnnoScolastico)
+        Assert.Equal("N", cfg.Key)
+        Assert.Equal(-1, cfg.IdCliente)
         Assert.Equal("", cfg.CodiceSblocco)
         Assert.Equal("", cfg.CodiceMacchina)
     End Sub
 
     <Fact>
     Public Sub Comuni_LettoPerId()
-        Dim err As String = ""
-        Assert.True(New EseguiComando().EseguiScript("INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (51002, 51, 'Arezzo', 'A390', '52100')", err), err)
         Dim c As New Mapping.COMUNI(51002)
-        Assert.Equal("Arezzo", c.COMUNE.Trim())
+        Assert.Equal("AREZZO", c.COMUNE.Trim())
         Assert.Equal("52100", c.CAP.Trim())
     End Sub
 

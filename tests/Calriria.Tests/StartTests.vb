@@ -42,23 +42,32 @@ Public Class StartTests
     Public Sub Avvio_DallaSplashAMDIMainComeDemo()
         PreparaAvvio()
         Dim splash As New FrmSplashvb()
-        splash.Show()
         Dim mdi As Form = Nothing
-        Dim fine = Now.AddSeconds(90)
-        While Now < fine
-            Application.DoEvents()
-            mdi = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "MDIMain" AndAlso f.Visible)
-            If mdi IsNot Nothing AndAlso Etichetta(mdi, "TDataBase").Length > 1 Then Exit While
-            Threading.Thread.Sleep(50)
-        End While
+        Dim schedaAperta As Boolean
+        ' The unregistered install is offered the purchase (NO goes on as the demo), then the registration card opens.
+        Pilota.Esegui(Sub()
+                          splash.Show()
+                          Dim fine = Now.AddSeconds(90)
+                          While Now < fine
+                              Application.DoEvents()
+                              mdi = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = "MDIMain" AndAlso f.Visible)
+                              If mdi IsNot Nothing AndAlso Etichetta(mdi, "TDataBase").Length > 1 Then Exit While
+                              Threading.Thread.Sleep(50)
+                          End While
+                      End Sub, Clicca("NO"),
+                      Function(f, p)
+                          schedaAperta = f.Name = "FrmSchedaRegistrazione"
+                          Return schedaAperta AndAlso Clicca("Esci")(f, p)
+                      End Function)
         Try
+            Assert.True(schedaAperta)
             Assert.NotNull(mdi)
             Assert.False(splash.Visible)
             Assert.True(InfoAzienda.FlagVersioneDemo)
             Assert.Equal("@DbBookRev", Etichetta(mdi, "TDataBase"))
             Assert.Equal("@127.0.0.1", Etichetta(mdi, "TServer"))
             Assert.Equal("Utente Collegato: Amministratore", Etichetta(mdi, "ToolUtente"))
-            Assert.Equal("2026/2027", Etichetta(mdi, "T_Anno"))
+            Assert.Equal(Now.Year & "/" & (Now.Year + 1), Etichetta(mdi, "T_Anno"))
         Finally
             If mdi IsNot Nothing Then mdi.Dispose()
             splash.Dispose()
@@ -69,8 +78,7 @@ Public Class StartTests
     <Fact>
     Public Sub SchedaRegistrazione_SalvaAziendaEComuniDiLavoroSenzaSbloccare()
         Dim err As String = ""
-        Assert.True(New Query.EseguiComando().EseguiScript("INSERT INTO PROVINCIA (IDPROVINCIA, IDREGIONE, PROVINCIA, NOMEPROVINCIA, CapoluogoProvincia) VALUES (51, 9, 'AR', 'Arezzo', 'Arezzo')", err), err)
-        Assert.True(New Query.EseguiComando().EseguiScript("INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (51001, 51, 'CORTONA', 'D077', '52044')", err), err)
+        PublicDataTable.pFiltriComuniLavoro = Nothing
         InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, err)
         Utility.AutoCompletamento.TabellaComuni.Popola()
 
@@ -85,11 +93,11 @@ Public Class StartTests
 
         Assert.Equal("CORTONA", PublicDataTable.pFiltriComuniLavoro.Rows(0)("Comune").ToString.Trim)
         Assert.Equal("AR", PublicDataTable.pFiltriComuniLavoro.Rows(0)("Provincia").ToString.Trim)
-        Assert.Equal("51001", InfoAzienda.IdComuniLavoro)
+        Assert.Equal("51017", InfoAzienda.IdComuniLavoro)
         Dim salvato As New Mapping.APP_CONFIG(True, err)
         Assert.Equal("Libreria Etruria", salvato.RagSoc)
         Assert.Equal("", salvato.CodiceSblocco)
-        Assert.Equal(0, salvato.IdCliente)
+        Assert.Equal(-1, salvato.IdCliente)
     End Sub
 
     Private Shared Function Etichetta(mdi As Form, nome As String) As String
