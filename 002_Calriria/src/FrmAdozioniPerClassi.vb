@@ -148,6 +148,7 @@ Public Class FrmAdozioniPerClassi
         ' the school type instead of mirroring the filter combo.
         If ComboSpecializ.SelectedValue Is Nothing Then
             ConnettiComboSpecializzazioneAssolute()
+            _InLoading = False
         Else
             ComboSpec_2Strip.SelectedValue = ComboSpecializ.SelectedValue
         End If

@@ -32,7 +32,7 @@ Partial Public Class FrmBanco
         DtMagazzino = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, provenienzaIN, "", PublicVariabili._pErrore)
         dt = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, provenienzaIN, "CAR", PublicVariabili._pErrore)
         Dim provenienzaOUT As String = "'CONSEGNA PRENOTAZIONE','VENDUTO AL BANCO'"
-        DtMagazzinoVenduto = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, provenienzaIN, "SCA", PublicVariabili._pErrore)
+        DtMagazzinoVenduto = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, provenienzaIN & "," & provenienzaOUT, "SCA", PublicVariabili._pErrore)
 
         ' An empty cell (DBNull turns into "" through ToString) shows as "0", so the CInt sums
         ' below never get empty text.

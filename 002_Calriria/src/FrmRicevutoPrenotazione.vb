@@ -344,12 +344,11 @@ Public Class FrmRicevutoPrenotazione
                 DTCarico.Rows.Add(uRow_TblCarico)
 
 
-                ' Unserved quantity is the reservation's own quantity minus the total in
-                ' iAssegnata, which is the same figure for every selected row. Example:
-                ' reservation of 5 with 3 assigned leaves 2, which become a new reservation below.
+                ' Unserved quantity is the reservation's own quantity minus the row's quantity. Example:
+                ' reservation of 5 with 3 received leaves 2, which become a new reservation below.
                 ' A negative result is clamped to 0, so no split happens.
                 Dim _QtaNonEvasa As Integer = ( _
-                                                  uPrenotazione.Quantita - iAssegnata.Value _
+                                                  uPrenotazione.Quantita - QtaRicevuto _
                                               )
 
                 If _QtaNonEvasa < 0 Then _QtaNonEvasa = 0
@@ -444,7 +443,7 @@ Public Class FrmRicevutoPrenotazione
                 End Select
                 ' Only when a split was made is the original cut down to the assigned figure, so
                 ' original plus new still equals the old quantity (5 becomes 3 + 2).
-                If _QtaNonEvasa > 0 Then uPrenotazione.Quantita = iAssegnata.Value
+                If _QtaNonEvasa > 0 Then uPrenotazione.Quantita = QtaRicevuto
                 uPrenotazione.DataRicevuto = Now()
 
                 CP_Caricamento.Value += 1
@@ -461,7 +460,7 @@ Public Class FrmRicevutoPrenotazione
                     uOrd.STATO = "Ricevuto"
                     uOrd.FK_STATO = 600
                 End If
-                uOrd.QtaRic = iAssegnata.Value
+                uOrd.QtaRic = QtaRicevuto
 
                 uOrd.FkAnalib = FkAnalib
                 uOrd.CodiceCliente = CodCli
@@ -709,7 +708,7 @@ Public Class FrmRicevutoPrenotazione
     
     ''' <summary>
     ''' iAssegnata can be typed into while iRicevuta is read-only. A typed value turns iRicevuta red
-    ''' when it differs from _QtaAssegnata, and Salvataggio uses the typed value to size the split.
+    ''' when it differs from _QtaAssegnata.
     ''' </summary>
     Private Sub iAssegnata_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iAssegnata.ValueChanged
         iRicevuta.Value = iAssegnata.Value

@@ -401,7 +401,7 @@ Public Class FrmSceltaTabellaPassaggioAnno
             row("Reso_3") = 0
 
 
-            row("Anno") = 2014
+            row("Anno") = Now.Year - 1
 
             row("ISBN") = lblISBN.Text
 

@@ -73,6 +73,7 @@ Partial Public Class FrmVenditeMultiple
             row("Prezzo") = Dprezzo.Value
             row("FkDISTRIB") = -1
             row("Provenienza") = "VENDUTO AL BANCO"
+            row("TIPO_OPERAZIONE") = "SCA"
             row("Anno") = Now.Year
             ' If storing the selected discount fails, the row records -1 instead.
             Try

@@ -87,17 +87,16 @@ Partial Public Class FrmVenditeMultiple
         riga("Descrizione") = "VENDITA BANCO TIPO " & tipoVendita
         riga("DettaglioDescrizione") = "Vendita al Banco ISBN: " & r("ISBN").ToString.Trim.ToUpper
         riga("DataCassa") = Now
-        riga("Qta") = 1
+        riga("Qta") = r("QTA_NUOVO") + r("QTA_USATO") + r("QTA_SAGGIO")
         riga("pzzounitario") = r("Prezzo_scontato")
-        riga("Tot") = r("Prezzo_scontato")
+        riga("Tot") = r("Tot")
         riga("TipoPagamento") = "CONTANTI"
         riga("Anno") = Now.Year
         riga("IdUser") = Utente.IdUtente
 
+        _DtCassaGiornaliera.Rows.Clear()
         _DtCassaGiornaliera.Rows.Add(riga)
 
-        ' The whole of _DtCassaGiornaliera goes to _InserisciMassivo on every call, including rows
-        ' added by earlier calls, because rows are only ever added to it here.
         If _DtCassaGiornaliera IsNot Nothing AndAlso _DtCassaGiornaliera.Rows.Count > 0 Then
             _obJCassaGiornaliera._InserisciMassivo(_DtCassaGiornaliera, _pErrore)
         End If

@@ -326,7 +326,7 @@ Partial Public Class FrmDownloadFileFTP
         End If
         If e.ProgressPercentage = 8 Then
             Me.WizardPageRun.CancelButtonVisible = DevComponents.DotNetBar.eWizardButtonState.True
-            Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.False
+            Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.True
             Me.WizardMain.FinishButtonText = "Chiudi"
         End If
     End Sub
@@ -365,7 +365,7 @@ Partial Public Class FrmDownloadFileFTP
         End If
         Me.m_bEsito = True
         Me.WizardPageRun.BackButtonVisible = DevComponents.DotNetBar.eWizardButtonState.True
-        Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.False
+        Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.True
         Me.WizardMain.FinishButtonText = "Chiudi"
       
     End Sub

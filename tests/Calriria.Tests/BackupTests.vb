@@ -97,7 +97,14 @@ Public Class BackupTests
         Directory.CreateDirectory(sDest)
 
         Dim oForm As New FrmDownloadFileFTP("Rossi", Ftp, sCartella, UtenteFtp, PasswordFtp, ".txt", "")
-        Pilota.Esegui(Sub() oForm.ShowDialog(), Clicca("Avanti >"), Scrivi("TextBoxXSource", sDest), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1), Chiudi())
+        ' After the download the finish button, now "Chiudi", closes the wizard.
+        Dim bChiuso As Boolean = False
+        Pilota.Esegui(Sub() oForm.ShowDialog(), Clicca("Avanti >"), Scrivi("TextBoxXSource", sDest), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1),
+                      Function(f, p)
+                          bChiuso = Clicca("Chiudi")(f, p)
+                          Return bChiuso
+                      End Function)
+        Assert.True(bChiuso)
         Assert.True(oForm.Esito, oForm.Result)
         Assert.Equal({"ordine1.txt", "ordine2.txt"}, Directory.GetFiles(sDest).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
     End Sub
