@@ -346,7 +346,7 @@ Partial Public Class FrmDownloadFileFTP
             Me.m_bEsito = False
             Me.WizardPageRun.BackButtonVisible = DevComponents.DotNetBar.eWizardButtonState.True
             Me.WizardPageRun.CancelButtonVisible = DevComponents.DotNetBar.eWizardButtonState.False
-            Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.False
+            Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.True
             Me.WizardMain.FinishButtonText = "Riprova"
             Me.m_sCurrentOp = "RUNSYNC"
             Return
