@@ -52,7 +52,7 @@ Namespace TenTec.Windows.iGridLib
             AddHandler InnerGrid.MouseClick, AddressOf Inner_MouseClick
             AddHandler InnerGrid.CellBeginEdit, AddressOf Inner_CellBeginEdit
             AddHandler InnerGrid.CellValueChanged, AddressOf Inner_CellValueChanged
-            AddHandler InnerGrid.CurrentCellDirtyStateChanged, AddressOf Inner_CurrentCellDirtyStateChanged
+            AddHandler InnerGrid.CellContentClick, AddressOf Inner_CellContentClick
             AddHandler InnerGrid.CellFormatting, AddressOf Inner_CellFormatting
             AddHandler InnerGrid.CellPainting, AddressOf Inner_CellPainting
             AddHandler InnerGrid.RowPostPaint, AddressOf Inner_RowPostPaint
@@ -550,11 +550,10 @@ Namespace TenTec.Windows.iGridLib
             If Not IsEditable(e.RowIndex, e.ColumnIndex) Then e.Cancel = True
         End Sub
 
-        ' A check cell is committed as soon as it is clicked.
-        Private Sub Inner_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs)
-            If InnerGrid.IsCurrentCellDirty AndAlso TypeOf InnerGrid.CurrentCell Is DataGridViewCheckBoxCell Then
-                InnerGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
-            End If
+        ' A check cell is committed as soon as it is clicked (Mono's grid raises no CurrentCellDirtyStateChanged
+        ' for it, so the tick stayed out of the cell's value until the cell was left).
+        Private Sub Inner_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+            If TypeOf InnerGrid.CurrentCell Is DataGridViewCheckBoxCell Then InnerGrid.EndEdit()
         End Sub
 
         ' A value changed by the user (not by the program) has been committed.

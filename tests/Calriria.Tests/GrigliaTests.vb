@@ -94,4 +94,33 @@ Public Class GrigliaTests
                    Return True
                End Function
     End Function
+
+    <Fact>
+    Public Sub PrenotazioneDaAdozioni_UnaSpuntaTolta_ColClic_LasciaFuoriIlLibro()
+        If Conta("SELECT COUNT(*) FROM ANSCU0F WHERE CodMeccanografico = 'GRIG8181'") = 0 Then
+            Esegui("INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (8181, 1, 'GRIGLIANO', '', '10100')")
+            Esegui("INSERT INTO ANSCU0F (Utente, CodMeccanografico, Scuola, INDI, CAP, IdComune, IdProvincia, Tel, Tel2, Fax, Email, Internet, TipoIstituto, AdozioniPersonali, Dis, Zona, ZonaAdo, AdoPer) " &
+                   "VALUES ('', 'GRIG8181', 'LICEO GRIGLIA', 'Via Po 5', '10100', 8181, 1, '', '', '', '', '', '', 0, '', '', '', '')")
+            Esegui("INSERT INTO ANASPE0F (Cod, SPE, sperimentazione, specializzazione, Descri) VALUES (8181, '1', '', 'ORDINARIO', 'ORDINARIO')")
+            For Each l In {818101, 818102}
+                Esegui("INSERT INTO ANADO0F (ANN, NPROG, CODSCU, CODLIB, CODED, CLASSE, SEZ, SPE, Possesso, Consigliato, IdAdozioni) " &
+                       "SELECT '26', 1, CodScu, @p0, 8181, '1', 'A', 8181, 'N', '', @p0 FROM ANSCU0F WHERE CodMeccanografico = 'GRIG8181'", l)
+            Next
+        End If
+        Using frm As New FrmCercaLibriSoloAdozione
+            frm.Show()
+            Application.DoEvents()
+            Imposta(frm, "ComboScuole", "SelectedValue", Conta("SELECT CodScu FROM ANSCU0F WHERE CodMeccanografico = 'GRIG8181'"))
+            Imposta(frm, "ComboClasseSpec", "SelectedValue", 8181)
+            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            ' Every book comes ticked; the user clicks the tick of ALGEBRA UNO away, then Conferma e Salva.
+            Dim g As DataGridView = Griglia(frm, "IGridRisultato")
+            Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns("SEL").Index, g.Rows.Cast(Of DataGridViewRow)().First(Function(x) 818101.Equals(x.Cells("CDPAR").Value)).Index, False)
+            For Each msg In {&H201, &H202}
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {Message.Create(g.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr((r.Y + r.Height \ 2) << 16 Or (r.X + r.Width \ 2)))})
+            Next
+            Chiama(frm, "Tsalva_Click", Nothing, EventArgs.Empty)
+            Assert.Equal({818102}, frm._oSetLibriSel.Select(Function(l) l.IdLibro))
+        End Using
+    End Sub
 End Class
