@@ -341,6 +341,13 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property DisabledForeColor As Color
         Public Property DropDownColumns As String
         Public Property DropDownColumnsHeaders As String
+        ' The forms set an owner-drawn mode and draw nothing themselves: the control draws each item's text.
+        Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
+            e.DrawBackground()
+            If e.Index >= 0 AndAlso e.Index < Items.Count Then TextRenderer.DrawText(e.Graphics, GetItemText(Items(e.Index)), Font, e.Bounds, e.ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix)
+            e.DrawFocusRectangle()
+            MyBase.OnDrawItem(e)
+        End Sub
     End Class
 
     ''' <summary>A check box; with the RadioButton style checking it unchecks the radio-style boxes beside it.</summary>

@@ -33,10 +33,31 @@ Namespace DevComponents.DotNetBar
             If IsMdiChild Then AutoSize = False
             MyBase.OnLoad(e)
         End Sub
+        ' A dialog that disposes itself ends ShowDialog, which returns as on .NET: Mono's modal loop would wait
+        ' for ever on a disposed dialog (or ShowDialog throw, when disposed in Load), so the dialog is hidden and
+        ' disposed once ShowDialog has returned.
+        Private _disposeAfterDialog As Boolean, _showing As Boolean
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Modal Then
+                _disposeAfterDialog = True
+                If Not _showing Then Visible = False
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+        ' ShowDialog, once its loop has ended, destroys the dialog's window.
+        Protected Overrides Sub OnHandleDestroyed(ByVal e As EventArgs)
+            MyBase.OnHandleDestroyed(e)
+            If _disposeAfterDialog AndAlso Not Modal Then _disposeAfterDialog = False : Dispose()
+        End Sub
         ' A dialog that hides itself ends ShowDialog; Mono then leaves the forms it disabled disabled.
         Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
             Dim endsDialog = Not value AndAlso Modal
+            _showing = value
             MyBase.SetVisibleCore(value)
+            _showing = False
+            ' Disposed while being shown (in Load): hidden once shown, ending the dialog at its first message.
+            If value AndAlso _disposeAfterDialog Then Visible = False : BeginInvoke(New MethodInvoker(AddressOf Hide))
             If Not endsDialog Then Return
             ' Over another dialog, the dialog beneath (the last one opened) gets its input back.
             Dim beneath = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f IsNot Me AndAlso f.Modal AndAlso f.Visible)

@@ -66,7 +66,7 @@ Namespace DevComponents.DotNetBar
 
     ''' <summary>
     ''' An item: its Text, Image, Visible, Enabled and Checked show on a ToolStripItem (its view) that the
-    ''' host control creates; clicking the view raises Click, and DoubleClick where it is double-clicked.
+    ''' host control creates; clicking the view raises Click, and pressing it twice quickly DoubleClick.
     ''' </summary>
     Public Class BaseItem
         Inherits Component
@@ -133,14 +133,22 @@ Namespace DevComponents.DotNetBar
         Friend Function View() As ToolStripItem
             If _view Is Nothing Then
                 _view = CreateView()
-                _view.DoubleClickEnabled = True
                 AddHandler _view.Click, Sub(s, e) PerformClick()
-                AddHandler _view.DoubleClick, Sub(s, e) RaiseEvent DoubleClick(Me, EventArgs.Empty)
+                AddHandler _view.MouseDown, AddressOf ViewMouseDown
                 UpdateView()
                 RebuildDropDown()
             End If
             Return _view
         End Function
+        ' Mono raises no DoubleClick on a menu item (the first click opens its drop-down): two presses within the
+        ' double-click time are one double click.
+        Private _lastDown As Date
+        Private Sub ViewMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If e.Button <> MouseButtons.Left Then Return
+            If Date.Now.Subtract(_lastDown).TotalMilliseconds > SystemInformation.DoubleClickTime Then _lastDown = Date.Now : Return
+            _lastDown = Date.MinValue
+            RaiseEvent DoubleClick(Me, EventArgs.Empty)
+        End Sub
         Friend Overridable Sub UpdateView()
             If _view Is Nothing Then Return
             If Not TypeOf _view Is ToolStripTextBox Then _view.Text = Markup.Plain(_text)

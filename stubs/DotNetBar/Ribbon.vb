@@ -9,6 +9,11 @@ Namespace DevComponents.DotNetBar
             Items = New SubItemsCollection(Nothing) With {.Changed = AddressOf Rebuild}
             Controls.Add(Strip)
         End Sub
+        ' Controls placed on the panel show above its items' strip.
+        Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If e.Control IsNot Strip Then Strip.SendToBack()
+        End Sub
         Public ReadOnly Property Items As SubItemsCollection
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property LicenseKey As String
@@ -30,6 +35,12 @@ Namespace DevComponents.DotNetBar
                 i.Host = AddressOf Rebuild
             Next
             ItemViews.Fill(Strip.Items, Items)
+            ' Menu items never overflow by default: on an overflowing strip those that don't fit go to its drop-down.
+            If Strip.CanOverflow Then
+                For Each v As ToolStripItem In Strip.Items
+                    v.Overflow = ToolStripItemOverflow.AsNeeded
+                Next
+            End If
         End Sub
         Friend Overridable Function ProcessShortcut(ByVal keyData As Keys) As Boolean Implements IShortcutHost.ProcessShortcut
             Return Enabled AndAlso ItemViews.ProcessShortcut(Items, keyData)
@@ -41,7 +52,18 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property BackgroundMouseOverStyle As New ElementStyle
         Public ReadOnly Property TitleStyle As New ElementStyle
         Public ReadOnly Property TitleStyleMouseOver As New ElementStyle
+        Private _autoOverflow As Boolean
+        ''' <summary>Items that don't fit the bar's width go into an overflow drop-down instead of out of reach.</summary>
         Public Property AutoOverflowEnabled As Boolean
+            Get
+                Return _autoOverflow
+            End Get
+            Set(ByVal value As Boolean)
+                _autoOverflow = value
+                Strip.CanOverflow = value
+                If value Then Strip.LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow
+            End Set
+        End Property
         Public Property TitleVisible As Boolean
     End Class
 

@@ -245,6 +245,8 @@ Namespace DevComponents.DotNetBar.SuperGrid
     ''' <summary>A grid column; its settings go to the DataGridView column of the same position.</summary>
     Public Class GridColumn
         Private ReadOnly _col As DataGridViewColumn
+        Private _filterExpr As String, _filterValue As Object
+        Friend FilterChanged As Action
         Friend Sub New(ByVal col As DataGridViewColumn)
             _col = col
             CellStyles.Default.Target = col.DefaultCellStyle
@@ -258,8 +260,26 @@ Namespace DevComponents.DotNetBar.SuperGrid
                 _col.ToolTipText = value
             End Set
         End Property
+        ''' <summary>The column's filter; Nothing or empty removes it (and the text in the filter row).</summary>
         Public Property FilterExpr As String
+            Get
+                Return _filterExpr
+            End Get
+            Set(ByVal value As String)
+                _filterExpr = value
+                If String.IsNullOrEmpty(value) Then FilterValue = Nothing
+            End Set
+        End Property
+        ''' <summary>The text in the column's filter row cell: rows show whose cell text contains it (case ignored).</summary>
         Public Property FilterValue As Object
+            Get
+                Return _filterValue
+            End Get
+            Set(ByVal value As Object)
+                _filterValue = value
+                If FilterChanged IsNot Nothing Then FilterChanged()
+            End Set
+        End Property
         Public Property ResizeMode As ColumnResizeMode
         Public ReadOnly Property Name As String
             Get
@@ -397,9 +417,21 @@ Namespace DevComponents.DotNetBar.SuperGrid
         End Sub
         Friend Function Column(ByVal c As DataGridViewColumn) As GridColumn
             Dim g As GridColumn = Nothing
-            If Not _colMap.TryGetValue(c, g) Then g = New GridColumn(c) : _colMap(c) = g
+            If Not _colMap.TryGetValue(c, g) Then g = New GridColumn(c) With {.FilterChanged = AddressOf ApplyFilter} : _colMap(c) = g
             Return g
         End Function
+        Friend FilterApplied As Action
+        ''' <summary>Shows only the rows whose cells contain the filter text of every filtered column.</summary>
+        Friend Sub ApplyFilter()
+            Dim filtri = _colMap.Where(Function(p) p.Key.DataGridView Is Grid AndAlso Not String.IsNullOrEmpty(Convert.ToString(p.Value.FilterValue))).ToList()
+            If filtri.Count > 0 OrElse Grid.Rows.Cast(Of DataGridViewRow)().Any(Function(r) Not r.Visible) Then
+                Grid.CurrentCell = Nothing
+                For Each r As DataGridViewRow In Grid.Rows
+                    r.Visible = filtri.All(Function(p) Convert.ToString(r.Cells(p.Key.Index).FormattedValue).IndexOf(Convert.ToString(p.Value.FilterValue), StringComparison.CurrentCultureIgnoreCase) >= 0)
+                Next
+            End If
+            If FilterApplied IsNot Nothing Then FilterApplied()
+        End Sub
         Public ReadOnly Property Columns As GridColumnCollection
         Public ReadOnly Property Rows As GridItemsCollection
         Public ReadOnly Property DefaultVisualStyles As New Style.DefaultVisualStyles
@@ -524,16 +556,27 @@ Namespace DevComponents.DotNetBar.SuperGrid
     Public Delegate Sub GridFilterBeginEditEventHandler(ByVal sender As Object, ByVal e As GridFilterBeginEditEventArgs)
     Public Delegate Sub GridFilterEndEditEventHandler(ByVal sender As Object, ByVal e As GridFilterEndEditEventArgs)
 
-    ''' <summary>The grid control: a DataGridView filling it, under a label with the caption or title text.</summary>
+    ''' <summary>
+    ''' The grid control: a DataGridView filling it, under a label with the caption or title text and, with
+    ''' EnableFiltering and Filter.Visible, a filter row: a text box under each shown column.
+    ''' </summary>
     Public Class SuperGridControl
         Inherits Control
         Private ReadOnly _grid As New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .RowHeadersWidth = 24, .BackgroundColor = Color.White}
         Private ReadOnly _caption As New Label With {.Dock = DockStyle.Top, .Height = 20, .TextAlign = ContentAlignment.MiddleLeft, .Visible = False}
+        Private ReadOnly _filterRow As New Panel With {.Dock = DockStyle.Top, .Height = 22, .Visible = False}
+        Private ReadOnly _filterBoxes As New Dictionary(Of DataGridViewColumn, TextBox)
         Private _updating As Integer
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
-            Controls.Add(_grid) : Controls.Add(_caption)
-            PrimaryGrid = New GridPanel(_grid)
+            Controls.Add(_grid) : Controls.Add(_filterRow) : Controls.Add(_caption)
+            PrimaryGrid = New GridPanel(_grid) With {.FilterApplied = AddressOf LayoutFilterRow}
+            AddHandler _grid.DataBindingComplete, Sub(s, e) PrimaryGrid.ApplyFilter()
+            AddHandler _grid.ColumnWidthChanged, Sub(s, e) LayoutFilterRow()
+            AddHandler _grid.ColumnDisplayIndexChanged, Sub(s, e) LayoutFilterRow()
+            AddHandler _grid.ColumnStateChanged, Sub(s, e) LayoutFilterRow()
+            AddHandler _grid.Scroll, Sub(s, e) LayoutFilterRow()
+            AddHandler _grid.Resize, Sub(s, e) LayoutFilterRow()
             AddHandler _grid.SelectionChanged, Sub(s, e) If _updating = 0 Then RaiseEvent SelectionChanged(Me, New GridEventArgs)
             AddHandler _grid.CellClick, AddressOf GridCellClick
             AddHandler _grid.Click, Sub(s, e) OnClick(e)
@@ -560,7 +603,29 @@ Namespace DevComponents.DotNetBar.SuperGrid
         Public Sub EndUpdate()
             _updating = Math.Max(0, _updating - 1)
         End Sub
+        ''' <summary>Puts a filter text box under each shown column, showing its FilterValue; typing sets it.</summary>
+        Private Sub LayoutFilterRow()
+            For Each c In _filterBoxes.Keys.Where(Function(k) k.DataGridView IsNot _grid).ToList()
+                _filterBoxes(c).Dispose() : _filterBoxes.Remove(c)
+            Next
+            For Each c As DataGridViewColumn In _grid.Columns
+                Dim tb As TextBox = Nothing
+                If Not _filterBoxes.TryGetValue(c, tb) Then
+                    tb = New TextBox With {.Name = "Filtro" & c.Name}
+                    Dim col = c
+                    AddHandler tb.TextChanged, Sub(s, e) If Convert.ToString(PrimaryGrid.Column(col).FilterValue) <> tb.Text Then PrimaryGrid.Column(col).FilterValue = tb.Text
+                    AddHandler tb.Enter, Sub(s, e) RaiseEvent FilterBeginEdit(Me, New GridFilterBeginEditEventArgs)
+                    AddHandler tb.Leave, Sub(s, e) RaiseEvent FilterEndEdit(Me, New GridFilterEndEditEventArgs)
+                    _filterBoxes(c) = tb : _filterRow.Controls.Add(tb)
+                End If
+                Dim r = _grid.GetColumnDisplayRectangle(c.Index, False)
+                tb.Visible = c.Visible AndAlso r.Width > 0
+                tb.SetBounds(r.Left, 0, r.Width, _filterRow.Height)
+                tb.Text = Convert.ToString(PrimaryGrid.Column(c).FilterValue)
+            Next
+        End Sub
         Protected Overrides Sub OnLayout(ByVal levent As LayoutEventArgs)
+            If PrimaryGrid IsNot Nothing Then _filterRow.Visible = PrimaryGrid.EnableFiltering AndAlso PrimaryGrid.Filter.Visible
             Dim t = If(PrimaryGrid Is Nothing, "", If(String.IsNullOrEmpty(PrimaryGrid.Caption.Text), PrimaryGrid.Title.Text, PrimaryGrid.Caption.Text))
             _caption.Text = DevComponents.DotNetBar.Markup.Plain(t)
             _caption.Visible = Not String.IsNullOrEmpty(_caption.Text)
