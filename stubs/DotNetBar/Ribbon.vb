@@ -35,12 +35,6 @@ Namespace DevComponents.DotNetBar
                 i.Host = AddressOf Rebuild
             Next
             ItemViews.Fill(Strip.Items, Items)
-            ' Menu items never overflow by default: on an overflowing strip those that don't fit go to its drop-down.
-            If Strip.CanOverflow Then
-                For Each v As ToolStripItem In Strip.Items
-                    v.Overflow = ToolStripItemOverflow.AsNeeded
-                Next
-            End If
         End Sub
         Friend Overridable Function ProcessShortcut(ByVal keyData As Keys) As Boolean Implements IShortcutHost.ProcessShortcut
             Return Enabled AndAlso ItemViews.ProcessShortcut(Items, keyData)
@@ -52,19 +46,39 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property BackgroundMouseOverStyle As New ElementStyle
         Public ReadOnly Property TitleStyle As New ElementStyle
         Public ReadOnly Property TitleStyleMouseOver As New ElementStyle
-        Private _autoOverflow As Boolean
-        ''' <summary>Items that don't fit the bar's width go into an overflow drop-down instead of out of reach.</summary>
         Public Property AutoOverflowEnabled As Boolean
-            Get
-                Return _autoOverflow
-            End Get
-            Set(ByVal value As Boolean)
-                _autoOverflow = value
-                Strip.CanOverflow = value
-                If value Then Strip.LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow
-            End Set
-        End Property
         Public Property TitleVisible As Boolean
+        Private ReadOnly _more As New ToolStripMenuItem("»")
+        Private _fitted As String
+        Public Sub New()
+            AddHandler Strip.LayoutCompleted, Sub(s, e) If AutoOverflowEnabled AndAlso IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf FitItems))
+        End Sub
+        Protected Overrides Sub Rebuild()
+            MyBase.Rebuild()
+            _fitted = Nothing
+        End Sub
+        ''' <summary>
+        ''' With AutoOverflowEnabled the bar keeps one row: the items that don't fit its width (Mono's MenuStrip has
+        ''' no overflow) go into a drop-down at its end, as the real bar pops up what it has no room for.
+        ''' </summary>
+        Private Sub FitItems()
+            Dim views = Strip.Items.Cast(Of ToolStripItem)().Where(Function(v) v IsNot _more).Concat(_more.DropDownItems.Cast(Of ToolStripItem)()).ToList()
+            Dim larghezza = Function(v As ToolStripItem) If(v.Available, v.GetPreferredSize(Size.Empty).Width + v.Margin.Horizontal, 0)
+            Dim spazio = Strip.DisplayRectangle.Width
+            Dim firma = spazio & String.Concat(views.Select(Function(v) If(v.Available, "1", "0")))
+            If firma = _fitted OrElse spazio <= 0 Then Return
+            _fitted = firma
+            If views.Sum(larghezza) > spazio Then spazio -= larghezza(_more)
+            Strip.SuspendLayout()
+            Strip.Items.Clear() : _more.DropDownItems.Clear()
+            Dim x = 0
+            For Each v In views
+                x += larghezza(v)
+                If x <= spazio Then Strip.Items.Add(v) Else _more.DropDownItems.Add(v)
+            Next
+            If _more.DropDownItems.Count > 0 Then Strip.Items.Add(_more)
+            Strip.ResumeLayout()
+        End Sub
     End Class
 
     Public Class Bar

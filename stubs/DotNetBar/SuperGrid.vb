@@ -420,17 +420,27 @@ Namespace DevComponents.DotNetBar.SuperGrid
             If Not _colMap.TryGetValue(c, g) Then g = New GridColumn(c) With {.FilterChanged = AddressOf ApplyFilter} : _colMap(c) = g
             Return g
         End Function
-        Friend FilterApplied As Action
+        Friend Owner As SuperGridControl
         ''' <summary>Shows only the rows whose cells contain the filter text of every filtered column.</summary>
         Friend Sub ApplyFilter()
             Dim filtri = _colMap.Where(Function(p) p.Key.DataGridView Is Grid AndAlso Not String.IsNullOrEmpty(Convert.ToString(p.Value.FilterValue))).ToList()
-            If filtri.Count > 0 OrElse Grid.Rows.Cast(Of DataGridViewRow)().Any(Function(r) Not r.Visible) Then
+            If filtri.Count > 0 OrElse Grid.Rows.Cast(Of DataGridViewRow)().Any(Function(r) Not r.Visible OrElse r.Height < Grid.RowTemplate.Height) Then
+                Dim mostra = Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) filtri.All(Function(p) Convert.ToString(r.Cells(p.Key.Index).FormattedValue).IndexOf(Convert.ToString(p.Value.FilterValue), StringComparison.CurrentCultureIgnoreCase) >= 0)).ToList()
+                ' Mono can't hide the row at the binding's position: the position goes to the first row shown, and
+                ' with none shown that row only shrinks to its least height.
+                Dim cm = If(Grid.DataSource Is Nothing, Nothing, TryCast(Grid.BindingContext(Grid.DataSource, Grid.DataMember), CurrencyManager))
+                Owner.BeginUpdate()
                 Grid.CurrentCell = Nothing
+                If cm IsNot Nothing AndAlso mostra.Contains(True) Then cm.Position = mostra.IndexOf(True)
                 For Each r As DataGridViewRow In Grid.Rows
-                    r.Visible = filtri.All(Function(p) Convert.ToString(r.Cells(p.Key.Index).FormattedValue).IndexOf(Convert.ToString(p.Value.FilterValue), StringComparison.CurrentCultureIgnoreCase) >= 0)
+                    Dim fermo = cm IsNot Nothing AndAlso cm.Position = r.Index
+                    r.Visible = mostra(r.Index) OrElse fermo
+                    r.Height = If(mostra(r.Index), Grid.RowTemplate.Height, r.MinimumHeight)
                 Next
+                Grid.CurrentCell = Nothing
+                Owner.EndUpdate()
             End If
-            If FilterApplied IsNot Nothing Then FilterApplied()
+            Owner.LayoutFilterRow()
         End Sub
         Public ReadOnly Property Columns As GridColumnCollection
         Public ReadOnly Property Rows As GridItemsCollection
@@ -570,7 +580,7 @@ Namespace DevComponents.DotNetBar.SuperGrid
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             Controls.Add(_grid) : Controls.Add(_filterRow) : Controls.Add(_caption)
-            PrimaryGrid = New GridPanel(_grid) With {.FilterApplied = AddressOf LayoutFilterRow}
+            PrimaryGrid = New GridPanel(_grid) With {.Owner = Me}
             AddHandler _grid.DataBindingComplete, Sub(s, e) PrimaryGrid.ApplyFilter()
             AddHandler _grid.ColumnWidthChanged, Sub(s, e) LayoutFilterRow()
             AddHandler _grid.ColumnDisplayIndexChanged, Sub(s, e) LayoutFilterRow()
@@ -604,7 +614,7 @@ Namespace DevComponents.DotNetBar.SuperGrid
             _updating = Math.Max(0, _updating - 1)
         End Sub
         ''' <summary>Puts a filter text box under each shown column, showing its FilterValue; typing sets it.</summary>
-        Private Sub LayoutFilterRow()
+        Friend Sub LayoutFilterRow()
             For Each c In _filterBoxes.Keys.Where(Function(k) k.DataGridView IsNot _grid).ToList()
                 _filterBoxes(c).Dispose() : _filterBoxes.Remove(c)
             Next
