@@ -9,6 +9,11 @@ Namespace DevComponents.DotNetBar
             Items = New SubItemsCollection(Nothing) With {.Changed = AddressOf Rebuild}
             Controls.Add(Strip)
         End Sub
+        ' Controls placed on the panel show above its items' strip.
+        Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If e.Control IsNot Strip Then Strip.SendToBack()
+        End Sub
         Public ReadOnly Property Items As SubItemsCollection
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public Property LicenseKey As String
@@ -43,6 +48,37 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property TitleStyleMouseOver As New ElementStyle
         Public Property AutoOverflowEnabled As Boolean
         Public Property TitleVisible As Boolean
+        Private ReadOnly _more As New ToolStripMenuItem("»")
+        Private _fitted As String
+        Public Sub New()
+            AddHandler Strip.LayoutCompleted, Sub(s, e) If AutoOverflowEnabled AndAlso IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf FitItems))
+        End Sub
+        Protected Overrides Sub Rebuild()
+            MyBase.Rebuild()
+            _fitted = Nothing
+        End Sub
+        ''' <summary>
+        ''' With AutoOverflowEnabled the bar keeps one row: the items that don't fit its width (Mono's MenuStrip has
+        ''' no overflow) go into a drop-down at its end, as the real bar pops up what it has no room for.
+        ''' </summary>
+        Private Sub FitItems()
+            Dim views = Strip.Items.Cast(Of ToolStripItem)().Where(Function(v) v IsNot _more).Concat(_more.DropDownItems.Cast(Of ToolStripItem)()).ToList()
+            Dim larghezza = Function(v As ToolStripItem) If(v.Available, v.GetPreferredSize(Size.Empty).Width + v.Margin.Horizontal, 0)
+            Dim spazio = Strip.DisplayRectangle.Width
+            Dim firma = spazio & String.Concat(views.Select(Function(v) If(v.Available, "1", "0")))
+            If firma = _fitted OrElse spazio <= 0 Then Return
+            _fitted = firma
+            If views.Sum(larghezza) > spazio Then spazio -= larghezza(_more)
+            Strip.SuspendLayout()
+            Strip.Items.Clear() : _more.DropDownItems.Clear()
+            Dim x = 0
+            For Each v In views
+                x += larghezza(v)
+                If x <= spazio Then Strip.Items.Add(v) Else _more.DropDownItems.Add(v)
+            Next
+            If _more.DropDownItems.Count > 0 Then Strip.Items.Add(_more)
+            Strip.ResumeLayout()
+        End Sub
     End Class
 
     Public Class Bar
