@@ -181,6 +181,7 @@ Public Class FrmAddCarico
         Timer_Avanzamento.Enabled = False
         CP_Caricamento.Visible = False
         Application.DoEvents()
+        _cStack.DeleteCoda()
         Me.Close()
 
     End Sub

@@ -90,12 +90,16 @@ Public Class StrumentiTests
     <Fact>
     Public Sub VerificaRegistrazione_RifiutataLaChiaveRestaVuota()
         Dim piva = "IT" & Guid.NewGuid().ToString("N").Substring(0, 11)
-        Esegui("UPDATE APP_CONFIG SET Part_Iva = @p0, CodiceSblocco = '' WHERE id = 1", piva)
+        ' The check needs a filled registration card (IdCliente 0); the seed's -1 is put back after it.
+        Esegui("UPDATE APP_CONFIG SET Part_Iva = @p0, CodiceSblocco = '', IdCliente = 0 WHERE id = 1", piva)
         Dim err As String = ""
         InfoAzienda._cAppConfig = New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err)
+        Dim aTitoli As List(Of String)
         Using mdi As New MDIMain()
-            Assert.Equal({"ok"}, Titoli(Sub() Chiama(mdi, "BI_IntegraCat2011_Click", mdi, EventArgs.Empty)))
+            aTitoli = Titoli(Sub() Chiama(mdi, "BI_IntegraCat2011_Click", mdi, EventArgs.Empty))
         End Using
+        Esegui("UPDATE APP_CONFIG SET IdCliente = -1 WHERE id = 1")
+        Assert.Equal({"ok"}, aTitoli)
         Assert.Equal("", New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err).CodiceSblocco)
         Dim chiamate = File.ReadAllLines(Path.Combine(CartellaRun, "licence.log")).Where(Function(r) r.Contains(piva)).Select(Function(r) r.Split(" "c)(1))
         Assert.Equal({"BOOKREV_VerificaPartitaIVa", "BOOKREV_Inserisci_Anagrafica"}, chiamate)
@@ -211,8 +215,10 @@ Public Class StrumentiTests
         File.WriteAllText(ModuleFile.VarSettingsPathFileVer, "<Versioni><Versione><Ver>1.0.0.0</Ver></Versione></Versioni>")
         PublicDir.PathApplicazione = Path.Combine(Radice, "bin", "BookRevolution") & Path.DirectorySeparatorChar
         PublicDataTable.pFiltriComuniLavoro = New DataTable()
-        PublicDataTable.pFiltriComuniLavoro.Columns.Add("Comune")
-        PublicDataTable.pFiltriComuniLavoro.Rows.Add("CORTONA")
+        For Each colonna In {"IdComune", "IdProvincia", "Comune", "Provincia", "Cap"}
+            PublicDataTable.pFiltriComuniLavoro.Columns.Add(colonna)
+        Next
+        PublicDataTable.pFiltriComuniLavoro.Rows.Add(51017, 51, "CORTONA", "AR", "52044")
         If PublicDataTable.pLibri Is Nothing Then PublicDataTable.pLibri = New DataTable()
         Utente.Denominazione = ""
         Dim forms = GetType(MDIMain).Assembly.GetType("Calriria.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
@@ -220,7 +226,8 @@ Public Class StrumentiTests
         Try
             Dim figlio As New Form With {.MdiParent = mdi}
             figlio.Show()
-            Pilota.Esegui(Sub() Chiama(mdi, "CmdLogOut_Click", mdi, EventArgs.Empty), Scrivi("TxtLogin", "admin"), Scrivi("TxtPwd", "admin"), Clicca("OK"))
+            Pilota.Esegui(Sub() Chiama(mdi, "CmdLogOut_Click", mdi, EventArgs.Empty), Scrivi("TxtLogin", "admin"), Scrivi("TxtPwd", "admin"), Clicca("OK"),
+                          Function(f, p) f.Name = "FrmSchedaRegistrazione" AndAlso Clicca("Esci")(f, p))
             Assert.True(figlio.IsDisposed)
             Assert.True(mdi.Visible)
             Assert.Contains("<Nome>Amministratore</Nome>", File.ReadAllText(ModuleFile.VarSettingsPathFileInfoApplicazione))
