@@ -12,6 +12,9 @@ Public Class StartTests
     Inherits DbTestBase
 
     Private ReadOnly _cartella As String = Path.Combine(Path.GetTempPath(), "bookrev-start-" & Guid.NewGuid().ToString("N"))
+    ' The settings files and folders PreparaAvvio moves, put back after the start for the other tests.
+    Private ReadOnly _percorsi As String() = {ModuleFile.VarSettingsPathFile, ModuleFile.VarSettingsPathFileVer, ModuleFile.VarSettingsPathFileInfoApplicazione,
+                                              PublicDir.PathApplicazione, PublicDir.PathFileTemp, PublicDir.PathVarReport}
 
     Public Sub New(server As SqlServerFixture)
         MyBase.New(server)
@@ -72,6 +75,8 @@ Public Class StartTests
             If mdi IsNot Nothing Then mdi.Dispose()
             splash.Dispose()
             Directory.Delete(_cartella, True)
+            ModuleFile.VarSettingsPathFile = _percorsi(0) : ModuleFile.VarSettingsPathFileVer = _percorsi(1) : ModuleFile.VarSettingsPathFileInfoApplicazione = _percorsi(2)
+            PublicDir.PathApplicazione = _percorsi(3) : PublicDir.PathFileTemp = _percorsi(4) : PublicDir.PathVarReport = _percorsi(5)
         End Try
     End Sub
 
