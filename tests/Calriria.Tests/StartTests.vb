@@ -72,7 +72,8 @@ Public Class StartTests
             Assert.Equal("Utente Collegato: Amministratore", Etichetta(mdi, "ToolUtente"))
             Assert.Equal(Now.Year & "/" & (Now.Year + 1), Etichetta(mdi, "T_Anno"))
         Finally
-            If mdi IsNot Nothing Then mdi.Dispose()
+            ' The purchase offer's balloon (MDIMain owns it) would stay open, its close timer running, after the test.
+            If mdi IsNot Nothing Then Array.ForEach(mdi.OwnedForms, Sub(f) f.Dispose()) : mdi.Dispose()
             splash.Dispose()
             Directory.Delete(_cartella, True)
             ModuleFile.VarSettingsPathFile = _percorsi(0) : ModuleFile.VarSettingsPathFileVer = _percorsi(1) : ModuleFile.VarSettingsPathFileInfoApplicazione = _percorsi(2)

@@ -232,6 +232,7 @@ Public Class StrumentiTests
             Assert.True(mdi.Visible)
             Assert.Contains("<Nome>Amministratore</Nome>", File.ReadAllText(ModuleFile.VarSettingsPathFileInfoApplicazione))
         Finally
+            Array.ForEach(mdi.OwnedForms, Sub(f) f.Dispose())
             mdi.Dispose()
             ModuleFile.VarSettingsPathFile = impostazioni(0)
             ModuleFile.VarSettingsPathFileVer = impostazioni(1)
