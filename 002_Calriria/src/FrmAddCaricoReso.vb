@@ -158,6 +158,7 @@ Public Class FrmAddCaricoReso
         Timer_Avanzamento.Enabled = False
         Me.CP_Caricamento.Visible = False
         Application.DoEvents()
+        _cStack.DeleteCoda()
         Me.Close()
 
 

@@ -180,6 +180,7 @@ Public Class frmAddScarico
         Timer_Avanzamento.Enabled = False
         CP_Caricamento.Visible = False
         Windows.Forms.Application.DoEvents()
+        _cStack.DeleteCoda()
         Me.Close()
     End Sub
 
