@@ -40,8 +40,8 @@ Partial Public Class FrmAddPrenotazione2
 
         Dim TotaleDare As Double = 0
         If IGridPrenotazione.Rows.Count > 0 Then
-            ' The running total starts from the Totale cell of the last grid row.
-            TotaleDare = IGridPrenotazione.Rows(IGridPrenotazione.Rows.Count - 1).Cells("Totale").Value
+            ' The running total starts from column 13 of the last grid row, the grand-total row.
+            TotaleDare = IGridPrenotazione.Rows(IGridPrenotazione.Rows.Count - 1).Cells(13).Value
         End If
 
         Dim c As Integer = 0
@@ -153,7 +153,12 @@ Partial Public Class FrmAddPrenotazione2
                         rNewPrenFrontUpdate("PzzoUnitario") = rRighePrenotazionFrontEnd("PzzoUnitario")
                         rNewPrenFrontUpdate("Sconto") = rRighePrenotazionFrontEnd("Sconto")
                         rNewPrenFrontUpdate("Totale") = rRighePrenotazionFrontEnd("Totale")
-                        rNewPrenFrontUpdate("Editore") = RisultatoRicerca(i).Editore
+                        ' If Editore cannot be set, the error is swallowed and the row is still added
+                        ' without a publisher.
+                        Try
+                            rNewPrenFrontUpdate("Editore") = RisultatoRicerca(i).Editore
+                        Catch ex As Exception
+                        End Try
                         rNewPrenFrontUpdate("DataPrenotazione") = rRighePrenotazionFrontEnd("DataPrenotazione")
                         rNewPrenFrontUpdate("DataOrdine") = rRighePrenotazionFrontEnd("DataOrdine")
                         rNewPrenFrontUpdate("DataConsegna") = rRighePrenotazionFrontEnd("DataConsegna")

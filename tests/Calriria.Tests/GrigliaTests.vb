@@ -72,7 +72,7 @@ Public Class GrigliaTests
     End Function
 
     ' The DataGridView inside one of the form's iGrids.
-    Private Shared Function Griglia(frm As Form, nome As String) As DataGridView
+    Friend Shared Function Griglia(frm As Form, nome As String) As DataGridView
         Return CType(CType(Controllo(frm, nome), Control).Controls(0), DataGridView)
     End Function
 

@@ -1,0 +1,54 @@
+Imports System.Windows.Forms
+Imports Calriria
+
+''' <summary>Job J15, bookings: a new booking (Prenotazioni, Liste Prenotazioni, Inserisci).</summary>
+<Collection("SqlServer")>
+Public Class PrenotazioniTests
+    Inherits DbTestBase
+
+    Public Sub New(server As SqlServerFixture)
+        MyBase.New(server)
+    End Sub
+
+    <Fact>
+    Public Sub NuovaPrenotazione_LibroPoiAdozioniDelloStessoLibro_NeContaDueCopie()
+        ' The customer GRIGI ADA and the books ALGEBRA UNO and GEOMETRIA DUE are GrigliaTests' data; a school of this test adopts the two books.
+        Dim dati As New GrigliaTests(Server)
+        If Conta("SELECT COUNT(*) FROM ANSCU0F WHERE CodMeccanografico = 'PREN1515'") = 0 Then
+            Esegui("INSERT INTO ANASPE0F (Cod, SPE, sperimentazione, specializzazione, Descri) VALUES (1515, '1', '', 'ORDINARIO', 'ORDINARIO')")
+            Esegui("INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (1515, 1, 'PRENOTANO', '', '10100')")
+            Esegui("INSERT INTO ANSCU0F (Utente, CodMeccanografico, Scuola, INDI, CAP, IdComune, IdProvincia, Tel, Tel2, Fax, Email, Internet, TipoIstituto, AdozioniPersonali, Dis, Zona, ZonaAdo, AdoPer) " &
+                   "VALUES ('', 'PREN1515', 'LICEO PRENO', 'Via Po 5', '10100', 1515, 1, '', '', '', '', '', '', 0, '', '', '', '')")
+            For Each l In {818101, 818102}
+                Esegui("INSERT INTO ANADO0F (ANN, NPROG, CODSCU, CODLIB, CODED, CLASSE, SEZ, SPE, Possesso, Consigliato, IdAdozioni) " &
+                       "SELECT '26', 1, CodScu, @p0, 8181, '1', 'A', 1515, 'N', '', @p0 FROM ANSCU0F WHERE CodMeccanografico = 'PREN1515'", l)
+            Next
+        End If
+        Using frm As New FrmAddPrenotazione2
+            frm.Show()
+            Application.DoEvents()
+            Imposta(frm, "ComboCliente", "SelectedValue", 8181)
+            ' Ins. x Libro: ALGEBRA UNO found by its ISBN, ticked, Conferma e Salva.
+            Pilota.Esegui(Sub() Chiama(frm, "TInserisci_Click", Nothing, EventArgs.Empty),
+                          Function(f, p)
+                              If f Is frm Then Return False
+                              Controlli(f).First(Function(c) c.Name = "TxtISBN").Text = "9788800818101"
+                              For Each m In {"CmdCerca_Click", "TSelezionaTutto_Click", "Tsalva_Click"}
+                                  Chiama(f, m, Nothing, EventArgs.Empty)
+                              Next
+                              Return True
+                          End Function)
+            ' Ins. da Adozioni: the school's two books come ticked, Conferma e Salva.
+            Pilota.Esegui(Sub() Chiama(frm, "TInserisciDaPreno_Click", Nothing, EventArgs.Empty),
+                          Function(f, p)
+                              If f Is frm Then Return False
+                              Imposta(f, "ComboScuole", "SelectedValue", Conta("SELECT CodScu FROM ANSCU0F WHERE CodMeccanografico = 'PREN1515'"))
+                              Chiama(f, "CmdCerca_Click", Nothing, EventArgs.Empty)
+                              Chiama(f, "Tsalva_Click", Nothing, EventArgs.Empty)
+                              Return True
+                          End Function)
+            Dim righe = GrigliaTests.Griglia(frm, "IGridPrenotazione").Rows.Cast(Of DataGridViewRow)().Select(Function(r) $"{r.Cells("Isbn").Value}:{r.Cells("Quantita").Value}")
+            Assert.Equal({"9788800818101:2", "9788800818102:1"}, righe.Take(2))
+        End Using
+    End Sub
+End Class
