@@ -85,21 +85,28 @@ Public Class BackupTests
     <Fact>
     Public Sub ScaricoFileCliente_ScaricaIFileDelFiltro()
         Dim sCartella As String = "clienti" & Date.Now.ToString("HHmmssfff")
-        Dim oFtp As New FTPclient(Ftp, UtenteFtp, PasswordFtp)
-        Assert.True(oFtp.FtpCreateDirectory(sCartella))
         Dim sLocale As String = Path.Combine(Path.GetTempPath(), sCartella)
         Directory.CreateDirectory(Path.Combine(sLocale, "invio"))
-        For Each sNome As String In {"ordine1.txt", "ordine2.txt", "listino.dat"}
-            File.WriteAllText(Path.Combine(sLocale, "invio", sNome), sNome)
-            Assert.True(oFtp.Upload(New FileInfo(Path.Combine(sLocale, "invio", sNome)), sCartella & "/" & sNome, ""))
-        Next
         Dim sDest As String = Path.Combine(sLocale, "scaricati")
         Directory.CreateDirectory(sDest)
+        ' The customer's folder is not on the server yet: the first run fails, and its finish button, now
+        ' "Riprova", runs again once the files are there.
+        Dim Riprova As Func(Of Form, Pilota, Boolean) =
+            Function(f, p)
+                If Not Controlli(f).OfType(Of Button)().Any(Function(b) b.Text = "Riprova" AndAlso b.Enabled) Then Return False
+                Dim oFtp As New FTPclient(Ftp, UtenteFtp, PasswordFtp)
+                Assert.True(oFtp.FtpCreateDirectory(sCartella))
+                For Each sNome As String In {"ordine1.txt", "ordine2.txt", "listino.dat"}
+                    File.WriteAllText(Path.Combine(sLocale, "invio", sNome), sNome)
+                    Assert.True(oFtp.Upload(New FileInfo(Path.Combine(sLocale, "invio", sNome)), sCartella & "/" & sNome, ""))
+                Next
+                Return Clicca("Riprova")(f, p)
+            End Function
 
         Dim oForm As New FrmDownloadFileFTP("Rossi", Ftp, sCartella, UtenteFtp, PasswordFtp, ".txt", "")
         ' After the download the finish button, now "Chiudi", closes the wizard.
         Dim bChiuso As Boolean = False
-        Pilota.Esegui(Sub() oForm.ShowDialog(), Clicca("Avanti >"), Scrivi("TextBoxXSource", sDest), Clicca("Avanti >"), Clicca("Avvia"), Messaggio(1),
+        Pilota.Esegui(Sub() oForm.ShowDialog(), Clicca("Avanti >"), Scrivi("TextBoxXSource", sDest), Clicca("Avanti >"), Clicca("Avvia"), Riprova, Messaggio(1),
                       Function(f, p)
                           bChiuso = Clicca("Chiudi")(f, p)
                           Return bChiuso
