@@ -57,7 +57,7 @@ Namespace TenTec.Windows.iGridLib
             AddHandler InnerGrid.CellPainting, AddressOf Inner_CellPainting
             AddHandler InnerGrid.RowPostPaint, AddressOf Inner_RowPostPaint
             AddHandler InnerGrid.DataError, Sub(s, e) e.ThrowException = False
-            AddHandler InnerGrid.Click, Sub(s, e) OnClick(e)
+            AddHandler InnerGrid.Click, Sub(s, e) If Not (TypeOf e Is MouseEventArgs AndAlso OnCheckBox(e)) Then OnClick(e)
             AddHandler InnerGrid.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler InnerGrid.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler InnerGrid.KeyPress, Sub(s, e) OnKeyPress(e)
@@ -543,6 +543,16 @@ Namespace TenTec.Windows.iGridLib
             If ex IsNot Nothing AndAlso ex.ReadOnly <> iGBool.NotSet Then Return ex.ReadOnly = iGBool.False
             Dim st As iGCellStyle = Cols(colIndex).CellStyleIfAny
             Return st Is Nothing OrElse st.ReadOnly <> iGBool.True
+        End Function
+
+        ' A click on the check box of a check cell the user may change is the check box's: it ticks the cell and is
+        ' not raised as the grid's Click, which forms handle to tick the current row on a click elsewhere in it.
+        Private Function OnCheckBox(ByVal e As MouseEventArgs) As Boolean
+            Dim hit As DataGridView.HitTestInfo = InnerGrid.HitTest(e.X, e.Y)
+            If hit.Type <> DataGridViewHitTestType.Cell OrElse Not TypeOf InnerGrid.Columns(hit.ColumnIndex) Is DataGridViewCheckBoxColumn Then Return False
+            Dim box As Rectangle = InnerGrid(hit.ColumnIndex, hit.RowIndex).ContentBounds
+            box.Offset(InnerGrid.GetCellDisplayRectangle(hit.ColumnIndex, hit.RowIndex, False).Location)
+            Return box.Contains(e.Location) AndAlso IsEditable(hit.RowIndex, hit.ColumnIndex)
         End Function
 
         Private Sub Inner_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)

@@ -115,12 +115,30 @@ Public Class GrigliaTests
             Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
             ' Every book comes ticked; the user clicks the tick of ALGEBRA UNO away, then Conferma e Salva.
             Dim g As DataGridView = Griglia(frm, "IGridRisultato")
-            Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns("SEL").Index, g.Rows.Cast(Of DataGridViewRow)().First(Function(x) 818101.Equals(x.Cells("CDPAR").Value)).Index, False)
-            For Each msg In {&H201, &H202}
-                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {Message.Create(g.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr((r.Y + r.Height \ 2) << 16 Or (r.X + r.Width \ 2)))})
-            Next
+            Clicca(g, "SEL", g.Rows.Cast(Of DataGridViewRow)().First(Function(x) 818101.Equals(x.Cells("CDPAR").Value)).Index)
             Chiama(frm, "Tsalva_Click", Nothing, EventArgs.Empty)
             Assert.Equal({818102}, frm._oSetLibriSel.Select(Function(l) l.IdLibro))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RicercaLibro_ClicSullaSpunta_ConfermaIlLibro()
+        Using frm As New FrmRicercaLibro
+            frm.Show()
+            Application.DoEvents()
+            Imposta(Controllo(frm, "UCercaLibro"), "TxtISBN", "Text", "9788800818102")
+            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            Clicca(Griglia(frm, "IGridRisultato"), "SEL", 0)
+            Chiama(frm, "Tsalva_Click", Nothing, EventArgs.Empty)
+            Assert.Equal({818102}, frm._oSetLibriSel.Select(Function(l) l.IdLibro))
+        End Using
+    End Sub
+
+    ' Clicks the middle of a cell as the user's mouse does: button down and up through the inner grid's window procedure.
+    Private Shared Sub Clicca(g As DataGridView, colonna As String, riga As Integer)
+        Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns(colonna).Index, riga, False)
+        For Each msg In {&H201, &H202}
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {Message.Create(g.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr((r.Y + r.Height \ 2) << 16 Or (r.X + r.Width \ 2)))})
+        Next
     End Sub
 End Class
