@@ -62,8 +62,7 @@ Public Class UcIndirizzo
     ''' </summary>
     Property GetCodComune() As String
         Get
-            ' Filled only by a town lookup in KeyDown or LostFocus, or by this setter. The popola
-            ' overloads do not set it.
+            ' Filled by a town lookup in KeyDown or LostFocus, by this setter, or by the school's popola.
             Return _CodComuneRicerca
         End Get
         Set(ByVal Value As String)
@@ -250,6 +249,8 @@ Public Class UcIndirizzo
 
         'setto il codcomune che mi servira in caso di modifica
         _CodiceCFComune = CodiceComune.CODICECOMUNE
+        _CodComuneRicerca = IAnagrafica.IdComune
+        _CodProvinciaRicerca = IAnagrafica.IdProvincia
         Return IAnagrafica
     End Function
 

@@ -14,7 +14,7 @@ Public Class PrimoAvvioTests
         MyBase.New(server)
     End Sub
 
-    ''' <summary>J2: Anagrafica Scuole → Scuole, a school in Cortona inserted, found in the list and edited.</summary>
+    ''' <summary>J2: Anagrafica Scuole → Scuole, a school in Cortona inserted, found in the list and edited later.</summary>
     <Fact>
     Public Sub Scuole_InseritaNelComuneSeminatoTrovataEModificata()
         InfoAzienda.IdProvinciaLavoro = "51"
@@ -36,8 +36,12 @@ Public Class PrimoAvvioTests
             Dim griglia As Object = Controlli(f).First(Function(c) c.Name = "DGVScuola")
             Dim elenco = CType(griglia.PrimaryGrid.DataSource, DataTable)
             Assert.Single(elenco.Select("CodMeccanografico = 'ARMM16001X'"))
-
+        End Using
+        ' Edited from the list in a new window, where no town has been looked up.
+        Using f As New FrmAnagraficaScuole()
+            Dim indirizzo = Controlli(f).First(Function(c) c.Name = "UIndirizzo")
             Pilota.Esegui(Sub()
+                              f.Show()
                               Chiama(f, "SelezionaRiga", "ARMM16001X")
                               Chiama(f, "TModifica_Click", f, EventArgs.Empty)
                               Imposta(f, "TxtDenominazione", "Text", "SCUOLA MEDIA PIETRO BERRETTINI")
