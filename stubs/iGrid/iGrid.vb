@@ -561,9 +561,12 @@ Namespace TenTec.Windows.iGridLib
         End Sub
 
         ' A check cell is committed as soon as it is clicked (Mono's grid raises no CurrentCellDirtyStateChanged
-        ' for it, so the tick stayed out of the cell's value until the cell was left).
+        ' for it, so the tick stayed out of the cell's value until the cell was left). One the user may not change
+        ' keeps its box as its value: Mono's grid ticks the box on the click all the same, without the value.
         Private Sub Inner_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
-            If TypeOf InnerGrid.CurrentCell Is DataGridViewCheckBoxCell Then InnerGrid.EndEdit()
+            Dim c As DataGridViewCheckBoxCell = TryCast(InnerGrid.CurrentCell, DataGridViewCheckBoxCell)
+            If c Is Nothing Then Return
+            If IsEditable(c.RowIndex, c.ColumnIndex) Then InnerGrid.EndEdit() Else c.EditingCellValueChanged = False
         End Sub
 
         ' A value changed by the user (not by the program) has been committed.

@@ -134,6 +134,39 @@ Public Class GrigliaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RicevutoPrenotazione_ClicSullaSpuntaDiSolaLettura_NonLaMostra_IlDoppioClicLaConta()
+        If Conta("SELECT COUNT(*) FROM ANLIB0F WHERE CDPAR = 818103") = 0 Then
+            Esegui("INSERT INTO ANLIB0F (CDPAR, AUTORE, TITOLO, CODMAT, CODED, CODISBN, EURO, ESPORT) VALUES (818103, 'ROSSI', 'FISICA TRE', 0, 8181, '9788800818103', 10, 0)")
+            For Each q In {1, 2}
+                Esegui("INSERT INTO TBL_PRENOTAZIONI (CODCLI, DENOMINAZIONE, Isbn, FkANALIB, FkMat, Materia, Quantita, PzzoUnitario, Sconto, Totale, DataPrenotazione, FKSTATO, STATO, Caparra1, Caparra2, Caparra3) " &
+                       "VALUES (8181, 'GRIGI ADA', '9788800818103', 818103, 0, '', @p0, 10, 0, 10, @p1, 100, 'Ordinato', 0, 0, 0)", q, Date.Today)
+            Next
+        End If
+        InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
+        Using frm As New FrmRicevutoPrenotazione("ROSSI", "EDITRICE GRIGLIA", "FISICA TRE", "9788800818103", "10", 3)
+            frm.Show()
+            Application.DoEvents()
+            ' Selezionato is read-only: a click on the second row's box neither ticks nor counts it, a double click does both.
+            Dim g As DataGridView = Griglia(frm, "IGridRisultato")
+            Clicca(g, "SEL", 1)
+            Assert.Equal(0, CInt(Controllo(frm, "iAssegnata").Value))
+            Assert.Equal(Scuri(g, "SEL", 0), Scuri(g, "SEL", 1))
+            Chiama(frm, "IGridRisultato_DoubleClick", Nothing, EventArgs.Empty)
+            Assert.Equal(1, CInt(Controllo(frm, "iAssegnata").Value))
+            Assert.NotEqual(Scuri(g, "SEL", 0), Scuri(g, "SEL", 1))
+        End Using
+    End Sub
+
+    ' The dark pixels the grid draws in a cell (a tick shows as some).
+    Private Shared Function Scuri(g As DataGridView, colonna As String, riga As Integer) As Integer
+        Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns(colonna).Index, riga, False)
+        Using bmp As New Bitmap(g.Width, g.Height)
+            g.DrawToBitmap(bmp, New Rectangle(Point.Empty, g.Size))
+            Return Enumerable.Range(r.Left, r.Width).Sum(Function(x) Enumerable.Range(r.Top, r.Height).Count(Function(y) bmp.GetPixel(x, y).R < 60))
+        End Using
+    End Function
+
     ' Clicks the middle of a cell as the user's mouse does: button down and up through the inner grid's window procedure.
     Private Shared Sub Clicca(g As DataGridView, colonna As String, riga As Integer)
         Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns(colonna).Index, riga, False)
