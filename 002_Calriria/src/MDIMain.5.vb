@@ -465,7 +465,7 @@ Partial Public Class MDIMain
             Dim _FrmSalvataggio As New FrmSalvataggio_AnaEdi_Distrib(_dt)
             _FrmSalvataggio.ShowDialog()
             'APRI  MASCHERA  RICERCA RICERCA
-            If GestoreForm.Controlli.Finestra.VerificaFormAperto(FrmAnagraficaDistributore.Name, False, False) = True Then Exit Sub
+            If GestoreForm.Controlli.Finestra.VerificaFormAperto(FRmAnagraficaEditori.Name, False, False) = True Then Exit Sub
 
             Dim _FRmAnagraficaEDITORI As New FRmAnagraficaEditori
             _FRmAnagraficaEDITORI.MdiParent = Me

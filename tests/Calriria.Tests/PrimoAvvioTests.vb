@@ -85,26 +85,19 @@ Public Class PrimoAvvioTests
         End Using
     End Sub
 
-    ''' <summary>J26: Strumenti → Attribuzione, the province Arezzo chosen, its publisher takes the distributor of that province.</summary>
+    ''' <summary>J26: Strumenti → Attribuzione with the distributors' registry open, the province Arezzo chosen, its publisher
+    ''' takes the distributor of that province and the publishers' registry comes up.</summary>
     <Fact>
     Public Sub Attribuzione_ProvinciaSceltaDaAlEditoreIlSuoDistributore()
-        Dim err As String = ""
         Esegui("INSERT INTO ANEDI0F (CODED, EDITORE, DISTRIB, FlagModificaManuale) VALUES (16003, @p0, 0, 0)", "EDITRICE ETRUSCA")
         Esegui("INSERT INTO ANRDIS0F (id, CODED, CODICE, IDPROVINCIA) VALUES (16003, 16003, 7, 51)")
-        Dim bSelezionato As Boolean, idProvincia As Integer
-        Using cerca As New FrmCercaGenerico("Cerca Provincia - Attribuzione Distributori/Editori Per Provincia", "", "", "PROVINCE_AUTORE_DISTRIB")
-            Pilota.Esegui(Sub() cerca.ShowDialog(), Scrivi("fTextBoxSearch", "Arez"), PrimaRiga(), Clicca("SELEZIONA"))
-            bSelezionato = cerca._Selezionato
-            idProvincia = cerca._id
+        ' The distributors' registry open (the test's MDIMain is not shown, so it is opened as a window of its own).
+        Using distributori As New FrmAnagraficaDistributore(), mdi As New MDIMain()
+            distributori.Show()
+            Pilota.Esegui(Sub() Chiama(mdi, "BI_AttribDistributoriEditori_Click", mdi, EventArgs.Empty), Scrivi("fTextBoxSearch", "Arez"), PrimaRiga(), Clicca("SELEZIONA"))
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = 16003 AND DISTRIB = 7"))
+            Assert.Contains("FRmAnagraficaEditori", mdi.MdiChildren.Select(Function(f) f.Name))
         End Using
-        Assert.True(bSelezionato)
-        Assert.Equal(51, idProvincia)
-        Dim filtro As New Mapping.ANRDIS0F()
-        filtro.IDPROVINCIA = idProvincia
-        Dim dt = filtro._GetRecord(filtro, err)
-        Dim salva As New FrmSalvataggio_AnaEdi_Distrib(dt)
-        Pilota.Esegui(Sub() salva.ShowDialog())
-        Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = 16003 AND DISTRIB = 7"))
     End Sub
 
     ''' <summary>J34: the first start of an unregistered install offers the purchase; the licence service refuses it and
