@@ -28,13 +28,6 @@ Public Class FrmImviaRichiesta
         Me.Dispose()
     End Sub
     Private Sub cmdConferma_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdConferma.Click
-        ' The stored filters are all deleted, then a newly built App_FILTRICOMUNILAVORO is
-        ' inserted. Errors from either call are not inspected.
-        Dim cFiltri As New dbutility.CalriRia.Database.Mapping.App_FILTRICOMUNILAVORO
-        _pErrore = ""
-        cFiltri._Cancella(_pErrore)
-        _pErrore = ""
-        cFiltri._Inserisci(cFiltri, _pErrore)
         ' The form has no control box or border, so Cancel is the only way to close it. It stays
         ' disabled until one of the two failure exits turns it back on.
         cmdAnnulla.Enabled = False

@@ -107,6 +107,8 @@ Public Class PrimoAvvioTests
         Dim err As String = ""
         Dim richiestaAperta As Boolean
         InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, err)
+        Dim comuni = Function() String.Join(",", New Mapping.App_FILTRICOMUNILAVORO()._GetAllRecord(err).Rows.Cast(Of DataRow)().Select(Function(r) r("IdComune") & " " & r("Comune")))
+        Dim comuniPrima = comuni()
         Using splash As New FrmSplashvb()
             Pilota.Esegui(Sub() Chiama(splash, "ControllaAbilitazioneAnnoCorrente"), Clicca("SI"),
                           Function(f, p)
@@ -123,8 +125,8 @@ Public Class PrimoAvvioTests
         Assert.Equal(-1, cfg.IdCliente)
         Assert.Equal("", cfg.CodiceSblocco)
         Assert.True(InfoAzienda.FlagVersioneDemo)
-        ' The request form empties the working towns into a blank one (IdComune -1), which the next start reports.
-        Esegui("DELETE FROM App_FILTRICOMUNILAVORO WHERE IdComune = -1")
+        ' The working towns stay as the registration card saved them.
+        Assert.Equal(comuniPrima, comuni())
     End Sub
 
     ''' <summary>The user's click on the first row of the search grid.</summary>
