@@ -80,6 +80,7 @@ Public Class FrmSchedaRegistrazione
             .TelFax = TxtTelFax.Text.Trim
             .Email = TxtEmail.Text.Trim
             .Sito = TxtSito.Text.Trim
+            If .IdCliente < 0 Then .IdCliente = 0
         End With
         PublicVariabili._pErrore = ""
         If Not InfoAzienda._cAppConfig._AggiornaRegistrazione(InfoAzienda._cAppConfig, PublicVariabili._pErrore) Then

@@ -97,13 +97,17 @@ Public Class StartTests
             CType(f.Controls("CmdSalva"), Button).PerformClick()
         End Using
 
+        Dim salvato As New Mapping.APP_CONFIG(True, err)
+        ' The seed's -1 is put back for the other tests, which start as a new install.
+        Esegui("UPDATE APP_CONFIG SET IdCliente = -1 WHERE id = 1")
         Assert.Equal("CORTONA", PublicDataTable.pFiltriComuniLavoro.Rows(0)("Comune").ToString.Trim)
         Assert.Equal("AR", PublicDataTable.pFiltriComuniLavoro.Rows(0)("Provincia").ToString.Trim)
         Assert.Equal("51017", InfoAzienda.IdComuniLavoro)
-        Dim salvato As New Mapping.APP_CONFIG(True, err)
         Assert.Equal("Libreria Etruria", salvato.RagSoc)
         Assert.Equal("", salvato.CodiceSblocco)
-        Assert.Equal(-1, salvato.IdCliente)
+        Assert.Equal("N", salvato.Key)
+        ' A saved card counts as filled (IdCliente 0): the next start does not open it again.
+        Assert.Equal(0, salvato.IdCliente)
     End Sub
 
     Private Shared Function Etichetta(mdi As Form, nome As String) As String

@@ -86,21 +86,25 @@ Public Class StrumentiTests
         Assert.Equal(Utility.Hardware.GetHddID(), Clipboard.GetText())
     End Sub
 
-    ''' <summary>The licence service stand-in finds no customer with the VAT number and refuses the registration.</summary>
+    ''' <summary>The registration card filled in and saved (Strumenti → Scheda Registrazione), the check reaches the licence
+    ''' service stand-in, which finds no customer with the VAT number and refuses: the key stays empty, the program the demo.</summary>
     <Fact>
     Public Sub VerificaRegistrazione_RifiutataLaChiaveRestaVuota()
         Dim piva = "IT" & Guid.NewGuid().ToString("N").Substring(0, 11)
-        ' The check needs a filled registration card (IdCliente 0); the seed's -1 is put back after it.
-        Esegui("UPDATE APP_CONFIG SET Part_Iva = @p0, CodiceSblocco = '', IdCliente = 0 WHERE id = 1", piva)
         Dim err As String = ""
         InfoAzienda._cAppConfig = New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err)
         Dim aTitoli As List(Of String)
         Using mdi As New MDIMain()
+            Pilota.Esegui(Sub() Chiama(mdi, "BI_SchedaRegistrazione_Click", mdi, EventArgs.Empty), Scrivi("TxtPartIva", piva),
+                          Scrivi("TxtComuneLavoro", "Cortona"), Clicca("Aggiungi"), Clicca("Salva"))
             aTitoli = Titoli(Sub() Chiama(mdi, "BI_IntegraCat2011_Click", mdi, EventArgs.Empty))
         End Using
+        ' The seed's -1 is put back for the other tests, which start as a new install.
         Esegui("UPDATE APP_CONFIG SET IdCliente = -1 WHERE id = 1")
         Assert.Equal({"ok"}, aTitoli)
-        Assert.Equal("", New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err).CodiceSblocco)
+        Dim cfg As New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err)
+        Assert.Equal("", cfg.CodiceSblocco)
+        Assert.Equal("N", cfg.Key)
         Dim chiamate = File.ReadAllLines(Path.Combine(CartellaRun, "licence.log")).Where(Function(r) r.Contains(piva)).Select(Function(r) r.Split(" "c)(1))
         Assert.Equal({"BOOKREV_VerificaPartitaIVa", "BOOKREV_Inserisci_Anagrafica"}, chiamate)
     End Sub
