@@ -146,6 +146,11 @@ Partial Public Class SqlContext
                     End If
                 Next
                 If any AndAlso allBit Then h.Kind = ColKind.Bit
+            ElseIf expr.Count > 4 AndAlso expr(0).Isw("ISNULL") AndAlso expr(1).IsOp("(") AndAlso CloseParen(expr, 1) = expr.Count - 1 AndAlso
+                   expr(expr.Count - 2).Kind = TK.Str AndAlso expr(expr.Count - 3).IsOp(",") Then
+                ' ISNULL(col,'text') has the column's type, text unless the column is a number or a date; an empty result has no value to tell it
+                Dim col = expr(expr.Count - 4)
+                If Not (col.IsName AndAlso (IsNumericColumn(col.Text) OrElse IsDateColumn(col.Text))) Then h.Kind = ColKind.NVarChar
             End If
             res.Add(h)
         Next
