@@ -24,8 +24,8 @@ Public Class FrmSalvataggioPrenotazioni
     End Sub
     Private Sub SoloInserisci()
         Dim ikk As Integer = 0
-        Dim Istato As String = "Prenotato"
-        Dim IfkStato As Integer = 0
+        Dim Istato As String = If(_VCaparra1 > 0, "Prenotato Con Caparra", "Prenotato")
+        Dim IfkStato As Integer = If(_VCaparra1 > 0, 10, 0)
         For Each iDR As DataRow In _dtRigheDaSalvare.Rows
             ' The work runs on the UI thread, so DoEvents lets the progress label repaint between
             ' rows.
@@ -103,8 +103,8 @@ Public Class FrmSalvataggioPrenotazioni
         _CPrenotazioni = New TBL_PRENOTAZIONI
         _CPrenotazioni.CodCli = _CodCli
         Dim idtTemp As DataTable = _CPrenotazioni._GetElencoPrenotazioni_asDataTable(_CPrenotazioni, _pErrore, False, False, Nothing)
-        ' A customer with no reservations yet gets every new row as Prenotato with FkStato 0, even
-        ' when a deposit was given.
+        ' A customer with no reservations yet gets every new row as Prenotato with FkStato 0, or
+        ' Prenotato Con Caparra with FkStato 10 when a deposit was given.
         If idtTemp Is Nothing OrElse idtTemp.Rows.Count = 0 Then
             SoloInserisci()
             Me.Close()

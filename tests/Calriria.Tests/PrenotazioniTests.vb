@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports Calriria
 
-''' <summary>Job J15, bookings: a new booking (Prenotazioni, Liste Prenotazioni, Inserisci).</summary>
+''' <summary>Job J15, bookings: a new customer's first booking (Archivio Clienti, Prenotazioni), saved with a deposit.</summary>
 <Collection("SqlServer")>
 Public Class PrenotazioniTests
     Inherits DbTestBase
@@ -11,9 +11,13 @@ Public Class PrenotazioniTests
     End Sub
 
     <Fact>
-    Public Sub NuovaPrenotazione_LibroPoiAdozioniDelloStessoLibro_NeContaDueCopie()
-        ' The customer GRIGI ADA and the books ALGEBRA UNO and GEOMETRIA DUE are GrigliaTests' data; a school of this test adopts the two books.
+    Public Sub NuovaPrenotazione_LibroPoiAdozioniDelloStessoLibro_NeContaDueCopieESalvaConCaparra()
+        ' The books ALGEBRA UNO and GEOMETRIA DUE are GrigliaTests' data; a school of this test adopts the two books.
+        ' The customer is new: this is the first booking, saved with a deposit.
         Dim dati As New GrigliaTests(Server)
+        Esegui("IF NOT EXISTS (SELECT 1 FROM ANACLI0F WHERE CODCLI = 7701) INSERT INTO ANACLI0F (CODCLI, CODENT, NOME, TEL, TEL2, Fax, INDI, COMUNE, PRO, CAP, CODFIS, PIVA, SCONTO, TIPOPAG, TIPOCLI, NOTE, TIPO, SPESEFATT, SPESERESO, INTERNET, EMAIL) " &
+               "VALUES (7701, 0, 'BRUNI SETTANTASETTE', '011', '', '', 'Via Po 77', 'TORINO', 'TO', '10100', '', '', 0, '', '', '', '0', 0, 0, '', '')")
+        Esegui("DELETE FROM TBL_PRENOTAZIONI WHERE CODCLI = 7701")
         If Conta("SELECT COUNT(*) FROM ANSCU0F WHERE CodMeccanografico = 'PREN1515'") = 0 Then
             Esegui("INSERT INTO ANASPE0F (Cod, SPE, sperimentazione, specializzazione, Descri) VALUES (1515, '1', '', 'ORDINARIO', 'ORDINARIO')")
             Esegui("INSERT INTO COMUNE (IDCOMUNE, IDPROVINCIA, COMUNE, CodiceComuneDiNascita, CAP) VALUES (1515, 1, 'PRENOTANO', '', '10100')")
@@ -24,10 +28,10 @@ Public Class PrenotazioniTests
                        "SELECT '26', 1, CodScu, @p0, 8181, '1', 'A', 1515, 'N', '', @p0 FROM ANSCU0F WHERE CodMeccanografico = 'PREN1515'", l)
             Next
         End If
-        Using frm As New FrmAddPrenotazione2
+        ' The customer's bookings, as Archivio Clienti's Prenotazioni opens them.
+        Using frm As New FrmAddPrenotazione2(7701)
             frm.Show()
             Application.DoEvents()
-            Imposta(frm, "ComboCliente", "SelectedValue", 8181)
             ' Ins. x Libro: ALGEBRA UNO found by its ISBN, ticked, Conferma e Salva.
             Pilota.Esegui(Sub() Chiama(frm, "TInserisci_Click", Nothing, EventArgs.Empty),
                           Function(f, p)
@@ -49,6 +53,10 @@ Public Class PrenotazioniTests
                           End Function)
             Dim righe = GrigliaTests.Griglia(frm, "IGridPrenotazione").Rows.Cast(Of DataGridViewRow)().Select(Function(r) $"{r.Cells("Isbn").Value}:{r.Cells("Quantita").Value}")
             Assert.Equal({"9788800818101:2", "9788800818102:1"}, righe.Take(2))
+            ' A deposit of 10, Salva: both bookings are Prenotato Con Caparra, as Wizard Ordini's Solo Con Caparra takes them.
+            Imposta(frm, "dCaparra", "Value", 10.0)
+            Pilota.Esegui(Sub() Chiama(frm, "Tsalva_Click", Nothing, EventArgs.Empty))
         End Using
+        Assert.Equal(2, Conta("SELECT COUNT(*) FROM TBL_PRENOTAZIONI WHERE CODCLI = 7701 AND FKSTATO = 10 AND STATO = 'Prenotato Con Caparra'"))
     End Sub
 End Class
