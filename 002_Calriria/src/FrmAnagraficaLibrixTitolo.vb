@@ -362,6 +362,7 @@ Public Class FrmAnagraficaLibrixTitolo
             ' The table is rebuilt from the database, not patched, so the new book appears in the
             ' list. Clearing the filter keeps it from being hidden.
             PublicDataTable.pLibri = objAnagrfLibro.GetRecordJoinRicerca_AsDataTable(objAnagrfLibro, PublicVariabili._pErrore, False)
+            PublicDataTable.pDWlibri = PublicDataTable.pLibri.DefaultView
             PublicDataTable.pDWlibri.RowFilter = ""
             '-----------------------------------------------------
             ' AGGIONRO LA DATA GRID DEI LIBRI

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Calriria
 
 ''' <summary>
-''' The registries (issue 19 items 1-5, issue 16 item 3): publishers (J5), distributors (J6), subjects and
+''' The registries (issue 19 items 1-5, issue 16 item 3): books (J4), publishers (J5), distributors (J6), subjects and
 ''' subject groups (J7), each walked through its form's own handlers.
 ''' </summary>
 <Collection("SqlServer")>
@@ -93,6 +93,43 @@ Public Class AnagraficheTests
             Assert.True(frm.Visible)
         End Using
         GetType(MDIMain).Assembly.GetType("Calriria.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing).MDIMain = Nothing
+    End Sub
+
+    ' A book added in Anagrafica Libri (Inserisci, SALVA) is known in the same session to the invoice made from its booking.
+    <Fact>
+    Public Sub Libri_NuovoLibro_FatturatoDallaSuaPrenotazione()
+        Const sIsbn As String = "9788877000124"
+        Esegui("IF NOT EXISTS (SELECT 1 FROM ANEDI0F WHERE CODED = 7702) INSERT INTO ANEDI0F (CODED, EDITORE, DISTRIB, RAGGEDI, GESTITO, FlagModificaManuale) VALUES (7702, 'EDITRICE SETTANTASETTE J4', 0, 0, 0, 0)")
+        Esegui("IF NOT EXISTS (SELECT 1 FROM ANACLI0F WHERE CODCLI = 7702) INSERT INTO ANACLI0F (CODCLI, CODENT, NOME, TEL, TEL2, Fax, INDI, COMUNE, PRO, CAP, CODFIS, PIVA, SCONTO, TIPOPAG, TIPOCLI, NOTE, TIPO, SPESEFATT, SPESERESO, INTERNET, EMAIL) " &
+               "VALUES (7702, 0, 'VIOLA SETTANTASETTE', '', '', '', 'Via Po 77', 'TORINO', 'TO', '10100', 'VLISTT80A01L219X', '', 0, '', '', '', '0', 0, 0, '', '')")
+        Esegui("DELETE FROM ANLIB0F WHERE CODISBN = @p0", sIsbn)
+        ' The books' list as the splash loads it.
+        Dim oLibri As New dbutility.CalriRia.Database.Mapping.ANLIB0F()
+        PublicDataTable.pLibri = oLibri.GetRecordJoinRicerca_AsDataTable(oLibri, "", False)
+        PublicDataTable.pDWlibri = PublicDataTable.pLibri.DefaultView
+        ' Not shown: the grid's layout on Shown loads a picture from Application.StartupPath, here the test runner's folder.
+        Using frm As New FrmAnagraficaLibrixTitolo()
+            Pilota.Esegui(Sub() Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty),
+                          Function(f, p)
+                              If TypeOf f IsNot FrmAddLibro Then Return False
+                              Imposta(f, "TxtAutore", "Text", "NERI")
+                              Imposta(f, "TxtTitolo", "Text", "FISICA SETTANTASETTE")
+                              Imposta(f, "txtIsbn", "Text", sIsbn)
+                              Imposta(f, "cmbEditore", "SelectedValue", 7702)
+                              Imposta(f, "DPrezzo", "Value", 21.5)
+                              Return True
+                          End Function, Clicca("SALVA"))
+        End Using
+        Esegui("INSERT INTO TBL_PRENOTAZIONI (CODCLI, DENOMINAZIONE, Isbn, FkANALIB, FkMat, Materia, Quantita, PzzoUnitario, Sconto, Totale, DataPrenotazione, DataOrdine, FKSTATO, STATO, Caparra1, Caparra2, Caparra3) " &
+               "SELECT 7702, 'VIOLA SETTANTASETTE', CODISBN, CDPAR, 0, '', 1, 21.5, 0, 21.5, @p1, @p1, 200, 'Ricevuto', 0, 0, 0 FROM ANLIB0F WHERE CODISBN = @p0", sIsbn, Date.Today)
+        ' Fatturazione on the received booking: the invoice's line is the new book.
+        Using fattura As New FrmAddFatturazione(7702, {Conta("SELECT MAX(ID) FROM TBL_PRENOTAZIONI WHERE CODCLI = 7702")})
+            fattura.Show()
+            Dim dt = CType(fattura.GetType().GetField("DtFattura", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(fattura), DataTable)
+            Assert.Equal(1, dt.Rows.Count)
+            Assert.Equal(sIsbn & "-FISICA SETTANTASETTE", dt.Rows(0)("Articolo"))
+            Assert.Equal(21.5, CDbl(dt.Rows(0)("Importo")))
+        End Using
     End Sub
 
     ''' <summary>Selects the grid's row of the code and double-clicks it; the note form opened gets the text and Salva.</summary>
