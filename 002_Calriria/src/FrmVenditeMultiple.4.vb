@@ -68,9 +68,7 @@ Partial Public Class FrmVenditeMultiple
                     row("Qta_Usato") = 0
                     row("Qta_Saggio") = iQuantita
             End Select
-            ' The warehouse row takes the price from the Dprezzo editor, not from the prezzo
-            ' argument. The two can differ.
-            row("Prezzo") = Dprezzo.Value
+            row("Prezzo") = prezzo
             row("FkDISTRIB") = -1
             row("Provenienza") = "VENDUTO AL BANCO"
             row("TIPO_OPERAZIONE") = "SCA"
