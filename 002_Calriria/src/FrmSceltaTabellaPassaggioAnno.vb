@@ -257,6 +257,7 @@ Public Class FrmSceltaTabellaPassaggioAnno
             ' CDPAR must be numeric, because CInt throws on an empty or non-numeric value.
             codpar = CInt(_DataView(change).Item("CDPAR").ToString.Trim)
             lblISBN.Text = _DataView(change).Item("CODISBN").ToString.Trim
+            tprenotazioni.Isbn = lblISBN.Text
 
             Dim row As DataRow = dt.NewRow
             Dim filterstring As String = ""
