@@ -55,17 +55,17 @@ Partial Public Class MDIMain
         myP = Process.GetProcesses()
         For Each pp In myP
 
-            If pp.ProcessName.ToUpper.StartsWith("SUPREMO") Then
-                Try
+            Try
+                If pp.ProcessName.ToUpper.StartsWith("SUPREMO") Then
                     pp.Kill()
                     ' Waiting for exit ensures the tool is gone before the support file opens; a
                     ' failure is ignored so the remaining processes are still checked.
                     pp.WaitForExit()
-                Catch ex As Exception
+                End If
+            Catch ex As Exception
 
-                End Try
+            End Try
 
-            End If
         Next
         _Generic = New FileUtility.Generic
         Try

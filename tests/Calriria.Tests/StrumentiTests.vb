@@ -59,15 +59,11 @@ Public Class StrumentiTests
         ModuleFile.FileDiAssistenza = Path.Combine(Radice, "bin", "BookRevolution", "Supremo.exe")
         Try
             Using mdi As New MDIMain()
-                ' The click reads the name of every running process and throws when one ends meanwhile (left as it
-                ' is, issue 20): a user clicks again.
-                For tentativo = 1 To 3
-                    Try
-                        Chiama(mdi, "BntAssistenza_Click", mdi, EventArgs.Empty)
-                        Exit For
-                    Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is InvalidOperationException AndAlso tentativo < 3
-                    End Try
+                ' The click reads the name of every running process: some end meanwhile, as these do.
+                For durata = 1 To 30
+                    Process.Start("sleep", (durata / 100).ToString(Globalization.CultureInfo.InvariantCulture))
                 Next
+                Chiama(mdi, "BntAssistenza_Click", mdi, EventArgs.Empty)
             End Using
             Dim assistenza = Avviati(ModuleFile.FileDiAssistenza)
             Assert.NotEmpty(assistenza)
