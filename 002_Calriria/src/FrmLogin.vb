@@ -283,14 +283,15 @@ Public Class FrmLogin
 
     End Sub
 
-    Private Sub ControllaAccesso()
+    Private Function ControllaAccesso() As Boolean
         Cursor.Current = Cursors.WaitCursor
 
         lblstato.Text = "Connessione con il server in Atto"
         lblstato.Refresh()
 
         If dbutility.CalriRia.Database.Query.Connessione.Test(VarConnectionString, _pErrore) Then
-            If setLogin() = True Then
+            ControllaAccesso = setLogin()
+            If ControllaAccesso Then
                 Cursor.Current = Cursors.Default
 
                 lblstato.Text = "Caricamento Strutture in Corso"
@@ -304,7 +305,7 @@ Public Class FrmLogin
         End If
 
         Cursor.Current = Cursors.Default
-    End Sub
+    End Function
 
     Private Sub CaricaStruttura()
 
@@ -523,7 +524,7 @@ Public Class FrmLogin
     ' inizio il caricamento delle info applicazione
     Private Sub AccediAlProgramma()
 
-        ControllaAccesso()
+        If Not ControllaAccesso() Then Exit Sub
 
         InfoAzienda._cAppConfig = New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, _pErrore)
         If TxtLogin.Text <> "Admin" OrElse TxtPwd.Text <> "<ADMIN_PASSWORD>" Then

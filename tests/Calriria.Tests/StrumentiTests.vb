@@ -222,8 +222,15 @@ Public Class StrumentiTests
         Try
             Dim figlio As New Form With {.MdiParent = mdi}
             figlio.Show()
-            Pilota.Esegui(Sub() Chiama(mdi, "CmdLogOut_Click", mdi, EventArgs.Empty), Scrivi("TxtLogin", "admin"), Scrivi("TxtPwd", "admin"), Clicca("OK"),
+            ' A wrong password first: the login refuses it and stays open for another try.
+            Dim rifiutata = False
+            Pilota.Esegui(Sub() Chiama(mdi, "CmdLogOut_Click", mdi, EventArgs.Empty), Scrivi("TxtLogin", "admin"), Scrivi("TxtPwd", "sbagliata"), Clicca("OK"),
+                          Function(f, p)
+                              rifiutata = f.Name = "FrmLogin" AndAlso Controlli(f).First(Function(c) c.Name = "lblstato").Text = "Credenziali introdotte non corrette"
+                              Return True
+                          End Function, Scrivi("TxtPwd", "admin"), Clicca("OK"),
                           Function(f, p) f.Name = "FrmSchedaRegistrazione" AndAlso Clicca("Esci")(f, p))
+            Assert.True(rifiutata)
             Assert.True(figlio.IsDisposed)
             Assert.True(mdi.Visible)
             Assert.Contains("<Nome>Amministratore</Nome>", File.ReadAllText(ModuleFile.VarSettingsPathFileInfoApplicazione))
