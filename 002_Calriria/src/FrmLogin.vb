@@ -289,6 +289,7 @@ Public Class FrmLogin
         lblstato.Text = "Connessione con il server in Atto"
         lblstato.Refresh()
 
+        ControllaAccesso = True
         If dbutility.CalriRia.Database.Query.Connessione.Test(VarConnectionString, _pErrore) Then
             ControllaAccesso = setLogin()
             If ControllaAccesso Then
