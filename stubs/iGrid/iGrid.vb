@@ -738,7 +738,9 @@ Namespace TenTec.Windows.iGridLib
 
     ' The DataGridView inside iGrid: Enter reaches the program's KeyPress handlers instead of moving down a row.
     ' Enter, Tab or a click on another cell first ends the edit and raises AfterCommitEdit, the edited cell
-    ' still current, and only then moves the current cell (if the handler left one).
+    ' still current, and only then moves the current cell (if the handler left one). A click gives it the keyboard
+    ' focus even when it is already its form's active control (Mono's click then leaves the focus where a closed
+    ' dialog put it, so typing or F2 after a click edited nothing).
     Friend Class iGInnerGrid
         Inherits DataGridView
 
@@ -781,6 +783,7 @@ Namespace TenTec.Windows.iGridLib
                (hit.RowIndex <> CurrentCell.RowIndex OrElse hit.ColumnIndex <> CurrentCell.ColumnIndex) Then
                 CommitFirst()
             End If
+            If Not Focused Then Focus()
             MyBase.OnMouseDown(e)
         End Sub
     End Class

@@ -62,7 +62,20 @@ Public Class GrigliaTests
                 Dim r As Rectangle = incassi.GetCellDisplayRectangle(incassi.Columns("Incasso").Index, 0, False)
                 Assert.Contains(Enumerable.Range(r.Left, r.Width), Function(x) Enumerable.Range(r.Top, r.Height).Any(Function(y) bmp.GetPixel(x, y).G < 60))
             End Using
-            Digita(Griglia(frm, "IGridPrenotazione"), 0, "Quantita", "3", Keys.Enter)
+            ' The user clicks the booking's title, looks for a book with Ins. x Libro and leaves the search, then clicks the
+            ' Q.ta once and types 3 and Enter: key down (and the character it makes) to the control with the focus, first
+            ' offered to the controls around it, as the message loop does.
+            Dim g As DataGridView = Griglia(frm, "IGridPrenotazione")
+            Clicca(g, "Titolo", 0)
+            Pilota.Esegui(Sub() Chiama(frm, "TInserisci_Click", Nothing, EventArgs.Empty), Chiudi())
+            Clicca(g, "Quantita", 0)
+            For Each tasto In {New Object() {&H100, Keys.D3}, New Object() {&H102, AscW("3"c)}, New Object() {&H100, Keys.Enter}}
+                Dim c As Control = Controlli(frm).FirstOrDefault(Function(x) x.Focused)
+                If c Is Nothing Then Continue For
+                Dim m As Message = Message.Create(c.Handle, tasto(0), New IntPtr(CInt(tasto(1))), IntPtr.Zero)
+                If Not c.PreProcessMessage(m) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {m})
+            Next
+            Application.DoEvents()
             Assert.Equal(37.5, CDbl(Controllo(frm, "dTotPren").Value))
         End Using
     End Sub
