@@ -615,7 +615,7 @@ Namespace DevComponents.DotNetBar.SuperGrid
         End Sub
         ''' <summary>Puts a filter text box under each shown column, showing its FilterValue; typing sets it.</summary>
         Friend Sub LayoutFilterRow()
-            For Each c In _filterBoxes.Keys.Where(Function(k) k.DataGridView IsNot _grid).ToList()
+            For Each c In _filterBoxes.Keys.Where(Function(k) Not _grid.Columns.Contains(k)).ToList()
                 _filterBoxes(c).Dispose() : _filterBoxes.Remove(c)
             Next
             For Each c As DataGridViewColumn In _grid.Columns
