@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Net
 Imports System.Data.SqlClient
-Imports System.Windows.Forms
 Imports SqlBackup
 Imports SqlBackup.Utilities.FTP
 

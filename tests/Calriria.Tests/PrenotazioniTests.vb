@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports Calriria
 
 ''' <summary>Job J15, bookings: a new customer's first booking (Archivio Clienti, Prenotazioni), saved with a deposit.</summary>
@@ -33,15 +32,7 @@ Public Class PrenotazioniTests
             frm.Show()
             Application.DoEvents()
             ' Ins. x Libro: ALGEBRA UNO found by its ISBN, ticked, Conferma e Salva.
-            Pilota.Esegui(Sub() Chiama(frm, "TInserisci_Click", Nothing, EventArgs.Empty),
-                          Function(f, p)
-                              If f Is frm Then Return False
-                              Controlli(f).First(Function(c) c.Name = "TxtISBN").Text = "9788800818101"
-                              For Each m In {"CmdCerca_Click", "TSelezionaTutto_Click", "Tsalva_Click"}
-                                  Chiama(f, m, Nothing, EventArgs.Empty)
-                              Next
-                              Return True
-                          End Function)
+            Pilota.Esegui(Sub() Chiama(frm, "TInserisci_Click", Nothing, EventArgs.Empty), ScegliLibro(frm, "9788800818101"))
             ' Ins. da Adozioni: the school's two books come ticked, Conferma e Salva.
             Pilota.Esegui(Sub() Chiama(frm, "TInserisciDaPreno_Click", Nothing, EventArgs.Empty),
                           Function(f, p)

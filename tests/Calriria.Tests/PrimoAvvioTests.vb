@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports Calriria
 Imports dbutility.CalriRia.Database
 

@@ -1,6 +1,4 @@
-Imports System.Diagnostics
 Imports System.IO
-Imports System.Windows.Forms
 Imports Calriria
 
 ''' <summary>

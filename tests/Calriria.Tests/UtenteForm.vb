@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Windows.Forms
 
 ''' <summary>The user at the forms: a pilot for modal forms, its steps, and reflection on a form's own members.</summary>
 Friend Module UtenteForm
@@ -86,6 +85,18 @@ Friend Module UtenteForm
     ''' <summary>Calls a private method of the form, as its handlers are called.</summary>
     Public Function Chiama(o As Object, metodo As String, ParamArray args As Object()) As Object
         Return o.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, args)
+    End Function
+
+    ''' <summary>The book search (FrmRicercaLibro) the form opens: the book found by its ISBN, ticked, Conferma e Salva.</summary>
+    Public Function ScegliLibro(frm As Form, isbn As String) As Func(Of Form, Pilota, Boolean)
+        Return Function(f, p)
+                   If f Is frm Then Return False
+                   Controlli(f).First(Function(c) c.Name = "TxtISBN").Text = isbn
+                   For Each m In {"CmdCerca_Click", "TSelezionaTutto_Click", "Tsalva_Click"}
+                       Chiama(f, m, Nothing, EventArgs.Empty)
+                   Next
+                   Return True
+               End Function
     End Function
 
 End Module
