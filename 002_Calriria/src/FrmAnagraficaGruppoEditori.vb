@@ -727,6 +727,18 @@ Public Class FrmAnagraficaGruppoEditori
         Dim msg As String = String.Empty
 
         Try
+            ' The group is the one selected in the grid, read as SelezionaRiga reads it; with none selected nothing happens.
+            If IGridGruppoEditori.SelectedRows.Count = 0 Then Exit Sub
+            Dim _ANREDI0F As New ANREDI0F
+            _ANREDI0F.CODRED = Convert.ToInt32(IGridGruppoEditori.SelectedRows(0).Cells("CODRED").Value.ToString())
+            msg = "Sicuro di voler cancellare il gruppo editori " & IGridGruppoEditori.SelectedRows(0).Cells("RAGGEDIT").Value.ToString() & " ?"
+            If MessageBox.Show(msg, "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then Exit Sub
+            _ANREDI0F._Cancella(_ANREDI0F, False, _pErrore)
+            ' CaricaDataSet leaves the grid as it is when no group is left, so it is emptied first.
+            IGridGruppoEditori.Rows.Clear()
+            CaricaDataSet()
+            Nrecord = IGridGruppoEditori.Rows.Count
+            ModalitaNormale()
         Catch ex As Exception
         End Try
 

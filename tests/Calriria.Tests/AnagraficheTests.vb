@@ -31,6 +31,10 @@ Public Class AnagraficheTests
             Assert.Equal(9501, Conta("SELECT DISTRIB FROM ANEDI0F WHERE CODED = @p0", iCoded))
             DoppioClicSullaRiga(frm, "DGVEditori", "CODED", iCoded, "SCONTO 15")
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = @p0 AND MEMO = 'SCONTO 15'", iCoded))
+            ' Cancella on the selected publisher, its question answered: gone from the table and the grid
+            Pilota.Esegui(Sub() Chiama(frm, "TDel_Click", Nothing, EventArgs.Empty), Messaggio(1))
+            Assert.Equal(0, Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = @p0", iCoded))
+            Assert.DoesNotContain(Controlli(CType(Campo(frm, "DGVEditori"), Control)).OfType(Of DataGridView)().First().Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells("CODED").Value) = iCoded)
         End Using
     End Sub
 
@@ -49,8 +53,12 @@ Public Class AnagraficheTests
                               Campo(f, "fGrid").CurRow = Riga(Campo(f, "fGrid"), "CodEd", 9551)
                               Return True
                           End Function, Clicca("SELEZIONA"))
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F e JOIN ANREDI0F g ON e.RAGGEDI = g.CODRED WHERE e.CODED = 9551 AND g.RAGGEDIT = 'GRUPPO OMEGA J5'"))
+            ' Cancella on the selected group, its question answered: gone from the table and the grid
+            Pilota.Esegui(Sub() Chiama(frm, "TDel_Click", Nothing, EventArgs.Empty), Messaggio(1))
+            Assert.Equal(0, Conta("SELECT COUNT(*) FROM ANREDI0F WHERE RAGGEDIT = 'GRUPPO OMEGA J5'"))
+            Assert.Throws(Of InvalidOperationException)(Function() Riga(Campo(frm, "IGridGruppoEditori"), "RAGGEDIT", "GRUPPO OMEGA J5"))
         End Using
-        Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F e JOIN ANREDI0F g ON e.RAGGEDI = g.CODRED WHERE e.CODED = 9551 AND g.RAGGEDIT = 'GRUPPO OMEGA J5'"))
     End Sub
 
     <Fact>
