@@ -549,11 +549,9 @@ Partial Public Class FrmAnagraficaCli2
         Select Case StatoForm
             Case "INSERIMENTO"
 
-                ' The new customer is taken to be the last grid row, and SelezionaRiga() then
-                ' reads its code from that selection.
-                DgvClienti.Rows(DgvClienti.Rows.Count - 1).Selected = True
-
-                SelezionaRiga()
+                ' The list is ordered by name, so the new customer is shown by its code (TSave_Click
+                ' selects its row once the grid is reloaded).
+                SelezionaRiga(objCli.CODCLI)
                 Return True
             Case "MODIFICA"
                 ' The same row position is reselected. The code is passed explicitly so the detail

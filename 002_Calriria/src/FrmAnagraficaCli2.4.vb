@@ -496,6 +496,10 @@ Partial Public Class FrmAnagraficaCli2
         CaricaSubTotali()
 
         ConnettiDataGrid()
+        ' The reload clears the selection: the saved customer's row is selected again by its code.
+        For Each r As iGRow In DgvClienti.Rows
+            If r.Cells("CODCLI").Value.ToString = UAnagraficaCli.GetCodice Then r.Selected = True
+        Next
         ' The count is taken after the grid is reconnected, so it reflects the reloaded data.
         LabelXGrid.Text = "Anagrafica Enti Presenti : " & DgvClienti.Rows.Count
 
