@@ -450,7 +450,15 @@ Public Class FrmAnagraficaEnte
     Private Sub TDel_Click(sender As Object, e As EventArgs) Handles TDel.Click
         Dim MesgAnomalo As String = String.Empty
         Try
-
+            If Me.DGVEnti.SelectedRows.Count = 0 Then Exit Sub
+            Dim dbModel As New dbutility.CalriRia.Database.Mapping.ANAENT0F
+            dbModel.CODENT = CInt(Me.DGVEnti.SelectedRows(0).Cells("CODENT").Value)
+            ' Answering No leaves the record untouched.
+            If MessageBox.Show("Sicuro di voler cancellare l'ente " & Me.DGVEnti.SelectedRows(0).Cells("ENTE").Value & " ?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+            dbModel._Cancella(dbModel, False, MesgAnomalo)
+            Me.ConnettiDataGrid(Me.ObjEnti, False)
+            Me.Nrecord = Me.DGVEnti.RowCount
+            Me.ModalitaNormale()
         Catch ex As Exception
 
         End Try

@@ -419,7 +419,16 @@ Public Class FrmAnagraficaGruppiMaterie
     Private Sub TDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TDel.Click
         Dim NomeAnagrafica As String = String.Empty
         Try
-
+            If DGVGruppoMaterie.SelectedRows.Count = 0 Then Exit Sub
+            Dim oEnti As New dbutility.CalriRia.Database.Mapping.ANGRU0F
+            oEnti.COD = CInt(DGVGruppoMaterie.SelectedRows(0).Cells("COD").Value)
+            NomeAnagrafica = DGVGruppoMaterie.SelectedRows(0).Cells("DESCRI").Value.ToString
+            ' Answering No leaves the record untouched.
+            If MessageBox.Show("Sicuro di voler cancellare il gruppo materie " & NomeAnagrafica & " ?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+            oEnti._Cancella(oEnti, False, _pErrore, False)
+            ConnettiDataGrid(ObjEnti, False)
+            Nrecord = DGVGruppoMaterie.RowCount
+            ModalitaNormale()
         Catch ex As Exception
 
         End Try

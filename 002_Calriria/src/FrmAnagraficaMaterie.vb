@@ -432,6 +432,15 @@ Public Class FrmAnagraficaMaterie
     Private Sub TDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TDel.Click
         Dim Errore As String = String.Empty
         Try
+            If DGVMaterie.SelectedRows.Count = 0 Then Exit Sub
+            Dim obj As New dbutility.CalriRia.Database.Mapping.ANMAT0F
+            obj.COD = CInt(DGVMaterie.SelectedRows(0).Cells("COD").Value)
+            ' Answering No leaves the record untouched.
+            If MessageBox.Show("Sicuro di voler cancellare la materia " & DGVMaterie.SelectedRows(0).Cells("DESCRI").Value & " ?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then Exit Sub
+            obj._Cancella(obj, False, Errore)
+            ConnettiDataGrid(ObjMaterie, False)
+            Nrecord = DGVMaterie.RowCount
+            ModalitaNormale()
         Catch Exc As Exception
         End Try
     End Sub
