@@ -51,6 +51,7 @@ Public Class FrmSplashvb
 
         AccediAlProgramma()
         ControllaPassagioNuovoAnno()
+        If Me.IsDisposed Then End
 
         Me.LblMessagging.Text = "Caricamento Tabelle Dizionario.... "
         Utility.AutoCompletamento.TabellaComuni.Popola()
