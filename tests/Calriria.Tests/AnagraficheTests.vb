@@ -80,11 +80,8 @@ Public Class AnagraficheTests
             Imposta(Campo(frm, "UGruppoMaterie"), "TxtDenominazione", "Text", "GEOGRAFIA ASTRALE J7")
             Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANGRU0F WHERE DESCRI = 'GEOGRAFIA ASTRALE J7' AND DATA IS NOT NULL"))
-            ' Picked in the grid, Cancella (the pilot closes its question, not a No): gone from the grid and the table.
-            Dim righe = Function() CType(Campo(frm, "DGVGruppoMaterie"), DataGridView).Rows.Cast(Of DataGridViewRow)().Where(Function(r) CStr(r.Cells("DESCRI").Value) = "GEOGRAFIA ASTRALE J7")
-            righe().First().Selected = True
-            Pilota.Esegui(Sub() Chiama(frm, "TDel_Click", Nothing, EventArgs.Empty), Messaggio(1))
-            Assert.Empty(righe())
+            ' Picked in the grid, Cancella: gone from the grid and the table.
+            Assert.Empty(CancellaRiga(frm, "DGVGruppoMaterie", "DESCRI", "GEOGRAFIA ASTRALE J7"))
         End Using
         Assert.Equal(0, Conta("SELECT COUNT(*) FROM ANGRU0F WHERE DESCRI = 'GEOGRAFIA ASTRALE J7'"))
     End Sub
@@ -101,11 +98,8 @@ Public Class AnagraficheTests
             CType(oGruppi.SubItems("BGruppoMat_9701"), DevComponents.DotNetBar.ButtonItem).PerformClick()
             Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
             Assert.Equal(9701, Conta("SELECT CODMATERIA FROM ANMAT0F WHERE DESCRI = 'ASTRONOMIA J7'"))
-            ' Picked in the grid, Cancella (the pilot closes its question, not a No): gone from the grid and the table.
-            Dim righe = Function() CType(Campo(frm, "DGVMaterie"), DataGridView).Rows.Cast(Of DataGridViewRow)().Where(Function(r) CStr(r.Cells("DESCRI").Value) = "ASTRONOMIA J7")
-            righe().First().Selected = True
-            Pilota.Esegui(Sub() Chiama(frm, "TDel_Click", Nothing, EventArgs.Empty), Messaggio(1))
-            Assert.Empty(righe())
+            ' Picked in the grid, Cancella: gone from the grid and the table.
+            Assert.Empty(CancellaRiga(frm, "DGVMaterie", "DESCRI", "ASTRONOMIA J7"))
             Assert.Equal(0, Conta("SELECT COUNT(*) FROM ANMAT0F WHERE DESCRI = 'ASTRONOMIA J7'"))
             Chiama(frm, "TEsci_Click", Nothing, EventArgs.Empty)
             Assert.True(GestoreForm.Controlli.Finestra.VerificaFormAperto(frm.Name, False, False))

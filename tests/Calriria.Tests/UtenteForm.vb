@@ -87,6 +87,16 @@ Friend Module UtenteForm
         Return o.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, args)
     End Function
 
+    ''' <summary>The form's Cancella on the grid row whose column holds the value (the pilot closes its question, not a
+    ''' No); returns the grid's rows that still hold it.</summary>
+    Public Function CancellaRiga(frm As Form, sGriglia As String, sColonna As String, oValore As Object) As List(Of DataGridViewRow)
+        Dim oGriglia = Controlli(frm).OfType(Of DataGridView)().First(Function(g) g.Name = sGriglia)
+        Dim righe = Function() oGriglia.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CStr(r.Cells(sColonna).Value) = CStr(oValore)).ToList()
+        righe().First().Selected = True
+        Pilota.Esegui(Sub() Chiama(frm, "TDel_Click", frm, EventArgs.Empty))
+        Return righe()
+    End Function
+
     ''' <summary>The book search (FrmRicercaLibro) the form opens: the book found by its ISBN, ticked, Conferma e Salva.</summary>
     Public Function ScegliLibro(frm As Form, isbn As String) As Func(Of Form, Pilota, Boolean)
         Return Function(f, p)
