@@ -426,7 +426,11 @@ Public Class FrmAnagraficaScuole
 
         Select Case Me.StatoForm
             Case "INSERIMENTO"
-                SelezionaRiga("")
+                ' The list is ordered by code, so the new school is shown by its code and its row selected.
+                For Each r As GridRow In Me.DGVScuola.PrimaryGrid.Rows
+                    If r("CodMeccanografico").Value.ToString.Trim = Ianagrafica.CodMeccanografico.Trim Then Me.DGVScuola.PrimaryGrid.Select(r)
+                Next
+                SelezionaRiga(Ianagrafica.CodMeccanografico)
                 Return True
             Case "MODIFICA"
                 SelezionaRiga(sCodice)

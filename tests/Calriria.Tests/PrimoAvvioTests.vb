@@ -21,20 +21,28 @@ Public Class PrimoAvvioTests
         Utility.AutoCompletamento.TabellaComuni.Popola()
         Using f As New FrmAnagraficaScuole()
             Dim indirizzo = Controlli(f).First(Function(c) c.Name = "UIndirizzo")
+            Dim inserisci = Sub(mecc As String, nome As String)
+                                Chiama(f, "TAdd_Click", f, EventArgs.Empty)
+                                Imposta(f, "txtCodice", "Text", mecc)
+                                Imposta(f, "TxtDenominazione", "Text", nome)
+                                Controlli(indirizzo).First(Function(c) c.Name = "TxtComune").Text = "Cortona"
+                                Chiama(indirizzo, "TxtComune_LostFocus", indirizzo, EventArgs.Empty)
+                                CType(Controlli(f).First(Function(c) c.Name = "comboCampo1"), ComboBox).SelectedValue = "MM"
+                                Chiama(f, "TSave_Click", f, EventArgs.Empty)
+                            End Sub
             Pilota.Esegui(Sub()
                               f.Show()
-                              Chiama(f, "TAdd_Click", f, EventArgs.Empty)
-                              Imposta(f, "txtCodice", "Text", "ARMM16001X")
-                              Imposta(f, "TxtDenominazione", "Text", "SCUOLA MEDIA BERRETTINI")
-                              Controlli(indirizzo).First(Function(c) c.Name = "TxtComune").Text = "Cortona"
-                              Chiama(indirizzo, "TxtComune_LostFocus", indirizzo, EventArgs.Empty)
-                              CType(Controlli(f).First(Function(c) c.Name = "comboCampo1"), ComboBox).SelectedValue = "MM"
-                              Chiama(f, "TSave_Click", f, EventArgs.Empty)
+                              inserisci("ARMM16001X", "SCUOLA MEDIA BERRETTINI")
                           End Sub)
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANSCU0F WHERE CodMeccanografico = @p0 AND IdComune = 51017 AND IdProvincia = 51 AND TipoIstituto = 'MM'", "ARMM16001X"))
             Dim griglia As Object = Controlli(f).First(Function(c) c.Name = "DGVScuola")
             Dim elenco = CType(griglia.PrimaryGrid.DataSource, DataTable)
             Assert.Single(elenco.Select("CodMeccanografico = 'ARMM16001X'"))
+            ' A second school, listed after the first: right after its Salva the detail shows its code and its row is selected.
+            Pilota.Esegui(Sub() inserisci("ARMM31002Z", "ALFA SCU31 MEDIA"))
+            Dim codice = Controlli(f).First(Function(c) c.Name = "txtCodice").Text
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANSCU0F WHERE CodMeccanografico = @p0 AND Scuola = 'ALFA SCU31 MEDIA'", codice))
+            Assert.Equal(codice, griglia.PrimaryGrid.SelectedRows(0)("CodMeccanografico").Value.ToString.Trim)
         End Using
         ' Edited from the list in a new window, where no town has been looked up.
         Using f As New FrmAnagraficaScuole()
