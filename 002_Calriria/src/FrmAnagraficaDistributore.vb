@@ -485,7 +485,11 @@ Public Class FrmAnagraficaDistributore
         UTipoSoggetto.MettiInLettura(True, Me.StatoForm, "")
         Select Case StatoForm
             Case "INSERIMENTO"
-                SelezionaRiga()
+                ' The reload leaves no row selected: the new record's row is selected by the code just written.
+                For Each r As SuperGrid.GridRow In DGVGrossisti.PrimaryGrid.Rows
+                    If r.Cells("CODICE").Value = Ianagrafica.CODICE Then DGVGrossisti.PrimaryGrid.SetActiveRow(r)
+                Next
+                SelezionaRiga(Ianagrafica.CODICE)
                 Return True
             Case "MODIFICA"
                 SelezionaRiga(_CodiceSelezionatoSave)

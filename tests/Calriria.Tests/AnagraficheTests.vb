@@ -69,6 +69,15 @@ Public Class AnagraficheTests
             Application.DoEvents()
             DoppioClicSullaRiga(frm, "DGVGrossisti", "CODICE", 9601, "CONSEGNA MARTEDI")
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANADIS0F WHERE CODICE = 9601 AND MEMO = 'CONSEGNA MARTEDI'"))
+            ' Inserisci, Salva of ZETA, then of ALFA: right after its save ALFA is shown and its row selected.
+            For Each sNome In {"ZETA DIS31 NORD", "ALFA DIS31 SUD"}
+                Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty)
+                Imposta(frm, "TxtDenominazione", "Text", sNome)
+                Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
+            Next
+            Dim iAlfa = Conta("SELECT CODICE FROM ANADIS0F WHERE DESCRI = 'ALFA DIS31 SUD'")
+            Assert.Equal(iAlfa & " ALFA DIS31 SUD", frm._CodiceInserito & " " & Campo(frm, "TxtDenominazione").Text)
+            Assert.Equal(iAlfa, CInt(Controlli(CType(Campo(frm, "DGVGrossisti"), Control)).OfType(Of DataGridView)().First().SelectedRows(0).Cells("CODICE").Value))
         End Using
     End Sub
 
