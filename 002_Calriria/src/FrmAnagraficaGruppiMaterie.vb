@@ -296,15 +296,19 @@ Public Class FrmAnagraficaGruppiMaterie
         UGruppoMaterie.MettiInLettura(True, StatoForm, "")
         Select Case StatoForm
             Case "INSERIMENTO"
-                ' After an insert the grid is reloaded and the last row is treated as the new
-                ' record. This relies on the reload order putting it last.
-                DGVGruppoMaterie.Rows(DGVGruppoMaterie.Rows.Count - 1).Selected = True
+                ' The list is ordered by DESCRI, so the new record's row is found by the code just
+                ' inserted, and the record is shown by that code.
+                Dim RigaNuova As Integer = 0
+                For Each Riga As DataGridViewRow In DGVGruppoMaterie.Rows
+                    If Riga.Cells("COD").Value = Ianagrafica.COD Then RigaNuova = Riga.Index
+                Next
+                DGVGruppoMaterie.Rows(RigaNuova).Selected = True
                 ' Setting CurrentCell on a hidden column throws. Column index 4 must therefore be
                 ' the one left visible by ModificaLayoutDataGrid, which is DESCRI.
-                DGVGruppoMaterie.CurrentCell = DGVGruppoMaterie(4, DGVGruppoMaterie.Rows.Count - 1)
+                DGVGruppoMaterie.CurrentCell = DGVGruppoMaterie(4, RigaNuova)
 
 
-                SelezionaRiga()
+                SelezionaRiga(Ianagrafica.COD)
                 Return True
             Case "MODIFICA"
 

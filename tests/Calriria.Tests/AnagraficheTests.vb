@@ -80,8 +80,16 @@ Public Class AnagraficheTests
             Imposta(Campo(frm, "UGruppoMaterie"), "TxtDenominazione", "Text", "GEOGRAFIA ASTRALE J7")
             Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANGRU0F WHERE DESCRI = 'GEOGRAFIA ASTRALE J7' AND DATA IS NOT NULL"))
+            ' A second one, sorting before the first: right after Salva the detail and the selected row are the new one.
+            Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty)
+            Imposta(Campo(frm, "UGruppoMaterie"), "TxtDenominazione", "Text", "ALFA GRM31 J7")
+            Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
+            Dim iCod = Conta("SELECT COD FROM ANGRU0F WHERE DESCRI = 'ALFA GRM31 J7'")
+            Assert.Equal(CStr(iCod), Campo(Campo(frm, "UGruppoMaterie"), "TxtCodice").Text)
+            Assert.Equal(iCod, CInt(Campo(frm, "DGVGruppoMaterie").SelectedRows(0).Cells("COD").Value))
             ' Picked in the grid, Cancella: gone from the grid and the table.
             Assert.Empty(CancellaRiga(frm, "DGVGruppoMaterie", "DESCRI", "GEOGRAFIA ASTRALE J7"))
+            Esegui("DELETE FROM ANGRU0F WHERE COD = @p0", iCod)
         End Using
         Assert.Equal(0, Conta("SELECT COUNT(*) FROM ANGRU0F WHERE DESCRI = 'GEOGRAFIA ASTRALE J7'"))
     End Sub
