@@ -608,9 +608,11 @@ Public Class FRmAnagraficaEditori
     UScontiFor.MettiInLettura(True, StatoForm)
     Select Case StatoForm
       Case "INSERIMENTO"
-        ' The last grid row is taken to be the record just inserted.
-        DGVEditori.PrimaryGrid.Select(DGVEditori.PrimaryGrid.Rows(DGVEditori.PrimaryGrid.Rows.Count - 1).GridPanel)
-        SelezionaRiga()
+        ' The list is ordered by name, so the new publisher's row is found, and shown, by the code just written.
+        For Each r As GridRow In DGVEditori.PrimaryGrid.Rows
+          If r.Cells("CODED").Value = _Anagrafica.CODED Then DGVEditori.PrimaryGrid.Select(r)
+        Next
+        SelezionaRiga(_Anagrafica.CODED)
         Return True
       Case "MODIFICA"
         ' Result is never changed from 0, so the first grid row is selected. The fields, however,
