@@ -612,11 +612,7 @@ Public Class FrmLogin
                                  & vbCrLf & " Procedere ?", "Attenzione!!!", Windows.Forms.MessageBoxButtons.YesNo _
                                  , Windows.Forms.MessageBoxIcon.Question, Windows.Forms.MessageBoxDefaultButton.Button2)
 
-        If retval = Windows.Forms.DialogResult.Yes Then
-            FrmSplashvb.Dispose()
-            FrmSplashvb.Close()
-            Me.Close()
-        End If
+        If retval = Windows.Forms.DialogResult.Yes Then Application.Exit()
 
 
     End Sub
