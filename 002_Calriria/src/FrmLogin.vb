@@ -612,7 +612,12 @@ Public Class FrmLogin
                                  & vbCrLf & " Procedere ?", "Attenzione!!!", Windows.Forms.MessageBoxButtons.YesNo _
                                  , Windows.Forms.MessageBoxIcon.Question, Windows.Forms.MessageBoxDefaultButton.Button2)
 
-        If retval = Windows.Forms.DialogResult.Yes Then Application.Exit()
+        If retval = Windows.Forms.DialogResult.Yes Then
+            FrmSplashvb.Dispose()
+            FrmSplashvb.Close()
+            Me.Close()
+            Application.Exit()
+        End If
 
 
     End Sub
