@@ -30,7 +30,7 @@ Public Class AnagraficheTests
             Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
             Dim iAlfa = Conta("SELECT CODED FROM ANEDI0F WHERE EDITORE = 'ALFA EDI31 J5'")
             Assert.Equal(iAlfa, CInt(GetType(FRmAnagraficaEditori).GetField("_CodiceEditoreSelezionato", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm)))
-            Assert.Equal(iAlfa, CInt(Controlli(CType(Campo(frm, "DGVEditori"), Control)).OfType(Of DataGridView)().First().SelectedRows(0).Cells("CODED").Value))
+            Assert.Equal(iAlfa, CInt(Griglia(frm, "DGVEditori").SelectedRows(0).Cells("CODED").Value))
             Esegui("DELETE FROM ANEDI0F WHERE CODED IN (3121, @p0)", iAlfa)
             ' the publisher read again shows its distributor; Modifica, Salva keeps it
             Chiama(frm, "SelezionaRiga", iCoded, False)
@@ -43,7 +43,7 @@ Public Class AnagraficheTests
             ' Cancella on the selected publisher, its question answered: gone from the table and the grid
             Pilota.Esegui(Sub() Chiama(frm, "TDel_Click", Nothing, EventArgs.Empty), Messaggio(1))
             Assert.Equal(0, Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = @p0", iCoded))
-            Assert.DoesNotContain(Controlli(CType(Campo(frm, "DGVEditori"), Control)).OfType(Of DataGridView)().First().Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells("CODED").Value) = iCoded)
+            Assert.DoesNotContain(Griglia(frm, "DGVEditori").Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells("CODED").Value) = iCoded)
         End Using
     End Sub
 
@@ -86,7 +86,7 @@ Public Class AnagraficheTests
             Next
             Dim iAlfa = Conta("SELECT CODICE FROM ANADIS0F WHERE DESCRI = 'ALFA DIS31 SUD'")
             Assert.Equal(iAlfa & " ALFA DIS31 SUD", frm._CodiceInserito & " " & Campo(frm, "TxtDenominazione").Text)
-            Assert.Equal(iAlfa, CInt(Controlli(CType(Campo(frm, "DGVGrossisti"), Control)).OfType(Of DataGridView)().First().SelectedRows(0).Cells("CODICE").Value))
+            Assert.Equal(iAlfa, CInt(Griglia(frm, "DGVGrossisti").SelectedRows(0).Cells("CODICE").Value))
         End Using
     End Sub
 
@@ -173,7 +173,7 @@ Public Class AnagraficheTests
 
     ''' <summary>Selects the grid's row of the code and double-clicks it; the note form opened gets the text and Salva.</summary>
     Private Sub DoppioClicSullaRiga(frm As Form, sGriglia As String, sColonna As String, iCodice As Integer, sNota As String)
-        Dim oGriglia = Controlli(CType(Campo(frm, sGriglia), Control)).OfType(Of DataGridView)().First()
+        Dim oGriglia = Griglia(frm, sGriglia)
         oGriglia.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(sColonna).Value) = iCodice).Selected = True
         Pilota.Esegui(Sub() Chiama(oGriglia, "OnDoubleClick", EventArgs.Empty), Scrivi("TxtMemo", sNota), Clicca("Salva"))
     End Sub
@@ -185,6 +185,11 @@ Public Class AnagraficheTests
 
     Private Shared Function Riga(oGriglia As TenTec.Windows.iGridLib.iGrid, sColonna As String, oValore As Object) As TenTec.Windows.iGridLib.iGRow
         Return oGriglia.Rows.Cast(Of TenTec.Windows.iGridLib.iGRow)().First(Function(r) Object.Equals(r.Cells(sColonna).Value.ToString(), oValore.ToString()))
+    End Function
+
+    ''' <summary>The DataGridView under the form's grid of that name (the SuperGrid stand-in wraps one).</summary>
+    Private Shared Function Griglia(frm As Form, sNome As String) As DataGridView
+        Return Controlli(CType(Campo(frm, sNome), Control)).OfType(Of DataGridView)().First()
     End Function
 
     Private Shared Function Campo(o As Object, sNome As String) As Object
