@@ -229,6 +229,7 @@ Namespace Mapping
                 dtSchema.Columns.Add("DISPRO", Type.GetType("System.String"))
                 dtSchema.Columns.Add("CodCli", Type.GetType("System.String"))
                 dtSchema.Columns.Add("CdPar", Type.GetType("System.Double"))
+                dtSchema.Columns.Add("FLAGSTA", Type.GetType("System.String"))
             Catch ex As Exception
                 Err = ex.Message
                 OK = False
