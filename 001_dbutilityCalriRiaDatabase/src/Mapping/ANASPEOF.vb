@@ -35,6 +35,7 @@ Public Class ANASPEOF
         Dim Err As String = ""
         Dim oANASPEOF As New dbutility.CalriRia.Database.Query.Anaspe0F
         Dim oTable As DataTable = oANASPEOF.GetRecord(Cod, Err)
+        If Not String.IsNullOrEmpty(Err) Then Throw New Exception(Err)
         If oTable Is Nothing = True OrElse oTable.Rows.Count = 0 Then Exit Sub
         '
         Me.Cod = oTable.Rows(0)("Cod")
