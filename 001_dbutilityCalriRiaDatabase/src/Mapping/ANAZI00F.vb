@@ -243,8 +243,10 @@ ProgOrdPBM = -1
         Dim strErr As String = ""
         Dim qAddetto As Query.ANAZI00F = New Query.ANAZI00F
         Dim dt As DataTable = qAddetto.GetRecord(NUM_DOC, strErr)
-        ' When the query gives Nothing or no rows, the text in strErr is discarded and the fields
-        ' keep their initializer values. A miss therefore shows as NUM_DOC still being -1.
+        ' Error text in strErr is raised as an exception. When the query gives Nothing or no rows
+        ' without error text, the fields keep their initializer values. A miss therefore shows as
+        ' NUM_DOC still being -1.
+        If Not String.IsNullOrEmpty(strErr) Then Throw New InvalidOperationException(strErr)
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then Exit Sub
 
 ' Every column read below must exist and hold a non-null value. A missing column throws
