@@ -128,14 +128,15 @@ Namespace Mapping
         End Sub
 
         ''' <summary>
-        ''' Loads the record with code iCODED. Any error text from the query stays in the local Err
-        ''' and is dropped. With no row, all fields keep their defaults and CODED stays -1.
+        ''' Loads the record with code iCODED. Any error text from the query is raised as an
+        ''' exception. With no row, all fields keep their defaults and CODED stays -1.
         ''' </summary>
         Public Sub New(ByVal iCODED As Integer)
             '-----------------------------------------------------------------
             Dim Err As String = ""
             Dim Q As New dbutility.CalriRia.Database.Query.ANEDI0F
             Dim Dati As DataTable = Q.GetRecord(iCODED, Err)
+            If Not String.IsNullOrEmpty(Err) Then Throw New Exception(Err)
             If Dati Is Nothing OrElse Dati.Rows.Count = 0 Then Exit Sub
 
             UTENTE = Dati.Rows(0).Item("UTENTE").ToString
