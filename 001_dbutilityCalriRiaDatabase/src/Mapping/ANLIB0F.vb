@@ -107,9 +107,9 @@ Public Class ANLIB0F
     If dt.Rows.Count > 0 Then
 			UTENTE = dt.Rows(0).Item("UTENTE").ToString
 			ANN = dt.Rows(0).Item("ANN").ToString
-			' This conversion is not wrapped like the other numeric columns, so an empty or
-			' non-numeric CDPAR raises an exception out of the constructor.
-			CDPAR = CType(dt.Rows(0).Item("CDPAR").ToString, Int32)
+			' A null CDPAR keeps its -1 default; a non-numeric CDPAR raises an exception out of
+			' the constructor.
+			If Not IsDBNull(dt.Rows(0).Item("CDPAR")) Then CDPAR = CType(dt.Rows(0).Item("CDPAR").ToString, Int32)
 			' CODAGG, CODMAT, CODED and CL1 to CL5 keep their -1 or False default when the column
 			' cannot be converted, for example on DBNull. PREZZO, EURO, PAGINE, PAGINE1, SCONTO,
 			' ADOZ, SCORTA and RIORDI fall back to 0 instead.
