@@ -153,8 +153,8 @@ Namespace Mapping
             Me.Email = dtRecord.Rows(0)("Email").ToString.Trim
             Me.Internet = dtRecord.Rows(0)("Internet").ToString.Trim
             Me.TipoIstituto = dtRecord.Rows(0)("TipoIstituto").ToString.Trim
-            ' Only a stored value equal to 1 becomes True. Any other value gives False.
-            Me.AdozioniPersonali = IIf(dtRecord.Rows(0)("AdozioniPersonali") = 1, True, False)
+            ' Only a stored value equal to 1 (or a boolean true) becomes True. Any other value gives False.
+            Me.AdozioniPersonali = IIf(Convert.ToInt32(dtRecord.Rows(0)("AdozioniPersonali")) = 1, True, False)
             Me.Dis = dtRecord.Rows(0)("Dis").ToString.Trim
             Me.Zona = dtRecord.Rows(0)("Zona").ToString.Trim
             Me.ZonaAdo = dtRecord.Rows(0)("ZonaAdo").ToString.Trim
@@ -338,30 +338,30 @@ Namespace Mapping
 
             If dtRecord Is Nothing OrElse dtRecord.Rows.Count = 0 Then Return dbList
             ' Row is untyped here, so every assignment below is a late-bound conversion. A DBNull
-            ' in any column throws and aborts the whole list.
+            ' in a non-string column throws and aborts the whole list; string columns read it as "".
             For Each row In dtRecord.Rows
                 Dim ETT As New ANSCU0F
-                ETT.Utente = row("Utente")
+                ETT.Utente = row("Utente").ToString
                 ETT.Data = row("Data")
-                ETT.Ann = row("Ann")
+                ETT.Ann = row("Ann").ToString
                 ETT.CodScu = row("CodScu")
-                ETT.CodMeccanografico = row("CodMeccanografico")
-                ETT.Scuola = row("Scuola")
-                ETT.Indi = row("Indi")
-                ETT.Cap = row("Cap")
+                ETT.CodMeccanografico = row("CodMeccanografico").ToString
+                ETT.Scuola = row("Scuola").ToString
+                ETT.Indi = row("Indi").ToString
+                ETT.Cap = row("Cap").ToString
                 ETT.IdComune = row("IdComune")
                 ETT.IdProvincia = row("IdProvincia")
-                ETT.Tel = row("Tel")
-                ETT.Tel2 = row("Tel2")
-                ETT.Fax = row("Fax")
-                ETT.Email = row("Email")
-                ETT.Internet = row("Internet")
-                ETT.TipoIstituto = row("TipoIstituto")
+                ETT.Tel = row("Tel").ToString
+                ETT.Tel2 = row("Tel2").ToString
+                ETT.Fax = row("Fax").ToString
+                ETT.Email = row("Email").ToString
+                ETT.Internet = row("Internet").ToString
+                ETT.TipoIstituto = row("TipoIstituto").ToString
                 ETT.AdozioniPersonali = row("AdozioniPersonali")
-                ETT.Dis = row("Dis")
-                ETT.Zona = row("Zona")
-                ETT.ZonaAdo = row("ZonaAdo")
-                ETT.AdoPer = row("AdoPer")
+                ETT.Dis = row("Dis").ToString
+                ETT.Zona = row("Zona").ToString
+                ETT.ZonaAdo = row("ZonaAdo").ToString
+                ETT.AdoPer = row("AdoPer").ToString
                 ' CodAgg is required here, while the constructors tolerate its absence.
                 ETT.CodAgg = row("CodAgg")
                 dbList.Add(ETT)
