@@ -40,6 +40,7 @@ Namespace Mapping
             Dim DBTABLE As New Database.Query.COMUNI
             Dim dtRecord As DataTable
             dtRecord = DBTABLE.GetRecord(iIDCOMUNE, Err)
+            If Not String.IsNullOrEmpty(Err) Then Throw New Exception(Err)
             If dtRecord Is Nothing OrElse dtRecord.Rows.Count = 0 Then Return
 
             Me.IDCOMUNE = iIDCOMUNE
@@ -64,6 +65,7 @@ Namespace Mapping
             Dim DBTABLE As New Database.Query.COMUNI
             Dim dtRecord As DataTable
             dtRecord = DBTABLE.GetRecord(iCodComune, Err)
+            If Not String.IsNullOrEmpty(Err) Then Throw New Exception(Err)
             If dtRecord Is Nothing OrElse dtRecord.Rows.Count = 0 Then Return
 
             Me.IDCOMUNE = dtRecord.Rows(0)("IDCOMUNE")
