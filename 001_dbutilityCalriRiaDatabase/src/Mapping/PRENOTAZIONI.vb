@@ -74,10 +74,10 @@ Public Class TBL_ORDINI
     ''' <summary>
     ''' Loads one order by ID. Me is passed to GetRecord as the filter, so ID must be set before
     ''' that call. At that point every other field still holds its declared default. _Errore is
-    ''' ByVal, so any message GetRecord writes never reaches the caller. If no row comes back, the
+    ''' ByRef, so any message GetRecord writes reaches the caller. If no row comes back, the
     ''' object keeps ID, the three MinValue dates and the declared defaults.
     ''' </summary>
-    Sub New(ByVal iid As Integer, ByVal _Errore As String)
+    Sub New(ByVal iid As Integer, ByRef _Errore As String)
         ID = iid
 
         ' These three dates start as Now from their initializers. They are set to Date.MinValue
@@ -350,10 +350,10 @@ Public Class TBL_ORDINI
     End Function
 
     ''' <summary>
-    ''' iErrore is ByVal, so an error message from the query layer is not returned to the caller.
+    ''' iErrore is ByRef, so an error message from the query layer is returned to the caller.
     ''' Both trailing flags are always passed as False here.
     ''' </summary>
-    Public Function _GetDistributoriDiordini(iOrdini As TBL_ORDINI, iArrayStati As Integer(), iErrore As String) As DAtaTable
+    Public Function _GetDistributoriDiordini(iOrdini As TBL_ORDINI, iArrayStati As Integer(), ByRef iErrore As String) As DAtaTable
         Dim Querry As New query.tbl_Ordini
         Return Querry.GetDistributoriDiOrdini(iOrdini, iArrayStati, iErrore, False, False)
     End Function
