@@ -245,7 +245,7 @@ Public Class TBL_CARICO
     Public Function _ModificaNDoc_DopoModifica(ByVal iNumDocNuovo As String, ByVal iNumDocVecchio As String, ByRef Err As String) As Boolean
 
         Dim manager As New Query.Tbl_Carico
-        manager.ModificaNumeroDoc(iNumDocNuovo, iNumDocVecchio, Err)
+        Return manager.ModificaNumeroDoc(iNumDocNuovo, iNumDocVecchio, Err)
 
     End Function
 
