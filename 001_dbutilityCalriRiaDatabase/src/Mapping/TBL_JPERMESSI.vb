@@ -106,7 +106,7 @@ Namespace Mapping
         Public Function _Inserisci(ByVal iPermesso As TBL_JPERMESSI, ByRef Err As String) As Boolean
             Dim Ris As Boolean
             Dim ObjDb As New Query.Tbl_jPermessi
-            ObjDb.Inserisci(iPermesso, Err)
+            Ris = ObjDb.Inserisci(iPermesso, Err)
             Return Ris
         End Function
 
