@@ -321,9 +321,9 @@ Public Class TBL_PRENOTAZIONI
     End Function
 
     ''' <summary>
-    ''' iErrore is ByVal, so any message the query layer writes to it does not reach the caller.
+    ''' iErrore is ByRef, so any message the query layer writes to it reaches the caller.
     ''' </summary>
-    Public Function _GetDistributoriDiPrenotazione(ByVal iPrenotazione As TBL_PRENOTAZIONI, iArrayStati As Integer(), ByVal iErrore As String) As DataTable
+    Public Function _GetDistributoriDiPrenotazione(ByVal iPrenotazione As TBL_PRENOTAZIONI, iArrayStati As Integer(), ByRef iErrore As String) As DataTable
         Dim TblPreno As New Query.Tbl_Prenotazioni
         Return TblPreno.GetDistributoriDiPrenotazione(iPrenotazione, iArrayStati, iErrore, False, False)
     End Function
