@@ -67,7 +67,7 @@ Namespace Mapping
             Return dt
         End Function
         Public Function _GetParametrico(ByVal iCampiSelect As String, iCampiWhere As String, ByRef iErrore As String) As DataTable
-            Dim objdb As New Query.tbl_Ordini
+            Dim objdb As New Query.tbl_Template_Mail
             Return objdb.GetParametrico(iCampiSelect, iCampiWhere, iErrore)
         End Function
 
