@@ -145,6 +145,8 @@ Namespace Query
                     s.WriteToServer(dtANADIS0F)
                 Catch ex As Exception
                     Err = ex.Message
+                    s.Close()
+                    MySQLConn.Close()
                     Return False
                 End Try
 
@@ -224,7 +226,12 @@ Namespace Query
                 cmd.Connection = MySQLConn
 
                 'execute the statement that does not return any result
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.ExecuteNonQuery()
+                Catch
+                    MySQLConn.Close()
+                    Throw
+                End Try
 
                 If MySQLConn.State Then MySQLConn.Close()
                 Return True
@@ -296,12 +303,18 @@ Namespace Query
                 cmd.Connection = MySQLConn
 
                 'execute the statement that does not return any result
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.ExecuteNonQuery()
+                Catch
+                    MySQLConn.Close()
+                    Throw
+                End Try
 
                 If MySQLConn.State = ConnectionState.Open Then MySQLConn.Close()
                 Return True
 
             Catch msg As Exception
+                Err = msg.ToString
                 Return False
 
             End Try
@@ -337,13 +350,19 @@ Namespace Query
                 cmd.Connection = MySQLConn
 
                 'execute the statement that does not return any result
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.ExecuteNonQuery()
+                Catch
+                    MySQLConn.Close()
+                    Throw
+                End Try
 
                 If MySQLConn.State = ConnectionState.Open Then MySQLConn.Close()
 
                 Return True
 
             Catch msg As Exception
+                Err = msg.ToString
                 Return False
 
             End Try
@@ -374,7 +393,12 @@ Namespace Query
                 cmd.Connection = MySQLConn
 
                 'execute the statement that does not return any result
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.ExecuteNonQuery()
+                Catch
+                    MySQLConn.Close()
+                    Throw
+                End Try
 
                 If MySQLConn.State = ConnectionState.Open Then MySQLConn.Close()
                 Return True
