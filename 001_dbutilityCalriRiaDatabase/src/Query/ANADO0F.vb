@@ -115,14 +115,14 @@ Public Class ANADO0F
                 " And isnull(ANADO0F.IdAdozioni,0)>0"
 
         Sql &= IIf(iFilterADO.CODSCU > 0, " AND (CODSCU=" & iFilterADO.CODSCU & ")", "")
-        Sql &= IIf(iFilterADO.CODLIB > 0, " AND (CODLIB=" & iFilterADO.CODLIB & ")", "")
+        Sql &= IIf(iFilterADO.CODLIB > 0, " AND (ANADO0F.CODLIB=" & iFilterADO.CODLIB & ")", "")
         Sql &= IIf(iFilterADO.CODED > 0, " AND (ANADO0F.CODED=" & iFilterADO.CODED & ")", "")
         Sql &= IIf(iFilterADO.CLASSE.Trim.Length > 0, " AND (LTRIM(RTRIM(UPPER(CLASSE)))='" & iFilterADO.CLASSE.Replace("'", "''").ToUpper & "')", "")
         Sql &= IIf(iFilterADO.SEZ.Trim.Length > 0, " AND (LTRIM(RTRIM(UPPER(SEZ)))='" & iFilterADO.SEZ.Replace("'", "''").ToUpper & "')", "")
         Sql &= IIf(iFilterADO.SPE > 0, " AND (SPE=" & iFilterADO.SPE & ")", "")
         Sql &= IIf(iFilterLIB.CDPAR > 0, " AND CDPAR=" & iFilterLIB.CDPAR, "")
         Sql &= IIf(iFilterLIB.CODMAT > 0, " And CODMAT=" & iFilterLIB.CODMAT, "")
-        Sql &= IIf(iFilterLIB.CODED > 0, " And CODED=" & iFilterLIB.CODED, "")
+        Sql &= IIf(iFilterLIB.CODED > 0, " And Anlib0F.CODED=" & iFilterLIB.CODED, "")
         ' With iFlagLike the text is a prefix match: "ROSS" matches "ROSSI". Without it the text
         ' must equal the trimmed, uppercased column. In both cases the input is trimmed first.
         Sql &= IIf(iFilterLIB.AUTORE.Trim.Length > 0, IIf(iFlagLike, " AND  UPPER(LTRIM(RTRIM(AUTORE))) Like '" & iFilterLIB.AUTORE.Trim.Replace("'", "''").ToUpper & "%'", " AND  UPPER(LTRIM(RTRIM(AUTORE))) ='" & iFilterLIB.AUTORE.Trim.Replace("'", "''").ToUpper & "'"), "")
@@ -170,7 +170,7 @@ Public Class ANADO0F
         ' uppercasing.
         Sql &= IIf(iFilterADO.Possesso.Trim.Length > 0, " AND (ANADO0F.POSSESSO='" & iFilterADO.Possesso.Replace("'", "''") & "')", "")
         Sql &= IIf(iFilterADO.CODSCU > 0, " AND (ANSCU0F.CODSCU=" & iFilterADO.CODSCU & ")", "")
-        Sql &= IIf(iFilterADO.CODLIB > 0, " AND (CODLIB=" & iFilterADO.CODLIB & ")", "")
+        Sql &= IIf(iFilterADO.CODLIB > 0, " AND (ANADO0F.CODLIB=" & iFilterADO.CODLIB & ")", "")
         Sql &= IIf(iFilterADO.CODED > 0, " AND (ANADO0F.CODED=" & iFilterADO.CODED & ")", "")
         Sql &= IIf(iFilterADO.CLASSE.Trim.Length > 0, " AND (LTRIM(RTRIM(UPPER(CLASSE)))='" & iFilterADO.CLASSE.Replace("'", "''").ToUpper & "')", "")
         Sql &= IIf(iFilterADO.SEZ.Trim.Length > 0, " AND (LTRIM(RTRIM(UPPER(SEZ)))='" & iFilterADO.SEZ.Replace("'", "''").ToUpper & "')", "")
@@ -224,9 +224,8 @@ Public Class ANADO0F
         End If
         Try
             Dim dt As DataTable = Dbbind.Popola(sSql, err)
-            ' err always ends up holding the SQL text, on success and on failure, so it never
-            ' carries the database error message.
-            err = sSql
+            ' A failed query leaves the database error in err.
+            If dt Is Nothing Then Return 0
             Return CInt(dt.Rows(0).Item(0))
         Catch ex As Exception
             err = sSql
@@ -410,6 +409,8 @@ Public Class ANADO0F
                 cpy.WriteToServer(dtANADO0F)
             Catch ex As Exception
                 Err = ex.Message
+                cpy.Close()
+                If sqlConnection.State <> ConnectionState.Closed Then sqlConnection.Close()
                 Return False
 
             End Try
@@ -455,7 +456,11 @@ Public Class ANADO0F
 
             sqlCommand.CommandText = Sql
             sqlCommand.Connection = sqlConnection
-            sqlCommand.ExecuteNonQuery()
+            Try
+                sqlCommand.ExecuteNonQuery()
+            Finally
+                If sqlConnection.State <> ConnectionState.Closed Then sqlConnection.Close()
+            End Try
 
             If sqlConnection.State <> ConnectionState.Closed Then sqlConnection.Close()
             Return True
@@ -529,14 +534,19 @@ Public Class ANADO0F
 
             sqlCommand.CommandText = Sql
             sqlCommand.Connection = sqlConnection
-            sqlCommand.ExecuteNonQuery()
+            Try
+                sqlCommand.ExecuteNonQuery()
+            Finally
+                If sqlConnection.State <> ConnectionState.Closed Then sqlConnection.Close()
+            End Try
 
             If sqlConnection.State = ConnectionState.Open Then sqlConnection.Close()
 
             Return True
 
         Catch ex As Exception
-            ' On an execution error it returns False and leaves Err unchanged.
+            ' On an execution error it returns False and sets Err.
+            Err = ex.ToString
             Return False
         End Try
 
@@ -582,13 +592,18 @@ Public Class ANADO0F
 
             sqlCommand.CommandText = Sql
             sqlCommand.Connection = sqlConnection
-            sqlCommand.ExecuteNonQuery()
+            Try
+                sqlCommand.ExecuteNonQuery()
+            Finally
+                If sqlConnection.State <> ConnectionState.Closed Then sqlConnection.Close()
+            End Try
 
             If sqlConnection.State = ConnectionState.Open Then sqlConnection.Close()
 
             Return True
 
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
 
@@ -620,7 +635,11 @@ Public Class ANADO0F
 
             sqlCommand.CommandText = Sql
             sqlCommand.Connection = sqlConnection
-            sqlCommand.ExecuteNonQuery()
+            Try
+                sqlCommand.ExecuteNonQuery()
+            Finally
+                If sqlConnection.State <> ConnectionState.Closed Then sqlConnection.Close()
+            End Try
 
             If sqlConnection.State = ConnectionState.Open Then sqlConnection.Close()
 
@@ -662,7 +681,11 @@ Public Class ANADO0F
 
             sqlCommand.CommandText = Sql
             sqlCommand.Connection = sqlConnection
-            sqlCommand.ExecuteNonQuery()
+            Try
+                sqlCommand.ExecuteNonQuery()
+            Finally
+                If sqlConnection.State <> ConnectionState.Closed Then sqlConnection.Close()
+            End Try
 
             If sqlConnection.State = ConnectionState.Open Then sqlConnection.Close()
 
