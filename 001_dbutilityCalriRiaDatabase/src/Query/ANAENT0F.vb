@@ -119,6 +119,8 @@ Public Class ANAENT0F
                 bulkCopy.WriteToServer(dtANAENT0F)
             Catch ex As Exception
                 Err = ex.Message
+                bulkCopy.Close()
+                If varSQLCnn.State <> Data.ConnectionState.Closed Then varSQLCnn.Close()
                 Return False
             End Try
             If varSQLCnn.State <> Data.ConnectionState.Closed Then varSQLCnn.Close()
@@ -177,8 +179,11 @@ Public Class ANAENT0F
             Cmd.Parameters.AddWithValue("@SCONTO1", iRecord.SCONTO1)
             Cmd.Parameters.AddWithValue("@SCONTO2", iRecord.SCONTO2)
             Cmd.Parameters.AddWithValue("@SCONTO3", iRecord.SCONTO3)
-            Cmd.ExecuteNonQuery()
-            If Cnn.State <> ConnectionState.Closed Then Cnn.Close()
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                If Cnn.State <> ConnectionState.Closed Then Cnn.Close()
+            End Try
             Return True
 
         Catch ex As Exception
@@ -235,11 +240,15 @@ Public Class ANAENT0F
             Cmd.Parameters.AddWithValue("@SCONTO1", iRecord.SCONTO1)
             Cmd.Parameters.AddWithValue("@SCONTO2", iRecord.SCONTO2)
             Cmd.Parameters.AddWithValue("@SCONTO3", iRecord.SCONTO3)
-            Cmd.ExecuteNonQuery()
-            If Cnn.State = ConnectionState.Open Then Cnn.Close()
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                If Cnn.State = ConnectionState.Open Then Cnn.Close()
+            End Try
             Return True
 
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
@@ -264,10 +273,14 @@ Public Class ANAENT0F
             Cmd.CommandText = sSQL
             Cmd.Connection = Cnn
             Cmd.Parameters.AddWithValue("@CODENT", iRecord.CODENT)
-            Cmd.ExecuteNonQuery()
-            If Cnn.State = ConnectionState.Open Then Cnn.Close()
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                If Cnn.State = ConnectionState.Open Then Cnn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
 
