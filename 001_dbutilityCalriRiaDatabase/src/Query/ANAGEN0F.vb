@@ -27,9 +27,9 @@ Public Class ANAGEN0F
 	        iWhere = iWhere + IIf(iFilter.FLAG_DG.Trim.Length > 0, " AND (LTRIM(RTRIM(UPPER(FLAG_DG)))='" & iFilter.FLAG_DG.Replace("'", "''").ToUpper & "')", "")
 	        iWhere = iWhere + IIf(iFilter.ADOZ > 0, " AND (ADOZ=" & iFilter.ADOZ & ")", "")
 	        Try
-	            If iFilter.DATA.ToString.Substring(0, 10) <> "01/01/0001" AndAlso iFilter.DATA.ToString.Substring(0, 10) <> "01/01/1900" Then
+	            If iFilter.DATA.Date <> New Date(1, 1, 1) AndAlso iFilter.DATA.Date <> New Date(1900, 1, 1) Then
 	                iWhere = iWhere & _
-	                   IIf(iFilter.DATA.ToString.Length > 0, " AND (DATA='" & iFilter.DATA & "')", "")
+	                   IIf(iFilter.DATA.ToString.Length > 0, " AND (DATA='" & iFilter.DATA.ToString("yyyyMMdd") & "')", "")
 	            End If
 	        Catch ex As Exception
 	        End Try
@@ -81,6 +81,7 @@ Public Class ANAGEN0F
             Try
                 bulkCopy.WriteToServer(dtANAGEN0F)
             Catch ex As Exception
+                If cn.State <> ConnectionState.Closed Then cn.Close()
                 Err = ex.Message
                 Return False
             End Try
@@ -158,8 +159,11 @@ Public Class ANAGEN0F
             Dim c As SqlCommand = cn.CreateCommand
             c.CommandText = Sql
             c.Connection = cn
-            c.ExecuteNonQuery()
-            If cn.State <> ConnectionState.Closed Then cn.Close()
+            Try
+                c.ExecuteNonQuery()
+            Finally
+                If cn.State <> ConnectionState.Closed Then cn.Close()
+            End Try
             Return True
         Catch ex As Exception
             Err = ex.ToString
@@ -192,7 +196,7 @@ Public Class ANAGEN0F
 					"', MEMO = '" & iRecord.MEMO.Replace("'", "''") & "'"
 
 
-        Dim ConFil As String = CreateWhereCond(iRecord)
+        Dim ConFil As String = IIf(iRecord.AGENTE > 0, " AND (AGENTE=" & iRecord.AGENTE & ")", "")
 
         If Not String.IsNullOrEmpty(ConFil) Then
             Sql = Sql & " WHERE ((AGENTE = AGENTE) "
@@ -215,10 +219,14 @@ Public Class ANAGEN0F
             Dim c As SqlCommand = cn.CreateCommand
             c.CommandText = Sql
             c.Connection = cn
-            c.ExecuteNonQuery()
-            If cn.State = ConnectionState.Open Then cn.Close()
+            Try
+                c.ExecuteNonQuery()
+            Finally
+                If cn.State = ConnectionState.Open Then cn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
@@ -250,10 +258,14 @@ Public Class ANAGEN0F
             Dim c As SqlCommand = cn.CreateCommand
             c.CommandText = Sql
             c.Connection = cn
-            c.ExecuteNonQuery()
-            If cn.State = ConnectionState.Open Then cn.Close()
+            Try
+                c.ExecuteNonQuery()
+            Finally
+                If cn.State = ConnectionState.Open Then cn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
