@@ -231,6 +231,8 @@ Namespace Query
                     oBulkCopy.WriteToServer(dtANAZI00F)
                 Catch exBulk As Exception
                     Err = exBulk.Message
+                    oBulkCopy.Close()
+                    oConnection.Close()
                     Return False
                 End Try
                 If oConnection.State <> ConnectionState.Closed Then
@@ -285,7 +287,11 @@ Namespace Query
                 AggiungiParametri(cmd, iRecord)
 
                 ' The affected row count is not read. True means the statement ran.
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    oCn.Close()
+                End Try
 
                 If oCn.State <> ConnectionState.Closed Then oCn.Close()
                 Return True
@@ -454,7 +460,11 @@ Namespace Query
 
                 ' True means the statement ran, not that a row matched. An unknown NUM_DOC also
                 ' returns True.
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    oCn.Close()
+                End Try
 
                 If oCn.State = ConnectionState.Open Then
                     oCn.Close()
@@ -517,7 +527,11 @@ Namespace Query
                 cmd.Connection = oCn
 
                 ' The deleted row count is not checked. Zero deleted rows still returns True.
-                cmd.ExecuteNonQuery()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    oCn.Close()
+                End Try
 
                 If oCn.State = ConnectionState.Open Then
                     oCn.Close()
