@@ -223,7 +223,12 @@ Public Class ANEDI0F
             Dim Comm As SqlCommand = Conn.CreateCommand
             Comm.CommandText = sSQL
             Comm.Connection = Conn
-            Comm.ExecuteNonQuery()
+            Try
+                Comm.ExecuteNonQuery()
+            Catch
+                If Conn.State <> ConnectionState.Closed Then Conn.Close()
+                Throw
+            End Try
             If Conn.State <> ConnectionState.Closed Then Conn.Close()
             Return True
         Catch ex As Exception
@@ -254,6 +259,7 @@ Public Class ANEDI0F
                 bulk.WriteToServer(idT)
             Catch ex As Exception
                 bulk.Close()
+                If Conn.State <> ConnectionState.Closed Then Conn.Close()
                 Err = ex.Message
                 Return False
             End Try
@@ -337,7 +343,12 @@ Public Class ANEDI0F
             Dim Comm As SqlCommand = Conn.CreateCommand
             Comm.CommandText = sSQL
             Comm.Connection = Conn
-            Comm.ExecuteNonQuery()
+            Try
+                Comm.ExecuteNonQuery()
+            Catch
+                If Conn.State <> ConnectionState.Closed Then Conn.Close()
+                Throw
+            End Try
             ' Apart from a failed Open, a failure returns False and leaves Err as it was.
             If Conn.State = ConnectionState.Open Then Conn.Close()
             Return True
@@ -362,10 +373,16 @@ Public Class ANEDI0F
             Dim Comm As SqlCommand = Conn.CreateCommand
             Comm.CommandText = sSQL
             Comm.Connection = Conn
-            Comm.ExecuteNonQuery()
+            Try
+                Comm.ExecuteNonQuery()
+            Catch
+                If Conn.State <> ConnectionState.Closed Then Conn.Close()
+                Throw
+            End Try
             If Conn.State = ConnectionState.Open Then Conn.Close()
             Return True
         Catch ex As Exception
+            eRR = ex.ToString
             Return False
         End Try
 
@@ -390,10 +407,16 @@ Public Class ANEDI0F
             Dim Comm As SqlCommand = Conn.CreateCommand
             Comm.CommandText = sSQL
             Comm.Connection = Conn
-            Comm.ExecuteNonQuery()
+            Try
+                Comm.ExecuteNonQuery()
+            Catch
+                If Conn.State <> ConnectionState.Closed Then Conn.Close()
+                Throw
+            End Try
             If Conn.State = ConnectionState.Open Then Conn.Close()
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
@@ -414,7 +437,12 @@ Public Class ANEDI0F
             Dim Comm As SqlCommand = Conn.CreateCommand
             Comm.CommandText = sSQL
             Comm.Connection = Conn
-            Comm.ExecuteNonQuery()
+            Try
+                Comm.ExecuteNonQuery()
+            Catch
+                If Conn.State <> ConnectionState.Closed Then Conn.Close()
+                Throw
+            End Try
             If Conn.State = ConnectionState.Open Then Conn.Close()
             Return True
         Catch ex As Exception
@@ -440,7 +468,12 @@ Public Class ANEDI0F
             Dim Comm As SqlCommand = Conn.CreateCommand
             Comm.CommandText = sSQL
             Comm.Connection = Conn
-            Comm.ExecuteNonQuery()
+            Try
+                Comm.ExecuteNonQuery()
+            Catch
+                If Conn.State <> ConnectionState.Closed Then Conn.Close()
+                Throw
+            End Try
             If Conn.State = ConnectionState.Open Then Conn.Close()
             Return True
         Catch ex As Exception
