@@ -92,10 +92,10 @@ Namespace Query
                                     " (UTENTE  , COD  , CODAGG  , DESCRI)" & _
                                     " VALUES (@UTENTE, @COD, @CODAGG, @DESCRI)"
 
+            Dim CurrentConnection As New System.Data.SqlClient.SqlConnection
             Try
                 Dim VarConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
-                Dim CurrentConnection As New System.Data.SqlClient.SqlConnection
 
                 CurrentConnection.ConnectionString = VarConnectionString
 
@@ -127,6 +127,8 @@ Namespace Query
                 Err = ex.ToString
                 Return False
 
+            Finally
+                CurrentConnection.Dispose()
 
             End Try
 
@@ -143,11 +145,11 @@ Namespace Query
                                     " WHERE " & _
                                     " COD = @COD"
 
+            Dim CurrentConnection As New System.Data.SqlClient.SqlConnection
             Try
 
                 Dim VarConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
-                Dim CurrentConnection As New System.Data.SqlClient.SqlConnection
 
                 CurrentConnection.ConnectionString = VarConnectionString
 
@@ -182,6 +184,9 @@ Namespace Query
                 ' setting Err.
                 Return False
 
+            Finally
+                CurrentConnection.Dispose()
+
             End Try
 
         End Function
@@ -209,9 +214,9 @@ Namespace Query
 
             End If
 
+            Dim CurrentConnection As New System.Data.SqlClient.SqlConnection
             Try
                 Dim VarConnectionString As String = PublicVariabili.Connessione.VarConnectionString
-                Dim CurrentConnection As New System.Data.SqlClient.SqlConnection
 
                 CurrentConnection.ConnectionString = VarConnectionString
 
@@ -236,6 +241,9 @@ Namespace Query
             Catch
 
                 Return False
+
+            Finally
+                CurrentConnection.Dispose()
 
             End Try
 
