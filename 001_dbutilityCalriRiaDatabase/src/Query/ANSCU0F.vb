@@ -256,12 +256,15 @@ Namespace Query
                     Return False
                 End Try
                 Dim Command As SqlCommand = conn.CreateCommand
-                Command.CommandText = sSQL
-                Command.Connection = conn
-                Command.ExecuteNonQuery()
-                If conn.State <> ConnectionState.Closed Then
-                    conn.Close()
-                End If
+                Try
+                    Command.CommandText = sSQL
+                    Command.Connection = conn
+                    Command.ExecuteNonQuery()
+                Finally
+                    If conn.State <> ConnectionState.Closed Then
+                        conn.Close()
+                    End If
+                End Try
                 Return True
 
             Catch ex As Exception
@@ -311,16 +314,20 @@ Namespace Query
                 End Try
 
                 Dim Command As SqlCommand = conn.CreateCommand
-                Command.CommandText = sSQL
-                Command.Connection = conn
-                Command.ExecuteNonQuery()
-                If conn.State = ConnectionState.Open Then
-                    conn.Close()
-                End If
+                Try
+                    Command.CommandText = sSQL
+                    Command.Connection = conn
+                    Command.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then
+                        conn.Close()
+                    End If
+                End Try
                 Return True
 
 
             Catch ex As Exception
+                Err = ex.ToString
                 Return False
             End Try
         End Function
@@ -346,16 +353,20 @@ Namespace Query
                     Return False
                 End Try
                 Dim Command As SqlCommand = conn.CreateCommand
-                Command.CommandText = sSQL
-                Command.Connection = conn
-                Command.ExecuteNonQuery()
-                If conn.State = ConnectionState.Open Then
-                    conn.Close()
-                End If
+                Try
+                    Command.CommandText = sSQL
+                    Command.Connection = conn
+                    Command.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then
+                        conn.Close()
+                    End If
+                End Try
                 Return True
 
 
             Catch ex As Exception
+                Err = ex.ToString
                 Return False
             End Try
         End Function
@@ -378,12 +389,15 @@ Namespace Query
                     Return False
                 End Try
                 Dim Command As SqlCommand = conn.CreateCommand
-                Command.CommandText = sSQL
-                Command.Connection = conn
-                Command.ExecuteNonQuery()
-                If conn.State = ConnectionState.Open Then
-                    conn.Close()
-                End If
+                Try
+                    Command.CommandText = sSQL
+                    Command.Connection = conn
+                    Command.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then
+                        conn.Close()
+                    End If
+                End Try
                 Return True
 
 
@@ -413,6 +427,7 @@ Namespace Query
                 Catch ex As Exception
 
                     sqlBulk.Close()
+                    conn.Close()
                     Err = ex.Message
                     Return False
                 End Try
