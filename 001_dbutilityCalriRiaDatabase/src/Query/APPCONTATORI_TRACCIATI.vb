@@ -27,7 +27,7 @@ Public Class APPCONTATORI_TRACCIATI
         Try
             Dim MyConnectionString As String = PublicVariabili.Connessione.VarConnectionString
 
-            Dim Mycn As New SqlConnection
+            Using Mycn As New SqlConnection
             Mycn.ConnectionString = MyConnectionString
             Try
                 If Mycn.State = ConnectionState.Closed Then
@@ -45,9 +45,10 @@ Public Class APPCONTATORI_TRACCIATI
             If Mycn.State <> 0 Then Mycn.Close()
 
             Return True
+            End Using
 
         Catch ex As Exception
-
+            Err = ex.Message
             Return False
         End Try
 
