@@ -9,7 +9,7 @@ Public Class Anaspe0F
 		' A Cod of zero or less adds no filter on Cod.
 		MyWhereCond += IIf(iFilter.Cod > 0, " AND (Cod=" & iFilter.Cod & ")", "")
 		If (iFilter.SPE.Trim.Length > 0) Then
-			Dim MySPE As String = iFilter.SPE.Trim
+			Dim MySPE As String = iFilter.SPE.Trim.ToUpper
 			' A comma switches to a list of codes; blank entries between commas are skipped.
 			If MySPE.Trim.Contains(",") Then
 				Dim MyArraySPE() As String = MySPE.Split(","c)
@@ -28,7 +28,7 @@ Public Class Anaspe0F
 			Else
 				MySPE = "'" & MySPE.Replace("'", "''") & "'"
 			End If
-			' SPE values are matched as given, without uppercasing, while the column side is
+			' SPE values are uppercased to match the column side, which is
 			' trimmed and uppercased.
 			MyWhereCond += " AND LTRIM(RTRIM(UPPER(SPE))) in (" & MySPE & ")"
 		End If
@@ -130,6 +130,8 @@ Public Class Anaspe0F
 				cpBulkCopy.WriteToServer(dtAnaspe0F)
 			Catch Ex As Exception
 				Err = Ex.Message
+				cpBulkCopy.Close()
+				daConn.Close()
 				Return False
 			End Try
 			If daConn.State <> ConnectionState.Closed Then
@@ -170,7 +172,12 @@ Public Class Anaspe0F
 			Dim cmdObj As SqlCommand = daConn.CreateCommand
 			cmdObj.CommandText = MySQL
 			cmdObj.Connection = daConn
-			cmdObj.ExecuteNonQuery()
+			Try
+				cmdObj.ExecuteNonQuery()
+			Catch
+				daConn.Close()
+				Throw
+			End Try
 			If daConn.State <> ConnectionState.Closed Then
 				daConn.Close()
 			End If
@@ -190,8 +197,8 @@ Public Class Anaspe0F
 		 " specializzazione = '" & iRecord.specializzazione.Replace("'", "''") & "', " & _
 		 " Descri = '" & iRecord.Descri.Replace("'", "''") & "'"
 		Dim Cond As String
-		Cond = CreateWhereCond(iRecord)
-		' With no usable field in the record there is no condition, and the method returns False
+		Cond = IIf(iRecord.Cod > 0, " AND (Cod=" & iRecord.Cod & ")", "")
+		' With a Cod of zero or less there is no condition, and the method returns False
 		' without setting Err.
 		If Not String.IsNullOrEmpty(Cond) Then
 			MySQL += " WHERE (" & _
@@ -216,7 +223,12 @@ Public Class Anaspe0F
 			Dim cmdObj As SqlCommand = daConn.CreateCommand
 			cmdObj.CommandText = MySQL
 			cmdObj.Connection = daConn
-			cmdObj.ExecuteNonQuery()
+			Try
+				cmdObj.ExecuteNonQuery()
+			Catch
+				daConn.Close()
+				Throw
+			End Try
 			If daConn.State = ConnectionState.Open Then
 				daConn.Close()
 			End If
@@ -245,12 +257,18 @@ Public Class Anaspe0F
 			Dim cmdObj As SqlCommand = daConn.CreateCommand
 			cmdObj.CommandText = MySQL
 			cmdObj.Connection = daConn
-			cmdObj.ExecuteNonQuery()
+			Try
+				cmdObj.ExecuteNonQuery()
+			Catch
+				daConn.Close()
+				Throw
+			End Try
 			If daConn.State = ConnectionState.Open Then
 				daConn.Close()
 			End If
 			Return True
 		Catch ex As Exception
+			Err = ex.ToString
 			Return False
 		End Try
 	End Function
