@@ -39,13 +39,16 @@ Public Class Appconfig
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = SSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
         Catch ex As Exception
-
+            Err = ex.Message
             Return False
         End Try
 
@@ -72,13 +75,16 @@ Public Class Appconfig
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = SSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
         Catch ex As Exception
-
+            Err = ex.Message
             Return False
         End Try
 
@@ -163,13 +169,16 @@ Public Class Appconfig
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = SSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
         Catch ex As Exception
-
+            Err = ex.Message
             Return False
         End Try
 
