@@ -58,6 +58,7 @@ Public Class COMUNI
         Try
             idt = Dbbind.Popola(Sqlt, Err)
         Catch ex As Exception
+            Err = ex.Message
             Return Nothing
         End Try
         Return idt
