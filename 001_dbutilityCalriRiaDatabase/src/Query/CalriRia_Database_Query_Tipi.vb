@@ -212,14 +212,18 @@ Public Class DIZ_SCONTI
                 Err = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                 Return False
             End Try
-            Dim myCommand As SqlClient.SqlCommand = myConn.CreateCommand()
-            myCommand.CommandText = strsql
-            myCommand.Connection = myConn
-            myCommand.ExecuteNonQuery()
-            ' Success is reported once ExecuteNonQuery returns, whatever the number of rows
-            ' affected.
-            If myConn.State <> ConnectionState.Closed Then myConn.Close()
-            Return True
+            Try
+                Dim myCommand As SqlClient.SqlCommand = myConn.CreateCommand()
+                myCommand.CommandText = strsql
+                myCommand.Connection = myConn
+                myCommand.ExecuteNonQuery()
+                ' Success is reported once ExecuteNonQuery returns, whatever the number of rows
+                ' affected.
+                If myConn.State <> ConnectionState.Closed Then myConn.Close()
+                Return True
+            Finally
+                myConn.Dispose()
+            End Try
         Catch ex As Exception
             Err = ex.ToString
             Return False
@@ -233,20 +237,25 @@ Public Class DIZ_SCONTI
             Dim myConn As New SqlClient.SqlConnection
             myConn.ConnectionString = StrConn
             Try
-                ' Unlike Inserisci, errors after the connection opens return False without setting
-                ' Err.
+                ' Like Inserisci, errors after the connection opens return False and put the full
+                ' exception text in Err.
                 If myConn.State = ConnectionState.Closed Then myConn.Open()
             Catch
                 Err = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                 Return False
             End Try
-            Dim myCommand As SqlClient.SqlCommand = myConn.CreateCommand()
-            myCommand.CommandText = strsql
-            myCommand.Connection = myConn
-            myCommand.ExecuteNonQuery()
-            If myConn.State <> ConnectionState.Closed Then myConn.Close()
-            Return True
+            Try
+                Dim myCommand As SqlClient.SqlCommand = myConn.CreateCommand()
+                myCommand.CommandText = strsql
+                myCommand.Connection = myConn
+                myCommand.ExecuteNonQuery()
+                If myConn.State <> ConnectionState.Closed Then myConn.Close()
+                Return True
+            Finally
+                myConn.Dispose()
+            End Try
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
@@ -258,20 +267,25 @@ Public Class DIZ_SCONTI
             Dim myConn As New SqlClient.SqlConnection
             myConn.ConnectionString = StrConn
             Try
-                ' Unlike Inserisci, errors after the connection opens return False without setting
-                ' Err.
+                ' Like Inserisci, errors after the connection opens return False and put the full
+                ' exception text in Err.
                 If myConn.State = ConnectionState.Closed Then myConn.Open()
             Catch
                 Err = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                 Return False
             End Try
-            Dim myCommand As SqlClient.SqlCommand = myConn.CreateCommand()
-            myCommand.CommandText = strsql
-            myCommand.Connection = myConn
-            myCommand.ExecuteNonQuery()
-            If myConn.State <> ConnectionState.Closed Then myConn.Close()
-            Return True
+            Try
+                Dim myCommand As SqlClient.SqlCommand = myConn.CreateCommand()
+                myCommand.CommandText = strsql
+                myCommand.Connection = myConn
+                myCommand.ExecuteNonQuery()
+                If myConn.State <> ConnectionState.Closed Then myConn.Close()
+                Return True
+            Finally
+                myConn.Dispose()
+            End Try
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
@@ -342,6 +356,7 @@ Public Class Tbl_CassaGiornaliera
                 sqlblkcp.WriteToServer(dtTbl_Prenotazioni)
             Catch ex As Exception
                 sqlblkcp.Close()
+                If myConn.State <> ConnectionState.Closed Then myConn.Close()
                 Err = ex.Message
                 Return False
             End Try
