@@ -2,13 +2,13 @@ Imports System.Data.SqlClient
 Imports dbutility.PublicVariabili
 Namespace Query
 Public Class DIZ_DECODIFICA_SPECILIZZAZIONI
-    Function GetRecord(ByVal ICodice As String, ByVal Err As String) As DataTable
+    Function GetRecord(ByVal ICodice As String, ByRef Err As String) As DataTable
         Dim sSQL As String
         sSQL = "SELECT CODICE_SPE,DECODIFICA  From DIZ_DECODIFICA_SPECILIZZAZIONI Where CODICE_SPE='" & Replace(ICodice, "'", "''") & "'"
         Try
             Return Dbbind.Popola(sSQL, Err)
         Catch ex As Exception
-
+            Err = ex.Message
             Return Nothing
         End Try
 
@@ -24,7 +24,7 @@ Public Class DIZ_DECODIFICA_SPECILIZZAZIONI
         Try
             Return Dbbind.Popola(sSQL, Err)
         Catch ex As Exception
-
+            Err = ex.Message
             Return Nothing
         End Try
 
