@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports dbutility.PublicVariabili
 Namespace Query
 Public Class DIZ_PROVENIENZAMAGAZZINO
-    Function GetRecord(ByVal ICodice As String, ByVal Err As String) As DataTable
+    Function GetRecord(ByVal ICodice As String, ByRef Err As String) As DataTable
         Dim sSQL As String
         sSQL = "SELECT ID,DESCRIZIONE,SUBTIPO  From DIZ_PROVENIENZAMAGAZZINO Where id=" & Val(ICodice)
         Try
