@@ -50,10 +50,13 @@ Namespace Query
                 Dim Command As SqlCommand = conn.CreateCommand
                 Command.CommandText = sSQL
                 Command.Connection = conn
-                Command.ExecuteNonQuery()
-                If conn.State <> ConnectionState.Closed Then
-                    conn.Close()
-                End If
+                Try
+                    Command.ExecuteNonQuery()
+                Finally
+                    If conn.State <> ConnectionState.Closed Then
+                        conn.Close()
+                    End If
+                End Try
                 Return True
 
 
@@ -88,13 +91,17 @@ Namespace Query
                 Dim Command As SqlCommand = conn.CreateCommand
                 Command.CommandText = sSQL
                 Command.Connection = conn
-                Command.ExecuteNonQuery()
-                If conn.State = ConnectionState.Open Then
-                    conn.Close()
-                End If
+                Try
+                    Command.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then
+                        conn.Close()
+                    End If
+                End Try
                 Return True
 
             Catch ex As Exception
+                Err = ex.ToString
                 Return False
             End Try
         End Function
