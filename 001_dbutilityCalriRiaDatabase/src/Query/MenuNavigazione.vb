@@ -73,13 +73,16 @@ Public Class EseguiComando
             dbCommand.CommandText = IScript
             dbCommand.Connection = cn
 
-            dbCommand.ExecuteNonQuery()
-
-            If cn.State <> ConnectionState.Closed Then
-                cn.Close()
-            End If
+            Try
+                dbCommand.ExecuteNonQuery()
+            Finally
+                If cn.State <> ConnectionState.Closed Then
+                    cn.Close()
+                End If
+            End Try
             Return (True)
         Catch ex As Exception
+            Errore = ex.ToString
             Return (False)
         End Try
 
@@ -108,6 +111,7 @@ Public Class EseguiComando
             End If
             Return (True)
         Catch ex As Exception
+            Errore = ex.ToString
             Return (False)
         End Try
 
@@ -141,6 +145,9 @@ Class Dbbind
             cn.Close()
             Return dset
         Catch ex As Exception
+            If cn.State <> ConnectionState.Closed Then
+                cn.Close()
+            End If
             Err = ex.ToString
             Return Nothing
         End Try
