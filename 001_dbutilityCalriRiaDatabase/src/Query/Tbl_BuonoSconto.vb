@@ -5,7 +5,7 @@ Public Class Tbl_BuonoSconto
         Dim CmpSQL As String
         Dim lDati As DataTable
 
-        CmpSQL = " Select *         PzzoUnitario,Sconto ,Totale ,DataPrenotazione, " & vbTab & "     DataOrdine,DataConsegna ,DataRicevuto,FkStato ,Stato,        Caparra1,DataCaparra1,Caparra2,DataCaparra2,Caparra3,DataCaparra3    From Tbl_BuonoSconto   "
+        CmpSQL = " Select *    From Tbl_BuonoSconto   "
         CmpSQL = CmpSQL & " Where CodiceSconto ='" & iCodiceSconto & "'"
         Try
             lDati = Dbbind.Popola(CmpSQL, Err)
@@ -37,6 +37,8 @@ Public Class Tbl_BuonoSconto
                 bcp.WriteToServer(dtTbl_Prenotazioni)
             Catch ex As Exception
                 Err = ex.Message
+                bcp.Close()
+                If ConnO.State <> ConnectionState.Closed Then ConnO.Close()
                 Return False
             End Try
 
@@ -50,7 +52,7 @@ Public Class Tbl_BuonoSconto
             Return False
         End Try
     End Function
-    Public Function Modifica(ByVal iClasse As Database.Mapping.TBL_BUONOSCONTO, ByVal iErrore As String) As Boolean
+    Public Function Modifica(ByVal iClasse As Database.Mapping.TBL_BUONOSCONTO, ByRef iErrore As String) As Boolean
         Dim CmpSQL As String
 
         CmpSQL = "UPDATE TBL_BUONOSCONTO    SET Stampato = " & IIf(iClasse.Stampato, 1, 0) & ",  DataStampa = getdate(),  Utilizzato = " & IIf(iClasse.Utilizzato, 1, 0)
@@ -80,7 +82,13 @@ Public Class Tbl_BuonoSconto
             SqlC.Connection = ConnO
 
 
-            SqlC.ExecuteNonQuery()
+            Try
+                SqlC.ExecuteNonQuery()
+            Catch ex As Exception
+                iErrore = ex.Message
+                If ConnO.State = ConnectionState.Open Then ConnO.Close()
+                Return False
+            End Try
             If ConnO.State = ConnectionState.Open Then ConnO.Close()
             Return True
         Catch ex As Exception
@@ -109,7 +117,13 @@ Public Class Tbl_BuonoSconto
             SqlC.Connection = ConnO
 
 
-            SqlC.ExecuteNonQuery()
+            Try
+                SqlC.ExecuteNonQuery()
+            Catch ex As Exception
+                iErrore = ex.Message
+                If ConnO.State = ConnectionState.Open Then ConnO.Close()
+                Return False
+            End Try
             If ConnO.State = ConnectionState.Open Then ConnO.Close()
             Return True
         Catch ex As Exception
