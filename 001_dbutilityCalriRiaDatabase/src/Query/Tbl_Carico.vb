@@ -11,7 +11,7 @@ Public Class Tbl_Carico
         Err = ""
         Try
             lDati = Dbbind.Popola(CmpSQL, Err)
-            If lDati Is Nothing OrElse lDati.Rows.Count = 0 Then Return "0"
+            If lDati Is Nothing OrElse lDati.Rows.Count = 0 OrElse IsDBNull(lDati.Rows(0).Item(0)) Then Return "0"
             Return lDati.Rows(0).Item(0).ToString.Trim()
         Catch ex As Exception
             Return "0"
@@ -28,7 +28,7 @@ Public Class Tbl_Carico
         Err = ""
         Try
             lDati = Dbbind.Popola(CmpSQL, Err)
-            If lDati Is Nothing OrElse lDati.Rows.Count = 0 Then Return "0"
+            If lDati Is Nothing OrElse lDati.Rows.Count = 0 OrElse IsDBNull(lDati.Rows(0).Item(0)) Then Return "0"
             Return lDati.Rows(0).Item(0).ToString.Trim()
         Catch ex As Exception
             Return "0"
@@ -153,6 +153,7 @@ Public Class Tbl_Carico
                 bcp.WriteToServer(dtTbl_Prenotazioni)
             Catch ex As Exception
                 bcp.Close()
+                If ConnO.State <> ConnectionState.Closed Then ConnO.Close()
                 Err = ex.Message
                 Return False
             End Try
@@ -193,8 +194,11 @@ Public Class Tbl_Carico
             SqlC.Connection = ConnO
 
 
-            SqlC.ExecuteNonQuery()
-            If ConnO.State = ConnectionState.Open Then ConnO.Close()
+            Try
+                SqlC.ExecuteNonQuery()
+            Finally
+                If ConnO.State = ConnectionState.Open Then ConnO.Close()
+            End Try
             Return True
 
         Catch ex As Exception
@@ -227,8 +231,11 @@ Public Class Tbl_Carico
             SqlC.CommandText = CmpSQL
             SqlC.Connection = ConnO
 
-            SqlC.ExecuteNonQuery()
-            If ConnO.State = ConnectionState.Open Then ConnO.Close()
+            Try
+                SqlC.ExecuteNonQuery()
+            Finally
+                If ConnO.State = ConnectionState.Open Then ConnO.Close()
+            End Try
             Return True
 
         Catch ex As Exception
