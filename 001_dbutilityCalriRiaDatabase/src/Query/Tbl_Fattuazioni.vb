@@ -15,6 +15,7 @@ Public Class Tbl_Fattuazioni
             tbltemp = Dbbind.Popola(sQuery, Err)
             Return tbltemp
         Catch ex As Exception
+            Err = ex.ToString
             Return Nothing
         End Try
     End Function
@@ -71,7 +72,7 @@ Public Class Tbl_Fattuazioni
                      "FkPrenotazione , Note , Datains , DataFattura , isPagata   From TBL_FATTURAZIONE  " & _
                      " Where Year(DataFattura)=" & iAnno
         sQuery &= IIf(iPrenotazioni.id > 0, " And id=" & iPrenotazioni.id, "")
-        sQuery &= IIf(iPrenotazioni.NumeroDoc.Trim.Length >= 0, " And NumeroDoc='" & iPrenotazioni.NumeroDoc.Replace("'", "''") & "'", "")
+        sQuery &= IIf(iPrenotazioni.NumeroDoc.Trim.Length > 0, " And NumeroDoc='" & iPrenotazioni.NumeroDoc.Replace("'", "''") & "'", "")
         sQuery &= IIf(iPrenotazioni.TipoDocumento.Trim.Length > 0, " And TipoDocumento='" & iPrenotazioni.TipoDocumento.Replace("'", "''") & "'", "")
         Try
             Return Dbbind.Popola(sQuery, Err)
@@ -225,7 +226,10 @@ Public Class Tbl_Fattuazioni
                 sbc.WriteToServer(dtTbl_Prenotazioni)
             Catch ex As Exception
                 Err = ex.Message
+                If cn.State <> ConnectionState.Closed Then cn.Close()
                 Return False
+            Finally
+                sbc.Close()
             End Try
 
             If cn.State <> ConnectionState.Closed Then cn.Close()
@@ -278,12 +282,16 @@ Public Class Tbl_Fattuazioni
             Dim Cmd As SqlClient.SqlCommand = cn.CreateCommand
             Cmd.CommandText = sQuery
             Cmd.Connection = cn
-            Cmd.ExecuteNonQuery()
-            If cn.State = ConnectionState.Open Then
-                cn.Close()
-            End If
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                If cn.State = ConnectionState.Open Then
+                    cn.Close()
+                End If
+            End Try
             Return True
         Catch ex As Exception
+            iErrore = ex.ToString
             Return False
         End Try
     End Function
@@ -332,12 +340,16 @@ Public Class Tbl_Fattuazioni
             Cmd.CommandText = sQuery
             Cmd.Parameters.AddRange(Parametri.ToArray())
             Cmd.Connection = cn
-            Cmd.ExecuteNonQuery()
-            If cn.State = ConnectionState.Open Then
-                cn.Close()
-            End If
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                If cn.State = ConnectionState.Open Then
+                    cn.Close()
+                End If
+            End Try
             Return True
         Catch ex As Exception
+            iErrore = ex.ToString
             Return False
         End Try
     End Function
@@ -391,10 +403,13 @@ Public Class Tbl_Fattuazioni
             Dim Cmd As SqlClient.SqlCommand = cn.CreateCommand
             Cmd.CommandText = sQuery
             Cmd.Connection = cn
-            Cmd.ExecuteNonQuery()
-            If cn.State = ConnectionState.Open Then
-                cn.Close()
-            End If
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                If cn.State = ConnectionState.Open Then
+                    cn.Close()
+                End If
+            End Try
             Return True
         Catch ex As Exception
             Return False
@@ -423,10 +438,13 @@ Public Class Tbl_Fattuazioni
             Dim Cmd As SqlClient.SqlCommand = cn.CreateCommand
             Cmd.CommandText = sQuery
             Cmd.Connection = cn
-            Cmd.ExecuteNonQuery()
-            If cn.State = ConnectionState.Open Then
-                cn.Close()
-            End If
+            Try
+                Cmd.ExecuteNonQuery()
+            Finally
+                If cn.State = ConnectionState.Open Then
+                    cn.Close()
+                End If
+            End Try
             Return True
         Catch ex As Exception
             Return False
