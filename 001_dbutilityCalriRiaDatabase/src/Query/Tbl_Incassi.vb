@@ -16,6 +16,7 @@ Public Class Tbl_Incassi
             If lDati Is Nothing OrElse lDati.Rows.Count = 0 Then Return Nothing
             Return lDati
         Catch ex As Exception
+            Err = ex.Message
             Return Nothing
         End Try
     End Function
@@ -49,7 +50,12 @@ Public Class Tbl_Incassi
             SqlC.CommandText = cmp_SQL
             SqlC.Connection = ConnO
 
-            SqlC.ExecuteNonQuery()
+            Try
+                SqlC.ExecuteNonQuery()
+            Catch
+                ConnO.Close()
+                Throw
+            End Try
 
             If ConnO.State <> ConnectionState.Closed Then
                 ConnO.Close()
@@ -94,7 +100,12 @@ Public Class Tbl_Incassi
             SqlC.CommandText = cmp_SQL
             SqlC.Connection = ConnO
 
-            SqlC.ExecuteNonQuery()
+            Try
+                SqlC.ExecuteNonQuery()
+            Catch
+                ConnO.Close()
+                Throw
+            End Try
 
             If ConnO.State <> ConnectionState.Closed Then
                 ConnO.Close()
@@ -136,7 +147,12 @@ Public Class Tbl_Incassi
             SqlC.CommandText = cmp_SQL
             SqlC.Connection = ConnO
 
-            SqlC.ExecuteNonQuery()
+            Try
+                SqlC.ExecuteNonQuery()
+            Catch
+                ConnO.Close()
+                Throw
+            End Try
 
             If ConnO.State <> ConnectionState.Closed Then
                 ConnO.Close()
@@ -144,6 +160,7 @@ Public Class Tbl_Incassi
             Return True
 
         Catch ex As Exception
+            Err = ex.Message.ToString
             Return False
         End Try
 
@@ -172,7 +189,12 @@ Public Class Tbl_Incassi
             SqlC.CommandText = cmp_SQL
             SqlC.Connection = ConnO
 
-            SqlC.ExecuteNonQuery()
+            Try
+                SqlC.ExecuteNonQuery()
+            Catch
+                ConnO.Close()
+                Throw
+            End Try
 
             If ConnO.State <> ConnectionState.Closed Then
                 ConnO.Close()
@@ -180,6 +202,7 @@ Public Class Tbl_Incassi
             Return True
 
         Catch ex As Exception
+            Err = ex.Message.ToString
             Return False
         End Try
     End Function
@@ -204,6 +227,7 @@ Public Class Tbl_Incassi
                 bcp.WriteToServer(dtTbl_Prenotazioni)
             Catch ex As Exception
                 bcp.Close()
+                If ConnO.State <> ConnectionState.Closed Then ConnO.Close()
                 Err = ex.Message
                 Return False
             End Try
