@@ -77,7 +77,10 @@ Public Class Tbl_Login
             Try
                 dbc.WriteToServer(dtTbl_Login)
             Catch ex As Exception : Err = ex.Message
+                If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
                 Return False
+            Finally
+                dbc.Close()
             End Try
 
             If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
@@ -106,9 +109,9 @@ Public Class Tbl_Login
    "'" & iRecord.Mail.Trim.Replace("'", "''") & "'," &
    "'" & iRecord.Tel.Trim.ToUpper.Replace("'", "''") & "'," &
     IIf(iRecord.AutoLogin = True, 1, 0) & ")"
+		Dim Cnet As New SqlClient.SqlConnection
 		Try
 			Dim TmpStr As String = VarConnectionString
-			Dim Cnet As New SqlClient.SqlConnection
 			Cnet.ConnectionString = TmpStr
 			Try
 				If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -124,6 +127,7 @@ Public Class Tbl_Login
 			If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
 			Return True
 		Catch ex As Exception
+			If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
 			Err = ex.ToString
 			Return False
 		End Try
@@ -133,12 +137,12 @@ Public Class Tbl_Login
 	  " SET Pass = '" & iRecord.Pass.Trim.ToUpper.Replace("'", "''") & "'" &
 	  ",  Login = '" & iRecord.Login.Trim.ToUpper.Replace("'", "''") & "'" &
 	  ",  AutoLogin = " & IIf(iRecord.AutoLogin = True, 1, 0) &
-	  ",  DataUltimoAccesso='" & iRecord.DataUltimoAccesso.ToString.Substring(0, 10) & "'" &
+	  ",  DataUltimoAccesso='" & iRecord.DataUltimoAccesso.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & "'" &
 	  ",  TipoUtente ='" & iRecord.TipoUtente.Replace("'", "''") & "'" &
 	  " WHERE ID=" & iRecord.Id
+		Dim Cnet As New SqlClient.SqlConnection
 		Try
 			Dim TmpStr As String = VarConnectionString
-			Dim Cnet As New SqlClient.SqlConnection
 			Cnet.ConnectionString = TmpStr
 			Try
 				If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -154,6 +158,7 @@ Public Class Tbl_Login
 			If Cnet.State = ConnectionState.Open Then Cnet.Close()
 			Return True
 		Catch ex As Exception
+			If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
 			Err = ex.ToString
 			Return False
 		End Try
@@ -170,9 +175,9 @@ Public Class Tbl_Login
         Return False
       End If
     End If
+    Dim Cnet As New SqlClient.SqlConnection
     Try
       Dim TmpStr As String = VarConnectionString
-      Dim Cnet As New SqlClient.SqlConnection
       Cnet.ConnectionString = TmpStr
       Try
         If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -189,6 +194,8 @@ Public Class Tbl_Login
       Return True
 
     Catch ex As Exception
+      If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
+      Err = ex.ToString
       Return False
 
     End Try
