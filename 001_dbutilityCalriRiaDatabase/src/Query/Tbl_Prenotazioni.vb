@@ -27,6 +27,7 @@ Namespace Query
             Try
                 Return Dbbind.Popola(sSQL, Err)
             Catch ex As Exception
+                Err = ex.ToString
                 Return Nothing
             End Try
         End Function
@@ -592,6 +593,8 @@ Namespace Query
 
                 Catch ex As Exception
                     Err = ex.Message
+                    bulkCopy.Close()
+                    Connessioneobj.Close()
                     Return False
                 End Try
 
@@ -608,7 +611,7 @@ Namespace Query
             End Try
         End Function
 
-        Public Function Modifica(ByVal iPrenotazione As Mapping.TBL_PRENOTAZIONI, ByVal iErrore As String) As Boolean
+        Public Function Modifica(ByVal iPrenotazione As Mapping.TBL_PRENOTAZIONI, ByRef iErrore As String) As Boolean
             Dim sSql As String
 
 
@@ -692,10 +695,14 @@ Namespace Query
                 Cmd = ConnectionString.CreateCommand
                 Cmd.CommandText = sSql
                 Cmd.Connection = ConnectionString
-                Cmd.ExecuteNonQuery()
-                If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                Try
+                    Cmd.ExecuteNonQuery()
+                Finally
+                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                End Try
                 Return True
             Catch ex As Exception
+                iErrore = ex.ToString
                 Return False
             End Try
         End Function
@@ -760,10 +767,14 @@ Namespace Query
                 Cmd.CommandText = sSql
                 Cmd.Parameters.AddRange(Parametri.ToArray)
                 Cmd.Connection = ConnectionString
-                Cmd.ExecuteNonQuery()
-                If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                Try
+                    Cmd.ExecuteNonQuery()
+                Finally
+                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                End Try
                 Return True
             Catch ex As Exception
+                iErrore = ex.ToString
                 Return False
             End Try
         End Function
@@ -871,10 +882,14 @@ Namespace Query
                 Cmd = ConnectionString.CreateCommand
                 Cmd.CommandText = sSql
                 Cmd.Connection = ConnectionString
-                Cmd.ExecuteNonQuery()
-                If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                Try
+                    Cmd.ExecuteNonQuery()
+                Finally
+                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                End Try
                 Return True
             Catch ex As Exception
+                iErrore = ex.ToString
                 Return False
             End Try
         End Function
@@ -908,15 +923,18 @@ Namespace Query
                 Cmd = ConnectionString.CreateCommand
                 Cmd.CommandText = sSql
                 Cmd.Connection = ConnectionString
-                Cmd.ExecuteNonQuery()
-                If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                Try
+                    Cmd.ExecuteNonQuery()
+                Finally
+                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                End Try
                 Return True
             Catch ex As Exception
                 Return False
             End Try
         End Function
 
-        Public Function CancellaById(ByVal iPrenotazione As Mapping.TBL_PRENOTAZIONI, ByVal iErrore As String) As Boolean
+        Public Function CancellaById(ByVal iPrenotazione As Mapping.TBL_PRENOTAZIONI, ByRef iErrore As String) As Boolean
             Dim sSql As String
             sSql = "DElete TBL_PRENOTAZIONI " & _
                    " Where Id=" & iPrenotazione.id
@@ -942,8 +960,11 @@ Namespace Query
                 Cmd = ConnectionString.CreateCommand
                 Cmd.CommandText = sSql
                 Cmd.Connection = ConnectionString
-                Cmd.ExecuteNonQuery()
-                If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                Try
+                    Cmd.ExecuteNonQuery()
+                Finally
+                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                End Try
                 Return True
             Catch ex As Exception
                 Return False
