@@ -100,6 +100,7 @@ Namespace Query
 
          Catch Ex As Exception
             Err = Ex.Message
+            oConn.Close()
             Return False
 
          End Try
