@@ -125,6 +125,7 @@ Namespace Query
             ' A failed copy reports only the exception message, while other failures report the
             ' full exception text.
             Err = Ex.Message
+            oConn.Close()
             Return False
 
          End Try
@@ -180,7 +181,11 @@ Namespace Query
          cmd.CommandText = sSQLStr
          cmd.Connection = oConn
 
-         cmd.ExecuteNonQuery()
+         Try
+            cmd.ExecuteNonQuery()
+         Finally
+            oConn.Close()
+         End Try
          If oConn.State Then
             oConn.Close()
          End If
@@ -197,9 +202,8 @@ Namespace Query
    End Function
 
    ''' <summary>
-   ''' The SET values and the WHERE clause both come from iRecord, because CreateWhereCond also
-   ''' filters on nonzero FkOperatore, FkMenu and ContaClick. A record with Id 5 and FkMenu 3
-   ''' therefore updates row 5 only if that row already has FkMenu 3.
+   ''' The SET values come from iRecord and the WHERE clause matches only its Id, so a record
+   ''' with Id 5 and FkMenu 3 updates row 5 and sets its FkMenu to 3.
    ''' </summary>
    Public Function Modifica(ByVal iRecord As Mapping.TBL_UTENTIMENU, ByRef Err As String) As Boolean
       Dim sSQLStr As String
@@ -207,13 +211,13 @@ Namespace Query
       "SET FkOperatore = " & iRecord.FkOperatore.ToString & ", FkMenu = " & iRecord.FkMenu.ToString & ", ContaClick = " & iRecord.ContaClick.ToString.Replace(",", ".") & " "
 
 
-      Dim sCondWhere As String = CreateWhereCond(iRecord)
+      Dim sCondWhere As String = IIf(iRecord.Id > 0, " AND (Id=" & iRecord.Id & ")", "")
       If Not String.IsNullOrEmpty(sCondWhere) Then
          sSQLStr &= "WHERE ((Id = Id) "
          sSQLStr &= sCondWhere
          sSQLStr &= ") "
       Else
-         ' With no nonzero field the update is not run, and False is returned.
+         ' With no positive Id the update is not run, and False is returned.
          Return False
       End If
 
@@ -234,12 +238,17 @@ Namespace Query
          Dim cmd As SqlCommand = oConn.CreateCommand
          cmd.CommandText = sSQLStr
          cmd.Connection = oConn
-         cmd.ExecuteNonQuery()
+         Try
+            cmd.ExecuteNonQuery()
+         Finally
+            oConn.Close()
+         End Try
          If oConn.State = ConnectionState.Open Then oConn.Close()
          Return True
 
       Catch Ex As Exception
-         ' Any failure after connecting returns False and leaves Err unchanged.
+         ' Any failure after connecting returns False with the exception text in Err.
+         Err = Ex.ToString
          Return False
       End Try
 
@@ -281,10 +290,15 @@ Namespace Query
          Dim cmd As SqlCommand = oConn.CreateCommand
          cmd.CommandText = sSQLStr
          cmd.Connection = oConn
-         cmd.ExecuteNonQuery()
+         Try
+            cmd.ExecuteNonQuery()
+         Finally
+            oConn.Close()
+         End Try
          If oConn.State = ConnectionState.Open Then oConn.Close()
          Return True
       Catch Ex As Exception
+         Err = Ex.ToString
          Return False
       End Try
 
