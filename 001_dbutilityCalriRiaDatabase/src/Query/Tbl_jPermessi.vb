@@ -88,13 +88,13 @@ Namespace Query
 
    Public Function Inserisci(ByVal IPermesso As Mapping.TBL_JPERMESSI, ByRef Err As String) As Boolean
 
-      Dim sSQLStr As String = "INSERT   INTO Tbl_UtentiMenu  ( Fk_Menu   , Fk_Login)" & _
+      Dim sSQLStr As String = "INSERT   INTO Tbl_UtentiMenu  ( FkMenu   , FkOperatore)" & _
       "     VALUES( " & IPermesso.FkMenu & "," & IPermesso.FkOperatore & ")"
 
+      Dim oConn As SqlConnection = New SqlConnection
       Try
          Dim sConnString As String = PublicVariabili.Connessione.VarConnectionString
 
-         Dim oConn As SqlConnection = New SqlConnection
          oConn.ConnectionString = sConnString
          Try
             If oConn.State = ConnectionState.Closed Then oConn.Open()
@@ -120,7 +120,9 @@ Namespace Query
          Return True
       Catch Ex As Exception
 
-         ' Any failure after connecting returns False and leaves Err unchanged.
+         ' Any failure after connecting returns False with the exception text in Err.
+         Err = Ex.Message
+         If oConn.State <> ConnectionState.Closed Then oConn.Close()
          Return False
       End Try
 
@@ -128,12 +130,12 @@ Namespace Query
 
    Public Function CAncella(ByVal iIdLogin As Integer, ByRef Err As String) As Boolean
 
-      Dim sSQLStr As String = "DELETE   FROM Tbl_PermessiUtente WHERE Fk_Login=" & iIdLogin
+      Dim sSQLStr As String = "DELETE   FROM Tbl_UtentiMenu WHERE FkOperatore=" & iIdLogin
 
+      Dim oConn As SqlConnection = New SqlConnection
       Try
          Dim sConnString As String = PublicVariabili.Connessione.VarConnectionString
 
-         Dim oConn As SqlConnection = New SqlConnection
          oConn.ConnectionString = sConnString
          Try
             If oConn.State = ConnectionState.Closed Then oConn.Open()
@@ -158,6 +160,8 @@ Namespace Query
          Return True
       Catch Ex As Exception
 
+         Err = Ex.Message
+         If oConn.State <> ConnectionState.Closed Then oConn.Close()
          Return False
       End Try
 
