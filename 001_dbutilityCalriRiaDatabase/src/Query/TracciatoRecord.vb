@@ -59,8 +59,11 @@ Public Class TracciatoRecord
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = sSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
@@ -91,8 +94,11 @@ Public Class TracciatoRecord
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = sSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
@@ -123,8 +129,11 @@ Public Class TracciatoRecord
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = sSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
