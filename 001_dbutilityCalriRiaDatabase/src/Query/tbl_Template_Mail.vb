@@ -48,6 +48,8 @@ Public Class tbl_Template_Mail
       Try
         dbc.WriteToServer(iDtOrdini)
       Catch ex As Exception : Err = ex.Message
+        dbc.Close()
+        If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
         Return False
       End Try
       If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
@@ -66,13 +68,13 @@ Public Class tbl_Template_Mail
                             " , MailSendTO" &
                             " , MailSentCC " &
                             " )VALUES ('" & iRecord.AZIONE.Replace("'", "''").ToUpper.Trim & "'," &
-                                       "'" & iRecord.Oggetto.Replace("'", "''").ToUpper.Trim & "'," &
-                                       "'" & iRecord.MailContent.Replace("'", "''").ToUpper.Trim & "'," &
-                                       "'" & iRecord.MailSendTO.Replace("'", "''").ToUpper.Trim & "'," &
-                                       "'" & iRecord.MailSentCC.Replace("'", "''").ToUpper.Trim & "')"
+                                       "'" & iRecord.Oggetto.Replace("'", "''").Trim & "'," &
+                                       "'" & iRecord.MailContent.Replace("'", "''").Trim & "'," &
+                                       "'" & iRecord.MailSendTO.Replace("'", "''").Trim & "'," &
+                                       "'" & iRecord.MailSentCC.Replace("'", "''").Trim & "')"
+    Dim Cnet As New SqlClient.SqlConnection
     Try
       Dim TmpStr As String = VarConnectionString
-      Dim Cnet As New SqlClient.SqlConnection
       Cnet.ConnectionString = TmpStr
       Try
         If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -89,6 +91,7 @@ Public Class tbl_Template_Mail
       Return True
     Catch ex As Exception
       Err = ex.ToString
+      If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
       Return False
     End Try
   End Function
@@ -99,9 +102,9 @@ Public Class tbl_Template_Mail
                            "     ,MailSendTO='" & iRecord.MailSendTO.Trim.Replace("'", "''") & "'" &
                            "     ,MailSentCC='" & iRecord.MailSentCC.Trim.Replace("'", "''") & "'" &
                             " WHERE id = " & iRecord.ID
+    Dim Cnet As New SqlClient.SqlConnection
     Try
       Dim TmpStr As String = VarConnectionString
-      Dim Cnet As New SqlClient.SqlConnection
       Cnet.ConnectionString = TmpStr
       Try
         If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -117,15 +120,17 @@ Public Class tbl_Template_Mail
       If Cnet.State = ConnectionState.Open Then Cnet.Close()
       Return True
     Catch ex As Exception
+      Err = ex.ToString
+      If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
       Return False
     End Try
   End Function
   Public Function CancellaById(ByVal iid As Integer, ByRef Err As String) As Boolean
     Dim Sql As String = "Delete FROM TBL_TEMPLATE_MAIL " &
                         " WHERE id = " & iid
+    Dim Cnet As New SqlClient.SqlConnection
     Try
       Dim TmpStr As String = VarConnectionString
-      Dim Cnet As New SqlClient.SqlConnection
       Cnet.ConnectionString = TmpStr
       Try
         If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -141,6 +146,8 @@ Public Class tbl_Template_Mail
       If Cnet.State = ConnectionState.Open Then Cnet.Close()
       Return True
     Catch ex As Exception
+      Err = ex.ToString
+      If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
       Return False
     End Try
   End Function
@@ -163,9 +170,9 @@ Public Class tbl_Template_Mail
 
     If Sql.Last = "," Then Sql = Sql.Substring(0, Sql.Trim.Length - 1)
     Sql = Sql & " WHERE " & iCondizioneWhere
+    Dim Cnet As New SqlClient.SqlConnection
     Try
       Dim TmpStr As String = dbutility.PublicVariabili.VarConnectionString
-      Dim Cnet As New SqlClient.SqlConnection
       Cnet.ConnectionString = TmpStr
       Try
         If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -182,14 +189,16 @@ Public Class tbl_Template_Mail
       Return True
 
     Catch ex As Exception
+      iErrore = ex.ToString
+      If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
       Return False
 
     End Try
   End Function
   Public Function ModificaParametricoLibero(ByVal Query As String, ByRef iErrore As String) As Boolean
+    Dim Cnet As New SqlClient.SqlConnection
     Try
       Dim TmpStr As String = VarConnectionString
-      Dim Cnet As New SqlClient.SqlConnection
       Cnet.ConnectionString = TmpStr
       Try
         If Cnet.State = ConnectionState.Closed Then Cnet.Open()
@@ -206,6 +215,8 @@ Public Class tbl_Template_Mail
       Return True
 
     Catch ex As Exception
+      iErrore = ex.ToString
+      If Cnet.State <> ConnectionState.Closed Then Cnet.Close()
       Return False
 
     End Try
