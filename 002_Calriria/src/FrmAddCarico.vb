@@ -161,19 +161,27 @@ Public Class FrmAddCarico
         ' while messages are pumped, so it does not animate during the insert itself.
         Application.DoEvents()
 
-        ' Copies the grid's quantities back by position, so grid row i must still be row i of
-        ' _DtCaricoMagazzino; this holds only while the grid shows the front-end table in
-        ' insertion order.
+        ' Copies the grid's quantities back through each grid row's bound front-end row, whose
+        ' index in the front-end table matches the line in _DtCaricoMagazzino whatever the
+        ' grid's sort order.
         For i = 0 To _DtCaricoMagazzino.Rows.Count - 1
-            _DtCaricoMagazzino.Rows(i).Item("QTA_NUOVO") = IGridCarico.Rows(i).Cells("QTA_NUOVO").Value
-            _DtCaricoMagazzino.Rows(i).Item("QTA_USATO") = IGridCarico.Rows(i).Cells("QTA_USATO").Value
-            _DtCaricoMagazzino.Rows(i).Item("QTA_SAGGIO") = IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
+            Dim j As Integer = _DtCaricoMagazzinoFrontEnd.Rows.IndexOf(CType(IGridCarico.Rows(i).DataBoundItem, DataRowView).Row)
+            _DtCaricoMagazzino.Rows(j).Item("QTA_NUOVO") = IGridCarico.Rows(i).Cells("QTA_NUOVO").Value
+            _DtCaricoMagazzino.Rows(j).Item("QTA_USATO") = IGridCarico.Rows(i).Cells("QTA_USATO").Value
+            _DtCaricoMagazzino.Rows(j).Item("QTA_SAGGIO") = IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
         Next
 
         ' Rows are marked Unchanged before being handed to the bulk insert, which gets the whole
         ' table.
         _DtCaricoMagazzino.AcceptChanges()
+        _pErrore = ""
         _cMagazzino._InserisciMassivo(_DtCaricoMagazzino, _pErrore)
+        If _pErrore.Length > 0 Then
+            Timer_Avanzamento.Enabled = False
+            CP_Caricamento.Visible = False
+            MessageBox.Show("Errore durante il salvataggio del carico" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         SalvaCassa()
 
@@ -705,7 +713,12 @@ Public Class FrmAddCarico
         ' Loads started with an ISBN from outside save the single line and its cash rows at once,
         ' then close the form. There is no grid step in this mode.
         If _IIsbnEsterno.Trim.Length > 0 Then
+            _pErrore = ""
             _cMagazzino._InserisciMassivo(_DtCaricoMagazzino, _pErrore)
+            If _pErrore.Length > 0 Then
+                MessageBox.Show("Errore durante il salvataggio del carico" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             SalvaCassa()
 
             ' Removes this form from the shared form stack before closing, as the exit button
