@@ -138,12 +138,13 @@ Public Class FrmAddCaricoReso
         Timer_Avanzamento.Enabled = True
         Me.CP_Caricamento.Visible = True
         Application.DoEvents()
-        ' Copies the quantities edited in the grid back into the stored table by position. This
-        ' relies on grid row i showing front-end row i, which in turn pairs with stored row i.
+        ' Copies the quantities edited in the grid back into the stored table. Each grid row is
+        ' matched to its front-end row, whose position pairs with the stored row.
         For i = 0 To Me._DtCaricoMagazzino.Rows.Count - 1
-            Me._DtCaricoMagazzino.Rows(i).Item("QTA_NUOVO") = Me.IGridCarico.Rows(i).Cells("QTA_NUOVO").Value
-            Me._DtCaricoMagazzino.Rows(i).Item("QTA_USATO") = Me.IGridCarico.Rows(i).Cells("QTA_USATO").Value
-            Me._DtCaricoMagazzino.Rows(i).Item("QTA_SAGGIO") = Me.IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
+            Dim j As Integer = Me._DtCaricoMagazzinoFrontEnd.Rows.IndexOf(CType(Me.IGridCarico.Rows(i).DataBoundItem, DataRowView).Row)
+            Me._DtCaricoMagazzino.Rows(j).Item("QTA_NUOVO") = Me.IGridCarico.Rows(i).Cells("QTA_NUOVO").Value
+            Me._DtCaricoMagazzino.Rows(j).Item("QTA_USATO") = Me.IGridCarico.Rows(i).Cells("QTA_USATO").Value
+            Me._DtCaricoMagazzino.Rows(j).Item("QTA_SAGGIO") = Me.IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
         Next
         Me._DtCaricoMagazzino.AcceptChanges()
         _cMagazzino._InserisciMassivo(Me._DtCaricoMagazzino, _pErrore)
