@@ -856,7 +856,7 @@ Partial Class FrmAddFatturazione
         Me.CmdCercaM.Name = "CmdCercaM"
         Me.CmdCercaM.PressedImage = CType(resources.GetObject("CmdCercaM.PressedImage"), System.Drawing.Image)
         Me.CmdCercaM.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor(11)
-        Me.CmdCercaM.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.F3)
+        Me.CmdCercaM.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.F5)
         Me.CmdCercaM.Size = New System.Drawing.Size(91, 37)
         Me.CmdCercaM.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2003
         Me.CmdCercaM.TabIndex = 201
@@ -938,7 +938,7 @@ Partial Class FrmAddFatturazione
         Me.CmdCercaLibri.Location = New System.Drawing.Point(8, 3)
         Me.CmdCercaLibri.Name = "CmdCercaLibri"
         Me.CmdCercaLibri.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor(11)
-        Me.CmdCercaLibri.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.F3)
+        Me.CmdCercaLibri.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.F6)
         Me.CmdCercaLibri.Size = New System.Drawing.Size(129, 51)
         Me.CmdCercaLibri.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2003
         Me.CmdCercaLibri.TabIndex = 202
