@@ -57,7 +57,7 @@ Public Class FrmAddLibro
             cmbCollana.SelectedIndex = 0
             CmbtipoScuola.SelectedIndex = 0
             cmbEsaurito.SelectedIndex = 0
-            cmbVariato.SelectedItem = 0
+            cmbVariato.SelectedIndex = 0
         Else
             Me.Text = " Modifica Libro "
             PopolaCampi()
@@ -138,6 +138,11 @@ Public Class FrmAddLibro
         cmbEditore.DisplayMember = "EDITORE"
 
         If _DtEditori Is Nothing OrElse _DtEditori.Rows.Count = 0 Then
+            If _DtEditori Is Nothing Then
+                _DtEditori = New DataTable
+                _DtEditori.Columns.Add("CODED", GetType(Integer))
+                _DtEditori.Columns.Add("EDITORE", GetType(String))
+            End If
 
             Dim dr_ As DataRow = _DtEditori.NewRow
             dr_("CODED") = -1
@@ -169,6 +174,11 @@ Public Class FrmAddLibro
         CmbMateria.DisplayMember = "DESCRI"
 
         If _DtMatere Is Nothing OrElse _DtMatere.Rows.Count = 0 Then
+            If _DtMatere Is Nothing Then
+                _DtMatere = New DataTable
+                _DtMatere.Columns.Add("COD", GetType(Integer))
+                _DtMatere.Columns.Add("DESCRI", GetType(String))
+            End If
 
             Dim dr_ As DataRow = _DtMatere.NewRow
             dr_("COD") = -1
@@ -200,11 +210,17 @@ Public Class FrmAddLibro
         cmbCollana.DisplayMember = "DESCRIZIONE"
 
         If _DtCollana Is Nothing OrElse _DtCollana.Rows.Count = 0 Then
+            If _DtCollana Is Nothing Then
+                _DtCollana = New DataTable
+                _DtCollana.Columns.Add("CODICE", GetType(Integer))
+                _DtCollana.Columns.Add("DESCRIZIONE", GetType(String))
+            End If
 
             Dim dr_ As DataRow = _DtCollana.NewRow
             dr_("CODICE") = -1
             dr_("DESCRIZIONE") = "Nessuna Collana presente"
             _DtCollana.Rows.InsertAt(dr_, 0)
+            cmbCollana.DataSource = _DtCollana
 
         Else
             For Each dr As DataRow In _DtCollana.Rows
@@ -231,11 +247,17 @@ Public Class FrmAddLibro
         CmbtipoScuola.DisplayMember = "DESCRIZIONE"
 
         If _DtTipoScuola Is Nothing OrElse _DtTipoScuola.Rows.Count = 0 Then
+            If _DtTipoScuola Is Nothing Then
+                _DtTipoScuola = New DataTable
+                _DtTipoScuola.Columns.Add("CODICE", GetType(String))
+                _DtTipoScuola.Columns.Add("DESCRIZIONE", GetType(String))
+            End If
 
             Dim dr_ As DataRow = _DtTipoScuola.NewRow
             dr_("CODICE") = -1
             dr_("DESCRIZIONE") = "Nessuna Collana presente"
             _DtTipoScuola.Rows.InsertAt(dr_, 0)
+            CmbtipoScuola.DataSource = _DtTipoScuola
 
         Else
             For Each dr As DataRow In _DtTipoScuola.Rows
@@ -310,7 +332,7 @@ Public Class FrmAddLibro
         dr("CONTROLLO") = ""
 
         'Non ancora usati
-        dr("TIPSCU") = CmbtipoScuola.SelectedItem("CODICE")
+        If CmbtipoScuola.SelectedValue <> "-1" Then dr("TIPSCU") = CmbtipoScuola.SelectedItem("CODICE")
         dr("TIPSCU1") = ""
         dr("TIPSCU2") = ""
         dr("TIPSCU3") = ""
@@ -350,7 +372,11 @@ Public Class FrmAddLibro
         dr("PAGINE") = IPg1.Value
         dr("PAGINE1") = iPg2.Value
 
-        dr("NOVITA") = ""
+        If iEdizione.Value > 1990 Then
+            dr("NOVITA") = CStr(iEdizione.Value)
+        Else
+            dr("NOVITA") = ""
+        End If
         dr("SCONTO") = 0
         dr("ALIVA") = ""
         ' This stores the Value of the chosen item: " ", "E" or "F".
@@ -364,8 +390,9 @@ Public Class FrmAddLibro
         dr("ESPORT") = 0
 
         dt.Rows.Add(dr)
+        _pErrore = ""
         cLib._InsertMassivo(dt, _pErrore)
-        Return True
+        Return String.IsNullOrEmpty(_pErrore)
     End Function
     Private Function Modifica() As Boolean
 
@@ -404,7 +431,7 @@ Public Class FrmAddLibro
         'Non ancora usati
         If CmbtipoScuola.SelectedItem Is Nothing Then
             cLib.TIPSCU = ""
-        Else
+        ElseIf CmbtipoScuola.SelectedValue <> "-1" Then
             cLib.TIPSCU = CType(CmbtipoScuola.SelectedItem("CODICE"), String)
         End If
 
@@ -464,7 +491,7 @@ Public Class FrmAddLibro
 
         _pErrore = ""
         cLib._Modifica(cLib, _pErrore)
-        Return True
+        Return String.IsNullOrEmpty(_pErrore)
     End Function
 
     Private Function ControllaValidita() As Boolean
@@ -518,7 +545,6 @@ Public Class FrmAddLibro
             Me.Hide()
         Else
             _Esito = Modifica()
-            _Esito = True
             Me.Hide()
         End If
 
