@@ -188,7 +188,7 @@ Partial Public Class FrmAddPrenotazione2
             ' Only rows whose FKstato is 200 count toward the delivery total; every other state is
             ' skipped.
             If _DtPrenotazioniFrontEnd.Rows(i).Item("FKstato") = 200 Then
-                TotConsegna += Convert.ToDouble(_DtPrenotazioniFrontEnd.Rows(i).Item("Totale").ToString.Replace(".", ","))
+                TotConsegna += Convert.ToDouble(_DtPrenotazioniFrontEnd.Rows(i).Item("Totale").ToString.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
             End If
         Next
 
