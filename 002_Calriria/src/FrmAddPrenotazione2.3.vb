@@ -131,7 +131,7 @@ Partial Public Class FrmAddPrenotazione2
                                                "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ' A printed order stops the reservation and its order rows from being
                             ' deleted.
-                            Exit Select
+                            Exit Sub
                         End If
                     End If
                     'CANCELLO LA PRENOTAZIONE
@@ -194,6 +194,12 @@ Partial Public Class FrmAddPrenotazione2
             Exit Sub
         End If
         Dim FlagAggiornaCassa As Boolean = True
+        ' The cell values are read now because the grid reload below replaces the selected row.
+        Dim vQta As Object = iGR.Cells("QUANTITA").Value
+        Dim vPzzo As Object = iGR.Cells("PzzoUnitario").Value
+        Dim vTot As Object = iGR.Cells("TOTALE").Value
+        Dim vDenominazione As Object = iGR.Cells("denominazione").Value
+        Dim vIsbn As Object = iGR.Cells("Isbn").Value
         ' The form stays disabled while the database work and the grid reload run.
         Me.Enabled = False
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -216,17 +222,20 @@ Partial Public Class FrmAddPrenotazione2
                     r("IdRiferimento") = _CodCli
                     r("TipoOperazione") = "PRENOTAZIONE"
                     r("DataCassa") = Now
-                    r("Qta") = iGR.Cells("QUANTITA").Value
-                    r("pzzounitario") = iGR.Cells("PzzoUnitario").Value
-                    r("Tot") = iGR.Cells("TOTALE").Value
+                    r("Qta") = vQta
+                    r("pzzounitario") = vPzzo
+                    r("Tot") = vTot
                     r("Descrizione") = "CONSEGNA"
-                    r("DettaglioDescrizione") = "Cosegna signolo Libro da Prenotazione : " & iGR.Cells("denominazione").Value.ToString & " (ISBN :" & iGR.Cells("Isbn").Value.ToString & ")"
+                    r("DettaglioDescrizione") = "Cosegna signolo Libro da Prenotazione : " & vDenominazione.ToString & " (ISBN :" & vIsbn.ToString & ")"
                     r("TipoPagamento") = "CONTANTI"
                     r("Anno") = Now.Year
                     r("IdUser") = Utente.IdUtente
                     dt.Rows.Add(r)
-                    cTBL_CASSAGIORNALIERA._InserisciMassivo(dt, PublicVariabili._pErrore)
+                    ' A failed insert returns False instead of throwing; it is raised so that the
+                    ' message below tells of it too.
+                    If Not cTBL_CASSAGIORNALIERA._InserisciMassivo(dt, PublicVariabili._pErrore) Then Throw New Exception(PublicVariabili._pErrore)
                 Catch ex As Exception
+                    MessageBox.Show("Attenzione " & vbCrLf & "Consegna registrata, ma il movimento di cassa giornaliera non è stato inserito" & vbCrLf & ex.Message, "Cassa Giornaliera", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
         End If
