@@ -65,7 +65,7 @@ Partial Public Class FrmAddPrenotazione2
                     Me.IGridPrenotazione.Cols.Item(_i).CellStyle.FormatString = "{0:€#,##0.00}"
                     Me.IGridPrenotazione.Cols.Item(_i).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.True
                     Me.IGridPrenotazione.Cols.Item(_i).Width = 65
-                Case "PZZOUNITARIO", "P.ZOO UN."
+                Case "PZZOUNITARIO", "P.ZZO UN."
                     IGridPrenotazione.Cols(_i).Visible = True
                     IGridPrenotazione.Cols(_i).Text = "P.zzo Un."
                     Me.IGridPrenotazione.Cols.Item(_i).CellStyle.TextAlign = iGContentAlignment.MiddleRight
@@ -184,7 +184,8 @@ Partial Public Class FrmAddPrenotazione2
                 Dim _Ana As New dbutility.CalriRia.Database.Mapping.ANACLI0F
                 ' The new customer's code is one above the value _CodCli holds after GetMaxCODCLI.
                 ' Its name is taken from the combo text.
-                _Ana.CODCLI = (_CodCli + 1)
+                _CodCli = _CodCli + 1
+                _Ana.CODCLI = _CodCli
                 _Ana.TIPO = 0
                 _Ana.NOME = Me.ComboCliente.Text
                 _Ana._Inserisci(_Ana, PublicVariabili._pErrore)
@@ -267,6 +268,10 @@ Partial Public Class FrmAddPrenotazione2
             Dim _INCASSI As New dbutility.CalriRia.Database.Mapping.TBL_INCASSI(CInt(IGridincassi.SelectedRows.Item(0).Cells("id").Value))
             PublicVariabili._pErrore = ""
             _INCASSI._Cancellla(_INCASSI, PublicVariabili._pErrore)
+            If PublicVariabili._pErrore <> "" Then
+                MessageBox.Show(PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
             Dim _cassa As New dbutility.CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
             Dim _dt As New DataTable("Cassa")
@@ -285,7 +290,7 @@ Partial Public Class FrmAddPrenotazione2
             _nr.Item("pzzounitario") = -_INCASSI.Incasso
             _nr.Item("Tot") = -_INCASSI.Incasso
             _nr.Item("Descrizione") = "CANCELLAZIONE CAPARRA"
-            _nr.Item("DettaglioDescrizione") = "cancellazione Incasso Per PrenoTazione : " + Me.ComboCliente.SelectedText.ToString.ToUpper
+            _nr.Item("DettaglioDescrizione") = "cancellazione Incasso Per PrenoTazione : " + Me.ComboCliente.Text.ToString.ToUpper
             _nr.Item("TipoPagamento") = "CONTANTI"
             _nr.Item("Anno") = Now.Year
             _nr.Item("IdUser") = Utente.IdUtente
