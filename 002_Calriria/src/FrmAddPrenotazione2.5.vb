@@ -55,6 +55,7 @@ Partial Public Class FrmAddPrenotazione2
                         ' Saved reservations go to the update table: an existing entry with the
                         ' same ID is overwritten, otherwise a full copy of the row is queued.
                         If idExist > 0 Then
+                            Dim trovato As Boolean = False
                             If Not _DtPrenotazioniDaAggionare Is Nothing AndAlso _DtPrenotazioniDaAggionare.Rows.Count > 0 Then
                                 Dim i As Integer = 0
                                 Dim numvalore As Integer = _DtPrenotazioniDaAggionare.Rows.Count - 1
@@ -62,10 +63,12 @@ Partial Public Class FrmAddPrenotazione2
                                     If _DtPrenotazioniDaAggionare.Rows(i)("ID") = idExist Then
                                         _DtPrenotazioniDaAggionare.Rows(i)("quantita") = dr("Quantita")
                                         _DtPrenotazioniDaAggionare.Rows(i)("Totale") = dr("Totale")
+                                        trovato = True
                                         Exit For
                                     End If
                                 Next
-                            Else
+                            End If
+                            If Not trovato Then
                                 Dim NewRowApi As DataRow
                                 NewRowApi = _DtPrenotazioniDaAggionare.NewRow
                                 NewRowApi("ID") = idExist
@@ -117,8 +120,9 @@ Partial Public Class FrmAddPrenotazione2
             CalcolaTotDareAvere()
             CalcolaTotaleInConsegna()
         Catch ex As Exception
-            ' On any exception only the cursor is restored, and the totals are not recalculated.
+            ' On any exception the cursor is restored and the error is shown; the totals are not recalculated.
             Cursor = Cursors.Arrow
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -127,7 +131,8 @@ Partial Public Class FrmAddPrenotazione2
     ''' The toolbar and menu actions follow the state of the first selected row.
     ''' </summary>
     Private Sub IGridPrenotazione_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IGridPrenotazione.SelectionChanged
-        Dim iGrow As iGRow = IGridPrenotazione.SelectedRows(0)
+        Dim iGrow As iGRow = Nothing
+        If IGridPrenotazione.SelectedRows.Count > 0 Then iGrow = IGridPrenotazione.SelectedRows(0)
         Dim Id As Integer = -1
         Dim stato As Integer = -1
         ' A row whose ID cannot be read is treated as having no saved reservation.
@@ -324,6 +329,28 @@ Partial Public Class FrmAddPrenotazione2
                         dr("Totale") = dr("Quantita") * dr("PzzoUnitario") - (dr("Quantita") * dr("PzzoUnitario")) * (dr("Sconto") / 100)
 
                         TotgrandTotale += dr("PzzoUnitario") - dr("PzzoUnitario") * (dr("Sconto") / 100)
+                        Dim drAgg As DataRow = Nothing
+                        If dr("ID") = 0 Then
+                            For Each drNuova As DataRow In _DtNuovePrenotazioniDaSalvare.Rows
+                                If drNuova("FkAnaLib") = idAnaLib Then
+                                    drNuova("Quantita") = dr("Quantita")
+                                    drNuova("Totale") = dr("Totale")
+                                    Exit For
+                                End If
+                            Next
+                            Exit For
+                        End If
+                        For Each drEsist As DataRow In _DtPrenotazioniDaAggionare.Rows
+                            If drEsist("ID") = dr("ID") Then
+                                drAgg = drEsist
+                                Exit For
+                            End If
+                        Next
+                        If Not drAgg Is Nothing Then
+                            drAgg("Quantita") = dr("Quantita")
+                            drAgg("Totale") = dr("Totale")
+                            Exit For
+                        End If
                         Dim NewRowApi As DataRow
                         NewRowApi = _DtPrenotazioniDaAggionare.NewRow
                         NewRowApi("ID") = dr("ID")
@@ -343,7 +370,7 @@ Partial Public Class FrmAddPrenotazione2
                         NewRowApi("FKSTATO") = dr("FKSTATO")
                         NewRowApi("STATO") = dr("STATO")
 
-                        ' A full copy of the row is queued for update on every repeat selection.
+                        ' A full copy of the row is queued for update when none is queued yet.
                         _DtPrenotazioniDaAggionare.Rows.Add(NewRowApi)
                         Exit For
                     End If
