@@ -211,9 +211,9 @@ Partial Public Class FrmAddPrenotazione2
     End Sub
 
     Private Sub Tsalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tsalva.Click
-        _CodCli = ComboCliente.SelectedItem("codcli")
+        If ComboCliente.SelectedItem IsNot Nothing Then _CodCli = ComboCliente.SelectedItem("codcli")
 
-        If _CodCli < 0 Then
+        If ComboCliente.SelectedItem Is Nothing OrElse _CodCli < 0 Then
             MessageBox.Show("Attenzione non si è specificato il cliente Per cui si intende Effettuare una prenotazione", "Dato mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -230,6 +230,7 @@ Partial Public Class FrmAddPrenotazione2
         Dim caparra As Double = dCaparra.Value
         Dim RcSalvataggio As New FrmSalvataggioPrenotazioni(_DtNuovePrenotazioniDaSalvare, _DtPrenotazioniDaAggionare, _CodCli, caparra)
         RcSalvataggio.ShowDialog()
+        RcSalvataggio.Dispose()
 
         If PublicVariabili._pErrore.Trim.Length > 0 Then
             MessageBox.Show(PublicVariabili._pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -264,6 +265,7 @@ Partial Public Class FrmAddPrenotazione2
         Dim caparra As Double = dCaparra.Value
         Dim RcSalvataggio As New FrmSalvataggioPrenotazioni(_DtNuovePrenotazioniDaSalvare, _DtPrenotazioniDaAggionare, _CodCli, caparra)
         RcSalvataggio.ShowDialog()
+        RcSalvataggio.Dispose()
 
         If PublicVariabili._pErrore.Trim.Length > 0 Then
             MessageBox.Show(PublicVariabili._pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -294,6 +296,7 @@ Partial Public Class FrmAddPrenotazione2
 
         Dim FormStampaPrevendita As New FrmStampePrenotazioni("SCHEDAPRENOTAZIONECLIENTE", _CodCli, "Stampa Prenotazioni Per Cliente ")
         FormStampaPrevendita.ShowDialog()
+        FormStampaPrevendita.Dispose()
     End Sub
 
     Private Sub TCancella_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCancella.Click
@@ -302,9 +305,9 @@ Partial Public Class FrmAddPrenotazione2
 
     Private Sub Tesci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tesci.Click
         If FlagSalvataggioEffettuato = False Then
-            ' The warning covers only unsaved new rows. Pending quantity updates in
-            ' _DtPrenotazioniDaAggionare are dropped without asking.
-            If _DtNuovePrenotazioniDaSalvare IsNot Nothing AndAlso _DtNuovePrenotazioniDaSalvare.Rows.Count > 0 Then
+            ' The warning covers unsaved new rows and pending quantity updates in
+            ' _DtPrenotazioniDaAggionare.
+            If (_DtNuovePrenotazioniDaSalvare IsNot Nothing AndAlso _DtNuovePrenotazioniDaSalvare.Rows.Count > 0) OrElse (_DtPrenotazioniDaAggionare IsNot Nothing AndAlso _DtPrenotazioniDaAggionare.Rows.Count > 0) Then
                 If MessageBox.Show("Attenzione!!!" & vbCrLf & "Si sono inserite delle prenotazioni. Chiudendo la maschera queste verranno perse" & vbCrLf & "Continuare ?", "Attenzione ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                     Exit Sub
                 End If
@@ -326,7 +329,12 @@ Partial Public Class FrmAddPrenotazione2
             Dim NewMaxCodcli As New dbutility.CalriRia.Database.Query.ANACLI0F
             ' The new customer code is the current highest code plus one. The highest code is read
             ' into _CodCli here and incremented below.
+            PublicVariabili._pErrore = ""
             NewMaxCodcli.GetMaxCODCLI(_CodCli, PublicVariabili._pErrore)
+            If PublicVariabili._pErrore IsNot Nothing AndAlso PublicVariabili._pErrore.Trim.Length > 0 Then
+                MessageBox.Show(PublicVariabili._pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
 
             ' This local hides the field of the same name, so the field keeps its previous value.
@@ -336,6 +344,10 @@ Partial Public Class FrmAddPrenotazione2
             CAnagrafica.TIPO = Strutture.TCliente.Cliente
             CAnagrafica.NOME = ComboCliente.Text
             CAnagrafica._Inserisci(CAnagrafica, PublicVariabili._pErrore)
+            If PublicVariabili._pErrore IsNot Nothing AndAlso PublicVariabili._pErrore.Trim.Length > 0 Then
+                MessageBox.Show(PublicVariabili._pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             ConnettiClienti(CAnagrafica.CODCLI)
             _CodCli = CAnagrafica.CODCLI
             CkPrenotazioniEvase.Visible = False
@@ -376,13 +388,13 @@ Partial Public Class FrmAddPrenotazione2
 
     Private Sub T_CopiaCodiceBarra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_CopiaCodiceBarra.Click
         Dim testo As String = String.Empty
-        ' The clipboard is cleared before the selection check, so with no selection it ends up
-        ' empty.
-        Clipboard.Clear()
+        ' The clipboard is cleared only after the selection check, so with no selection it is
+        ' left as it was.
         If Me.IGridPrenotazione.SelectedRows.Count = 0 Then
             MessageBox.Show("Selezionare una Riga ", "Nessuna Selezione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
+        Clipboard.Clear()
         ' Only the current row's ISBN is copied, followed by a line break, even when several rows
         ' are selected.
         testo = Me.IGridPrenotazione.CurRow.Cells("ISBN").Value.ToString & vbCrLf
