@@ -11,6 +11,7 @@ Partial Public Class FrmAddPrenotazione2
 
     Private Sub Button_Positivo_Click(sender As System.Object, e As System.EventArgs) Handles Button_Positivo.Click
         Dim tqu As Double = 0
+        Dim Salvato As Boolean
         Dim ITI As New TBL_INCASSI
         If _idIncasso > 0 Then
             ITI = New TBL_INCASSI(_idIncasso)
@@ -38,10 +39,18 @@ Partial Public Class FrmAddPrenotazione2
                 Exit Sub
 
             End If
-            ITI._insirisci(ITI, ":", PublicVariabili._pErrore)
+            PublicVariabili._pErrore = ""
+            ' The insert retries without the time when the first try fails, and that first
+            ' error text stays set, so the result tells whether the payment was saved.
+            Salvato = ITI._insirisci(ITI, ":", PublicVariabili._pErrore)
 
         Else
-            ITI._Modifica(ITI, PublicVariabili._pErrore)
+            PublicVariabili._pErrore = ""
+            Salvato = ITI._Modifica(ITI, PublicVariabili._pErrore)
+        End If
+        If Not Salvato Then
+            MessageBox.Show(PublicVariabili._pErrore, "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End If
 
         ' The mode comes from the title text after the first "-". A title with no "-" throws here.
@@ -98,7 +107,7 @@ Partial Public Class FrmAddPrenotazione2
             drCassa("TipoOperazione") = "PRENOTAZIONE"
             drCassa("DataCassa") = dDataIncasso_Ins.Value
             drCassa("Qta") = 1
-            drCassa("pzzounitario") = Dins_Incasso.Value
+            drCassa("pzzounitario") = -tqu
             ' Reversing row for an edit: the amount saved before the change goes in negated. Old
             ' 50 and new 80 give rows of +80 and -50, so the register moves by a net +30.
             drCassa("Tot") = -tqu
@@ -142,7 +151,11 @@ Partial Public Class FrmAddPrenotazione2
         PublicVariabili._pErrore = ""
         Dim lc As New ANACLI0F(_CodCli)
         lc.NOTE = TxtNoteCliente.Text
-        lc._Modifica(lc, PublicVariabili._pErrore)
+        ' A failed update returns 0; only a failed connection also sets the error text.
+        If lc._Modifica(lc, PublicVariabili._pErrore) = 0 Then
+            MessageBox.Show("Note non salvate" & vbCrLf & PublicVariabili._pErrore, "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         Me.PanelNOTE.Visible = False
         Me.ToolStrip.Enabled = True
