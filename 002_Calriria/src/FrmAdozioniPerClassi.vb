@@ -230,6 +230,7 @@ Public Class FrmAdozioniPerClassi
         iFormRicercaLibro.ShowDialog()
         Dim iSetLibriSel As Calriria.Strutture.Adozioni.Ricerca() = iFormRicercaLibro._oSetLibriSel
         If iSetLibriSel Is Nothing OrElse iSetLibriSel.Length = 0 Then
+            iFormRicercaLibro.Dispose()
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
@@ -607,7 +608,7 @@ Public Class FrmAdozioniPerClassi
             RitValue = False
         Else
             TxtSezione.WatermarkColor = Color.Gray
-            TxtSezione.WatermarkText = "CLASSE"
+            TxtSezione.WatermarkText = "SEZIONE"
 
         End If
         ' Only when class and section are both missing and a school is chosen does the class map
@@ -669,7 +670,7 @@ Public Class FrmAdozioniPerClassi
             ' The shared filter table may begin with its own -1 row, which is dropped so that the
             ' placeholder added below is the only one. Working on a Copy leaves the shared table
             ' untouched.
-            If indtElencoScuole.Rows(0).Item("codsCU") = -1 Then
+            If indtElencoScuole.Rows.Count > 0 AndAlso indtElencoScuole.Rows(0).Item("codsCU") = -1 Then
                 indtElencoScuole.Rows.RemoveAt(0)
 
             End If
@@ -686,6 +687,7 @@ Public Class FrmAdozioniPerClassi
             indr.Item("SCUOLA") = "Nessuna Scuola presente"
             indtElencoScuole.Rows.InsertAt(indr, 0)
             _InLoading = False
+            ComboScuole.DataSource = indtElencoScuole
         Else
             Dim WIndr As DataRow
             For Each WIndr In indtElencoScuole.Rows
@@ -746,9 +748,8 @@ Public Class FrmAdozioniPerClassi
         For Each WIndr In indtElencoSpecializzazioni.Rows
             iAutoComplete.Add(CStr(WIndr.Item(NomeCampoVisualizzato)))
         Next
-        ' This counts the items already bound to ComboSpecializ, not the rows of the new table, so
-        ' whether the -1 row is added depends on the list shown before.
-        If ComboSpecializ.Items.Count > 1 Then
+        ' The -1 row is added whenever the new table has rows.
+        If indtElencoSpecializzazioni.Rows.Count > 0 Then
             WIndr = indtElencoSpecializzazioni.NewRow()
             WIndr.Item("COD") = -1
             WIndr.Item("DESCRI") = "Nessuna Selezione"
@@ -1089,12 +1090,13 @@ Public Class FrmAdozioniPerClassi
 
     Private Sub T_Cerca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_cerca.Click
         AvviaFormRicerca()
-        If IGridRisultato.Rows.Count > 0 Then T_Salva.Enabled = True Else T_Salva.Enabled = False
+        If IGridRisultato.Rows.Count = 0 Then T_Salva.Enabled = False
     End Sub
 
     Private Sub T_Stampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Stampa.Click
         Dim iStampa As New FrmStampaAdozioni("ADOZIONIPERCLASSI", _DtRicerca, "Stampa Adozioni per Classi " & TxtClasse_2strip.Text & "° " & TxtSez_2Strip.Text, CInt(ComboScuole.SelectedValue), ComboSpec_2Strip.Text)
         iStampa.ShowDialog()
+        iStampa.Dispose()
     End Sub
 
     Private Sub T_Ordine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Ordine.Click
@@ -1107,6 +1109,7 @@ Public Class FrmAdozioniPerClassi
             If T_Salva.Enabled Then
                 Dim isalva As New FrmSalvaAdozioni(_DtAdozioni, CInt(ComboScuole.SelectedValue), CInt(ComboSpec_2Strip.SelectedValue))
                 isalva.ShowDialog()
+                isalva.Dispose()
                 ' The flag is set only in the mode that lists schools with adoptions.
                 ' T_Ricomincia_Click uses it to reload that list.
                 If CkRicercaPerScuola.Checked Then _FlagSalvataggioEffettuato = True
@@ -1116,6 +1119,7 @@ Public Class FrmAdozioniPerClassi
             End If
             Dim iOrdine As New FrmOrdineDaAdozione(_DtRicerca, TxtScuola.Text, TxtClasse_2strip.Text, TxtSez_2Strip.Text, ComboSpec_2Strip.Text)
             iOrdine.ShowDialog()
+            iOrdine.Dispose()
         End If
 
     End Sub
@@ -1142,6 +1146,7 @@ Public Class FrmAdozioniPerClassi
     Private Sub T_Salva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_Salva.Click
         Dim isalva As New FrmSalvaAdozioni(_DtAdozioni, CInt(ComboScuole.SelectedValue), CInt(ComboSpec_2Strip.SelectedValue))
         isalva.ShowDialog()
+        isalva.Dispose()
         MessageBox.Show("operazione Terminata", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
         If CkRicercaPerScuola.Checked Then _FlagSalvataggioEffettuato = True
         _DtRicerca = AvviaRicercaPerTabellaAdozioni()
