@@ -21,10 +21,10 @@ Namespace Mapping
         End Sub
         ''' <summary>
         ''' ID is set before the query because this instance is passed as the filter. _Errore is
-        ''' passed by value, so error text from GetRecord never reaches the caller. With no matching
+        ''' ByRef, so error text from GetRecord reaches the caller. With no matching
         ''' row, the other fields keep their defaults.
         ''' </summary>
-        Public Sub New(ByVal iid As Integer, ByVal _Errore As String)
+        Public Sub New(ByVal iid As Integer, ByRef _Errore As String)
             ID = iid
             Dim objdb As New Query.tbl_Template_Mail
             Dim dt As DataTable = objdb.GetRecord(Me, _Errore)
