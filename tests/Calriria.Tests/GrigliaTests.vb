@@ -145,6 +145,42 @@ Public Class GrigliaTests
         End Using
     End Sub
 
+    ''' <summary>The book search by school with a publisher chosen: the school's adopted book of that publisher is found.</summary>
+    <Fact>
+    Public Sub RicercaLibro_PerScuolaConEditore_TrovaIlLibroAdottato()
+        If Conta("SELECT COUNT(*) FROM ANSCU0F WHERE CodMeccanografico = 'GRIG8282'") = 0 Then
+            Esegui("INSERT INTO ANSCU0F (Utente, CodMeccanografico, Scuola, INDI, CAP, IdComune, IdProvincia, Tel, Tel2, Fax, Email, Internet, TipoIstituto, AdozioniPersonali, Dis, Zona, ZonaAdo, AdoPer) " &
+                   "VALUES ('', 'GRIG8282', 'MEDIA GRIGLIA', 'Via Po 7', '10100', 0, 1, '', '', '', '', '', '', 0, '', '', '', '')")
+            Esegui("INSERT INTO ANADO0F (ANN, NPROG, CODSCU, CODLIB, CODED, CLASSE, SEZ, SPE, Possesso, Consigliato, IdAdozioni) " &
+                   "SELECT '26', 1, CodScu, 818102, 8181, '2', 'B', 0, 'N', '', 818102 FROM ANSCU0F WHERE CodMeccanografico = 'GRIG8282'")
+        End If
+        Dim scuola = Conta("SELECT CodScu FROM ANSCU0F WHERE CodMeccanografico = 'GRIG8282'")
+        Dim comuni = PublicDataTable.pFiltriComuniLavoro, scuole = PublicDataTable.pFiltriScuoleUtilizzate
+        PublicDataTable.pFiltriComuniLavoro = New DataTable()
+        PublicDataTable.pFiltriComuniLavoro.Columns.Add("IdComune", GetType(Integer))
+        PublicDataTable.pFiltriComuniLavoro.Rows.Add(0)
+        PublicDataTable.pFiltriScuoleUtilizzate = New DataTable()
+        PublicDataTable.pFiltriScuoleUtilizzate.Columns.Add("CODSCU", GetType(Integer))
+        PublicDataTable.pFiltriScuoleUtilizzate.Columns.Add("SCUOLA", GetType(String))
+        PublicDataTable.pFiltriScuoleUtilizzate.Rows.Add(scuola, "MEDIA GRIGLIA")
+        Try
+            Using frm As New FrmRicercaLibro
+                frm.Show()
+                Application.DoEvents()
+                Imposta(frm, "CkRicercaPerScuola", "Checked", True)
+                Imposta(frm, "ComboScuole", "SelectedValue", scuola)
+                Imposta(Controllo(frm, "UCercaLibro"), "ComboEditore", "SelectedValue", 8181)
+                Pilota.Esegui(Sub() Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty))
+                ' A school search comes back with every book ticked.
+                Chiama(frm, "Tsalva_Click", Nothing, EventArgs.Empty)
+                Assert.Equal({818102}, frm._oSetLibriSel.Select(Function(l) l.IdLibro))
+            End Using
+        Finally
+            PublicDataTable.pFiltriComuniLavoro = comuni
+            PublicDataTable.pFiltriScuoleUtilizzate = scuole
+        End Try
+    End Sub
+
     <Fact>
     Public Sub RicevutoPrenotazione_ClicSullaSpuntaDiSolaLettura_NonLaMostra_IlDoppioClicLaConta()
         If Conta("SELECT COUNT(*) FROM ANLIB0F WHERE CDPAR = 818103") = 0 Then
