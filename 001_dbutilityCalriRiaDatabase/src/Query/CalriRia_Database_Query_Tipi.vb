@@ -3,7 +3,7 @@ Namespace Query
 ''' Lookup of booking states by id or by description.
 ''' </summary>
 Public Class DIZ_STATIPRENOTAZIONI
-    Public Function GetRecord(ByVal ICodice As String, ByVal Err As String) As DataTable
+    Public Function GetRecord(ByVal ICodice As String, ByRef Err As String) As DataTable
         ' Quotes in the code are doubled so the literal stays closed.
         Dim Strsql As String = "SELECT ID,DESCRIZIONE  From DIZ_STATIPRENOTAZIONE Where id='" & ICodice.Replace("'", "''") & "'"
         Try
@@ -33,7 +33,7 @@ End Class
 ''' Lookup of order states by id or by description.
 ''' </summary>
 Public Class DIZ_STATIORDINI
-    Public Function GetRecord(ByVal ICodice As String, ByVal Err As String) As DataTable
+    Public Function GetRecord(ByVal ICodice As String, ByRef Err As String) As DataTable
         Dim Strsql As String = "SELECT ID,DESCRIZIONE  From DIZ_STATIORDINE Where id='" & ICodice.Replace("'", "''") & "'"
         Try
             Return Dbbind.Popola(Strsql, Err)
@@ -56,7 +56,7 @@ End Class
 ''' Lookup of distributor print types by code or by description.
 ''' </summary>
 Public Class DIZ_TIPOSTAMPEDISTRIBUTORE
-    Public Function GetRecord(ByVal ICodice As String, ByVal Err As String) As DataTable
+    Public Function GetRecord(ByVal ICodice As String, ByRef Err As String) As DataTable
         ' Code lookup ignores case and outer spaces on both sides.
         Dim Strsql As String = "SELECT CODICE,DESCRIZIONE  From DIZ_TIPOSTAMPEDISTRIBUTORE Where Ltrim(Rtrim(Upper(Codice)))='" & ICodice.Trim.ToUpper.Replace("'", "''") & "'"
         Try
@@ -82,7 +82,7 @@ End Class
 ''' Lookup of subject types, with an optional filter on Tabella.
 ''' </summary>
 Public Class DIZ_TIPOSOGGETTO
-    Public Function GetRecord(ByVal ICodice As String, ByVal Err As String) As DataTable
+    Public Function GetRecord(ByVal ICodice As String, ByRef Err As String) As DataTable
         Dim Strsql As String = "SELECT CODICE,DESCRIZIONE,TABELLA  From DIZ_TIPOSOGGETTO Where Ltrim(Rtrim(Upper(Codice)))='" & ICodice.Trim.ToUpper.Replace("'", "''") & "'"
         Try
             Return Dbbind.Popola(Strsql, Err)
@@ -105,7 +105,7 @@ Public Class DIZ_TIPOSOGGETTO
     End Function
 End Class
 Public Class DIZ_TIPOSCUOLE
-    Public Function GetRecord(ByVal ICodice As String, ByVal Err As String) As DataTable
+    Public Function GetRecord(ByVal ICodice As String, ByRef Err As String) As DataTable
         Dim Strsql As String = "SELECT CODICE,DESCRIZIONE  From DIZ_TIPOSCUOLE Where Ltrim(Rtrim(Upper(Codice)))='" & ICodice.Trim.ToUpper.Replace("'", "''") & "'"
         Try
             Return Dbbind.Popola(Strsql, Err)
@@ -125,7 +125,7 @@ Public Class DIZ_TIPOSCUOLE
     End Function
 End Class
 Public Class DIZ_COLLANA
-    Public Function GetRecord(ByVal ICodice As Integer, ByVal Err As String) As DataTable
+    Public Function GetRecord(ByVal ICodice As Integer, ByRef Err As String) As DataTable
         ' The code is an Integer, so it goes into the SQL unquoted.
         Dim Strsql As String = "SELECT CODICE,DESCRIZIONE  From DIZ_COLLANA Where Codice=" & ICodice
         Try
@@ -147,7 +147,7 @@ Public Class DIZ_COLLANA
     End Function
 End Class
 Public Class DIZ_TIPOLICENZA
-    Public Function GetRecord(ByVal ICodice As Integer, ByVal Err As String) As DataTable
+    Public Function GetRecord(ByVal ICodice As Integer, ByRef Err As String) As DataTable
         Dim Strsql As String = "SELECT id,DESCRIZIONE  From DIZ_TIPOLICENZA Where id=" & ICodice
         Try
             Return Dbbind.Popola(Strsql, Err)
