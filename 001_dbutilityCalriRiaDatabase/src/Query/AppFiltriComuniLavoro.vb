@@ -103,13 +103,16 @@ Public Class AppFiltriComuniLavoro
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = SSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
         Catch ex As Exception
-
+            Err = ex.Message
             Return False
         End Try
 
