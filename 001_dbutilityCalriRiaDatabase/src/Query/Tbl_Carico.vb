@@ -166,7 +166,7 @@ Public Class Tbl_Carico
             Return False
         End Try
     End Function
-    Public Function Cancella(ByVal iCarcio As Database.Mapping.TBL_CARICO, ByVal iErrore As String) As Boolean
+    Public Function Cancella(ByVal iCarcio As Database.Mapping.TBL_CARICO, ByRef iErrore As String) As Boolean
         Dim CmpSQL As String
         CmpSQL = "Delete From  TBL_CARICO  " &
                    "Where NDOC='" & Replace(iCarcio.NDOC, "'", "''") & "'  " &
@@ -205,7 +205,7 @@ Public Class Tbl_Carico
             Return False
         End Try
     End Function
-    Public Function ModificaNumeroDoc(ByVal iNumDocNuovo As String, ByVal iNumDocVecchio As String, ByVal iErrore As String) As Boolean
+    Public Function ModificaNumeroDoc(ByVal iNumDocNuovo As String, ByVal iNumDocVecchio As String, ByRef iErrore As String) As Boolean
         Dim CmpSQL As String
         CmpSQL = "update    TBL_CARICO   Set NDOC='" & iNumDocNuovo.Trim.Replace("'", "''") & "' Where " &
        "NDOC='" & iNumDocVecchio.Trim.Replace("'", "''") & "'"

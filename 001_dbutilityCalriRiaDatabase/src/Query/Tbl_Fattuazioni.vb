@@ -418,7 +418,7 @@ Public Class Tbl_Fattuazioni
 #End Region
 
 #Region "Metodi di Delete"
-    Public Function CancellaByNumeroDoc(ByVal iPrenotazione As TBL_FATTURAZIONE, ByVal iErrore As String) As Boolean
+    Public Function CancellaByNumeroDoc(ByVal iPrenotazione As TBL_FATTURAZIONE, ByRef iErrore As String) As Boolean
         Dim sQuery = "DElete TBL_FATTURAZIONE " & _
                     " Where NumeroDoc='" & Replace(iPrenotazione.NumeroDoc, "'", "''") & "'  " & _
                     " And TipoDocumento ='" & Replace(iPrenotazione.TipoDocumento, "'", "''") & "'"
