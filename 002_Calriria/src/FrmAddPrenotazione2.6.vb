@@ -135,13 +135,32 @@ Partial Public Class FrmAddPrenotazione2
                         ' Only one unit's discounted price is added to the running total, since
                         ' the earlier units were already counted.
                         TotaleDare += +(rRighePrenotazionFrontEnd("PzzoUnitario") - (rRighePrenotazionFrontEnd("PzzoUnitario") * (rRighePrenotazionFrontEnd("Sconto") / 100)))
-                        ' Each repeated book adds another update row carrying the cumulative
-                        ' quantity. Picking the same book in two searches therefore queues two
-                        ' update rows for one reservation.
+                        ' A row not yet saved (ID 0) takes the new quantity in the new-reservation
+                        ' table; a saved one updates its queued row, or queues one when none is.
+                        If rRighePrenotazionFrontEnd("ID") = 0 Then
+                            For Each rNuova As DataRow In _DtNuovePrenotazioniDaSalvare.Rows
+                                If rNuova("FkAnaLib") = IdLibro Then
+                                    rNuova("Quantita") = rRighePrenotazionFrontEnd("Quantita")
+                                    rNuova("Totale") = rRighePrenotazionFrontEnd("Totale")
+                                    Exit For
+                                End If
+                            Next
+                            Exit For
+                        End If
+                        Dim rAgg As DataRow = Nothing
+                        For Each rEsist As DataRow In _DtPrenotazioniDaAggionare.Rows
+                            If rEsist("ID") = rRighePrenotazionFrontEnd("ID") Then
+                                rAgg = rEsist
+                                Exit For
+                            End If
+                        Next
+                        If Not rAgg Is Nothing Then
+                            rAgg("Quantita") = rRighePrenotazionFrontEnd("Quantita")
+                            rAgg("Totale") = rRighePrenotazionFrontEnd("Totale")
+                            Exit For
+                        End If
                         Dim rNewPrenFrontUpdate As DataRow = _DtPrenotazioniDaAggionare.NewRow
 
-                        ' The ID is copied from the front-end row, so it is 0 when that row was
-                        ' itself added in this session and not yet saved.
                         rNewPrenFrontUpdate("ID") = rRighePrenotazionFrontEnd("ID")
                         rNewPrenFrontUpdate("CODCLI") = ComboCliente.SelectedItem("codcli")
                         rNewPrenFrontUpdate("DENOMINAZIONE") = ComboCliente.SelectedItem("nome")
