@@ -50,4 +50,25 @@ Public Class PrenotazioniTests
         End Using
         Assert.Equal(2, Conta("SELECT COUNT(*) FROM TBL_PRENOTAZIONI WHERE CODCLI = 7701 AND FKSTATO = 10 AND STATO = 'Prenotato Con Caparra'"))
     End Sub
+
+    ''' <summary>The same book picked twice through Ins. x Libro before saving: the grid and the saved booking both hold two copies.</summary>
+    <Fact>
+    Public Sub NuovaPrenotazione_StessoLibroDueVolte_SalvaDueCopie()
+        Dim dati As New GrigliaTests(Server)
+        Esegui("IF NOT EXISTS (SELECT 1 FROM ANACLI0F WHERE CODCLI = 7703) INSERT INTO ANACLI0F (CODCLI, CODENT, NOME, TEL, TEL2, Fax, INDI, COMUNE, PRO, CAP, CODFIS, PIVA, SCONTO, TIPOPAG, TIPOCLI, NOTE, TIPO, SPESEFATT, SPESERESO, INTERNET, EMAIL) " &
+               "VALUES (7703, 0, 'NERI SETTANTASETTE', '011', '', '', 'Via Po 77', 'TORINO', 'TO', '10100', '', '', 0, '', '', '', '0', 0, 0, '', '')")
+        Esegui("DELETE FROM TBL_PRENOTAZIONI WHERE CODCLI = 7703")
+        Using frm As New FrmAddPrenotazione2(7703)
+            frm.Show()
+            Application.DoEvents()
+            For n = 1 To 2
+                Pilota.Esegui(Sub() Chiama(frm, "TInserisci_Click", Nothing, EventArgs.Empty), ScegliLibro(frm, "9788800818101"))
+            Next
+            Dim righe = GrigliaTests.Griglia(frm, "IGridPrenotazione").Rows.Cast(Of DataGridViewRow)().Select(Function(r) $"{r.Cells("Isbn").Value}:{r.Cells("Quantita").Value}")
+            Assert.Equal("9788800818101:2", righe.First())
+            Pilota.Esegui(Sub() Chiama(frm, "Tsalva_Click", Nothing, EventArgs.Empty))
+        End Using
+        Assert.Equal(1, Conta("SELECT COUNT(*) FROM TBL_PRENOTAZIONI WHERE CODCLI = 7703"))
+        Assert.Equal(2, Conta("SELECT Quantita FROM TBL_PRENOTAZIONI WHERE CODCLI = 7703 AND Isbn = '9788800818101'"))
+    End Sub
 End Class
