@@ -269,9 +269,9 @@ Partial Public Class FrmAddPrenotazione2
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSalva_Esci.Click
-        _CodCli = ComboCliente.SelectedItem("codcli")
+        If ComboCliente.SelectedItem IsNot Nothing Then _CodCli = ComboCliente.SelectedItem("codcli")
 
-        If _CodCli < 0 Then
+        If ComboCliente.SelectedItem Is Nothing OrElse _CodCli < 0 Then
             MessageBox.Show("Attenzione non si è specificato il cliente Per cui si intende Effettuare una prenotazione", "Dato mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -300,9 +300,9 @@ Partial Public Class FrmAddPrenotazione2
     End Sub
 
     Private Sub T_stampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_stampa.Click
-        _CodCli = ComboCliente.SelectedItem("CODCLI")
+        If ComboCliente.SelectedItem IsNot Nothing Then _CodCli = ComboCliente.SelectedItem("CODCLI")
 
-        If _CodCli < 0 Then
+        If ComboCliente.SelectedItem Is Nothing OrElse _CodCli < 0 Then
             MessageBox.Show("Attenzione non si è specificato il cliente Per cui si intende Effettuare una Stampa Scheda Prenotazione", "Dato mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
