@@ -161,13 +161,14 @@ Public Class frmAddScarico
         ' thread.
         Windows.Forms.Application.DoEvents()
         Dim i As Integer = 0
-        ' Grid row i is assumed to be table row i. The visible quantities, which the user may have
-        ' edited, are copied back with the sign flipped. For example, 3 in the grid is stored as
-        ' -3.
+        ' Each grid row is matched to its front-end row, whose position pairs with the stored row.
+        ' The visible quantities, which the user may have edited, are copied back with the sign
+        ' flipped. For example, 3 in the grid is stored as -3.
         For i = 0 To _DtCaricoMagazzino.Rows.Count - 1
-            _DtCaricoMagazzino.Rows(i)("QTA_NUOVO") = -IGridCarico.Rows(i).Cells("QTA_NUOVO").Value
-            _DtCaricoMagazzino.Rows(i)("QTA_USATO") = -IGridCarico.Rows(i).Cells("QTA_USATO").Value
-            _DtCaricoMagazzino.Rows(i)("QTA_SAGGIO") = -IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
+            Dim j As Integer = _DtCaricoMagazzinoFrontEnd.Rows.IndexOf(CType(IGridCarico.Rows(i).DataBoundItem, DataRowView).Row)
+            _DtCaricoMagazzino.Rows(j)("QTA_NUOVO") = -IGridCarico.Rows(i).Cells("QTA_NUOVO").Value
+            _DtCaricoMagazzino.Rows(j)("QTA_USATO") = -IGridCarico.Rows(i).Cells("QTA_USATO").Value
+            _DtCaricoMagazzino.Rows(j)("QTA_SAGGIO") = -IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
         Next
         _DtCaricoMagazzino.AcceptChanges()
         _cMagazzino._InserisciMassivo(_DtCaricoMagazzino, _pErrore)
