@@ -12,6 +12,7 @@ Partial Public Class FrmAnagraficaCli2
         ' Read the stored amount before the fields are overwritten, because an edit logs a
         ' correcting cash entry of minus this amount.
         Dim ValorePrecedente As Double = 0
+        Dim Salvato As Boolean
         Dim Incasso As New dbutility.CalriRia.Database.Mapping.TBL_INCASSI
         If (_IdIncasso > 0) Then
             Incasso = New dbutility.CalriRia.Database.Mapping.TBL_INCASSI(_IdIncasso)
@@ -43,10 +44,14 @@ Partial Public Class FrmAnagraficaCli2
             End If
             _pErrore = ""
 
-            Incasso._insirisci(Incasso, ":", _pErrore)
+            Salvato = Incasso._insirisci(Incasso, ":", _pErrore)
         Else
-            Incasso._Modifica(Incasso, _pErrore)
+            Salvato = Incasso._Modifica(Incasso, _pErrore)
 
+        End If
+        If Not Salvato Then
+            MessageBox.Show(_pErrore, "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End If
         Panel_OperazioniINSMOD.Visible = False
 
@@ -108,7 +113,7 @@ Partial Public Class FrmAnagraficaCli2
             row10("TipoOperazione") = "PRENOTAZIONE"
             row10("DataCassa") = dDataIncasso_Ins.Value
             row10("Qta") = 1
-            row10("pzzounitario") = Me.Dins_Incasso.Value
+            row10("pzzounitario") = -ValorePrecedente
             row10("Tot") = -ValorePrecedente
             row10("Descrizione") = ("MODIFICA CAPARRA")
             row10("DettaglioDescrizione") = "modifica Incasso Per Prenotazione : " & Me.DgvClienti.SelectedRows(0).Cells("Nome").Value.ToString.ToUpper
