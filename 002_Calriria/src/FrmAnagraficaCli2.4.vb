@@ -122,6 +122,10 @@ Partial Public Class FrmAnagraficaCli2
         ' The payment row is deleted before the cash register row is written. If the insert at the
         ' end fails, the payment is already gone and no reversing entry exists.
         TIncassi._Cancellla(TIncassi, PublicVariabili._pErrore)
+        If PublicVariabili._pErrore <> "" Then
+            MessageBox.Show(PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         '******************************************************************************************************
         '*** Cancello Dati Di Servizio 
