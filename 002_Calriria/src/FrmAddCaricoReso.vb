@@ -147,7 +147,14 @@ Public Class FrmAddCaricoReso
             Me._DtCaricoMagazzino.Rows(j).Item("QTA_SAGGIO") = Me.IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
         Next
         Me._DtCaricoMagazzino.AcceptChanges()
+        _pErrore = ""
         _cMagazzino._InserisciMassivo(Me._DtCaricoMagazzino, _pErrore)
+        If _pErrore.Length > 0 Then
+            Timer_Avanzamento.Enabled = False
+            Me.CP_Caricamento.Visible = False
+            MessageBox.Show("Errore durante il salvataggio del reso" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim ors As String = Me.INumerazione.Value.ToString
         Dim Df As System.Data.DataTable = Me._DtCaricoMagazzino
         Dim FStampa As FrmStampeOrdini = New FrmStampeOrdini("RESODACLIENTE", Df, -1, "", -1, "Stampa Reso (DA CLIENTE) N° " & ors, False, False)
@@ -664,7 +671,12 @@ Public Class FrmAddCaricoReso
 
         ' effettua il caricamento del libro
         If Me._IIsbnEsterno.Trim.Length > 0 Then
+            _pErrore = ""
             Me._cMagazzino._InserisciMassivo(Me._DtCaricoMagazzino, _pErrore)
+            If _pErrore.Length > 0 Then
+                MessageBox.Show("Errore durante il salvataggio del reso" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             SalvaCassa()
             _cStack.DeleteCoda()
             Me.Close()
