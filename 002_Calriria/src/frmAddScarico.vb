@@ -171,7 +171,14 @@ Public Class frmAddScarico
             _DtCaricoMagazzino.Rows(j)("QTA_SAGGIO") = -IGridCarico.Rows(i).Cells("QTA_SAGGIO").Value
         Next
         _DtCaricoMagazzino.AcceptChanges()
+        _pErrore = ""
         _cMagazzino._InserisciMassivo(_DtCaricoMagazzino, _pErrore)
+        If _pErrore.Length > 0 Then
+            Timer_Avanzamento.Enabled = False
+            CP_Caricamento.Visible = False
+            MessageBox.Show("Errore durante il salvataggio del reso" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim mNumeroRigaDaStampare As String = INumerazione.Value.ToString
         ' The print window is modal, so SalvaCassa runs only after it closes. The stock rows are
         ' already saved by then.
@@ -597,7 +604,12 @@ Ultimo:
         ' Single-book mode saves this one row and its cash entries straight away, then closes.
         ' Plain mode refreshes the grid and clears the inputs for the next ISBN.
         If _IIsbnEsterno.Trim.Length > 0 Then
+            _pErrore = ""
             _cMagazzino._InserisciMassivo(_DtCaricoMagazzino, _pErrore)
+            If _pErrore.Length > 0 Then
+                MessageBox.Show("Errore durante il salvataggio del reso" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             SalvaCassa()
             _cStack.DeleteCoda()
             Me.Close()
