@@ -133,7 +133,12 @@ Public Class FrmMagazzino
         If TabMagazzino.SelectedTabIndex = 1 Then
             ' Both writes must happen before ModalitaInserisci("LETTURA") below, which replaces
             ' the two load tables with empty ones. SalvaCassa reads the front-end table.
+            _pErrore = ""
             _cMagazzino._InserisciMassivo(_DtCaricoMagazzino, _pErrore)
+            If _pErrore.Length > 0 Then
+                MessageBox.Show("Errore durante il salvataggio del carico" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             TabMagazzino.SelectedTabIndex = 0
             SalvaCassa() 'salva nella cassa  giornaliera quelli spuntati
         End If
@@ -672,7 +677,12 @@ Public Class FrmMagazzino
         ' In counter mode one book is saved and booked at once, then the form closes. There is no
         ' separate save step, which is why Load disables TSalva and TAnnulla.
         If _IIsbnEsterno.Trim.Length > 0 Then
+            _pErrore = ""
             _cMagazzino._InserisciMassivo(_DtCaricoMagazzino, _pErrore)
+            If _pErrore.Length > 0 Then
+                MessageBox.Show("Errore durante il salvataggio del carico" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             SalvaCassa() 'salva nella cassa  giornaliera quelli spuntati
             _cStack.DeleteCoda()
             Me.Close()
