@@ -1156,11 +1156,11 @@ Public Class FrmAdozioniPerClassi
 
     Private Sub T_CopiaCodiceBarra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_CopiaCodiceBarra.Click
         Dim iTotalil As String = String.Empty
-        Clipboard.Clear()
         If IGridRisultato.SelectedRows.Count = 0 Then
             MessageBox.Show("Selezionare una Riga ", "Nessuna Selezione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
+        Clipboard.Clear()
         Dim i As Integer = -1
 
         For i = 0 To IGridRisultato.SelectedRows.Count - 1

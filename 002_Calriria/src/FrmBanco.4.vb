@@ -105,11 +105,11 @@ Partial Public Class FrmBanco
     Private Sub T_CopiaCodiceBarra_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_CopiaCodiceBarra.Click
         Dim stringToCopy As String = String.Empty
 
-        ' Cleared first, so with no selection the clipboard ends empty.
-        Clipboard.Clear()
+        ' Cleared only with a selection, so with none the clipboard is left as it was.
         If Me.DgvLibri.PrimaryGrid.SelectedRowCount = 0 Then
             MessageBox.Show("Selezionare una Riga ", "Nessuna Selezione", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
+            Clipboard.Clear()
             ' Exit For stops after the first selected row, so only one ISBN is copied, followed by
             ' a newline.
             For rw = 0 To Me.DgvLibri.PrimaryGrid.SelectedRowCount - 1

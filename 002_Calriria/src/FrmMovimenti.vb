@@ -612,13 +612,13 @@ Public Class FrmMovimenti
     Private Sub T_CopiaCodiceBarra_Click(sender As Object, e As EventArgs) Handles T_CopiaCodiceBarra.Click
         Dim StringToClipboard As String = String.Empty
 
-        ' The clipboard is cleared before the selection check, so an empty selection still leaves
-        ' it empty.
-        Clipboard.Clear()
+        ' The clipboard is cleared only after the selection check, so with no selection it is
+        ' left as it was.
         If Dgv_Movimenti.PrimaryGrid.SelectedRowCount = 0 Then
             MessageBox.Show("Selezionare una Riga ", "Nessuna Selezione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
+        Clipboard.Clear()
         For i As Integer = 0 To Dgv_Movimenti.PrimaryGrid.SelectedRowCount - 1
             Cursor = Cursors.WaitCursor
             StringToClipboard = StringToClipboard + Dgv_Movimenti.PrimaryGrid.SelectedRows(i).Cells("ISBN").Value.ToString() + vbCrLf

@@ -990,12 +990,12 @@ Public Class FrmNuovoOrdineRiassortimento
     End Sub
     Private Sub T_CopiaCodiceBarra_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_CopiaCodiceBarra.Click
         Dim myStringaGrid As String = String.Empty
-        ' The clipboard is emptied even when no row is selected.
-        Clipboard.Clear()
+        ' The clipboard is emptied only when a row is selected.
         If iGridRisultato.SelectedRows.Count = 0 Then
             MessageBox.Show("Selezionare una Riga ", "Nessuna Selezione", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Exit Sub
         End If
+        Clipboard.Clear()
         Me.Cursor = Cursors.WaitCursor
 
         myStringaGrid &= iGridRisultato.CurRow.Cells("CODISBN").Value.ToString.Trim & vbCrLf

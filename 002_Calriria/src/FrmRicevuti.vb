@@ -259,11 +259,11 @@ Public Class FrmRicevuti
     Private Sub T_CopiaCodiceBarra_Click(sender As Object, e As EventArgs) Handles T_CopiaCodiceBarra.Click
 
         Dim CodiciSelezionati As String = String.Empty
-        ' The clipboard is emptied first, so it stays empty when no row is selected.
-        Clipboard.Clear()
+        ' The clipboard is emptied only with a selection, so with none it is left as it was.
         If IGridRisultato.SelectedRows.Count = 0 Then
             MessageBox.Show("Selezionare una Riga ", "Nessuna Selezione", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
+            Clipboard.Clear()
 
             ' Only the first selected row is copied because of the Exit For. The text ends with a
             ' CrLf.
