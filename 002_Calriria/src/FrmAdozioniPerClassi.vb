@@ -987,6 +987,7 @@ Public Class FrmAdozioniPerClassi
         iFormRicercaLibro.ShowDialog()
         Dim iSetLibriSel As Calriria.Strutture.Adozioni.Ricerca() = iFormRicercaLibro._oSetLibriSel
         If iSetLibriSel Is Nothing OrElse iSetLibriSel.Length = 0 Then
+            iFormRicercaLibro.Dispose()
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
