@@ -297,11 +297,8 @@ End Class
 ''' </summary>
 Public Class Tbl_CassaGiornaliera
     Public Function GetCassaGiorno(ByVal iData As Date, ByRef Err As String) As Double
-        ' The day is the half-open range [iData, iData+1). Each bound is the first 10 characters
-        ' of the current culture's date-time text, so that culture must print the date as
-        ' two-digit day, two-digit month and four-digit year, for example "dd/MM/yyyy". Any other
-        ' layout cuts the text in the wrong place.
-        Dim strsql As String = " Select Sum(Tot)  From Tbl_CassaGiornaliera    Where DataCassa>='" & iData.ToString.Substring(0, 10) & "'   And DataCassa <'" & iData.AddDays(1).ToString.Substring(0, 10) & "'"
+        ' The day is the half-open range [iData, iData+1), each bound written as yyyyMMdd.
+        Dim strsql As String = " Select Sum(Tot)  From Tbl_CassaGiornaliera    Where DataCassa>='" & iData.ToString("yyyyMMdd") & "'   And DataCassa <'" & iData.AddDays(1).ToString("yyyyMMdd") & "'"
         Try
             Dim dtSel As DataTable = Dbbind.Popola(strsql, Err)
             ' A day with no rows still returns one row whose sum is NULL. Its empty text cannot
@@ -315,9 +312,8 @@ Public Class Tbl_CassaGiornaliera
         End Try
     End Function
     Public Function GetCassaGiornoDettaglio(ByVal iData As Date, ByRef Err As String) As DataTable
-        ' The day bounds are built the same way as in GetCassaGiorno and carry the same culture
-        ' rule.
-        Dim strsql As String = " Select *   From Tbl_CassaGiornaliera    Where DataCassa>='" & iData.ToString.Substring(0, 10) & "'   And DataCassa <'" & iData.AddDays(1).ToString.Substring(0, 10) & "'"
+        ' The day bounds are built the same way as in GetCassaGiorno.
+        Dim strsql As String = " Select *   From Tbl_CassaGiornaliera    Where DataCassa>='" & iData.ToString("yyyyMMdd") & "'   And DataCassa <'" & iData.AddDays(1).ToString("yyyyMMdd") & "'"
         Try
             Dim dtSel As DataTable = Dbbind.Popola(strsql, Err)
             ' A day with no rows gives Nothing, not an empty table, so callers must test for
