@@ -31,17 +31,17 @@ Public Class ANACLI0F
         retCond += IIf(iFilter.EIMPANT2 > 0, " AND (EIMPANT2=" & iFilter.EIMPANT2.ToString.Replace(",", ".") & ")", "")
         retCond += IIf(iFilter.EIMPANT3 > 0, " AND (EIMPANT3=" & iFilter.EIMPANT3.ToString.Replace(",", ".") & ")", "")
         Try
-            If iFilter.DATANT1.ToString.Substring(0, 10) <> "01/01/0001" AndAlso iFilter.DATANT1.ToString.Substring(0, 10) <> "01/01/1900" Then retCond &= IIf(iFilter.DATANT1.ToString.Length > 0, " AND (DATANT1='" & iFilter.DATANT1 & "')", "")
+            If iFilter.DATANT1.Date <> New Date(1, 1, 1) AndAlso iFilter.DATANT1.Date <> New Date(1900, 1, 1) Then retCond &= IIf(iFilter.DATANT1.ToString.Length > 0, " AND (DATANT1='" & iFilter.DATANT1.ToString("yyyyMMdd") & "')", "")
         Catch ex As Exception
 
         End Try
         Try
-            If iFilter.DATANT2.ToString.Substring(0, 10) <> "01/01/0001" AndAlso iFilter.DATANT2.ToString.Substring(0, 10) <> "01/01/1900" Then retCond &= IIf(iFilter.DATANT2.ToString.Length > 0, " AND (DATANT2='" & iFilter.DATANT2 & "')", "")
+            If iFilter.DATANT2.Date <> New Date(1, 1, 1) AndAlso iFilter.DATANT2.Date <> New Date(1900, 1, 1) Then retCond &= IIf(iFilter.DATANT2.ToString.Length > 0, " AND (DATANT2='" & iFilter.DATANT2.ToString("yyyyMMdd") & "')", "")
         Catch ex As Exception
 
         End Try
         Try
-            If iFilter.DATANT3.ToString.Substring(0, 10) <> "01/01/0001" AndAlso iFilter.DATANT3.ToString.Substring(0, 10) <> "01/01/1900" Then retCond &= IIf(iFilter.DATANT3.ToString.Length > 0, " AND (DATANT3='" & iFilter.DATANT3 & "')", "")
+            If iFilter.DATANT3.Date <> New Date(1, 1, 1) AndAlso iFilter.DATANT3.Date <> New Date(1900, 1, 1) Then retCond &= IIf(iFilter.DATANT3.ToString.Length > 0, " AND (DATANT3='" & iFilter.DATANT3.ToString("yyyyMMdd") & "')", "")
         Catch ex As Exception
 
         End Try
@@ -122,6 +122,7 @@ Public Class ANACLI0F
             Try
                 bulkCopy.WriteToServer(dtANACLI0F)
             Catch ex As Exception
+                If conn.State <> ConnectionState.Closed Then conn.Close()
                 Err = ex.Message
                 Return False
             End Try
@@ -158,8 +159,11 @@ Public Class ANACLI0F
             Dim sqlComm As System.Data.SqlClient.SqlCommand = conn.CreateCommand
             sqlComm.CommandText = sSQL
             sqlComm.Connection = conn
-            sqlComm.ExecuteNonQuery()
-            If conn.State <> ConnectionState.Closed Then conn.Close()
+            Try
+                sqlComm.ExecuteNonQuery()
+            Finally
+                If conn.State <> ConnectionState.Closed Then conn.Close()
+            End Try
             Return True
         Catch ex As Exception
             Err = ex.ToString
@@ -193,10 +197,14 @@ Public Class ANACLI0F
             Dim sqlComm As System.Data.SqlClient.SqlCommand = conn.CreateCommand
             sqlComm.CommandText = sSQL
             sqlComm.Connection = conn
-            sqlComm.ExecuteNonQuery()
-            If conn.State = ConnectionState.Open Then conn.Close()
+            Try
+                sqlComm.ExecuteNonQuery()
+            Finally
+                If conn.State = ConnectionState.Open Then conn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
 
@@ -229,10 +237,14 @@ Public Class ANACLI0F
             Dim sqlComm As System.Data.SqlClient.SqlCommand = conn.CreateCommand
             sqlComm.CommandText = sSQL
             sqlComm.Connection = conn
-            sqlComm.ExecuteNonQuery()
-            If conn.State = ConnectionState.Open Then conn.Close()
+            Try
+                sqlComm.ExecuteNonQuery()
+            Finally
+                If conn.State = ConnectionState.Open Then conn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
 
