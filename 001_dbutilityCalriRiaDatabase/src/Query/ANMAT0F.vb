@@ -80,9 +80,11 @@ Namespace Query
 				Dim iDbCommand As SqlCommand = iDbConnection.CreateCommand()
 				iDbCommand.CommandText = sSQL
 				iDbCommand.Connection = iDbConnection
-				iDbCommand.ExecuteNonQuery()
-
-				If iDbConnection.State <> ConnectionState.Closed Then iDbConnection.Close()
+				Try
+					iDbCommand.ExecuteNonQuery()
+				Finally
+					If iDbConnection.State <> ConnectionState.Closed Then iDbConnection.Close()
+				End Try
 				Return True
 			Catch ex As Exception
 				Err = ex.ToString
@@ -106,10 +108,14 @@ Namespace Query
 				Dim iDbCommand As SqlCommand = iDbConnection.CreateCommand()
 				iDbCommand.CommandText = sSQL
 				iDbCommand.Connection = iDbConnection
-				iDbCommand.ExecuteNonQuery()
-				If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				Try
+					iDbCommand.ExecuteNonQuery()
+				Finally
+					If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				End Try
 				Return True
 			Catch ex As Exception
+				Err = ex.ToString
 				Return False
 			End Try
 		End Function
@@ -134,10 +140,14 @@ Namespace Query
 				Dim iDbCommand As SqlCommand = iDbConnection.CreateCommand()
 				iDbCommand.CommandText = sSQL
 				iDbCommand.Connection = iDbConnection
-				iDbCommand.ExecuteNonQuery()
-				If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				Try
+					iDbCommand.ExecuteNonQuery()
+				Finally
+					If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				End Try
 				Return True
 			Catch ex As Exception
+				Err = ex.ToString
 				Return False
 			End Try
 		End Function
