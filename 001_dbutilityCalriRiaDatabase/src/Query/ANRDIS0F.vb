@@ -72,9 +72,11 @@ Namespace Query
 				Dim iDbCommand As SqlCommand = iDbConnection.CreateCommand()
 				iDbCommand.CommandText = sSQL
 				iDbCommand.Connection = iDbConnection
-				iDbCommand.ExecuteNonQuery()
-
-				If iDbConnection.State <> ConnectionState.Closed Then iDbConnection.Close()
+				Try
+					iDbCommand.ExecuteNonQuery()
+				Finally
+					If iDbConnection.State <> ConnectionState.Closed Then iDbConnection.Close()
+				End Try
 				Return True
 			Catch ex As Exception
 				Err = ex.ToString
@@ -100,6 +102,7 @@ Namespace Query
 					sbulk.WriteToServer(idT)
 				Catch ex As Exception
 					sbulk.Close()
+					If iDbConnection.State <> ConnectionState.Closed Then iDbConnection.Close()
 					Err = ex.Message
 					Return False
 				End Try
@@ -138,10 +141,14 @@ Namespace Query
 				Dim iDbCommand As SqlCommand = iDbConnection.CreateCommand()
 				iDbCommand.CommandText = sSQL
 				iDbCommand.Connection = iDbConnection
-				iDbCommand.ExecuteNonQuery()
-				If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				Try
+					iDbCommand.ExecuteNonQuery()
+				Finally
+					If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				End Try
 				Return True
 			Catch ex As Exception
+				Err = ex.ToString
 				Return False
 			End Try
 		End Function
@@ -171,10 +178,14 @@ Namespace Query
 				Dim iDbCommand As SqlCommand = iDbConnection.CreateCommand()
 				iDbCommand.CommandText = sSQL
 				iDbCommand.Connection = iDbConnection
-				iDbCommand.ExecuteNonQuery()
-				If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				Try
+					iDbCommand.ExecuteNonQuery()
+				Finally
+					If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				End Try
 				Return True
 			Catch ex As Exception
+				Err = ex.ToString
 				Return False
 			End Try
 		End Function
@@ -195,10 +206,14 @@ Namespace Query
 				Dim iDbCommand As SqlCommand = iDbConnection.CreateCommand()
 				iDbCommand.CommandText = sSQL
 				iDbCommand.Connection = iDbConnection
-				iDbCommand.ExecuteNonQuery()
-				If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				Try
+					iDbCommand.ExecuteNonQuery()
+				Finally
+					If iDbConnection.State = ConnectionState.Open Then iDbConnection.Close()
+				End Try
 				Return True
 			Catch ex As Exception
+				Err = ex.ToString
 				Return False
 			End Try
 		End Function
