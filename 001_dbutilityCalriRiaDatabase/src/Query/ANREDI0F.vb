@@ -71,8 +71,11 @@ Public Class ANREDI0F
             cmd = iConn.CreateCommand
             cmd.CommandText = isql
             cmd.Connection = iConn
-            cmd.ExecuteNonQuery()
-            If CBool(iConn.State) Then iConn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If CBool(iConn.State) Then iConn.Close()
+            End Try
             Return True
         Catch ex As Exception
             Err = ex.ToString
@@ -97,6 +100,7 @@ Public Class ANREDI0F
                 cop.WriteToServer(idT)
             Catch ex As Exception
                 cop.Close()
+                If CBool(sc.State) Then sc.Close()
                 Err = ex.Message
                 Return False
             End Try
@@ -130,10 +134,14 @@ Public Class ANREDI0F
             cmd = iConn.CreateCommand
             cmd.CommandText = isql
             cmd.Connection = iConn
-            cmd.ExecuteNonQuery()
-            If iConn.State = ConnectionState.Open Then iConn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If iConn.State = ConnectionState.Open Then iConn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
@@ -156,10 +164,14 @@ Public Class ANREDI0F
             cmd = iConn.CreateCommand
             cmd.CommandText = isql
             cmd.Connection = iConn
-            cmd.ExecuteNonQuery()
-            If iConn.State = ConnectionState.Open Then iConn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If iConn.State = ConnectionState.Open Then iConn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
@@ -180,10 +192,14 @@ Public Class ANREDI0F
             cmd = iConn.CreateCommand
             cmd.CommandText = isql
             cmd.Connection = iConn
-            cmd.ExecuteNonQuery()
-            If iConn.State = ConnectionState.Open Then iConn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If iConn.State = ConnectionState.Open Then iConn.Close()
+            End Try
             Return True
         Catch ex As Exception
+            Err = ex.ToString
             Return False
         End Try
     End Function
