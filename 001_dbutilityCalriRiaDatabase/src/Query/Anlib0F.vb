@@ -368,9 +368,11 @@ Namespace Query
                 Dim cmd As SqlCommand = conn.CreateCommand
                 cmd.CommandText = ids
                 cmd.Connection = conn
-                cmd.ExecuteNonQuery()
-
-                If conn.State Then conn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    If conn.State Then conn.Close()
+                End Try
                 Return True
             Catch ex As Exception
                 Err = ex.ToString
@@ -441,9 +443,11 @@ Namespace Query
                 Dim cmd As SqlCommand = conn.CreateCommand
                 cmd.CommandText = ids
                 cmd.Connection = conn
-                cmd.ExecuteNonQuery()
-
-                If conn.State = ConnectionState.Open Then conn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then conn.Close()
+                End Try
                 Return True
             Catch ex As Exception
                 Err = ex.ToString
@@ -474,12 +478,14 @@ Namespace Query
                 cmd.CommandText = ids
                 cmd.Parameters.AddWithValue("@ISBN", If(ISBN, String.Empty))
                 cmd.Connection = conn
-                cmd.ExecuteNonQuery()
-
-                If conn.State = ConnectionState.Open Then conn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then conn.Close()
+                End Try
                 Return True
             Catch ex As Exception
-                ' Apart from a failed open, errors return False without setting Err.
+                Err = ex.ToString
                 Return False
             End Try
 
@@ -512,11 +518,14 @@ Namespace Query
                 Dim cmd As SqlCommand = conn.CreateCommand
                 cmd.CommandText = ids
                 cmd.Connection = conn
-                cmd.ExecuteNonQuery()
-
-                If conn.State = ConnectionState.Open Then conn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then conn.Close()
+                End Try
                 Return True
             Catch ex As Exception
+                Err = ex.ToString
                 Return False
             End Try
         End Function
@@ -548,11 +557,14 @@ Namespace Query
                 cmd.Parameters.AddWithValue("@Prezzo", prezzoValue)
                 cmd.Parameters.AddWithValue("@ISBN", If(ISBN, String.Empty))
                 cmd.Connection = conn
-                cmd.ExecuteNonQuery()
-
-                If conn.State = ConnectionState.Open Then conn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then conn.Close()
+                End Try
                 Return True
             Catch ex As Exception
+                Err = ex.ToString
                 Return False
             End Try
 
@@ -579,11 +591,14 @@ Namespace Query
                 Dim cmd As SqlCommand = conn.CreateCommand
                 cmd.CommandText = ids
                 cmd.Connection = conn
-                cmd.ExecuteNonQuery()
-
-                If conn.State = ConnectionState.Open Then conn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then conn.Close()
+                End Try
                 Return True
             Catch ex As Exception
+                Err = ex.ToString
                 Return False
             End Try
 
@@ -615,11 +630,14 @@ Namespace Query
                 Dim cmd As SqlCommand = conn.CreateCommand
                 cmd.CommandText = ids
                 cmd.Connection = conn
-                cmd.ExecuteNonQuery()
-
-                If conn.State = ConnectionState.Open Then conn.Close()
+                Try
+                    cmd.ExecuteNonQuery()
+                Finally
+                    If conn.State = ConnectionState.Open Then conn.Close()
+                End Try
                 Return True
             Catch ex As Exception
+                ERr = ex.ToString
                 Return False
             End Try
         End Function
@@ -648,6 +666,7 @@ Namespace Query
                     myCopy.WriteToServer(idT)
                 Catch ex As Exception
                     myCopy.Close()
+                    If Conn.State Then Conn.Close()
                     Err = ex.Message
                     Return False
                 End Try
