@@ -36,8 +36,11 @@ Public Class AppFiltriComuniLavoro
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = sSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
@@ -70,8 +73,11 @@ Public Class AppFiltriComuniLavoro
             Dim cmd As SqlCommand = Mycn.CreateCommand
             cmd.CommandText = sSQL
             cmd.Connection = Mycn
-            cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                If Mycn.State <> 0 Then Mycn.Close()
+            End Try
 
             Return True
 
