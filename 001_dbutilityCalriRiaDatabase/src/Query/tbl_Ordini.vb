@@ -673,6 +673,7 @@ Namespace Query
                 Try
                     bcp.WriteToServer(iDtOrdini)
                 Catch exBulck As Exception
+                    If myConnection.State <> ConnectionState.Closed Then myConnection.Close()
                     Err = exBulck.Message
                     Return False
                 End Try
@@ -711,10 +712,13 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State <> ConnectionState.Closed Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State <> ConnectionState.Closed Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
                 Err = exGenerale.ToString
@@ -750,12 +754,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                Err = exGenerale.ToString
                 Return False
             End Try
         End Function
@@ -778,12 +786,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                Err = exGenerale.ToString
                 Return False
             End Try
         End Function
@@ -818,12 +830,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                Err = exGenerale.ToString
                 Return False
             End Try
         End Function
@@ -856,12 +872,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                Err = exGenerale.ToString
                 Return False
             End Try
         End Function
@@ -897,12 +917,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                iErrore = exGenerale.ToString
                 Return False
             End Try
         End Function
@@ -923,12 +947,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = Query
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                iErrore = exGenerale.ToString
                 Return False
             End Try
         End Function
@@ -953,12 +981,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                Err = exGenerale.ToString
                 Return False
             End Try
         End Function
@@ -981,12 +1013,16 @@ Namespace Query
                 Dim myCommand As System.Data.SqlClient.SqlCommand = myConnection.CreateCommand
                 myCommand.CommandText = sqlQuery
                 myCommand.Connection = myConnection
-                myCommand.ExecuteNonQuery()
-                If myConnection.State = ConnectionState.Open Then
-                    myConnection.Close()
-                End If
+                Try
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    If myConnection.State = ConnectionState.Open Then
+                        myConnection.Close()
+                    End If
+                End Try
                 Return True
             Catch exGenerale As Exception
+                Err = exGenerale.ToString
                 Return False
             End Try
         End Function
