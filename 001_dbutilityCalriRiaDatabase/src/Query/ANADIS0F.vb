@@ -42,8 +42,8 @@ Namespace Query
             sCondizione += IIf(iFilter.FLAG_DG.Trim.Length > 0, " AND (LTRIM(RTRIM(UPPER(FLAG_DG)))='" & iFilter.FLAG_DG.Replace("'", "''").ToUpper() & "')", "")
             sCondizione += IIf(iFilter.ADOZ > 0, " AND (ADOZ=" & iFilter.ADOZ & ")", "")
             Try
-                If (iFilter.DATA.ToString.Substring(0, 10) <> "01/01/0001") AndAlso (iFilter.DATA.ToString.Substring(0, 10) <> "01/01/1900") Then
-                    sCondizione &= IIf(iFilter.DATA.ToString.Length > 0, " AND (DATA='" & iFilter.DATA & "')", "")
+                If iFilter.DATA.Date <> New Date(1, 1, 1) AndAlso iFilter.DATA.Date <> New Date(1900, 1, 1) Then
+                    sCondizione &= IIf(iFilter.DATA.ToString.Length > 0, " AND (DATA='" & iFilter.DATA.ToString("yyyyMMdd") & "')", "")
                 End If
             Catch ex As Exception
 
