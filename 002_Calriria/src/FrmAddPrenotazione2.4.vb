@@ -152,9 +152,9 @@ Partial Public Class FrmAddPrenotazione2
             If CInt(iDtDettaglio.Rows(_i).Item("FkANALIB").ToString) > 0 Then
                 ' Hashtable.Add throws on a duplicate key, so each book id is added once. The
                 ' first row index seen for that id is kept.
-                If _HashIdLibri.Item(iDtDettaglio.Rows(_i).Item("FkANALIB").ToString) Is Nothing Then
+                If _HashIdLibri.Item(CInt(iDtDettaglio.Rows(_i).Item("FkANALIB"))) Is Nothing Then
 
-                    _HashIdLibri.Add(iDtDettaglio.Rows(_i).Item("FkANALIB").ToString, _i.ToString)
+                    _HashIdLibri.Add(CInt(iDtDettaglio.Rows(_i).Item("FkANALIB")), _i.ToString)
                 End If
             End If
             If _In_Ordine = False Then

@@ -51,7 +51,7 @@ Public Class PrenotazioniTests
         Assert.Equal(2, Conta("SELECT COUNT(*) FROM TBL_PRENOTAZIONI WHERE CODCLI = 7701 AND FKSTATO = 10 AND STATO = 'Prenotato Con Caparra'"))
     End Sub
 
-    ''' <summary>The same book picked twice through Ins. x Libro before saving: the grid and the saved booking both hold two copies.</summary>
+    ''' <summary>The same book picked twice through Ins. x Libro before saving: the grid and the saved booking both hold two copies; reopened and picked once more, three.</summary>
     <Fact>
     Public Sub NuovaPrenotazione_StessoLibroDueVolte_SalvaDueCopie()
         Dim dati As New GrigliaTests(Server)
@@ -70,5 +70,14 @@ Public Class PrenotazioniTests
         End Using
         Assert.Equal(1, Conta("SELECT COUNT(*) FROM TBL_PRENOTAZIONI WHERE CODCLI = 7703"))
         Assert.Equal(2, Conta("SELECT Quantita FROM TBL_PRENOTAZIONI WHERE CODCLI = 7703 AND Isbn = '9788800818101'"))
+        ' The saved booking reopened: the same book picked once more raises its row to three copies.
+        Using frm As New FrmAddPrenotazione2(7703)
+            frm.Show()
+            Application.DoEvents()
+            Pilota.Esegui(Sub() Chiama(frm, "TInserisci_Click", Nothing, EventArgs.Empty), ScegliLibro(frm, "9788800818101"))
+            Pilota.Esegui(Sub() Chiama(frm, "Tsalva_Click", Nothing, EventArgs.Empty))
+        End Using
+        Assert.Equal(1, Conta("SELECT COUNT(*) FROM TBL_PRENOTAZIONI WHERE CODCLI = 7703"))
+        Assert.Equal(3, Conta("SELECT Quantita FROM TBL_PRENOTAZIONI WHERE CODCLI = 7703 AND Isbn = '9788800818101'"))
     End Sub
 End Class
