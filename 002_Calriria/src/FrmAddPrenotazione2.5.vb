@@ -199,6 +199,32 @@ Partial Public Class FrmAddPrenotazione2
 
     End Sub
 
+    ''' <summary>
+    ''' Passes a listed book's new quantity and total to its pending row: the new-reservation row
+    ''' when it is not saved yet (ID 0), else its queued update row. False when a saved row has no
+    ''' update queued yet.
+    ''' </summary>
+    Private Function AggiornaRigaInSospeso(ByVal rFront As DataRow) As Boolean
+        If rFront("ID") = 0 Then
+            For Each rNuova As DataRow In _DtNuovePrenotazioniDaSalvare.Rows
+                If rNuova("FkAnaLib") = rFront("FkAnaLib") Then
+                    rNuova("Quantita") = rFront("Quantita")
+                    rNuova("Totale") = rFront("Totale")
+                    Exit For
+                End If
+            Next
+            Return True
+        End If
+        For Each rEsist As DataRow In _DtPrenotazioniDaAggionare.Rows
+            If rEsist("ID") = rFront("ID") Then
+                rEsist("Quantita") = rFront("Quantita")
+                rEsist("Totale") = rFront("Totale")
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
     Private Sub TInserisci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TInserisci.Click
         ' A reservation needs a customer, and a negative code stops here before the book search
         ' opens.
@@ -329,28 +355,7 @@ Partial Public Class FrmAddPrenotazione2
                         dr("Totale") = dr("Quantita") * dr("PzzoUnitario") - (dr("Quantita") * dr("PzzoUnitario")) * (dr("Sconto") / 100)
 
                         TotgrandTotale += dr("PzzoUnitario") - dr("PzzoUnitario") * (dr("Sconto") / 100)
-                        Dim drAgg As DataRow = Nothing
-                        If dr("ID") = 0 Then
-                            For Each drNuova As DataRow In _DtNuovePrenotazioniDaSalvare.Rows
-                                If drNuova("FkAnaLib") = idAnaLib Then
-                                    drNuova("Quantita") = dr("Quantita")
-                                    drNuova("Totale") = dr("Totale")
-                                    Exit For
-                                End If
-                            Next
-                            Exit For
-                        End If
-                        For Each drEsist As DataRow In _DtPrenotazioniDaAggionare.Rows
-                            If drEsist("ID") = dr("ID") Then
-                                drAgg = drEsist
-                                Exit For
-                            End If
-                        Next
-                        If Not drAgg Is Nothing Then
-                            drAgg("Quantita") = dr("Quantita")
-                            drAgg("Totale") = dr("Totale")
-                            Exit For
-                        End If
+                        If AggiornaRigaInSospeso(dr) Then Exit For
                         Dim NewRowApi As DataRow
                         NewRowApi = _DtPrenotazioniDaAggionare.NewRow
                         NewRowApi("ID") = dr("ID")

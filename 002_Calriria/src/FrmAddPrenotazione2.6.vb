@@ -135,30 +135,8 @@ Partial Public Class FrmAddPrenotazione2
                         ' Only one unit's discounted price is added to the running total, since
                         ' the earlier units were already counted.
                         TotaleDare += +(rRighePrenotazionFrontEnd("PzzoUnitario") - (rRighePrenotazionFrontEnd("PzzoUnitario") * (rRighePrenotazionFrontEnd("Sconto") / 100)))
-                        ' A row not yet saved (ID 0) takes the new quantity in the new-reservation
-                        ' table; a saved one updates its queued row, or queues one when none is.
-                        If rRighePrenotazionFrontEnd("ID") = 0 Then
-                            For Each rNuova As DataRow In _DtNuovePrenotazioniDaSalvare.Rows
-                                If rNuova("FkAnaLib") = IdLibro Then
-                                    rNuova("Quantita") = rRighePrenotazionFrontEnd("Quantita")
-                                    rNuova("Totale") = rRighePrenotazionFrontEnd("Totale")
-                                    Exit For
-                                End If
-                            Next
-                            Exit For
-                        End If
-                        Dim rAgg As DataRow = Nothing
-                        For Each rEsist As DataRow In _DtPrenotazioniDaAggionare.Rows
-                            If rEsist("ID") = rRighePrenotazionFrontEnd("ID") Then
-                                rAgg = rEsist
-                                Exit For
-                            End If
-                        Next
-                        If Not rAgg Is Nothing Then
-                            rAgg("Quantita") = rRighePrenotazionFrontEnd("Quantita")
-                            rAgg("Totale") = rRighePrenotazionFrontEnd("Totale")
-                            Exit For
-                        End If
+                        ' A saved row with no update queued yet gets one below.
+                        If AggiornaRigaInSospeso(rRighePrenotazionFrontEnd) Then Exit For
                         Dim rNewPrenFrontUpdate As DataRow = _DtPrenotazioniDaAggionare.NewRow
 
                         rNewPrenFrontUpdate("ID") = rRighePrenotazionFrontEnd("ID")
