@@ -7,6 +7,8 @@ Public Class FrmAggiornaWeb
 
     Dim _idProvincia As Integer
     Dim _FlagAutoAvvio As Boolean = False
+    Dim _sErroriAggiornamento As String = ""
+    Dim _bAggiornamentoInCorso As Boolean = False
     ''' <summary>
     ''' When iFlagAutoAvvio is True, the full refresh starts as soon as the form is shown. The
     ''' province is read from the first row of pFiltriComuniLavoro, so that table must hold at least
@@ -39,6 +41,8 @@ Public Class FrmAggiornaWeb
     ''' </summary>
     Private Sub AvviaAggiornamento()
 
+        _bAggiornamentoInCorso = True
+        _sErroriAggiornamento = ""
         AggiornaAnagraficaLibri()
         AggiornaAnagraficheEditori()
         AggiornaAnagraficheAbbinamento()
@@ -46,12 +50,31 @@ Public Class FrmAggiornaWeb
         AggiornaSpecializzazioni()
         AggiornaGruppiEditoriali()
 
-        MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If _sErroriAggiornamento <> "" Then
+            MessageBox.Show(_sErroriAggiornamento, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+        _bAggiornamentoInCorso = False
         Me.Close()
         Me.Dispose()
 
 
     End Sub
+
+    Private Sub RegistraErrore()
+        If _pErrore <> "" Then _sErroriAggiornamento &= _pErrore & vbCrLf
+        _pErrore = ""
+    End Sub
+
+    Private Function DatiNonRicevuti(ByVal Tbl As DataTable, ByVal sArchivio As String) As Boolean
+        If Not Tbl Is Nothing Then Return False
+        _sErroriAggiornamento &= sArchivio & " non ricevuto dal server" & vbCrLf
+        CmdArchivioLibri.Enabled = True
+        cmdEsci.Enabled = True
+        Timer_Avanzamento.Enabled = False
+        Return True
+    End Function
 
     Private Sub AggiornaAnagraficaLibri()
         Label_Messaggistica.Text = "... Procedura Avviata ..."
@@ -82,13 +105,13 @@ Public Class FrmAggiornaWeb
         _pErrore = ""
         ' The first attempt identifies this machine by its code only. If the service returns
         ' Nothing, the request is repeated below with the customer, invoice and unlock data.
-        PublicDataTable.pLibri = objBOOK.BOOKREV_GetLibri_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
+        Dim TblLibri As DataTable = objBOOK.BOOKREV_GetLibri_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
 
         Label_Messaggistica.Text = "... Errore Codice Macchina Secondo tentativo  Con il server ... Lettura dati in corso ..."
 
         Application.DoEvents()
 
-        If PublicDataTable.pLibri Is Nothing Then
+        If TblLibri Is Nothing Then
             oLic = New WS_BOOK1.LicenzeSblocco_Book
             oLic.idAnagrafica = InfoAzienda._cAppConfig.IdCliente
             ' This sends the year before the current one; a run in year Y sends Y - 1.
@@ -98,9 +121,12 @@ Public Class FrmAggiornaWeb
 
             Application.DoEvents()
             _pErrore = ""
-            PublicDataTable.pLibri = objBOOK.BOOKREV_GetLibri_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
+            TblLibri = objBOOK.BOOKREV_GetLibri_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
 
         End If
+        RegistraErrore()
+        If DatiNonRicevuti(TblLibri, "Archivio Libri") Then Exit Sub
+        PublicDataTable.pLibri = TblLibri
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
         Application.DoEvents()
 
@@ -111,12 +137,14 @@ Public Class FrmAggiornaWeb
         ' This delete must precede the bulk insert, so the downloaded rows replace the existing
         ' ones instead of being added beside them.
         objAn._CancellaTuttiNonPersonali(_pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
         lblTitolo.Refresh()
         Application.DoEvents()
         _pErrore = ""
         objAn._InsertMassivo(PublicDataTable.pLibri, _pErrore)
+        RegistraErrore()
 
 
         Label_Messaggistica.Text = "Controllo Coerenza 1° Livello  in Corso ... "
@@ -126,6 +154,7 @@ Public Class FrmAggiornaWeb
         ' This runs after the insert, so duplicate ISBNs are looked for among the new rows
         ' together with the rows the delete kept.
         objAn._CancellaTutti_ISBN_Doppioni(_pErrore)
+        RegistraErrore()
 
 
         Label_Messaggistica.Text = "Allineamento CD PAR  in Corso ... "
@@ -137,6 +166,7 @@ Public Class FrmAggiornaWeb
         ' The CD PAR update has to be written to the database first, because
         ' controllaCDPARNONCoerenti asks the database which reservations still do not match.
         objAn._UpdateCDParWithRank(_pErrore)
+        RegistraErrore()
 
         controllaCDPARNONCoerenti()
 
@@ -203,6 +233,7 @@ Public Class FrmAggiornaWeb
             TblEditori = objBOOK.BOOKREV_GetEditori_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
 
         End If
+        RegistraErrore()
 
 
 
@@ -217,6 +248,7 @@ Public Class FrmAggiornaWeb
         ' Only the rows chosen by _Cancella_RercordArezzo are removed before the insert, not the
         ' whole table.
         objEditR._Cancella_RercordArezzo(_pErrore)
+        RegistraErrore()
 
 
 
@@ -225,6 +257,7 @@ Public Class FrmAggiornaWeb
         Application.DoEvents()
         _pErrore = ""
         objEditR._InsertMassivo(TblEditori, _pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio Editori Terminato ... "
         lblTitolo.Refresh()
@@ -245,6 +278,7 @@ Public Class FrmAggiornaWeb
                 Dim ANLIB0FDel As New dbutility.CalriRia.Database.Mapping.ANEDI0F
                 _pErrore = ""
                 ANLIB0FDel._Cancella_ByCodedNoModificato(drRowErr("CodEd").ToString, _pErrore)
+                RegistraErrore()
             Next
         End If
 
@@ -301,6 +335,8 @@ Public Class FrmAggiornaWeb
             _pErrore = ""
             TblAbbinamenti = objBOOK.BOOKREV_GetAbbinamenti_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
         End If
+        RegistraErrore()
+        If DatiNonRicevuti(TblAbbinamenti, "Archivio Abbinamenti") Then Exit Sub
 
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
 
@@ -312,6 +348,7 @@ Public Class FrmAggiornaWeb
         Dim ANABBI As New dbutility.CalriRia.Database.Mapping.ANRDIS0F
         ' The condition is raw SQL text, so "1=1" removes every row of the table.
         ANABBI._CancellaParametrico("1=1", _pErrore)
+        RegistraErrore()
 
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
@@ -319,6 +356,7 @@ Public Class FrmAggiornaWeb
         Application.DoEvents()
         _pErrore = ""
         ANABBI._InsertMassivo(TblAbbinamenti, _pErrore)
+        RegistraErrore()
 
 
         Label_Messaggistica.Text = "Salvataggio Abbinamenti Terminato ... "
@@ -379,6 +417,7 @@ Public Class FrmAggiornaWeb
             TblDistributori = objBOOK.BOOKREV_GetDistributori_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
 
         End If
+        RegistraErrore()
 
 
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
@@ -390,6 +429,7 @@ Public Class FrmAggiornaWeb
 
         ' Only the rows chosen by _Cancella_Arezzo are removed before the insert.
         objAnaRed._Cancella_Arezzo(_pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
         lblTitolo.Refresh()
@@ -397,6 +437,7 @@ Public Class FrmAggiornaWeb
         _pErrore = ""
 
         objAnaRed._InsertMassivo(TblDistributori, _pErrore)
+        RegistraErrore()
 
 
         Label_Messaggistica.Text = "Salvataggio Distributori Terminato ... "
@@ -454,6 +495,7 @@ Public Class FrmAggiornaWeb
             _pErrore = ""
             TblSpecializzazioni = objBOOK.BOOKREV_GetSpecializzazioni_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
         End If
+        RegistraErrore()
 
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
 
@@ -466,6 +508,7 @@ Public Class FrmAggiornaWeb
         Dim objAn As New dbutility.CalriRia.Database.Mapping.ANASPEOF
 
         objAn._CancellaAll(_pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
         lblTitolo.Refresh()
@@ -479,9 +522,11 @@ Public Class FrmAggiornaWeb
 
         _pErrore = ""
         objDb.EseguiScript(strsql, _pErrore)
+        RegistraErrore()
 
         _pErrore = ""
         objAn._InsertMassivo(TblSpecializzazioni, _pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio Specializzazioni Terminato ... "
         lblTitolo.Refresh()
@@ -540,6 +585,7 @@ Public Class FrmAggiornaWeb
             _pErrore = ""
             TblGruppiEditoriali = objBOOK.BOOKREV_GetGruppiEditoriali_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
         End If
+        RegistraErrore()
 
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
 
@@ -554,12 +600,14 @@ Public Class FrmAggiornaWeb
         ' Only groups with CODRED above 100000 are replaced. For example, 100000 is kept and
         ' 100001 is deleted before the insert.
         objAn._CancellaParametrico(" CODRED>100000", _pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
         lblTitolo.Refresh()
         Application.DoEvents()
         _pErrore = ""
         objAn._InsertMassivo(TblGruppiEditoriali, _pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio Gruppi Editoriali Terminato ... "
         lblTitolo.Refresh()
@@ -596,8 +644,8 @@ Public Class FrmAggiornaWeb
         If Not dtPrenota Is Nothing AndAlso dtPrenota.Rows.Count > 0 Then
 
             Dim view1 As DataView
-            ' This is pLibri's own DefaultView, so the RowFilter assigned in the loop remains on
-            ' it after the method returns.
+            ' This is pLibri's own DefaultView, so the RowFilter assigned in the loop is cleared
+            ' once the loop ends.
             view1 = PublicDataTable.pLibri.DefaultView
             For Each drPrenota As DataRow In dtPrenota.Rows
                 Dim iId As Integer
@@ -641,6 +689,7 @@ Public Class FrmAggiornaWeb
                         _pErrore = ""
 
                         ObjPren._ModificaParametricoLibero(_sqlString, _pErrore)
+                        RegistraErrore()
 
                         ' iId keeps the value set for the reservation update, so orders receive
                         ' the same FkMat, including -1.
@@ -654,10 +703,12 @@ Public Class FrmAggiornaWeb
                         Dim objOrd As New dbutility.CalriRia.Database.Mapping.TBL_ORDINI
 
                         objOrd._ModificaParametricoLibero(_sqlString, _pErrore)
+                        RegistraErrore()
 
 
                     End If
                 Catch ex As Exception
+                    _sErroriAggiornamento &= ex.Message & vbCrLf
                 End Try
 
 
@@ -669,6 +720,7 @@ Public Class FrmAggiornaWeb
                 iIDxCount = iIDxCount + 1
 
             Next
+            view1.RowFilter = ""
 
         End If
 
@@ -725,6 +777,15 @@ Public Class FrmAggiornaWeb
             _pErrore = ""
             _Tabella = objBOOK.BOOKREV_GetScuole("YOUR_SERVICE_KEY", oLic, _idProvincia, _pErrore)
 
+        End If
+        If _Tabella Is Nothing Then
+            CmdScuole.Enabled = True
+            CmdArchivioLibri.Enabled = True
+            CmdArchivioGruppiEditoriali.Enabled = True
+            cmdEsci.Enabled = True
+            Timer_Avanzamento.Enabled = False
+            MessageBox.Show("Anagrafica Scuole non ricevuta dal server " & _pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End If
 
         _pErrore = ""
@@ -797,6 +858,7 @@ Public Class FrmAggiornaWeb
 
         CmdScuole.Enabled = True
         CmdArchivioLibri.Enabled = True
+        CmdArchivioGruppiEditoriali.Enabled = True
 
         cmdEsci.Enabled = True
         Timer_Avanzamento.Enabled = False
@@ -814,6 +876,7 @@ Public Class FrmAggiornaWeb
     ''' ends.
     ''' </summary>
     Private Sub CmdArchivioLibri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdArchivioLibri.Click
+        If _bAggiornamentoInCorso Then Exit Sub
         AvviaAggiornamento()
 
     End Sub
@@ -838,6 +901,7 @@ Public Class FrmAggiornaWeb
     End Sub
 
     Private Sub cmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEsci.Click
+        If _bAggiornamentoInCorso Then Exit Sub
         Me.Close()
         Me.Dispose()
     End Sub
