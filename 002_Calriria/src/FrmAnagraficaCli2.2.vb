@@ -121,10 +121,10 @@ Partial Public Class FrmAnagraficaCli2
         If TxtNominativo.Text.Trim.Length > 0 Then
             ' Doubling apostrophes keeps a name such as O'Neil inside the quoted literal of the
             ' DataView expression. The trailing % makes the search a prefix match.
-            StringaFiltro = StringaFiltro & " NOME LIKE '" & TxtNominativo.Text.Replace("'", "''").Trim & "%' AND"
+            StringaFiltro = StringaFiltro & " NOME LIKE '" & EscapeLike(TxtNominativo.Text.Replace("'", "''").Trim) & "%' AND"
         End If
         If TxtCodFis.Text.Trim.Length > 0 Then
-            StringaFiltro = StringaFiltro & " CODFIS LIKE '" & TxtCodFis.Text.Replace("'", "''").Trim & "%' AND"
+            StringaFiltro = StringaFiltro & " CODFIS LIKE '" & EscapeLike(TxtCodFis.Text.Replace("'", "''").Trim) & "%' AND"
         End If
         ' Each condition appends " AND", so any non-empty filter ends with one. It must be removed
         ' before the string is used as a RowFilter.
@@ -147,6 +147,19 @@ Partial Public Class FrmAnagraficaCli2
             SelezionaRiga(0)
         End If
     End Sub
+    ' Encloses LIKE wildcard and bracket characters in brackets so they match literally.
+    Private Function EscapeLike(ByVal testo As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In testo
+            Select Case c
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(c).Append("]")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
     ''' <summary>
     ''' Columns are matched by their current caption, so this relies on the captions still being the
     ''' raw field names. On columns already renamed (for example "Codice"), no case matches, so a
