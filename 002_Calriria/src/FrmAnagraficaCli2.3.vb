@@ -320,6 +320,7 @@ Partial Public Class FrmAnagraficaCli2
                 CkCedola2.Checked = False
                 CkCopertina.Checked = False
                 dCaparra.Value = 0
+                txtNote.Text = String.Empty
                 CkCedola1.Enabled = True
                 CkCedola2.Enabled = True
                 CkCopertina.Enabled = True
@@ -468,11 +469,25 @@ Partial Public Class FrmAnagraficaCli2
 
                 Dim objP As New TBL_PRENOTAZIONI
                 objP._ModificaParametrico(campi, valori, TypeV, condition, PublicVariabili._pErrore)
+                If PublicVariabili._pErrore <> "" Then
+                    MessageBox.Show("Attenzione !!! " & vbNewLine & _
+                                    "Aggiornamento Prenotazioni non riuscito" & vbNewLine & _
+                                    "Errore : " & PublicVariabili._pErrore, "Errore ", _
+                                    MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
+                End If
 
                 Dim objO As New TBL_ORDINI
                 condition = " CodiceCliente=" & objCli.CODCLI
                 campi(0) = "DenominazioneCLiente"
                 objO._ModificaParametrico(campi, valori, TypeV, condition, PublicVariabili._pErrore)
+                If PublicVariabili._pErrore <> "" Then
+                    MessageBox.Show("Attenzione !!! " & vbNewLine & _
+                                    "Aggiornamento Ordini non riuscito" & vbNewLine & _
+                                    "Errore : " & PublicVariabili._pErrore, "Errore ", _
+                                    MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
+                End If
 
                 ' In external mode the form hides here, before the discount check below, so
                 ' bookings keep their old discount and no question is asked.
