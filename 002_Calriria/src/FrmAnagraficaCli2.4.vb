@@ -282,6 +282,7 @@ Partial Public Class FrmAnagraficaCli2
         If DgvClienti.SelectedRows.Count = 0 Then
             MessageBox.Show("Attenzione Selezionare riga una dalla griglia", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             DgvClienti.Focus()
+            If DgvClienti.Rows.Count = 0 Then Exit Sub
             DgvClienti.Rows(0).Selected = True
             DgvClienti.PerformAction(CType(6, iGActions))
             DgvClienti.PerformAction(CType(10, iGActions))
