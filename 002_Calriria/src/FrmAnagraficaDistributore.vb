@@ -12,7 +12,7 @@ Public Class FrmAnagraficaDistributore
 #End Region
 
     ''' <summary>
-    ''' Stays True until Shown has finished, so grid events raised while the data is being bound do
+    ''' Stays True until Shown has bound the data, so grid events raised while the data is being bound do
     ''' not load records.
     ''' </summary>
     Dim _InLoading As Boolean = True
@@ -97,6 +97,7 @@ Public Class FrmAnagraficaDistributore
             Calriria.GestoreForm.Controlli.MenuTool.PutItem_InRecordNONZero(ToolStrip)
             DGVGrossisti.Focus()
             LabelXGrid.Text = "Anagrafica Distributori /Grossisti Presenti : " & DGVGrossisti.PrimaryGrid.Rows.Count
+            _InLoading = False
             SelezionaRiga()
         End If
 
@@ -394,7 +395,15 @@ Public Class FrmAnagraficaDistributore
                 'devo recuperare Il max Codice
                 Dim iResult As New dbutility.CalriRia.Database.Query.ANADIS0F
                 Dim MaxCodice As Integer = 0
-                iResult.GetMaxCODICE(MaxCodice, _pErrore)
+                If Not iResult.GetMaxCODICE(MaxCodice, _pErrore) Then
+                    MessageBox.Show(_pErrore, "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    If FlagInserimentoEsterno Then
+                        ' E' un inserimento esterno e deve essere Chiuso 
+                        _CodiceInserito = 0
+                        Me.Hide()
+                    End If
+                    Return False
+                End If
                 ' The new code is taken at save time as the current maximum plus one. For example,
                 ' a maximum of 57 gives 58.
                 MaxCodice = MaxCodice + 1
