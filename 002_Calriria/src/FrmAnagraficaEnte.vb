@@ -202,7 +202,6 @@ Public Class FrmAnagraficaEnte
                 Me.UIndirizzo.SetTipoOperazione = "INSERIMENTO"
                 Me.USconti.SetTipoOperazione = "INSERIMENTO"
                 Me.UExtra.SetTipoOperazione = "INSERIMENTO"
-                Me.Nrecord = Me.Nrecord + 1
                 MenuTool.PutItem_InsertMod(Me.ToolStrip)
 
             Case "MODIFICA"
