@@ -191,7 +191,6 @@ Public Class FrmAnagraficaGruppiMaterie
                 UGruppoMaterie.popola(oEnti)
 
                 UGruppoMaterie.SetTipoOperazione = "INSERIMENTO"
-                Nrecord = Nrecord + 1
                 GestoreForm.Controlli.MenuTool.PutItem_InsertMod(ToolStrip)
             Case "MODIFICA"
                 UGruppoMaterie.MettiInLettura(False, StatoForm, "")
@@ -463,6 +462,7 @@ Public Class FrmAnagraficaGruppiMaterie
     Private Sub DGVClienti_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVGruppoMaterie.SelectionChanged
         ' While searching, a selection change must not overwrite the criteria typed into the
         ' control with the selected row's data.
+        If DGVGruppoMaterie.SelectedRows.Count > 0 Then RecordCorrente = DGVGruppoMaterie.SelectedRows(0).Index
         If StatoForm = "RICERCA" Then Exit Sub
         SelezionaRiga()
     End Sub
