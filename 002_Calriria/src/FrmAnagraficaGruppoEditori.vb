@@ -127,6 +127,7 @@ Public Class FrmAnagraficaGruppoEditori
             ck_Edmund2.Checked = False
             ck_RCS_13.Checked = False
             ck_RCS_8.Checked = False
+            ck_Arnoldo.Checked = False
 
             If CODRED = 0 Then
                 ' With several rows selected the last one wins.
@@ -277,7 +278,6 @@ Public Class FrmAnagraficaGruppoEditori
                     _Agg.CODRED = _index + 1
                     _Agg.RAGGEDIT = TxtDenominazione.Text
 
-                    Nrecord = Nrecord + 1
                     GestoreForm.Controlli.MenuTool.PutItem_InsertMod(ToolStrip)
                     T_AddEditore.Enabled = False
                     T_deLEditore.Enabled = False
