@@ -203,7 +203,6 @@ Public Class FrmAnagraficaMaterie
                 UMaterie.popola(obj)
                 UMaterie.SetTipoOperazione = "INSERIMENTO"
                 UAltridatiMaterie.SetTipoOperazione = "INSERIMENTO"
-                Nrecord += 1
 
                 GestoreForm.Controlli.MenuTool.PutItem_InsertMod(ToolStrip)
             Case "MODIFICA"
@@ -276,6 +275,7 @@ Public Class FrmAnagraficaMaterie
                 iDgvMaterie = New dbutility.CalriRia.Database.Mapping.ANMAT0F(UMaterie.SetCodice)
                 iDgvMaterie = UMaterie.GetValori(iDgvMaterie)
                 iDgvMaterie = UAltridatiMaterie.GetValori(iDgvMaterie)
+                iDgvMaterie.UTENTE = Utente.Denominazione
                 _pErrore = ""
                 Dim Result As Boolean = (iDgvMaterie._Modifica(iDgvMaterie, _pErrore) <> 0)
                 If Not Result Then
@@ -396,6 +396,7 @@ Public Class FrmAnagraficaMaterie
 
     Private Sub TPrec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPrec.Click
         ' Going back stops at the first row.
+        If RecordCorrente > DGVMaterie.RowCount Then RecordCorrente = DGVMaterie.RowCount
         If RecordCorrente < 1 Then Exit Sub
         RecordCorrente -= 1
         DGVMaterie.Rows(RecordCorrente).Selected = True
