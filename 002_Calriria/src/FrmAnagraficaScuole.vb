@@ -67,6 +67,7 @@ Public Class FrmAnagraficaScuole
             GestoreForm.Controlli.MenuTool.PutItem_InRecordNONZero(Me.ToolStrip)
             Me.LabelXGrid.Text = "Anagrafiche Scuola Presente : " & Me.DGVScuola.PrimaryGrid.Rows.Count
         End If
+        If FlagInserimentoEsterno Then GestoreForm.Controlli.MenuTool.PutItem_InsertMod(Me.ToolStrip)
     End Sub
     Private Sub ModificaLayoutDataGrid()
         'Questo sub modifica il layout dei dati della datagrid
@@ -266,9 +267,9 @@ Public Class FrmAnagraficaScuole
                 ' The new code is one past the current maximum, e.g. a max of 41 gives 42.
                 ALZLT.CodScu = iRes + 1
 
-                ' Counting the row as soon as insert starts makes ModalitaNormale pick the
-                ' non-empty toolbar even when the archive was empty.
-                Me.Nrecord = Me.Nrecord + 1
+                ' Nrecord follows the rows actually in the grid; the new row is counted only
+                ' once it is saved.
+                Me.Nrecord = Me.DGVScuola.PrimaryGrid.Rows.Count
                 GestoreForm.Controlli.MenuTool.PutItem_InsertMod(Me.ToolStrip)
 
                 Me.txtCodice.Focus()
@@ -447,7 +448,7 @@ Public Class FrmAnagraficaScuole
             Return False
         End If
 
-        If Ianagrafica.Scuola.Length = 0 Then
+        If Ianagrafica.Scuola.Trim.Length = 0 Then
             MessageBox.Show("Attenzione  " & vbCrLf & MessaggioBase.Replace("XXX", "DENOMINAZIONE SCUOLA"), "Errore : Dati non Completi", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Return False
         End If
