@@ -214,7 +214,6 @@ Public Class FrmAnagraficaTipoScuola
                 Dim NewIstituto As New ISTITUTO
                 Me.UTipoIstituto.popola(NewIstituto)
                 Me.UTipoIstituto.SetTipoOperazione = "INSERIMENTO"
-                Nrecord = Nrecord + 1
                 MenuTool.PutItem_InsertMod(ToolStrip)
             Case "MODIFICA"
                 Me.UTipoIstituto.MettiInLettura(False, StatoForm, "")
