@@ -18,8 +18,9 @@ Partial Public Class FrmBanco
             Exit Sub
         End If
         PublicVariabili._cStack.addItem("FrmSchedaLibro")
-        Dim O As New FrmSchedaLibro(rw)
-        O.ShowDialog()
+        Using O As New FrmSchedaLibro(rw)
+            O.ShowDialog()
+        End Using
 
     End Sub
 #End Region
