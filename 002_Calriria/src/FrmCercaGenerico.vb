@@ -326,9 +326,9 @@ Public Class FrmCercaGenerico
 
                     Case "TIPO_COMUNE"
 
-                        Me._Codicestr = CStr(fGrid.CurRow.Cells("Codice").Value)
-                        Me._Descrizione1 = CStr(fGrid.CurRow.Cells("Comune").Value)
-                        Me._Descrizione2 = CStr(fGrid.CurRow.Cells("Provincia").Value)
+                        Me._Codicestr = CStr(fGrid.CurRow.Cells("Cod").Value)
+                        Me._Descrizione1 = CStr(fGrid.CurRow.Cells("Citta").Value)
+                        Me._Descrizione2 = CStr(fGrid.CurRow.Cells("Prov").Value)
                         Me._Descrizione3 = CStr(fGrid.CurRow.Cells("Cap").Value)
 
                     Case "TIPO_COMUNE_ACCESS"
