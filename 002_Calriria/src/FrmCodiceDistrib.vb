@@ -48,7 +48,10 @@ Public Class FrmCodiceDistrib
         ' The textbox already limits typing to six upper-case characters.
         Cdistributore.CodCli = TxtCodiceDistributore.Text
 
-        Cdistributore._Modifica(Cdistributore, _pErrore)
+        If Cdistributore._Modifica(Cdistributore, _pErrore) = 0 Then
+            MessageBox.Show("Errore durante il salvataggio del codice cliente per " & _NomeDistributore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         ' The returned code is read back from the record after the save call.
         _CodCli = Cdistributore.CodCli
 
