@@ -60,8 +60,8 @@ Public Class FrmCodiciDistriBMultipli
         lblWait.Refresh()
         Dim MyHash As New Hashtable
         For i As Integer = 0 To fGrid.Rows.Count - 1
-            ' Empty check uses the trimmed code, but the duplicate check below uses the raw cell
-            ' value, so codes are compared untrimmed and case-sensitive.
+            ' Empty check and the duplicate check below both use the trimmed code, so codes are
+            ' compared trimmed and case-sensitive.
             If CType(fGrid.Rows(i).Cells(2).Value, String).ToString.Trim.Length = 0 Then
                 MessageBox.Show("Attenzione !!!" + Chr(13) + "Necessario inserire un codice distibutore per " &
                                 CType(fGrid.Rows(i).Cells(1).Value, String).ToString.Trim, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -70,16 +70,16 @@ Public Class FrmCodiciDistriBMultipli
                 Exit Sub
             End If
             If MyHash Is Nothing OrElse MyHash.Count = 0 Then
-                MyHash.Add(fGrid.Rows(i).Cells(2).Value, fGrid.Rows(i).Cells(2).Value)
+                MyHash.Add(CType(fGrid.Rows(i).Cells(2).Value, String).ToString.Trim, fGrid.Rows(i).Cells(2).Value)
             Else
-                If MyHash.ContainsKey(fGrid.Rows(i).Cells(2).Value) Then
+                If MyHash.ContainsKey(CType(fGrid.Rows(i).Cells(2).Value, String).ToString.Trim) Then
                     MessageBox.Show("Attezione !!!" + Chr(13) +
                                      "E' stato assegnato al " & CType(fGrid.Rows(i).Cells(1).Value, String).ToString.Trim & " un codice cliente gia presente in griglia.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     lblWait.Visible = False
                     lblWait.Refresh()
                     Exit Sub
                 End If
-                MyHash.Add(fGrid.Rows(i).Cells(2).Value, fGrid.Rows(i).Cells(2).Value)
+                MyHash.Add(CType(fGrid.Rows(i).Cells(2).Value, String).ToString.Trim, fGrid.Rows(i).Cells(2).Value)
             End If
         Next
         ' Reached only when every row passed both checks, so a failed check writes no distributor
