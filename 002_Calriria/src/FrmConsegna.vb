@@ -252,7 +252,7 @@ Public Class FrmConsegna
         Dim objPrenotazioneSingola As New dbutility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI(iID_Prenotazione)
 
         'Inserisce riga di magazzino
-        drMagazzino("QTA_NUOVO") = iQta
+        drMagazzino("QTA_NUOVO") = Me.iQta.Value
         drMagazzino("QTA_USATO") = 0
         drMagazzino("QTA_SAGGIO") = 0
         drMagazzino("DataIns") = Now
@@ -277,8 +277,7 @@ Public Class FrmConsegna
         Dim _QtaNonEvasa As Integer = 0
         ' Quantity still missing is the reserved quantity minus the value typed in iQta, never
         ' below zero. Example: 5 reserved and 3 typed gives 2; 3 reserved and 5 typed gives 0.
-        ' This uses the form control Me.iQta, while the stock row above uses the grid's QUANTITA
-        ' held in the local iQta.
+        ' This uses the form control Me.iQta, as does the stock row above.
         _QtaNonEvasa = objPrenotazioneSingola.Quantita - Me.iQta.Value
         If _QtaNonEvasa < 0 Then _QtaNonEvasa = 0
         If _QtaNonEvasa > 0 Then
@@ -473,6 +472,7 @@ Public Class FrmConsegna
             ' expression. The match is on the start of Denominazione using the upper-cased text.
             _filtro = _filtro & "Denominazione LIKE '" & Me.TxtCli.Text.ToUpper.Replace("'", "''") & "%'"
         End If
+        If Me._DvPrenotazioni Is Nothing Then Exit Sub
         Me._DvPrenotazioni.RowFilter = _filtro
         ConnettiDataGrid(Me._DvPrenotazioni)
     End Sub
@@ -512,9 +512,16 @@ Public Class FrmConsegna
             Exit Sub
         End If
         Dim radialContainer As DevComponents.DotNetBar.RadialMenuContainer = Nothing
+        ' RICEVUTO is tagged "NO" when the row already has a DATARICEVUTO after 2001. An
+        ' empty or unreadable value throws, and RICEVUTO is then left enabled.
+        Dim bRicevutoAbilitato As Boolean = True
+        Try
+            If CDate(Me.IGridPrenotazioni.SelectedRows(0).Cells("DATARICEVUTO").Value.ToString).Year > 2001 Then bRicevutoAbilitato = False
+        Catch ex As Exception
+        End Try
 
-        ' The container is built on the first click and reused on later clicks without rebuilding
-        ' its items.
+        ' The container is built on the first click and reused on later clicks; only the state of
+        ' RICEVUTO is refreshed for the selected row.
         If Me.CmdDispone.SubItems.Count = 0 Then
             radialContainer = New DevComponents.DotNetBar.RadialMenuContainer()
             radialContainer.Font = New Font(Me.Font.FontFamily, 8)
@@ -526,17 +533,7 @@ Public Class FrmConsegna
             radialContainer.SubItems.Add(CreateItemRadialMenu(" ", " ", True))
             radialContainer.SubItems.Add(CreateItemRadialMenu("ANNULLA", Global.Microsoft.VisualBasic.ChrW(&HF0CA).ToString(), True))
             radialContainer.SubItems.Add(CreateItemRadialMenu(" ", " ", True))
-            Try
-                ' RICEVUTO is tagged "NO" when the row already has a DATARICEVUTO after 2001. An
-                ' empty or unreadable value throws, and RICEVUTO is then left enabled.
-                If CDate(Me.IGridPrenotazioni.SelectedRows(0).Cells("DATARICEVUTO").Value.ToString).Year > 2001 Then
-                    radialContainer.SubItems.Add(CreateItemRadialMenu("RICEVUTO", Global.Microsoft.VisualBasic.ChrW(&HF0EA).ToString(), False))
-                Else
-                    radialContainer.SubItems.Add(CreateItemRadialMenu("RICEVUTO", Global.Microsoft.VisualBasic.ChrW(&HF0EA).ToString(), True))
-                End If
-            Catch ex As Exception
-                radialContainer.SubItems.Add(CreateItemRadialMenu("RICEVUTO", Global.Microsoft.VisualBasic.ChrW(&HF0EA).ToString(), True))
-            End Try
+            radialContainer.SubItems.Add(CreateItemRadialMenu("RICEVUTO", Global.Microsoft.VisualBasic.ChrW(&HF0EA).ToString(), bRicevutoAbilitato))
             radialContainer.SubItems.Add(CreateItemRadialMenu(" ", " ", True))
 
             radialContainer.Diameter = 280
@@ -545,6 +542,9 @@ Public Class FrmConsegna
         Else
             'if we already added it then reuse it
             radialContainer = CType(Me.CmdDispone.SubItems(0), DevComponents.DotNetBar.RadialMenuContainer)
+            For Each oItem As DevComponents.DotNetBar.BaseItem In radialContainer.SubItems
+                If oItem.Text = "RICEVUTO" Then oItem.Tag = IIf(bRicevutoAbilitato, "SI", "NO")
+            Next
         End If
 
         'Adjust popup location to center pie around button
