@@ -27,6 +27,9 @@ Public Class FrmDettaglioCassap
     Private Sub ConnettiCassaGiornaliera()
         _pErrore = ""
         _DtCassaDelGiorno = _cCassaDelgiorno._GetCassaByGiornoDettaglio(_DataDelGiorno, _pErrore)
+        If Not String.IsNullOrEmpty(_pErrore) Then
+            MessageBox.Show(_pErrore, "Dettaglio della cassa", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
     Private Sub ConnettiGriglia()
 
