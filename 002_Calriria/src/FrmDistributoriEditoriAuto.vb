@@ -19,11 +19,11 @@ Public Class FrmDistributoriEditoriAuto
         ' first; the buttons and grid stay disabled so nothing can be clicked while loading.
         Me.CP_Caricamento.Visible = True
         Me.Timer_Avanzamento.Enabled = True
-        Threading.Thread.Sleep(100)
-        Application.DoEvents()
         Me.CmdEsci.Enabled = False
         Me.CmdSeleziona.Enabled = False
         Me.DgvProvince.Enabled = False
+        Threading.Thread.Sleep(100)
+        Application.DoEvents()
         Application.DoEvents()
         Me.ConnettiDataGrid()
         Me.Timer_Avanzamento.Enabled = False
@@ -53,7 +53,7 @@ Public Class FrmDistributoriEditoriAuto
                 Case "NOMEPROVINCIA"
                     Me.DgvProvince.PrimaryGrid.Columns(C_Col).HeaderText = "Provincia"
                     Me.DgvProvince.PrimaryGrid.Columns(C_Col).Visible = True
-                    Me.DgvProvince.PrimaryGrid.Columns(C_Col).AutoSizeMode = Not (DevComponents.DotNetBar.SuperGrid.ColumnAutoSizeMode.Fill)
+                    Me.DgvProvince.PrimaryGrid.Columns(C_Col).AutoSizeMode = DevComponents.DotNetBar.SuperGrid.ColumnAutoSizeMode.None
                     Me.DgvProvince.PrimaryGrid.Columns(C_Col).DisplayIndex = 0
                     Me.DgvProvince.PrimaryGrid.Columns(C_Col).Width = 200
                     Me.DgvProvince.PrimaryGrid.Columns(C_Col).ToolTip = "Denominazione Provincia"
