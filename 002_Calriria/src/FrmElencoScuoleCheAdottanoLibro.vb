@@ -58,6 +58,7 @@ Public Class FrmElencoScuoleCheAdottanoLibro
         _DtGenerico = nAnagScuola.GetElencoScuoleConAdozioneRicerca_AsDataTable(nAnagScuola, PublicVariabili._pErrore, False)
 
         _Titolo = "Mappa Scuola in cui è adottato il libro <b> " & iTitoloLibro & "</b>"
+        _TipoRicerca = "TIPO_SCUOLECONADOZIONE"
     End Sub
 
 
