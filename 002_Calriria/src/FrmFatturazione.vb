@@ -166,6 +166,8 @@ Public Class FrmFatturazione
         Fadd.ShowDialog()
 
         'ricarichiamo le fatture dell'anno corrente 
+        iAnno.Value = Now.Year
+        _AnnoCaricato = iAnno.Value
         TFatture = objCercaFatture._GetHeaderFatturazione(objCercaFatture, Now.Year, _pErrore)
         DwFatturazione = TFatture.DefaultView
         ConnettiDataGrid()
@@ -204,11 +206,14 @@ Public Class FrmFatturazione
         Dim objFatt As New dbutility.CalriRia.Database.Mapping.TBL_FATTURAZIONE
         objFatt.NumeroDoc = iNumerodoc
         objFatt.TipoDocumento = itipoDoc
-        objFatt._Cancella(objFatt, _pErrore)
+        _pErrore = ""
+        If Not objFatt._Cancella(objFatt, _pErrore) Then
+            MessageBox.Show("Annullamento della fattura non riuscito " & vbCrLf & _pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
 
         objCercaFatture.TipoDocumento = "FATTURE"
         _pErrore = ""
-        TFatture = objCercaFatture._GetHeaderFatturazione(objCercaFatture, Now.Year, _pErrore)
+        TFatture = objCercaFatture._GetHeaderFatturazione(objCercaFatture, iAnno.Value, _pErrore)
         DwFatturazione = TFatture.DefaultView
         ConnettiDataGrid()
         ' A fresh DefaultView carries no RowFilter, so the search filters are applied again here.
@@ -324,6 +329,19 @@ Public Class FrmFatturazione
 
         _pErrore = ""
         objFaReso._InserisciMassivo(TSchema, _pErrore)
+        If _pErrore <> "" Then
+            Dim sErrIns As String = _pErrore
+            For Each rowFa As DataRow In TDatiFatt.Rows
+                objFaReso = New dbutility.CalriRia.Database.Mapping.TBL_FATTURAZIONE(CInt(rowFa("ID")))
+                objFaReso.RifFattura = rowFa("rifFATTURA").ToString
+                objFaReso._Modifica(objFaReso, _pErrore)
+            Next
+            MessageBox.Show(sErrIns, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.lblWait.Visible = False
+            Me.lblWait.Refresh()
+            Me.Cursor = Cursors.Arrow
+            Exit Sub
+        End If
 
         _pErrore = ""
         ' When no line had a booking, no stock movement is written.
@@ -332,7 +350,7 @@ Public Class FrmFatturazione
         End If
 
         _pErrore = ""
-        TFatture = objCercaFatture._GetHeaderFatturazione(objCercaFatture, Now.Year, _pErrore)
+        TFatture = objCercaFatture._GetHeaderFatturazione(objCercaFatture, iAnno.Value, _pErrore)
         DwFatturazione = TFatture.DefaultView
         ConnettiDataGrid()
         EseguiRicerca()
@@ -356,7 +374,7 @@ Public Class FrmFatturazione
         _FrmStampaFatture.ShowDialog()
 
         _pErrore = ""
-        TFatture = objCercaFatture._GetHeaderFatturazione(objCercaFatture, Now.Year, _pErrore)
+        TFatture = objCercaFatture._GetHeaderFatturazione(objCercaFatture, iAnno.Value, _pErrore)
         DwFatturazione = TFatture.DefaultView
         ConnettiDataGrid()
         EseguiRicerca()
