@@ -56,7 +56,7 @@ Partial Class FrmImportAdozioni
         '
         'OpenFileDialogExcel
         '
-        Me.OpenFileDialogExcel.Filter = "File di Excel (*.mdb); *.mdb|"
+        Me.OpenFileDialogExcel.Filter = "File di Access (*.mdb)|*.mdb"
         Me.OpenFileDialogExcel.Title = "Apri"
         '
         'TabEsportazione
