@@ -68,8 +68,11 @@ Public Class FrmImporta
         If Dt Is Nothing OrElse Dt.Rows.Count = 0 Then
             st = Dt.NewRow
             st.Item("CODSCU") = -1
-            st.Item("SCUOLA") = "Nessuna Scuola presente"
+            st.Item(ColonnaDaVisualizzare) = "Nessuna Scuola presente"
             Dt.Rows.InsertAt(st, 0)
+            _InLoading = False
+            ComboScuole.DataSource = Dt
+            ComboScuole.SelectedIndex = 0
         Else
             For Each rw In Dt.Rows
                 ListaDati.Add(rw(ColonnaDaVisualizzare).ToString)
@@ -78,7 +81,7 @@ Public Class FrmImporta
             ' is never suggested while typing.
             rw = Dt.NewRow
             rw.Item("CODSCU") = -1
-            rw.Item("SCUOLA") = "Nessuna Selezione"
+            rw.Item(ColonnaDaVisualizzare) = "Nessuna Selezione"
             Dt.Rows.InsertAt(rw, 0)
 
             ComboScuole.AutoCompleteMode = AutoCompleteMode.Suggest
@@ -169,6 +172,7 @@ Public Class FrmImporta
         End If
         _DtRicerca = TabellaAdozioni.GetElencoScuoleConAdozioneRicerca_AsDataTable(TabellaAdozioni, PublicVariabili._pErrore, False)
         IGridRisultato.FillWithData(_DtRicerca)
+        CmdSalva.Enabled = IGridRisultato.SelectedRows.Count > 0
         LayOutGriglia()
         Application.DoEvents()
         ' Counts the rows returned by the search, e.g. 3 rows give "3 Istituti ".
@@ -278,6 +282,6 @@ Public Class FrmImporta
     End Sub
 
     Private Sub IGridRisultato_SelectionChanged(sender As Object, e As EventArgs) Handles IGridRisultato.SelectionChanged
-        CmdSalva.Enabled = True
+        CmdSalva.Enabled = IGridRisultato.SelectedRows.Count > 0
     End Sub
 End Class
