@@ -339,7 +339,7 @@ Public Class FrmMagazzino
                     Me.IGridCarico.Cols(index).Visible = True
                     Me.IGridCarico.Cols(index).Text = "Cassa"
                     Me.IGridCarico.Cols(index).AutoWidth(True)
-
+                    Me.IGridCarico.Cols(index).CellStyle.ReadOnly = iGBool.True
                 Case Else
                     Me.IGridCarico.Cols(index).Visible = False
                     Me.IGridCarico.Cols(index).CellStyle.ReadOnly = iGBool.True
@@ -514,7 +514,7 @@ Public Class FrmMagazzino
                 _DtCaricoMagazzino = New DataTable("carico")
                 _DtCaricoMagazzinoFrontEnd = New DataTable("caricoFrontEnd")
                 _cMagazzino._GetSchema(_DtCaricoMagazzino, _pErrore)
-                _cMagazzino._GetSchema(_DtCaricoMagazzinoFrontEnd, _pErrore)
+                _cMagazzino._GetSchemaFrontEnd(_DtCaricoMagazzinoFrontEnd, _pErrore)
                 _DtCaricoMagazzinoFrontEnd.Columns.Add("Cassa", Type.GetType("System.Boolean"))
                 ConnettiDataGrid()
                 ConnettiDataGridMagazzino()
@@ -596,6 +596,7 @@ Public Class FrmMagazzino
         Next
         If Not _DtCassaGiornaliera Is Nothing AndAlso _DtCassaGiornaliera.Rows.Count > 0 Then
             _CCassaGiornaliera._InserisciMassivo(_DtCassaGiornaliera, _pErrore)
+            _DtCassaGiornaliera.Rows.Clear()
         End If
     End Sub
 
