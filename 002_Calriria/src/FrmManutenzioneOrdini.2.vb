@@ -53,6 +53,9 @@ Partial Public Class FrmManutenzioneOrdini
             _Fkstato = -1
             _CodDistributore = ""
             _CodEditore = -1
+            If Indice >= 0 AndAlso Indice < DGVOrdini.Rows.Count Then
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
 
         End Try
     End Sub
@@ -71,6 +74,9 @@ Partial Public Class FrmManutenzioneOrdini
             _Fkstato = -1
             _CodDistributore = ""
             _CodEditore = -1
+            If DGVOrdini.CurrentRow IsNot Nothing Then
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
 
         End Try
     End Sub
