@@ -9,12 +9,19 @@ Partial Public Class FrmManutenzioneOrdini
 
 #Region "Metodi e Funzioni"
 
+    Private _ConversioneExcelRiuscita As Boolean = False
+
     ''' <summary>
     ''' Writes semicolon-separated lines into the cells of one new sheet and saves it as .xls beside
     ''' the source file.
     ''' </summary>
     Private Sub trasfomaInExcel(ByVal iarrayFile() As String, ByVal indiceFile As Integer, ByVal inomeFile As String)
         Dim xlap As Object = Nothing
+        Dim excelPrima As New List(Of Integer)
+        For Each p As Process In Process.GetProcessesByName("EXCEL")
+            excelPrima.Add(p.Id)
+        Next
+        _ConversioneExcelRiuscita = False
         Try
             'Verifichiamo ora che Excel sia installato
             xlap = CreateObject("Excel.Application")
@@ -50,14 +57,14 @@ Partial Public Class FrmManutenzioneOrdini
                                 Select Case Lunghezza
                                     Case 1 To 3
                                         If IsNumeric(arrayRigo(i).ToString()) Then
-                                            .cells(f + 1, i + 1).style.NumberFormat = "0"
+                                            .cells(f + 1, i + 1).NumberFormat = "0"
                                             .Cells(f + 1, i + 1).Value = CInt(arrayRigo(i).ToString())
                                         Else
-                                            .cells(f + 1, i + 1).style.NumberFormat = "@"
+                                            .cells(f + 1, i + 1).NumberFormat = "@"
                                             .Cells(f + 1, i + 1).Value = arrayRigo(i).ToString().Trim()
                                         End If
                                     Case Else
-                                        .cells(f + 1, i + 1).style.NumberFormat = "0"
+                                        .cells(f + 1, i + 1).NumberFormat = "@"
                                         .Cells(f + 1, i + 1).Value = arrayRigo(i).ToString().Trim()
                                 End Select
                             Next
@@ -69,12 +76,13 @@ Partial Public Class FrmManutenzioneOrdini
                 End If
                 'ora salviamo il tutto
                 .DisplayAlerts = False
-                ' Replaces every occurrence of "TMP" in the full path, case-sensitive; e.g.
+                ' Replaces only the extension of the full path; e.g.
                 ' C:\Exp\ORD1.TMP becomes C:\Exp\ORD1.XLS.
-                Dim nomeproxexport As String = inomeFile.Replace("TMP", "XLS")
+                Dim nomeproxexport As String = Path.ChangeExtension(inomeFile, ".XLS")
                 ' FileFormat 56 is the Excel 97-2003 workbook format, matching the .XLS name built
                 ' above.
                 .ActiveCell.Worksheet.SaveAs(nomeproxexport, Fileformat:=56)
+                _ConversioneExcelRiuscita = True
 
             End With
             ' Releasing the COM reference before the process kill below lets Excel close once no
@@ -86,12 +94,14 @@ Partial Public Class FrmManutenzioneOrdini
         End Try
         'ammazziamolo in ogni caso  excel
         Try
-            ' Ends every process named EXCEL on the machine, not only the instance created above,
+            ' Ends only the EXCEL processes that were not running before the conversion began,
             ' and runs even when the conversion failed.
             Dim excelProcs() As Process
             excelProcs = Process.GetProcessesByName("EXCEL")
             For Each Process As Process In excelProcs
-                Process.Kill()
+                If Not excelPrima.Contains(Process.Id) Then
+                    Process.Kill()
+                End If
             Next
         Catch ex As Exception
 
@@ -226,7 +236,9 @@ Partial Public Class FrmManutenzioneOrdini
                     Dim arraytesto() As String = ictesto.Split(Environment.NewLine)
                     trasfomaInExcel(arraytesto, Fi, arrayFileTMP(Fi))
                     _pErrore = ""
-                    utlity.DeleteFile(arrayFileTMP(Fi), _pErrore)
+                    If _ConversioneExcelRiuscita Then
+                        utlity.DeleteFile(arrayFileTMP(Fi), _pErrore)
+                    End If
                 Next
             End If
         End If
