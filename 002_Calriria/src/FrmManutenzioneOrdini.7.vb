@@ -139,17 +139,18 @@ Partial Public Class FrmManutenzioneOrdini
                 If _dt.Rows.Count > 0 Then
 
 
-                    ' Only the first matching record per ISBN is loaded and deleted, and further
-                    ' matches for the same publisher stay.
-                    _Ordine = New TBL_ORDINI(CInt(_dt.Rows(0)("Id")), PublicVariabili._pErrore)
+                    ' Every matching record per ISBN for the publisher is loaded and deleted.
+                    For Each _Rdt As DataRow In _dt.Rows
+                        _Ordine = New TBL_ORDINI(CInt(_Rdt("Id")), PublicVariabili._pErrore)
 
-                    ' Printed orders are never deleted by this command. Finding one only turns on
-                    ' the notice shown at the end.
-                    If Not _Ordine.isStampato Then
-                        _Ordine._Cancella(_Ordine, False, PublicVariabili._pErrore)
-                    Else
-                        _Msg = True
-                    End If
+                        ' Printed orders are never deleted by this command. Finding one only turns on
+                        ' the notice shown at the end.
+                        If Not _Ordine.isStampato Then
+                            _Ordine._Cancella(_Ordine, False, PublicVariabili._pErrore)
+                        Else
+                            _Msg = True
+                        End If
+                    Next
                 End If
 
             End If
@@ -162,6 +163,7 @@ Partial Public Class FrmManutenzioneOrdini
         ConnettiGrigliaOrdini(_DataSelezionata)
 
         If DGVOrdini.Rows.Count > 0 Then
+            If _riga > DGVOrdini.Rows.Count - 1 Then _riga = DGVOrdini.Rows.Count - 1
             DGVOrdini.CurrentCell = DGVOrdini.Rows(_riga).Cells(3)
             DGVOrdini.Rows(_riga).Selected = True
             SelezionaRigaOrdine()
@@ -466,7 +468,7 @@ Partial Public Class FrmManutenzioneOrdini
                     ' The quantity edit runs only for the first detail row whose ISBN matches. It
                     ' changes that row and the total in memory, then stores the difference as a
                     ' separate restock order.
-                    If _NewQta < _R("QtaOrd") > 0 Then
+                    If _NewQta < _R("QtaOrd") Then
                         If MessageBox.Show("Si sta tentando di diminuire Un Ordine per cui esiste Una prenotazione" & vbCrLf & "Continuare ?", "Ordine Da prenotazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                             Exit Sub
                         End If
@@ -491,7 +493,7 @@ Partial Public Class FrmManutenzioneOrdini
                     lblTot.ForeColor = Color.Maroon
                     pChange.Visible = True
                     ' The detail row takes the new quantity before the insert. An exception
-                    ' further down is swallowed by the Catch, so the row and total can already
+                    ' further down is reported by the Catch, but the row and total can already
                     ' show the change without a matching restock row.
                     _R("QtaOrd") = _NewQta
 
@@ -518,10 +520,10 @@ Partial Public Class FrmManutenzioneOrdini
                     _NewOrdine("FKPrenotazione") = -1
                     _NewOrdine("DataIns") = Now
                     _NewOrdine("DataMod") = Now
-                    ' DataOrd is the combo's date rewritten as dd/MM/yyyy, while ANNO takes the
-                    ' current year rather than the year of DataOrd.
+                    ' DataOrd is the combo's date rewritten as dd/MM/yyyy, and ANNO takes the
+                    ' year of DataOrd.
                     _NewOrdine("DataOrd") = CDate(ComboDateOrdini.Text).ToString("dd/MM/yyyy")
-                    _NewOrdine("ANNO") = Now.Year
+                    _NewOrdine("ANNO") = CDate(ComboDateOrdini.Text).Year
                     _NewOrdine("DataRic") = DBNull.Value
                     _NewOrdine("DataInvio") = DBNull.Value
                     _NewOrdine("Istampato") = 0
@@ -545,6 +547,8 @@ Partial Public Class FrmManutenzioneOrdini
                 End If
             Next
         Catch ex As Exception
+            lblWait.Visible = False
+            MessageBox.Show("Errore durante la registrazione dell'ordine" & vbCrLf & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
