@@ -18,14 +18,13 @@ Partial Public Class FrmManutenzioneOrdini
         Me.ConnettiComboDate()
         Try
 
-            ' If the date list is empty, SelectedValue is Nothing, ToString throws, and the catch
-            ' skips the grid reload.
-            If Me.ComboDateOrdini.SelectedValue.ToString.Trim.Length > 0 Then
+            ' If the date list is empty, SelectedValue is Nothing and the grid reload is skipped.
+            If Me.ComboDateOrdini.SelectedValue IsNot Nothing AndAlso Me.ComboDateOrdini.SelectedValue.ToString.Trim.Length > 0 Then
                 _DataSelezionata = Me.ComboDateOrdini.SelectedValue.ToString.Trim
                 ConnettiGrigliaOrdini(_DataSelezionata)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Me.Enabled = True : Me.Cursor = Cursors.Arrow
 
