@@ -302,10 +302,14 @@ Public Class FrmMovimenti
 
     End Sub
     ''' <summary>
-    ''' This always reloads the movement list, whichever view mode is checked.
+    ''' This reloads whichever view mode is checked.
     ''' </summary>
     Private Sub T_Aggiorna_Click(sender As Object, e As EventArgs) Handles T_Aggiorna.Click
-        ConnettiListaMovimenti()
+        If Check_View_Inventario.Checked = True Then
+            ConnettiInventario()
+        Else
+            ConnettiListaMovimenti()
+        End If
 
     End Sub
     Private Sub T_Modifica_Click(sender As Object, e As EventArgs) Handles T_Modifica.Click
