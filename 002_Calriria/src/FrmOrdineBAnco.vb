@@ -109,6 +109,7 @@ Public Class FrmOrdineBAnco
                     CmdSchedaLibro.Enabled = True
                     TxtIsbn.ForeColor = Color.Blue
                 Else
+                    cmdAdd.Enabled = False
                     Windows.Forms.MessageBox.Show("Attenzione !!!" & vbCrLf & "il Codice ISBN digitato non esiste in archivio", "Attenzione", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Stop)
                     TxtIsbn.ForeColor = Color.Red
                 End If
@@ -403,16 +404,16 @@ Public Class FrmOrdineBAnco
             Dim indiceRiga As Integer = GridRow.Index
 
             'Cancello la Riga dal DataTable che mi permette le interfacce con il FronEnd
-            Dim RigaDaEliminareOrd() As DataRow = _DtOrdiniInsert.Select("isbn=" & GridRow.Cells("isbn").Value)
+            Dim RigaDaEliminareOrd() As DataRow = _DtOrdiniInsert.Select("isbn='" & Convert.ToString(GridRow.Cells("isbn").Value).Replace("'", "''") & "'")
             If RigaDaEliminareOrd.Length > 0 Then _DtOrdiniInsert.Rows.Remove(RigaDaEliminareOrd(0))
 
 
             'Cancello la Riga dal DataTable che mi permette le interfacce con il FronEnd
-            Dim RigaDaEliminare() As DataRow = _DtFrontEnd.Select("isbn=" & GridRow.Cells("isbn").Value)
+            Dim RigaDaEliminare() As DataRow = _DtFrontEnd.Select("isbn='" & Convert.ToString(GridRow.Cells("isbn").Value).Replace("'", "''") & "'")
             If RigaDaEliminare.Length > 0 Then _DtFrontEnd.Rows.Remove(RigaDaEliminare(0))
 
             'Cancello Isbn libro Dal Buffer
-            _HashIdLibri.Remove(GridRow.Cells("ISBN").Value)
+            _HashIdLibri.Remove(Convert.ToInt32(GridRow.Cells("FkANALIB").Value))
             _DtFrontEnd.AcceptChanges()
             _DtOrdiniInsert.AcceptChanges()
             ConnettiGriglia()
@@ -435,10 +436,12 @@ Public Class FrmOrdineBAnco
     ''' stored index.
     ''' </summary>
     Private Sub Modifica()
-        Dim itipoQta As Integer = 0
-        Dim iQuantita As Integer = 0
-
-        ModificaRiga(_ObjLibro.CDPAR, itipoQta, iQta.Value, Dprezzo.Value, True, False)
+        ' Both tables hold one Quantita per book, so the new quantity is written there directly.
+        For Each Rg As DataRow In _DtFrontEnd.Select("FkANALIB=" & _ObjLibro.CDPAR).Concat(_DtOrdiniInsert.Select("FkANALIB=" & _ObjLibro.CDPAR))
+            Rg("Quantita") = iQta.Value
+            Rg("Totale") = iQta.Value * Rg("PzzoUnitario")
+        Next
+        ConnettiGriglia()
         If CmdOK.Enabled = False Then
             CmdOK.Enabled = True
             Me.cmdCancella.Enabled = True
@@ -703,7 +706,7 @@ Public Class FrmOrdineBAnco
         Else
             IdLibTxt = SelezionaRiga()
         End If
-        If IdLibTxt < 0 Then
+        If IdLibTxt <= 0 Then
             Windows.Forms.MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", "Selezione Mancante", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
         Else
             PublicVariabili._cStack.addItem("FrmSchedaLibro")
@@ -787,6 +790,11 @@ Public Class FrmOrdineBAnco
         '[Esito Lo pongo a True ,perchè ho usciro dalla procedura di inserimento con il pulsante "Fine",comunico alla form chiamante 
         'l'avvenuto inserimento dei dati in griglia]
         _cPrenotazioni._InserisciMassivo(_DtOrdiniInsert, PublicVariabili._pErrore)
+        If Not String.IsNullOrEmpty(PublicVariabili._pErrore) Then
+            Me.lblWait.Visible = False
+            Windows.Forms.MessageBox.Show(PublicVariabili._pErrore, "Attenzione", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Stop)
+            Exit Sub
+        End If
         _Esito = True
         Me.Close()
     End Sub
@@ -798,7 +806,7 @@ Public Class FrmOrdineBAnco
         If _InLoading Then Exit Sub
 
 
-        If IGridRisultato.Rows.Count > 0 Then
+        If IGridRisultato.SelectedRows.Count > 0 Then
             Me.CmdSchedaLibro.Enabled = True
             Me.cmdCancella.Enabled = True
             _IndiceGrigliaSelezionato = IGridRisultato.SelectedRows(0).Index
