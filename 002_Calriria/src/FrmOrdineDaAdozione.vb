@@ -269,10 +269,11 @@ Public Class FrmOrdineDaAdozione
     End Sub
 
     ''' <summary>
-    ''' Each time the grid gains focus after loading, the current row's tick is flipped.
+    ''' Each time the grid gains focus without a mouse click after loading, the current row's tick is flipped.
     ''' </summary>
     Private Sub IGridRisultato_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles IGridRisultato.Enter
         If _InLoading Then Exit Sub
+        If Windows.Forms.Control.MouseButtons <> Windows.Forms.MouseButtons.None Then Exit Sub
         Dim _iiIndexRow As Integer
 
         _iiIndexRow = IGridRisultato.CurRow.Index
