@@ -141,7 +141,7 @@ Public Class FrmOrdiniDaPren
                     _ritorno = True
                 End If
 
-                If _ritorno = True Then
+                If Not (_dataTable Is Nothing OrElse _dataTable.Rows.Count = 0) Then
                     Dim _FrmSaveOrdini As New FrmSalvataggioOrdini(_dataTable, "GENORDINI")
                     _FrmSaveOrdini.ShowDialog()
                 End If
@@ -154,7 +154,8 @@ Public Class FrmOrdiniDaPren
     End Function
 
     ''' <summary>
-    ''' For each ticked distributor, turns reservations with codes 100, 110 and 101 into new order
+    ''' For each ticked distributor, turns reservations with codes 100, 110, 101 and 111 (110 and 111
+    ''' only for DAORDINI_CONCAPARRA) into new order
     ''' rows dated now. Rows for which _GetCountOrdiniInDataPerISBN returns a nonzero count for
     ''' today are skipped, and all new rows are inserted in one call.
     ''' </summary>
@@ -166,12 +167,18 @@ Public Class FrmOrdiniDaPren
         Dim _ArrayTipoPrenotazioni() As Integer = Nothing
 
         Select Case iTipo
-            ' Both variants pass the same three codes here.
-            Case "DAORDINI_TUTTI", "DAORDINI_CONCAPARRA"
-                ReDim Preserve _ArrayTipoPrenotazioni(2)
+            ' Same code sets the Next handler builds for the two variants.
+            Case "DAORDINI_TUTTI"
+                ReDim Preserve _ArrayTipoPrenotazioni(3)
                 _ArrayTipoPrenotazioni(0) = 100
                 _ArrayTipoPrenotazioni(1) = 110
                 _ArrayTipoPrenotazioni(2) = 101
+                _ArrayTipoPrenotazioni(3) = 111
+
+            Case "DAORDINI_CONCAPARRA"
+                ReDim Preserve _ArrayTipoPrenotazioni(1)
+                _ArrayTipoPrenotazioni(0) = 110
+                _ArrayTipoPrenotazioni(1) = 111
         End Select
 
 
@@ -198,6 +205,8 @@ Public Class FrmOrdiniDaPren
                 Else
                     _ritorno = True
                 End If
+
+                If _dataTable Is Nothing Then Continue For
 
                 For _iR = 0 To _dataTable.Rows.Count - 1
 
@@ -261,7 +270,10 @@ Public Class FrmOrdiniDaPren
         ' of them returned reservations and a row was built.
         If _ritorno Then
             If Not _SChema Is Nothing AndAlso _SChema.Rows.Count > 0 Then
-                _tblOrdi._InsertMassivo(_SChema, _pErrore)
+                If _tblOrdi._InsertMassivo(_SChema, _pErrore) = False Then
+                    _ritorno = False
+                    MessageBox.Show(_pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+                End If
             End If
         End If
 
@@ -448,7 +460,7 @@ Public Class FrmOrdiniDaPren
 
         Dim _index As Integer
         For _index = 0 To idT.Rows.Count - 1
-            idT.Rows(0).Item("SEL") = True
+            idT.Rows(_index).Item("SEL") = True
         Next
 
         Me.IGridRisultato.FillWithData(idT)
