@@ -14,6 +14,10 @@ Public Class FrmPrenotazioni
     Private ObjStatiPrenotazioni As New DIZ_STATIPRENOTAZIONE
     Private Nrecord As Integer
     Private RecordCorrente As Integer
+    Private ReadOnly _FontGruppo As New System.Drawing.Font("Taoma", 10, FontStyle.Bold Or FontStyle.Italic)
+    Private Sub FrmPrenotazioni_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _FontGruppo.Dispose()
+    End Sub
     Public Sub New()
         ' La chiamata è richiesta da Progettazione Windows Form.
         InitializeComponent()
@@ -187,9 +191,8 @@ Public Class FrmPrenotazioni
         Dim IDREC_DATASOURCE() As Integer = Nothing
 
         Dim j As Integer = 1
-        ' The user is asked only when the client has no reservations at all. Having rows but none
-        ' in state 200 or 500 opens the form without a question.
-        If dati_prenotazioni.Rows.Count = 0 Then
+        ' The user is asked whenever the client has no reservation in state 200 or 500.
+        If dati_prenotazioni.Select("FkStato = 200 OR FkStato = 500").Length = 0 Then
             If (MessageBox.Show("Non ci sono Libri nello stato Evaso o Ricevuto" & vbCrLf & "Aprire ugualmente la maschera di Fatturazione ?", "Fatturazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No) Then
                 Exit Sub
             End If
@@ -489,11 +492,11 @@ Public Class FrmPrenotazioni
                 Obj_Ordine.FkPrenotazine = Obj_prn.id
                 Obj_Ordine.FkAnalib = Obj_prn.FkANALIB
                 Obj_Ordine.CodiceCliente = iCodCli
-                ' AnnullaAnche_Ordine turns True after the first Yes, and from then on every
-                ' remaining order of this client is unlinked without asking again. After a No the
+                ' AnnullaAnche_Ordine turns True after the first No, and from then on every
+                ' remaining order of this client is unlinked without asking again. After a Yes the
                 ' question is asked again for the next reservation.
                 If Not AnnullaAnche_Ordine Then
-                    If (MessageBox.Show("Esiste un prenotazione soggetta ad un Ordine." & vbCrLf & "Si desidera Annullare anche l'ordine?", "ANNULLA ORDINE", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No) Then
+                    If (MessageBox.Show("Esiste un prenotazione soggetta ad un Ordine." & vbCrLf & "Si desidera Annullare anche l'ordine?", "ANNULLA ORDINE", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then
                         Obj_Ordine.FK_STATO = 999
                         Obj_Ordine.STATO = "Ordine Annullato"
                         Obj_Ordine._ModificaByPrenotazione(Obj_Ordine, _pErrore)
@@ -549,7 +552,7 @@ Public Class FrmPrenotazioni
         Dim Denom As TenTec.Windows.iGridLib.iGCell = IGridPrenotazione.Cells(e.GroupedRowIndex, e.GroupedColIndex)
         TextCell.Col.CellStyle.ForeColor = Color.Navy
         TextCell.Col.CellStyle.BackColor = Color.White
-        TextCell.Col.CellStyle.Font = New System.Drawing.Font("Taoma", 10, FontStyle.Bold Or FontStyle.Italic)
+        TextCell.Col.CellStyle.Font = _FontGruppo
     End Sub
     Private Sub IGridPrenotazione_SelectionChanged(sender As Object, e As EventArgs) Handles IGridPrenotazione.SelectionChanged
         TDel.Enabled = True
