@@ -12,7 +12,15 @@ Public Class FrmRicercaConCheck
 
     Public Sub New(ByVal iTesto As String)
         InitializeComponent()
+        _TestoRicerca = Trim(iTesto)
         DtDistributore = CGruppoDistributore.GetRecord_AsDataTable(CGruppoDistributore, PublicVariabili._pErrore, False)
+        If _TestoRicerca <> "" Then
+            For r As Integer = DtDistributore.Rows.Count - 1 To 0 Step -1
+                If DtDistributore.Rows(r)("DESCRI").ToString().IndexOf(_TestoRicerca, StringComparison.OrdinalIgnoreCase) < 0 Then
+                    DtDistributore.Rows.RemoveAt(r)
+                End If
+            Next
+        End If
     End Sub
     Private Sub FrmRicercaConCheck_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' The indicator is shown, then a short pause and DoEvents let it paint before
