@@ -227,7 +227,7 @@ Public Class FrmRicercaLibro
         ComboClasseSpec.DisplayMember = VisibleField
         ' The count is taken before the placeholder is inserted. Either way a COD -1 row goes to
         ' index 0, so the table always has at least one row when it is bound.
-        If _DtSpecializzazoni.Rows.Count > 1 Then
+        If _DtSpecializzazoni.Rows.Count > 0 Then
             Dim drSpec As DataRow = _DtSpecializzazoni.NewRow()
             drSpec("COD") = -1
             drSpec("DescrizioneCompleta") = "-- SELEZIONARE LA CLASSE DI APPARTENENZA --"
@@ -369,7 +369,7 @@ Public Class FrmRicercaLibro
         ' Disabling the form keeps clicks from being acted on while DoEvents pumps messages during
         ' the search.
         Me.Enabled = False
-        If CkRicercaPerScuola.Checked = True AndAlso ComboScuole.SelectedValue <> "0" Then
+        If CkRicercaPerScuola.Checked = True AndAlso ComboScuole.SelectedIndex > 0 Then
             _DtRicerca = AvviaRicercaPerTabellaAdozioni()
         Else
             _DtRicerca = AvviaRicercaPerTabellaLibri()
@@ -394,7 +394,7 @@ Public Class FrmRicercaLibro
         IGridRisultato.FillWithData(_DtRicerca)
         LayOutGriglia()
         ' A school search starts with every result ticked; a plain search starts with none ticked.
-        If CkRicercaPerScuola.Checked = True AndAlso ComboScuole.SelectedValue <> "0" Then
+        If CkRicercaPerScuola.Checked = True AndAlso ComboScuole.SelectedIndex > 0 Then
             SettaTuttiiCheckLibri(True)
         Else
             SettaTuttiiCheckLibri(False)
@@ -525,8 +525,8 @@ Public Class FrmRicercaLibro
         Me.Cursor = Cursors.WaitCursor
         Me.Enabled = False
         Bar1.Enabled = False
-        Me.CP_Caricamento.Visible = False
-        Timer_Avanzamento.Enabled = False
+        Me.CP_Caricamento.Visible = True
+        Timer_Avanzamento.Enabled = True
         System.Threading.Thread.Sleep(100)
         Application.DoEvents()
 
