@@ -288,7 +288,7 @@ Public Class FrmRicercaLibroSenzaScuola
 
     Private Sub IGridRisultato_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IGridRisultato.KeyPress
         ' Enter flips the tick of the current row, like a double-click.
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) Then
+        If e.KeyChar = Microsoft.VisualBasic.ChrW(13) AndAlso IGridRisultato.CurRow IsNot Nothing Then
             Dim selezionato As Integer = IGridRisultato.CurRow.Index
             IGridRisultato.Rows(selezionato).Cells("sel").Value = Not IGridRisultato.Rows(selezionato).Cells("sel").Value
         Else
