@@ -433,7 +433,7 @@ Partial Class FrmRicevuti
         Me.ButtonX1.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.ButtonX1.Name = "ButtonX1"
         Me.ButtonX1.Padding = New System.Windows.Forms.Padding(0, 0, 73, 0)
-        Me.ButtonX1.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlE)
+        Me.ButtonX1.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlR)
         Me.ButtonX1.Size = New System.Drawing.Size(215, 48)
         Me.ButtonX1.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.ButtonX1.TabIndex = 83

@@ -59,7 +59,7 @@ Namespace DevComponents.DotNetBar
         CtrlA = Keys.Control Or Keys.A : CtrlB = Keys.Control Or Keys.B : CtrlD = Keys.Control Or Keys.D
         CtrlE = Keys.Control Or Keys.E : CtrlF = Keys.Control Or Keys.F : CtrlL = Keys.Control Or Keys.L
         CtrlM = Keys.Control Or Keys.M : CtrlN = Keys.Control Or Keys.N : CtrlO = Keys.Control Or Keys.O
-        CtrlP = Keys.Control Or Keys.P : CtrlS = Keys.Control Or Keys.S : CtrlT = Keys.Control Or Keys.T
+        CtrlI = Keys.Control Or Keys.I : CtrlP = Keys.Control Or Keys.P : CtrlR = Keys.Control Or Keys.R : CtrlS = Keys.Control Or Keys.S : CtrlT = Keys.Control Or Keys.T
         CtrlW = Keys.Control Or Keys.W : CtrlShiftC = Keys.Control Or Keys.Shift Or Keys.C
     End Enum
     Public Enum eStyle : Office2007Blue = 0 : Metro = 1 : End Enum
