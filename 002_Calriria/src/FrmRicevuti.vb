@@ -180,8 +180,7 @@ Public Class FrmRicevuti
             Me.Enabled = True
         Else
             lblrisultato.Text = IIf(_DtRicerca.Rows.Count = 1, "1 Libro Ritrovato da Ordini", _DtRicerca.Rows.Count & " Libri Ritrovati da Ordini")
-            IGridRisultato.FillWithData(_DtRicerca)
-            LayOutGriglia()
+            ApplicaFiltri()
             Me.WindowState = FormWindowState.Maximized
             TabRicerca.SelectedTab = TabItemRisultati
             lblMessaggio.Visible = False
@@ -204,8 +203,9 @@ Public Class FrmRicevuti
     End Sub
     Private Sub FocusSuSecondaGrigliaTab()
         IGridRisultato.Focus()
-        ' This assumes the grid holds at least one row; every caller reaches it only after a
-        ' search returned rows.
+        ' When the filtered grid holds no rows there is no cell to select, so only the focus
+        ' moves.
+        If IGridRisultato.Rows.Count = 0 Then Return
         IGridRisultato.Cells(0, 0).Selected = True
         IGridRisultato.PerformAction(iGActions.SetCurCellSelected)
         IGridRisultato.PerformAction(iGActions.ActivateCurrentRow)
