@@ -591,7 +591,7 @@ Partial Class FrmRicevutoPrenotazione
         Me.CmdOK.Location = New System.Drawing.Point(614, 437)
         Me.CmdOK.Name = "CmdOK"
         Me.CmdOK.Padding = New System.Windows.Forms.Padding(0, 0, 55, 0)
-        Me.CmdOK.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlE)
+        Me.CmdOK.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlS)
         Me.CmdOK.Size = New System.Drawing.Size(134, 55)
         Me.CmdOK.Style = DevComponents.DotNetBar.eDotNetBarStyle.VS2005
         Me.CmdOK.TabIndex = 84
@@ -615,7 +615,7 @@ Partial Class FrmRicevutoPrenotazione
         Me.cmdInverti.Location = New System.Drawing.Point(295, 437)
         Me.cmdInverti.Name = "cmdInverti"
         Me.cmdInverti.Padding = New System.Windows.Forms.Padding(0, 0, 55, 0)
-        Me.cmdInverti.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlE)
+        Me.cmdInverti.Shortcuts.Add(DevComponents.DotNetBar.eShortcut.CtrlI)
         Me.cmdInverti.Size = New System.Drawing.Size(156, 55)
         Me.cmdInverti.Style = DevComponents.DotNetBar.eDotNetBarStyle.VS2005
         Me.cmdInverti.TabIndex = 85
