@@ -1,8 +1,7 @@
 Imports dbutility.CalriRia
 Imports System.Windows.Forms
 ''' <summary>
-''' Modal progress form. Each save path disables the timer and ends with Close and Dispose, except
-''' the no-row exit in SalvataggioManutezione.
+''' Modal progress form. Each save path disables the timer and ends with Close and Dispose.
 ''' </summary>
 Public Class FrmSalvataggioOrdini
 
@@ -112,6 +111,7 @@ Public Class FrmSalvataggioOrdini
         Dim _Aggiorna() As Strutture.Prenotazioni.Aggiornamenti.Stati = Nothing
         Dim indexAggiotnamento As Integer = 0
         Dim indexRiga As Integer = -1
+        Dim _OrdiniDaCancellare As New System.Collections.Generic.List(Of Database.Mapping.TBL_ORDINI)
 
         For Each r In _dtRigheDaSalvare.Rows
 
@@ -236,9 +236,9 @@ Public Class FrmSalvataggioOrdini
 
                             objOrdine = New Database.Mapping.TBL_ORDINI
                             objOrdine.ID = dtOrdine.Rows(0)("id")
-                            ' The old order is deleted right away, but its replacement is only
-                            ' written by the bulk insert after the loop.
-                            objOrdine._Cancella(objOrdine, False, PublicVariabili._pErrore)
+                            ' The old order is deleted only after the bulk insert of its
+                            ' replacement succeeds.
+                            _OrdiniDaCancellare.Add(objOrdine)
                             Try
                                 ' Unlike the new-order branch above, the comparison here is
                                 ' against the detected quantity column.
@@ -329,9 +329,19 @@ Public Class FrmSalvataggioOrdini
         LblMessaggio.Text = "Creazione  Dati Ordine In Corso "
         _dtTabellaInserimento.AcceptChanges()
 
-        ' Orders are inserted before any reservation status is changed. Errors only land in
-        ' PublicVariabili._pErrore.
+        ' Orders are inserted before any reservation status is changed. On an insert error no
+        ' order is deleted and no reservation is updated.
+        PublicVariabili._pErrore = ""
         _COrdini._InsertMassivo(_dtTabellaInserimento, PublicVariabili._pErrore)
+        If PublicVariabili._pErrore <> "" Then
+            MessageBox.Show(PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            Me.Close()
+            Me.Dispose()
+            Exit Sub
+        End If
+        For Each o In _OrdiniDaCancellare
+            o._Cancella(o, False, PublicVariabili._pErrore)
+        Next
 
         System.Windows.Forms.Application.DoEvents()
         LblMessaggio.Text = "Aggiornamento Dati Archivio Prentazioni"
@@ -353,8 +363,12 @@ Public Class FrmSalvataggioOrdini
 
 
         Tstart.Enabled = False
-        ' With no rows, this returns before reaching Close and Dispose below.
-        If _dtRigheDaSalvare Is Nothing OrElse _dtRigheDaSalvare.Rows.Count = 0 Then Exit Sub
+        ' With no rows, the form is closed right away.
+        If _dtRigheDaSalvare Is Nothing OrElse _dtRigheDaSalvare.Rows.Count = 0 Then
+            Me.Close()
+            Me.Dispose()
+            Exit Sub
+        End If
        
         System.Windows.Forms.Application.DoEvents()
         LblMessaggio.Text = "Inizio Salvataggio di " & _dtRigheDaSalvare.Rows.Count & " Righe"
@@ -418,11 +432,9 @@ Public Class FrmSalvataggioOrdini
                 SalvataggioManutezione()
             Case "GENORDINI_RIASSORTIMENTO"
 
-            ' Closes without touching any data.
+            ' Deletes the selected orders, then closes.
             Case "ANNORDINI"
-                Tstart.Enabled = False
-                Me.Close()
-                Me.Dispose()
+                AnnullaRecordOrdini()
 
             Case Else
 
