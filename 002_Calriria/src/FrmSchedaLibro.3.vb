@@ -131,6 +131,9 @@ Partial Public Class FrmSchedaLibro
 
         ' Balance is loaded minus sold. For example, 6 - 4 = 2. It can go negative.
         Txt_Mag_GF_Incorso_tot.Text = CInt(Txt_Mag_Carico_InCorso_tot.Text) - CInt(Txt_Mag_Venduto_Tot.Text)
+        Txt_Mag_GF_Incorso_Nuovo.Text = CInt(Txt_Mag_Carico_InCorso_Nuovo.Text) - CInt(Txt_Mag_Venduto_Nuovo.Text)
+        Txt_Mag_GF_Incorso_usato.Text = CInt(Txt_Mag_Carico_InCorso_usato.Text) - CInt(Txt_Mag_Venduto_usato.Text)
+        Txt_Mag_GF_Incorso_saggio.Text = CInt(Txt_Mag_Carico_InCorso_saggio.Text) - CInt(Txt_Mag_Venduto_saggio.Text)
         If CInt(Txt_Mag_GF_Incorso_Nuovo.Text) > 0 Then
             Txt_Mag_GF_Incorso_Nuovo.ForeColor = Color.Navy
         Else
@@ -217,7 +220,7 @@ Partial Public Class FrmSchedaLibro
             Return
         End If
         ' The province ID goes in the province position and -1 in the comune position.
-        Dim Elenco As New FrmAdozioniElenco(_CDPAR, txtIsbn.Text, TxtTitolo.Text, TxtAutore.Text, TxtEditore.Text, -1, CInt(InfoAzienda.IdProvinciaLavoro))
+        Dim Elenco As New FrmAdozioniElenco(_CDPAR, txtIsbn.Text, TxtTitolo.Text, TxtAutore.Text, TxtEditore.Text, -1, CInt(InfoAzienda.IdProvinciaLavoro.Split(",")(0)))
         Elenco.ShowDialog()
     End Sub
     Private Sub lblPersonali_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblPersonali.Click
