@@ -87,4 +87,9 @@ Public Class FrmStampaAdozioni
             End Try
         End If
     End Sub
+
+    Private Sub FrmStampaAdozioni_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        Report.Close()
+        Report.Dispose()
+    End Sub
 End Class

@@ -1,5 +1,5 @@
 ' Stand-in for Crystal Reports' CrystalDecisions.CrystalReports.Engine.ReportDocument.
-' Written from the program's calls (Load, SetDataSource, PrintToPrinter). No .rpt is read: the
+' Written from the program's calls (Load, SetDataSource, PrintToPrinter, Close). No .rpt is read: the
 ' report keeps its name and data, and printing writes them as plain text, a line per data row,
 ' to a file in the program's temp folder (Path.GetTempPath()/<program name>/).
 
@@ -21,6 +21,12 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
         Public Sub SetDataSource(ByVal dataSet As Object)
             mData = dataSet
+        End Sub
+
+        ' Lets go of the loaded report and its data.
+        Public Sub Close()
+            mFileName = ""
+            mData = Nothing
         End Sub
 
         Friend ReadOnly Property FileName As String
