@@ -97,4 +97,9 @@ Public Class FrmStampaFatture
             End Try
         End If
     End Sub
+
+    Private Sub FrmStampaFatture_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Report.Close()
+        Report.Dispose()
+    End Sub
 End Class
