@@ -93,6 +93,7 @@ Public Class FrmStampaVendita
                     MessageBox.Show(Messaggio, "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Dispose()
                     Me.Close()
+                    Exit Sub
                 End If
             End If
         End If
@@ -106,5 +107,9 @@ Public Class FrmStampaVendita
         Catch ex As Exception
             Report.PrintToPrinter(1, False, 0, 0)
         End Try
+    End Sub
+    Private Sub FrmStampaVendita_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Report.Close()
+        Report.Dispose()
     End Sub
 End Class
