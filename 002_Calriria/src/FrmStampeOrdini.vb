@@ -145,4 +145,10 @@ Public Class FrmStampeOrdini
             End Try
         End If
     End Sub
+
+    Private Sub FrmStampeOrdini_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        CR.ReportSource = Nothing
+        Report.Close()
+        Report.Dispose()
+    End Sub
 End Class
