@@ -280,6 +280,9 @@ Public Class FrmTabellaSconti
           SelezionaRiga()
      End Sub
      Private Sub TSucc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSucc.Click
+          If IGridSconti.SelectedRows.Count = 0 Then
+               Exit Sub
+          End If
           Dim RigaCorrente As Integer = IGridSconti.SelectedRows.Item(0).Index + 1
           ' Stops at the last row instead of reading past the end of Rows.
           If RigaCorrente >= IGridSconti.Rows.Count Then
@@ -319,7 +322,11 @@ Public Class FrmTabellaSconti
 
           Dim o_sconti As New DIZ_SCONTI
           o_sconti.id = idSconto
-          o_sconti._Cancella(o_sconti, _pErrore)
+          _pErrore = ""
+          If Not (o_sconti._Cancella(o_sconti, _pErrore)) Then
+               MessageBox.Show("Attenzione !!! " & vbNewLine & "La cancellazione non è andata a buon fine" & vbNewLine & "Controllare La connessione al Server " & vbNewLine & "Errore : " & _pErrore, "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+               Exit Sub
+          End If
           ' The grid is rebuilt after the delete so the removed row disappears.
           ConnettiDataGrid(ObjSconti)
      End Sub
