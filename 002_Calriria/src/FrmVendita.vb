@@ -213,6 +213,7 @@ Public Class FrmVendita
 
         Me.Enabled = False
         Me.Cursor = Cursors.WaitCursor
+        Try
 
         Dim iCodCli As Integer = -1
         Dim iID_Prenotazione As Integer = -1
@@ -232,8 +233,10 @@ Public Class FrmVendita
             ModificaPrenotazione(iID_Prenotazione, iCodCli)
         End If
 
-        Me.Enabled = True
-        Me.Cursor = Cursors.Arrow
+        Finally
+            Me.Enabled = True
+            Me.Cursor = Cursors.Arrow
+        End Try
         MessageBox.Show("Operazione Conclusa", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
         _Esito = True
         ' Hiding instead of closing keeps the instance alive, so the caller can read _Esito.
@@ -255,6 +258,15 @@ Public Class FrmVendita
         ' With no discount tables, a zero-discount placeholder becomes row 0. The combo then has a
         ' selection, and the Tags below are 0.
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
+
+            If dt Is Nothing Then
+                dt = New DataTable
+                dt.Columns.Add("id", GetType(Integer))
+                dt.Columns.Add("Denominazione", GetType(String))
+                dt.Columns.Add("Sconto1", GetType(Decimal))
+                dt.Columns.Add("Sconto2", GetType(Decimal))
+                dt.Columns.Add("Sconto3", GetType(Decimal))
+            End If
 
             Dim dr As DataRow = dt.NewRow
             dr("id") = -1
