@@ -165,6 +165,7 @@ Partial Public Class FrmVenditeMultiple
                 End If
                 Me._InLoading = False
             Catch ex As Exception
+                Me._InLoading = False
                 Exit For
             End Try
         Next
@@ -303,6 +304,8 @@ Partial Public Class FrmVenditeMultiple
         Me._ObjLibro = New ANLIB0F
         Me.Dprezzo.Value = 0
         Me.iGiacenza1.Value = 0
+        Me.iGiacenza2.Value = 0
+        Me.iGiacenza3.Value = 0
         Me.iOrdinato.Value = 0
         Me.iQta.Value = 0
         Me.CmdPulisci.Enabled = False
@@ -318,6 +321,14 @@ Partial Public Class FrmVenditeMultiple
         ' With an empty table a placeholder row with id -1 and zero discounts is added, so prices
         ' stay at list price.
         If iDt Is Nothing OrElse iDt.Rows.Count = 0 Then
+            If iDt Is Nothing Then
+                iDt = New DataTable
+                iDt.Columns.Add("id", Type.GetType("System.Int32"))
+                iDt.Columns.Add("Denominazione", Type.GetType("System.String"))
+                iDt.Columns.Add("Sconto1", Type.GetType("System.Double"))
+                iDt.Columns.Add("Sconto2", Type.GetType("System.Double"))
+                iDt.Columns.Add("Sconto3", Type.GetType("System.Double"))
+            End If
             Dim r As DataRow = iDt.NewRow
             r("id") = -1
             r("Denominazione") = "- Nessuna Tab. Sconti -"
