@@ -176,9 +176,9 @@ Partial Public Class FrmVenditeMultiple
 
                             r("Prezzo3") += prezzo * iQuantita
                     End Select
-                    ' Tot grows by the Dprezzo editor price times the added quantity. The per-type
-                    ' Prezzo1..3 above use the prezzo argument instead.
-                    prezzo = iQuantita * Dprezzo.Value
+                    ' Tot grows by the prezzo argument times the added quantity, the same as the
+                    ' per-type Prezzo1..3 above.
+                    prezzo = iQuantita * prezzo
                     qta = r("Qta_Nuovo") + r("Qta_Usato") + r("Qta_Saggio")
                     r("Tot") += prezzo
                     Exit For
