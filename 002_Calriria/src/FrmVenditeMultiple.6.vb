@@ -181,6 +181,10 @@ Partial Public Class FrmVenditeMultiple
         dt.Rows.Add(DR)
         stringaErrore = ""
         oBuonoSconto._InserisciMassivo(dt, stringaErrore)
+        If stringaErrore <> "" Then
+            MessageBox.Show("Attenzione " & vbCrLf & "buono sconto non salvato: " & stringaErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         ' The company columns are added only after the insert, so they reach the printout but not
         ' the stored voucher.
@@ -267,7 +271,13 @@ Partial Public Class FrmVenditeMultiple
             ' Aggiusto le quantità 
             AggiustaQta()
             'se disponibile la scarico 
+            PublicVariabili._pErrore = ""
             _cMagazzino._InserisciMassivo(_DtMagazinoInsert, PublicVariabili._pErrore)
+            If PublicVariabili._pErrore <> "" Then
+                lblWait.Visible = False
+                MessageBox.Show("Attenzione " & vbCrLf & "scarico del magazzino non eseguito: " & PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
 
             _Esito = True
@@ -282,7 +292,7 @@ Partial Public Class FrmVenditeMultiple
         ' selection.
         If _InLoading = True Then Exit Sub
 
-        If IGridRisultato.Rows.Count > 0 Then
+        If IGridRisultato.Rows.Count > 0 AndAlso IGridRisultato.SelectedRows.Count > 0 Then
 
             CmdSchedaLibro.Enabled = True
             cmdCancella.Enabled = True
