@@ -298,7 +298,7 @@ Public Class FrmSplashvb
 
                 For i = 0 To dtprenot.Rows.Count - 1
 
-                    If CDbl(dtprenot.Rows(i).Item("CAPARRA1").ToString) > 0 Then
+                    If Not IsDBNull(dtprenot.Rows(i).Item("CAPARRA1")) AndAlso CDbl(dtprenot.Rows(i).Item("CAPARRA1").ToString) > 0 Then
 
                         Dim dr As DataRow = dt.NewRow
                         dr.Item("FkCliente") = dtprenot.Rows(i).Item("CodCli")
@@ -314,7 +314,7 @@ Public Class FrmSplashvb
 
                     End If
 
-                    If CDbl(dtprenot.Rows(i).Item("CAPARRA2").ToString) > 0 Then
+                    If Not IsDBNull(dtprenot.Rows(i).Item("CAPARRA2")) AndAlso CDbl(dtprenot.Rows(i).Item("CAPARRA2").ToString) > 0 Then
 
                         Dim dr As DataRow = dt.NewRow
                         dr.Item("FkCliente") = dtprenot.Rows(i).Item("CodCli")
@@ -330,7 +330,7 @@ Public Class FrmSplashvb
 
                     End If
 
-                    If CDbl(dtprenot.Rows(i).Item("CAPARRA3").ToString) > 0 Then
+                    If Not IsDBNull(dtprenot.Rows(i).Item("CAPARRA3")) AndAlso CDbl(dtprenot.Rows(i).Item("CAPARRA3").ToString) > 0 Then
 
                         Dim dr As DataRow = dt.NewRow
                         dr.Item("FkCliente") = dtprenot.Rows(i).Item("CodCli")
@@ -428,7 +428,7 @@ Public Class FrmSplashvb
                             End If
 
                         Catch ex As Exception
-                            Exit Do
+                            Continue Do
                         End Try
                         i += 1
 
@@ -586,6 +586,7 @@ Public Class FrmSplashvb
                 Me.LblMessagging.Refresh()
                 Dim riga As String = oUtilityFiles.LeggiFile(aList(n))
                 Dim comando As New EseguiComando()
+                _pErrore = ""
                 If aList(n).Contains("master") Then
                     comando.EseguiScriptMaster(riga, _pErrore)
                 Else
@@ -594,7 +595,9 @@ Public Class FrmSplashvb
 
                 Dim erroreCancellazioneFile As String = ""
 
-                oUtilityFiles.DeleteFile(aList(n), erroreCancellazioneFile)
+                If String.IsNullOrEmpty(_pErrore) Then
+                    oUtilityFiles.DeleteFile(aList(n), erroreCancellazioneFile)
+                End If
             Next
         End If
 
@@ -635,7 +638,7 @@ Public Class FrmSplashvb
                     Dim aOldversion As String() = PublicVariabili.Versione.Split(".")
                     Dim aNewVersion As String() = NuovaVersione.Split(".")
 
-                    If CInt(aOldversion(0)) < CInt(aNewVersion(0)) OrElse CInt(aOldversion(2)) < CInt(aNewVersion(2)) OrElse CInt(aOldversion.Last) < CInt(aNewVersion.Last) Then
+                    If CInt(aOldversion(0)) < CInt(aNewVersion(0)) OrElse (CInt(aOldversion(0)) = CInt(aNewVersion(0)) AndAlso (CInt(aOldversion(2)) < CInt(aNewVersion(2)) OrElse (CInt(aOldversion(2)) = CInt(aNewVersion(2)) AndAlso CInt(aOldversion.Last) < CInt(aNewVersion.Last)))) Then
 
                         Dim ut As New FileUtility.Utility
                         If MessageBox.Show("Esiste una nuova versione del progetto " & "(Versione " & NuovaVersione & ")" & vbCrLf & "Si desidera procedere con il download e conseguente aggiornamento ?", "Aggiornamento " & NuovaVersione, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
@@ -812,7 +815,7 @@ Public Class FrmSplashvb
         Dim dt As DataTable = _prenotazione._GetElencoCDPAR_NonCoerenti(_pErrore)
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             Dim Dv As DataView
-            Dv = PublicDataTable.pLibri.DefaultView
+            Dv = New DataView(PublicDataTable.pLibri)
             For Each Datarow As DataRow In dt.Rows
                 Try
                     Dim filtroRicerca As String = " codisbn ='" & Datarow.Item("codisbn").ToString.Replace("'", "''") & "'"
@@ -905,7 +908,7 @@ Public Class FrmSplashvb
                 LblMessagging.Text = "Allineamento Riga " & (i + 1).ToString & " di " & dt.Rows.Count
 
                 Application.DoEvents()
-                codice = codice + (i + 1)
+                codice = MaxCDPAR + 1 + i
 
                 _archivioLibri._updateCDPAR(dt.Rows(i).Item("CODISBN").ToString, codice, _pErrore)
 
