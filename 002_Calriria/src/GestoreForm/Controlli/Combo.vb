@@ -29,7 +29,6 @@ Namespace GestoreForm.Controlli
                     ' disabled until PutTextBox_RW is called with False.
                     ctr.BackColor = Calriria.Costanti.Colori.TestoAbilitatoBackColor
                     ctr.ForeColor = Calriria.Costanti.Colori.TestoAbilitatoForeColor
-                    ctr.BackColor = Color.White
                 End If
             Else
                 ' Se esistono altri controlli dentro il controllo principale
