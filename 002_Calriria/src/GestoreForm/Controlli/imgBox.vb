@@ -25,9 +25,11 @@ Public Class imgBox
     Public Shared Function GetBytesFromFile(ByVal sFilename As String) As Byte()
         ' Throws if the file is missing. A file over Int32.MaxValue bytes makes Convert.ToInt32
         ' overflow.
-        Dim fs As New FileStream(sFilename, FileMode.Open, FileAccess.Read)
-        Dim br As New BinaryReader(fs)
-        Return br.ReadBytes(Convert.ToInt32(br.BaseStream.Length))
+        Using fs As New FileStream(sFilename, FileMode.Open, FileAccess.Read)
+            Using br As New BinaryReader(fs)
+                Return br.ReadBytes(Convert.ToInt32(br.BaseStream.Length))
+            End Using
+        End Using
     End Function
 
 End Class
