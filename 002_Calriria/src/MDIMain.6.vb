@@ -71,6 +71,7 @@ Partial Public Class MDIMain
         Try
             _Generic.ApriFile(ModuleFile.FileDiAssistenza)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Assistenza", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
