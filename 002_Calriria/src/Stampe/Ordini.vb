@@ -7,6 +7,7 @@ Public Class Ordini
     ''' Adds the shop's header columns to iDt, fills them on every row and returns the same table.
     ''' </summary>
     Public Function CaricaSchema(ByVal Flag_CaricaSchema As Boolean, ByVal NomeSchema As String, ByVal iDt As DataTable) As DataTable
+        If iDt Is Nothing Then Return Nothing
         ' These Adds are not guarded, so a table that already holds any of these names makes the
         ' call throw.
         iDt.Columns.Add("AZIENDA", Type.GetType("System.String"))
@@ -214,10 +215,11 @@ Public Class Ordini
     Public Function CaricaSchemaTutteLeRighe(ByVal Flag_CaricaSchema As Boolean, ByVal NomeSchema As String, ByVal iDt As DataTable, ByVal iCodiceDistributore As Integer, ByVal iDataOrdine As String, ByVal iIndice As Integer, ByVal ICkOrdiniEvasi As Boolean, ByVal IsStampaDefinitiva As Boolean) As DataTable
         Dim iStatoOrdini() As Integer = {0, 50, 100}
         If ICkOrdiniEvasi = True Then
-            ' This raises the upper bound to 3 for one more state, 500; the per-distributor
-            ' variant also adds 600.
-            ReDim Preserve iStatoOrdini(iStatoOrdini.Length)
+            ' This raises the upper bound to 4 for two more states, 500 and 600, as in the
+            ' per-distributor variant.
+            ReDim Preserve iStatoOrdini(iStatoOrdini.Length + 1)
             iStatoOrdini(3) = 500
+            iStatoOrdini(4) = 600
         End If
         Dim iIdRows() As Integer = Nothing
         ' An empty iDt gives a zero-length id array.
@@ -261,10 +263,9 @@ Public Class Ordini
         Catch ex As Exception
             'sicuramente sono già presenti
         End Try
-        ' A failing row ends the loop, so that row and every later row stay partly filled, but the
-        ' table is still saved and returned without any error.
-        Try
-            For i As Integer = 0 To Dtordini.Rows.Count - 1
+        ' A failing row stays partly filled, and the later rows are still filled.
+        For i As Integer = 0 To Dtordini.Rows.Count - 1
+            Try
 
                 Dim iAnaLibro As New ANLIB0F(Dtordini.Rows(i)("isbn").ToString)
                 Dim iAnaDistrib As New ANADIS0F
@@ -290,10 +291,9 @@ Public Class Ordini
                 Dtordini.Rows(i)("PrezzoUnitario") = iAnaLibro.EURO
                 Dtordini.Rows(i)("PrezzoTotale") = iAnaLibro.EURO * Dtordini.Rows(i)("qtaOrd")
                 Dtordini.Rows(i)("IsStampaDefinitiva") = IsStampaDefinitiva
-            Next
-        Catch ex As Exception
-
-        End Try
+            Catch ex As Exception
+            End Try
+        Next
 
         Dtordini.AcceptChanges()
         If Flag_CaricaSchema Then
