@@ -150,11 +150,11 @@ Public Class Prenotazioni
             ds.Rows(Idx)!dataincasso10 = CDate("01/01/2000")
         Next
         '-- 05/01/2011 - Riporta gli incasso sulle diverse prenotazioni
-        If dsIncassi IsNot Nothing Then
-            For Idx As Integer = 0 To dsIncassi.Rows.Count - 1
+        If dsIncassi IsNot Nothing AndAlso ds.Rows.Count > 0 Then
+            For Idx As Integer = 0 To Math.Min(dsIncassi.Rows.Count, 10) - 1
                 ' Payments go only into row 0, one slot per payment in the order returned. Slots
-                ' run from 1 to 10, so an eleventh payment names a column that does not exist and
-                ' throws. Payments with an empty booking table throw on Rows(0).
+                ' run from 1 to 10, so payments after the tenth are not shown. With an empty
+                ' booking table no payment is placed.
                 ds.Rows(0).Item("incasso" & (Idx + 1).ToString) = dsIncassi.Rows(Idx).Item("Incasso")
                 ds.Rows(0).Item("dataincasso" & (Idx + 1).ToString) = dsIncassi.Rows(Idx).Item("DataIncasso")
             Next
