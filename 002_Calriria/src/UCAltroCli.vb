@@ -9,10 +9,12 @@ Public Class UCAltroCli
 
     Public ReadOnly Property GetScontoEnteSelezionato() As Double
         Get
-            If _CEnti Is Nothing Then
+            If _CEnti Is Nothing OrElse Me.ComboEnte.SelectedItem Is Nothing Then
                 Return 0
             Else
-                Return _CEnti.SCONTO1
+                Dim Sconto As Object = Me.ComboEnte.SelectedItem("SCONTO1")
+                If Sconto Is Nothing OrElse IsDBNull(Sconto) OrElse Sconto.ToString.Trim.Length = 0 Then Return 0
+                Return CDbl(Sconto)
             End If
         End Get
     End Property
@@ -143,8 +145,6 @@ Public Class UCAltroCli
 
         _pErrore = ""
         _CEnti = New ANAENT0F
-        ' The fetch builds a fresh ANAENT0F each time, so GetScontoEnteSelezionato returns 0 only
-        ' until this method has run once.
         Dim Envenuto As DataTable = _CEnti.GetRecord_AsDataTable(_CEnti, _pErrore, False)
 
         ' Row 0 is a placeholder with CODENT -1: PulisciControlli selects it by that value, and
