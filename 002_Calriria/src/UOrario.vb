@@ -43,6 +43,7 @@ Public Class UOrario
                 ' becomes "8:5".
                 TxtBoxOra.Text = (CInt(a(0).ToString) Mod 24).ToString
                 TxtMinuti.Text = (CInt(a(1).ToString) Mod 60).ToString
+                TxtBoxOra_LostFocus(TxtBoxOra, EventArgs.Empty)
             End If
         End Set
     End Property
@@ -67,7 +68,7 @@ Public Class UOrario
 
 
                 Dim val = CInt(TxtBoxOra.Text)
-                If val > 24 Then
+                If val > 23 Then
                     Select Case TxtBoxOra.Text.Length
                         Case 1
                             TxtBoxOra.Text = ""
@@ -102,7 +103,11 @@ Public Class UOrario
             Exit Sub
         End If
 
-        Dim ora = CInt(TxtBoxOra.Text)
+        Dim ora As Integer
+        If Not Integer.TryParse(TxtBoxOra.Text, ora) Then
+            lblAMPM.Text = "--"
+            Exit Sub
+        End If
 
         ' Hours 0 to 12 show AM, 13 and above show PM.
         If ora < 13 Then
