@@ -184,7 +184,9 @@ Public Class UcAltriDati4Campi2Combo1Check
                 ' A new record starts from freshly loaded lists with the placeholder row at index
                 ' 0 selected.
                 Call PopolaElencoButton()
-                Me.comboCampo1.SelectedIndex = 0
+                If Me.comboCampo1.Items.Count > 0 Then
+                    Me.comboCampo1.SelectedIndex = 0
+                End If
                 Me.comboCampo2.SelectedValue = 0
 
                 Me.TxtCampo1.BackColor = Costanti.Colori.TestoAbilitatoBackColor
@@ -294,6 +296,9 @@ Public Class UcAltriDati4Campi2Combo1Check
                 DisplayMember2 = "EDITORE"
 
         End Select
+
+        ' Types without a list source leave both combos as they are.
+        If ValueMember1 = "" Then Exit Sub
 
         Me.comboCampo1.ValueMember = ValueMember1
         Me.comboCampo1.DisplayMember = DisplayMember1
