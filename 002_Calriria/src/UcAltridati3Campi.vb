@@ -161,7 +161,7 @@ Public Class UcAltridati3Campi
                         TxtCampo2.ReadOnly = True
                         TxtCampo2.BackColor = Costanti.Colori.TestoDisabilitatoBackColor
                         TxtCampo2.ForeColor = Costanti.Colori.TestoDisabilitatoForeColor
-                        TxtCampo2.Text = "0"
+                        If TxtCampo2.Text.Trim.Length = 0 Then TxtCampo2.Text = "0"
                     Case Else
                         'niente da fare
                 End Select
@@ -194,9 +194,10 @@ Public Class UcAltridati3Campi
                 _CGruppoMat = New ANGRU0F
                 Dim dt As DataTable = _CGruppoMat.GetRecord_AsDataTable(_CGruppoMat, _pErrore, False)
                 Try
-                    ' This also removes BNoEnte from the menu. If the table is empty, the menu is
-                    ' left with no items.
+                    ' This also removes BNoEnte from the menu, so it is added back. If the table is
+                    ' empty, the menu is left with only that item.
                     BGruppoMat.SubItems.Clear()
+                    BGruppoMat.SubItems.Add(BNoEnte)
                 Catch ex As Exception
                 End Try
 
@@ -227,6 +228,7 @@ Public Class UcAltridati3Campi
                 Dim dt As DataTable = _cDistributore.GetRecord_AsDataTable(_cDistributore, _pErrore, False)
                 Try
                     BGruppoMat.SubItems.Clear()
+                    BGruppoMat.SubItems.Add(BNoEnte)
                 Catch ex As Exception
                 End Try
 
