@@ -190,7 +190,7 @@ Public Class UcAltridati3Campi2Combo
                 ' Index 0 is the "Nessuna Selezione" row that PopolaElencoButton inserts at the
                 ' top.
                 comboCampo1.SelectedIndex = 0
-                comboCampo2.SelectedValue = 0
+                comboCampo2.SelectedIndex = 0
                 TxtCampo1.BackColor = Costanti.Colori.TestoAbilitatoBackColor
                 TxtCampo1.ForeColor = Costanti.Colori.TestoAbilitatoForeColor
             Case "MODIFICA"
