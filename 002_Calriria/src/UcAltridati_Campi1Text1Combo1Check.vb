@@ -70,6 +70,7 @@ Public Class UcAltridati_Campi1Text1Combo1Check
     Public Sub PulisciControlli(ByVal FlagLettura As Boolean)
         PopolaElencoButton()
         TxtCampo1.Text = ""
+        CkCampo1.Checked = False
 
 
     End Sub
@@ -140,6 +141,10 @@ Public Class UcAltridati_Campi1Text1Combo1Check
             Case "TIPO_SCUOLE"
                 _CTipoIstituto = New Database.Mapping.ISTITUTO
                 Dt = _CTipoIstituto.GetRecord_AsDataTable(_CTipoIstituto, _pErrore, False)
+                If _pErrore <> "" Then
+                    MessageBox.Show(_pErrore)
+                    Exit Sub
+                End If
                 strDataValSet = "NN"
                 strDataVal = "TIPO"
                 strDataText = "ISTITUTO"
