@@ -377,6 +377,7 @@ Public Class UcAnagrafica2Campi
                                         TxtCodice.Text = frm._id
                                         TxtDenominazione.Text = frm._Descrizione1
                                     End If
+                                    frm.Dispose()
                                     SetExecRaiseEvent = True
                                     RaiseEvent ExecutionStopped(False, pLstData.Rows.Count)
                                     _EsitoRaisEvent = False
