@@ -141,16 +141,18 @@ Public Class UcAnagrafica3Campi
 
         Dim AutoCompletamentoAutori As New System.Windows.Forms.AutoCompleteStringCollection
         Dim AutoCompletamentoTitoli As New System.Windows.Forms.AutoCompleteStringCollection
-        _DtAutocompletamento.CaseSensitive = False
+        If Not _DtAutocompletamento Is Nothing Then _DtAutocompletamento.CaseSensitive = False
 
         Select Case (_TipoInterfaccia)
             Case "TIPO_LIBROxTITOLO"
                 Dim CTipoLibro As New dbutility.CalriRia.Database.Mapping.ANLIB0F
                 _DtAutocompletamento = CTipoLibro.GetRecord_AsDataTable(CTipoLibro, PublicVariabili._pErrore, False)
-                For Each Row As DataRow In _DtAutocompletamento.Rows
-                    AutoCompletamentoAutori.Add(Row("Autore").ToString)
-                    AutoCompletamentoTitoli.Add(Row("Titolo").ToString)
-                Next
+                If Not _DtAutocompletamento Is Nothing Then
+                    For Each Row As DataRow In _DtAutocompletamento.Rows
+                        AutoCompletamentoAutori.Add(Row("Autore").ToString)
+                        AutoCompletamentoTitoli.Add(Row("Titolo").ToString)
+                    Next
+                End If
         End Select
 
         txtCampo1.AutoCompleteMode = AutoCompleteMode.SuggestAppend
@@ -218,6 +220,7 @@ Public Class UcAnagrafica3Campi
                                     ' _EsitoRaisEvent goes back to False right after the event, so
                                     ' handlers see it True only while the event runs.
                                     SetExecRaiseEvent = True : RaiseEvent ExecutionStopped(False, 0) : _EsitoRaisEvent = False
+                                    Return
                                 End If
                                 ' Zero rows raises no event. One row copies code, author and title
                                 ' into the fields. More rows only report the count.
