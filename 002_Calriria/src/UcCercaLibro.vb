@@ -149,6 +149,7 @@ Public Class UcCercaLibro
         TxtISBN.Text = ""
         TxtAutore.Text = ""
         TxtTitolo.Text = ""
+        txtNovita.Text = ""
         CaricaDataTableAutoComplete()
         CaricaDataTableAutoCompleteLibri()
 
