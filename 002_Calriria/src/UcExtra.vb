@@ -174,14 +174,15 @@ Public Class UcExtra
     ''' An empty operation counts as LETTURA. In MODIFICA the focus colour is reset but no check
     ''' follows.
     ''' </summary>
-    Private Sub PerdeFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PerdeFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TXTEMAIL.LostFocus
         If _TipoOperazione.Trim().Length = 0 Then _TipoOperazione = "LETTURA"
+        If _TipoOperazione = "LETTURA" Then Exit Sub
 
         sender.BackColor = Color.White
         sender.Refresh()
         If _TipoOperazione = "MODIFICA" Then Exit Sub
         Select Case sender.name.ToString.ToUpper
-            Case "TXTMAIL"
+            Case "TXTEMAIL"
                 ' An empty email is accepted. Without "@", the message appears only outside
                 ' LETTURA, RICERCA and MODIFICA, for example during INSERIMENTO.
                 If TXTEMAIL.Text.Trim.Length = 0 Then Exit Sub
