@@ -168,9 +168,9 @@ Public Class UcIndirizzo
         If _CodComuneRicerca.Trim.Length > 0 Then
             IAnagrafica.IdComune = _CodComuneRicerca
         End If
-        ' Before any lookup this field holds "-1", which passes the length test and is written to
-        ' IdProvincia.
-        If _CodProvinciaRicerca.Trim.Length > 0 Then
+        ' Before any lookup this field holds "-1", which is skipped so the stored IdProvincia is
+        ' kept.
+        If _CodProvinciaRicerca.Trim.Length > 0 AndAlso _CodProvinciaRicerca.Trim <> "-1" Then
             IAnagrafica.IdProvincia = _CodProvinciaRicerca
         End If
         IAnagrafica.Cap = TxtCap.Text
@@ -263,6 +263,8 @@ Public Class UcIndirizzo
         ' FlagLettura is passed through unchanged; the clearing and locking are done in
         ' GestoreForm.
         GestoreForm.Controlli.CaselleTesto.ClearTextBox(Me, FlagLettura)
+        _CodComuneRicerca = ""
+        _CodProvinciaRicerca = "-1"
 
     End Sub
 
