@@ -55,7 +55,7 @@ Public Class frmStampaPrenotazioniPerStati
             _DiciturastatoSintetico = Me.ck_stato_nonOrdinati.Text
         End If
         If Me.ck_stato_NONRicevuti.Checked = True Then
-            ReDim Preserve _arStato(20)
+            ReDim Preserve _arStato(1)
             _arStato(0) = 100
             _arStato(1) = 110
             _DiciturastatoSintetico = Me.ck_stato_NONRicevuti.Text
