@@ -83,7 +83,7 @@ Public Class FrmTemplateMail
     End Sub
 
     Private Sub ButtonItemLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItemLink.Click
-        docMail.execCommand("createlink", False)
+        docMail.execCommand("createlink", True, Nothing)
     End Sub
 
     Private Sub ButtonItemGoogle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItemGoogle.Click
@@ -211,8 +211,12 @@ Public Class FrmTemplateMail
         ' back into a fresh document.
         Me.cTemplateMail.MailContent = Me.docMail.body.innerHTML
         PublicVariabili._pErrore = ""
-        ' The form closes whatever _ModificaById leaves in _pErrore.
+        ' If _ModificaById leaves an error in _pErrore, it is shown and the form stays open.
         Me.cTemplateMail._ModificaById(Me.cTemplateMail, PublicVariabili._pErrore)
+        If Not String.IsNullOrEmpty(PublicVariabili._pErrore) Then
+            MessageBox.Show(PublicVariabili._pErrore)
+            Exit Sub
+        End If
         Me.Close()
         Me.Dispose()
     End Sub
