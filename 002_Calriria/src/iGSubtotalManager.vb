@@ -104,7 +104,7 @@ Public Class iGSubtotalManager
             Throw New ArgumentNullException("row")
         End If
 
-        Return row.Tag = "Sub totale"
+        Return "Sub totale".Equals(row.Tag)
     End Function
 
     ''' <summary>
