@@ -92,7 +92,7 @@ Public Class ucAnagraficaCli
     ''' In read-only mode the field is not highlighted.
     ''' </summary>
     Private Sub PrendeFocus(ByVal sender As Object, ByVal e As System.EventArgs)
-        If _TipoOperazione = "LETTURA" Then Exit Sub
+        If _TipoOperazione.Trim.Length = 0 OrElse _TipoOperazione = "LETTURA" Then Exit Sub
 
         sender.BackColor = Color.LightBlue
         sender.Refresh()
