@@ -62,11 +62,11 @@ Public Class FrmDownload
                     PictureBox2.Refresh()
                     ProgressBarX1.Value = Math.Min(ProgressBarX1.Value + 5, ProgressBarX1.Maximum)
                     If ElencoFile(i).Trim.Length > 0 AndAlso PercorsoInCartella(PathLocale, ElencoFile(i)) Then
-                        lblStato.Text = "Inizio Download del file " & ElencoFile(i).Split("."c)(1)
+                        lblStato.Text = "Inizio Download del file " & ElencoFile(i).Split("."c)(0)
                         lblStato.Refresh()
                         Client.DownloadFile(RemotePath & ElencoFile(i), PathLocale & ElencoFile(i))
                         ProgressBarX1.Value = Math.Min(ProgressBarX1.Value + 5, ProgressBarX1.Maximum)
-                        lblStato.Text = "Fine Download del file " & ElencoFile(i).Split("."c)(1)
+                        lblStato.Text = "Fine Download del file " & ElencoFile(i).Split("."c)(0)
                         lblStato.Refresh()
                         PictureBox3.Visible = True
                         Aggiornato = True
