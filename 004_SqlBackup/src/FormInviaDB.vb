@@ -50,6 +50,7 @@ Public Class FormInviaDB
     Private m_sNomeMaster As String = ""
     Private m_sNomeFiliale As String = ""
     Private m_dateStart As Date
+    Private m_bChiusuraRichiesta As Boolean = False
 
 #End Region
 
@@ -115,6 +116,7 @@ Public Class FormInviaDB
 
             ' Clears icons and results from an earlier run before the user starts again.
             ClearGrid()
+            m_sResult = String.Empty
             m_sCurrentOp = "RUNSYNC"
             PanelExError.Visible = False
             WizardPageRun.CancelButtonVisible = DevComponents.DotNetBar.eWizardButtonState.[True]
@@ -129,7 +131,7 @@ Public Class FormInviaDB
     Private Sub WizardMain_FinishButtonClick(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles WizardMain.FinishButtonClick
 
         ' Two-state flow: the first Finish press starts the worker, and a later one closes the
-        ' form.
+        ' form once the worker has finished.
         Select Case m_sCurrentOp.ToUpper
             Case "RUNSYNC"
                 m_sCurrentOp = "SYNCCOMPLETED"
@@ -142,7 +144,7 @@ Public Class FormInviaDB
                 BackgroundWorkerMain.RunWorkerAsync()
 
             Case "SYNCCOMPLETED"
-                Me.Close()
+                If Not BackgroundWorkerMain.IsBusy Then Me.Close()
             Case Else
                 Return
         End Select
@@ -150,6 +152,13 @@ Public Class FormInviaDB
     End Sub
 
     Private Sub WizardMain_CancelButtonClick(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles WizardMain.CancelButtonClick
+        If BackgroundWorkerMain.IsBusy Then
+            ' The worker stops at its next step, and the form closes when it completes.
+            m_bChiusuraRichiesta = True
+            BackgroundWorkerMain.WorkerSupportsCancellation = True
+            BackgroundWorkerMain.CancelAsync()
+            Return
+        End If
         m_bEsito = False
         m_sResult = "Procedua annullata dall'utente."
         Me.Close()
@@ -234,6 +243,13 @@ Public Class FormInviaDB
         Next
     End Sub
 
+    Private Function AnnullamentoRichiesto(ByVal e As System.ComponentModel.DoWorkEventArgs) As Boolean
+        If Not BackgroundWorkerMain.CancellationPending Then Return False
+        e.Cancel = True
+        m_sResult = "Procedua annullata dall'utente."
+        Return True
+    End Function
+
     Private Sub BackgroundWorkerMain_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerMain.DoWork
 
         Dim sErr As String = String.Empty
@@ -252,6 +268,8 @@ Public Class FormInviaDB
             m_sResult = sErr
             Return
         End If
+
+        If AnnullamentoRichiesto(e) Then Return
 
         Dim sLogicalNameDb As String = String.Empty
         Dim sPhysicalNameDb As String = String.Empty
@@ -281,6 +299,7 @@ Public Class FormInviaDB
         End If
 
         m_sResultZip = sFileBackupZip
+        If AnnullamentoRichiesto(e) Then Return
 
         Try
             ' Only the compressed copy is kept. If the .bak cannot be deleted, the run still goes
@@ -306,6 +325,8 @@ Public Class FormInviaDB
         End Try
 
         BackgroundWorkerMain.ReportProgress(5)
+
+        If AnnullamentoRichiesto(e) Then Return
 
         If EseguiFTP(sFileBackupZip, sErr) = False Then
             e.Cancel = True
@@ -375,6 +396,7 @@ Public Class FormInviaDB
             m_bEsito = True
             WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.Auto
         End If
+        If m_bChiusuraRichiesta Then Me.Close()
 
         Return
     End Sub
@@ -622,6 +644,12 @@ Public Class FormInviaDB
         Dim iLenght As Integer = 0
         While True
 
+            If BackgroundWorkerMain.CancellationPending Then
+                fs.Close()
+                request.Abort()
+                sErr = "Procedua annullata dall'utente."
+                Return False
+            End If
 
             Try
                 iLenght = fs.Read(buffer, 0, iBufSize)
@@ -670,8 +698,12 @@ Public Class FormInviaDB
 
         Try
             requestStream.Close()
+            ' The response confirms the transfer and releases the connection.
+            Dim response As FtpWebResponse = CType(request.GetResponse(), FtpWebResponse)
+            response.Close()
         Catch e As Exception
-
+            sErr = e.Message
+            Return False
         End Try
 
         sErr = ""
