@@ -172,6 +172,11 @@ Public Class FormNuovoAnno
             retValue = False
         End If
 
+        If e.Error IsNot Nothing Then
+            retValue = False
+            m_sResult = e.Error.Message
+        End If
+
         m_bEsito = retValue
         Me.Close()
 
@@ -341,6 +346,7 @@ Public Class FormNuovoAnno
         For i As Integer = 0 To ArrayTabelleDaCancellare.Length - 1
 
             Dim sQuery As String = "DELETE FROM [" & Replace(ArrayTabelleDaCancellare(i), "]", "]]") & "]"
+            Dim bSvuotata As Boolean = False
 
             ' Only these tables keep the current year's rows. Any other table in the list is
             ' emptied completely.
@@ -361,16 +367,24 @@ Public Class FormNuovoAnno
                     sQuery += " WHERE DataIncasso<='" & Now.Year - 1 & "1231'"
                 Case "TBL_FATTURAZIONE"
                     sQuery += " WHERE Datains<='" & Now.Year - 1 & "1231'"
+                Case Else
+                    bSvuotata = True
             End Select
 
             Dim ds As New DataSet
-            Me.m_SqlManage.ExecQuery(sQuery, ds, "Delete_" & ArrayTabelleDaCancellare(i) & "_Query", sErr)
+            If Not Me.m_SqlManage.ExecQuery(sQuery, ds, "Delete_" & ArrayTabelleDaCancellare(i) & "_Query", sErr) Then
+                Return False
+            End If
 
             sErr = ""
 
-            ' RESEED 0 makes the next identity value 1 on a table that has had rows.
-            sQuery = "DBCC CHECKIDENT ('" & Replace(ArrayTabelleDaCancellare(i), "'", "''") & "', RESEED, 0)"
-            Me.m_SqlManage.ExecQuery(sQuery, ds, "CHECKIDENT_" & ArrayTabelleDaCancellare(i) & "_Query", sErr)
+            ' RESEED 0 makes the next identity value 1 on a table that has had rows, so it is
+            ' applied only to tables emptied completely. Its error is not a failure: the archives
+            ' the program empties (ANACLI0F, ANADO0F, ...) have no identity column.
+            If bSvuotata Then
+                sQuery = "DBCC CHECKIDENT ('" & Replace(ArrayTabelleDaCancellare(i), "'", "''") & "', RESEED, 0)"
+                Me.m_SqlManage.ExecQuery(sQuery, ds, "CHECKIDENT_" & ArrayTabelleDaCancellare(i) & "_Query", sErr)
+            End If
 
             ' The name is matched ignoring case and surrounding spaces.
             Select Case ArrayTabelleDaCancellare(i).ToString.Trim.ToUpper
@@ -385,7 +399,9 @@ Public Class FormNuovoAnno
 
         ' Customer counters are reset only when ANACLI0F was not among the tables cleared.
         If beditclienti = False Then
-            UPDATE_TABELLA_CLIENTI(sErr)
+            If Not UPDATE_TABELLA_CLIENTI(sErr) Then
+                Return False
+            End If
         End If
         Return True
     End Function
