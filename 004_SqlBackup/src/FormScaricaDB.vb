@@ -268,6 +268,7 @@ Public Class FormScaricaDB
         Dim objReaders As New DataSet
 
         If Me.m_SqlManage.ExecQuery(sSql, objReaders, "Tbl_DecodificaFiliali_Query", sErr) = False Then
+            MessageBox.Show(sErr, "Scarico Filiale", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
 
@@ -344,6 +345,8 @@ Public Class FormScaricaDB
             iSize = response.ContentLength
         Catch ex As Exception
             Return False
+        Finally
+            response.Close()
         End Try
 
         Return True
@@ -394,6 +397,9 @@ Public Class FormScaricaDB
 
         Me.ButtonXFiliale.Text = oItem.Text
         Me.ButtonXFiliale.Tag = oItem.Tag
+        Me.TextBoxXSource.Text = String.Empty
+        Me.TextBoxXSource.Tag = Nothing
+        Me.m_SourceFiles.Clear()
 
         Dim sCodiceFiliale As String = String.Empty
         Try
@@ -405,7 +411,13 @@ Public Class FormScaricaDB
         If String.IsNullOrEmpty(sCodiceFiliale) = False Then
 
             Me.Cursor = Cursors.WaitCursor
-            If LoadFtpFiles(sCodiceFiliale) = True Then
+            Dim bFtpOk As Boolean = False
+            Try
+                bFtpOk = LoadFtpFiles(sCodiceFiliale)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Scarico Filiale", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+            If bFtpOk = True Then
                 Dim sLastFilename As String = String.Empty
                 Try
                     ' The last entry, in the order the server listed the files, is preselected.
@@ -445,7 +457,13 @@ Public Class FormScaricaDB
         Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
         Dim streamReader As New StreamReader(response.GetResponseStream())
 
-        Dim ferr As String = streamReader.ReadToEnd()
+        Dim ferr As String
+        Try
+            ferr = streamReader.ReadToEnd()
+        Finally
+            streamReader.Close()
+            response.Close()
+        End Try
         ' Blank entries produced by the split are skipped. Names are stored as split, and the
         ' download steps trim them before building paths.
         Dim ferr1 As String() = ferr.Split(Environment.NewLine)
