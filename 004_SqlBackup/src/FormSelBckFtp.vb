@@ -3,6 +3,7 @@ Public Partial Class FormSelBckFtp
     Private m_sResult As String = String.Empty
 
     Private m_objSourceFiles As New List(Of String)
+    Private m_objRowIndex As New List(Of Integer)
 
     Public ReadOnly Property Esito() As Boolean
         Get
@@ -38,9 +39,9 @@ Public Partial Class FormSelBckFtp
         m_sResult = String.Empty
         Try
             ' SelectedIndex is -1 when no row is picked, so Item throws and the empty result leads
-            ' to the message below; the row index is used directly as the index into
-            ' m_objSourceFiles.
-            m_sResult = m_objSourceFiles.Item(ListBoxBackup.SelectedIndex)
+            ' to the message below; the row index is mapped to its position in
+            ' m_objSourceFiles through m_objRowIndex.
+            m_sResult = m_objSourceFiles.Item(m_objRowIndex.Item(ListBoxBackup.SelectedIndex))
         Catch ex As Exception
             'do nothing
         End Try
@@ -123,9 +124,10 @@ Public Partial Class FormSelBckFtp
     Private Function LoadFtpFiles() As Boolean
 
         ListBoxBackup.Items.Clear()
+        m_objRowIndex.Clear()
 
-        ' Blank names add no row, so list box rows match m_objSourceFiles positions only while no
-        ' entry is blank.
+        ' Blank names add no row; m_objRowIndex keeps the m_objSourceFiles position of each list
+        ' box row.
         For i As Integer = 0 To m_objSourceFiles.Count - 1
 
             If String.IsNullOrEmpty(m_objSourceFiles.Item(i).Trim) = False Then
@@ -134,6 +136,7 @@ Public Partial Class FormSelBckFtp
                 If LoadRiferimentoFiliale(m_objSourceFiles.Item(i).Trim, sTempCod) = True Then
                     
                     ListBoxBackup.Items.Add(sTempCod)
+                    m_objRowIndex.Add(i)
 
                 End If
 
