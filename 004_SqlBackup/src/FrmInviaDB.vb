@@ -165,6 +165,9 @@ Public Class FrmInviaDB
         ' Cancelled is set only by a failing step in DoWork.
         If e.Cancelled = True Then
             bEsito = False
+        ElseIf e.Error IsNot Nothing Then
+            bEsito = False
+            m_sResult = e.Error.Message
         End If
         m_bEsito = bEsito
         ' The form closes on success and on failure alike.
@@ -304,8 +307,9 @@ Public Class FrmInviaDB
             ZipPathRef = fileToZip
             Return True
 
-        Catch ex As ApplicationException
+        Catch ex As Exception
 
+            sErr = ex.Message
             MessageBox.Show(ex.ToString())
 
             'Close package to free memory
@@ -348,7 +352,7 @@ Public Class FrmInviaDB
         Dim Message As String = ""
         Dim FileUpload As Boolean = myFtpClient.Upload(FileInfoPut, whereZip, Message)
         If Not FileUpload Then
-
+            sErr = Message
 
             MessageBox.Show(Message)
 
