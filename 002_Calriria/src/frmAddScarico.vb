@@ -184,6 +184,7 @@ Public Class frmAddScarico
         ' already saved by then.
         Dim mChildrenForm As New FrmStampeOrdini("RESODAMAGAZINO", _DtCaricoMagazzino, -1, "", -1, "Stampa Reso (Fornitore) N° " & mNumeroRigaDaStampare, False, False)
         mChildrenForm.ShowDialog()
+        mChildrenForm.Dispose()
         SalvaCassa()
         Timer_Avanzamento.Enabled = False
         CP_Caricamento.Visible = False
@@ -508,7 +509,7 @@ Public Class frmAddScarico
                     NewRowCassa3("Qta") = -_DtCaricoMagazzinoFrontEnd.Rows(i)("QTA_SAGGIO")
                     NewRowCassa3("pzzounitario") = _DtCaricoMagazzinoFrontEnd.Rows(i)("PREZZO")
                     NewRowCassa3("Tot") = -(_DtCaricoMagazzinoFrontEnd.Rows(i)("QTA_SAGGIO") * _DtCaricoMagazzinoFrontEnd.Rows(i)("PREZZO"))
-                    NewRowCassa3("Descrizione") = "CARICO TIPO 3"
+                    NewRowCassa3("Descrizione") = "SCARICO TIPO 3"
                     If _IIsbnEsterno.Trim.Length = 0 Then
                         NewRowCassa3("DettaglioDescrizione") = "Scarico Magazzino"
                     Else
@@ -691,6 +692,7 @@ Ultimo:
         End If
         Dim Frms As New FrmSchedaLibro(cLibri.CDPAR)
         Frms.ShowDialog()
+        Frms.Dispose()
     End Sub
 
     Private Sub IGridCarico_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IGridCarico.SelectionChanged
