@@ -176,6 +176,7 @@ Public Class FrmMagazzino
         End If
         Dim f As New FrmSchedaLibro(CInt(cAnlib.CDPAR))
         f.ShowDialog()
+        f.Dispose()
     End Sub
     Private Sub SelectDefaulDistribuore()
         Me.ComboDistributore.SelectedValue = _CodiceCampoDistributoreDefault
@@ -754,6 +755,7 @@ Public Class FrmMagazzino
         End If
         Dim f As New FrmSchedaLibro(CInt(cAnlib.CDPAR))
         f.ShowDialog()
+        f.Dispose()
     End Sub
     Private Sub IGridCarico_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IGridCarico.SelectionChanged
         CmdCancellaRiga.Enabled = True

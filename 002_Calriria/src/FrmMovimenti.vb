@@ -498,6 +498,7 @@ Public Class FrmMovimenti
         Dim printForm As FrmStampeOrdini
         printForm = New Calriria.FrmStampeOrdini("RESODAMAGAZINO", DtStampa, -1, "", -1, "Stampa Reso (Fornitore) N° " & DataDocumento, False, False)
         printForm.ShowDialog()
+        printForm.Dispose()
         ConnettiListaMovimenti()
     End Sub
 
@@ -520,6 +521,7 @@ Public Class FrmMovimenti
         Dim printForm As FrmStampeOrdini
         printForm = New Calriria.FrmStampeOrdini("RESODACLIENTE", DtStampa, -1, "", -1, "Stampa Reso (DA CLIENTE) N° " & DataDocumento, False, False)
         printForm.ShowDialog()
+        printForm.Dispose()
         ConnettiListaMovimenti()
     End Sub
 
@@ -538,6 +540,7 @@ Public Class FrmMovimenti
         Dim printForm As FrmStampeOrdini
         printForm = New Calriria.FrmStampeOrdini("DOCUEMENTODICARICO", DtStampa, -1, "", -1, "Stampa Documento di Carico N° " & DataDocumento, False, False)
         printForm.ShowDialog()
+        printForm.Dispose()
         ConnettiListaMovimenti()
     End Sub
     Private Sub TEsci_Click(sender As Object, e As EventArgs) Handles TEsci.Click
