@@ -110,20 +110,7 @@ Namespace Excel
             End Set
         End Property
 
-        Public ReadOnly Property Style As Style
-            Get
-                Return New Style(mCell)
-            End Get
-        End Property
-    End Class
-
-    Public Class Style
-        Private ReadOnly mCell As IXLCell
-
-        Friend Sub New(ByVal cell As IXLCell)
-            mCell = cell
-        End Sub
-
+        ' The cell's own number format.
         Public Property NumberFormat As String
             Get
                 Return mCell.Style.NumberFormat.Format
