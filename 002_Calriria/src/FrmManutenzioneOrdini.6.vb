@@ -352,7 +352,7 @@ Partial Public Class FrmManutenzioneOrdini
                     ' deletion only.
                     PublicVariabili._pErrore = ""
 
-                    _Utility.DeleteFile(Fi(i), PublicVariabili._pErrore)
+                    If _ConversioneExcelRiuscita Then _Utility.DeleteFile(Fi(i), PublicVariabili._pErrore)
 
                 Next
 
@@ -892,7 +892,7 @@ Partial Public Class FrmManutenzioneOrdini
 
                     PublicVariabili._pErrore = ""
 
-                    _Utility.DeleteFile(Fi(i), PublicVariabili._pErrore)
+                    If _ConversioneExcelRiuscita Then _Utility.DeleteFile(Fi(i), PublicVariabili._pErrore)
 
                 Next
 
