@@ -460,7 +460,7 @@ Public Class FrmRicercaLibro
 
     Private Sub IGridRisultato_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IGridRisultato.KeyPress
         ' Enter toggles the tick of the current row, the same as a mouse click.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(13) AndAlso IGridRisultato.CurRow IsNot Nothing Then
             Dim CurrIndex As Integer = IGridRisultato.CurRow.Index
             Dim _FlagSel As Object = IGridRisultato.Rows(CurrIndex).Cells("sel").Value
             'selezione toggle tipo mouse
