@@ -57,7 +57,7 @@ Public Class FrmAdozioniElenco
         ' list.
         If Me._idComune < 0 Then
             PublicVariabili._pErrore = ""
-            dtScuoleZona = _CAdozioni.GetElencoScuolePerAdozioneLibro(Me._codiceLibro, CInt(InfoAzienda.IdComuniLavoro), -1, PublicVariabili._pErrore)
+            dtScuoleZona = _CAdozioni.GetElencoScuolePerAdozioneLibro(Me._codiceLibro, CInt(InfoAzienda.IdComuniLavoro.Split(",")(0)), -1, PublicVariabili._pErrore)
             For Each rico As DataRow In dtScuoleZona.Rows
                 ' Matches every row of that school, so a school with several classes or sections
                 ' is dropped whole.
