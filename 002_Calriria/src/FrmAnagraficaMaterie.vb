@@ -2,8 +2,7 @@ Public Class FrmAnagraficaMaterie
     Private ObjMaterie As New dbutility.CalriRia.Database.Mapping.ANMAT0F
     Private Nrecord As Integer                                                          'numero di record
     ''' <summary>
-    ''' This is the grid row index used by the navigation buttons; selecting a row directly in the
-    ''' grid does not change it.
+    ''' This is the grid row index used by the navigation buttons.
     ''' </summary>
     Private RecordCorrente As Integer
     Private StatoForm As String                                                         'stato del form (Ins-Mod-Lettura-Ricerca)
@@ -473,6 +472,7 @@ Public Class FrmAnagraficaMaterie
     Private Sub DGVClienti_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVMaterie.SelectionChanged
         ' In search mode the controls hold the search criteria, and reloading a row would
         ' overwrite them.
+        If DGVMaterie.SelectedRows.Count > 0 Then RecordCorrente = DGVMaterie.SelectedRows(0).Index
         If StatoForm = "RICERCA" Then Exit Sub
         SelezionaRiga()
     End Sub

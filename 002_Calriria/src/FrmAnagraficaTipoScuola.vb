@@ -498,6 +498,7 @@ Public Class FrmAnagraficaTipoScuola
     Private Sub DGVClienti_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVTipoIstituto.SelectionChanged
         ' While searching, selection changes must not overwrite the filter values typed in the
         ' control.
+        If DGVTipoIstituto.SelectedRows.Count > 0 Then RecordCorrente = DGVTipoIstituto.SelectedRows(0).Index
         If StatoForm = "RICERCA" Then
             Exit Sub
         End If
