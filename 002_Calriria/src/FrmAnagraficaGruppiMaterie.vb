@@ -259,6 +259,7 @@ Public Class FrmAnagraficaGruppiMaterie
                 ' to the existing row rather than to a blank one.
                 Ianagrafica = New dbutility.CalriRia.Database.Mapping.ANGRU0F(UGruppoMaterie.SetCodice)
                 Ianagrafica = UGruppoMaterie.GetValori(Ianagrafica)
+                Ianagrafica.UTENTE = Utente.Denominazione
                 _pErrore = ""
 
                 Dim Resultok As Boolean = (Ianagrafica._Modifica(Ianagrafica, _pErrore) <> 0)

@@ -364,10 +364,11 @@ Public Class FrmAnagraficaGruppoEditori
 
                 _pErrore = ""
 
-                ' The stored record is reloaded by the selected code and only RAGGEDIT is
-                ' replaced.
+                ' The stored record is reloaded by the selected code and only RAGGEDIT and the
+                ' user are replaced.
                 Ianagrafica = New ANREDI0F(_codiceSelezionato)
                 Ianagrafica.RAGGEDIT = TxtDenominazione.Text
+                Ianagrafica.UTENTE = Utente.Denominazione
                 _pErrore = ""
                 _Errore = (Ianagrafica._Modifica(Ianagrafica, _pErrore) <> 0)
 
