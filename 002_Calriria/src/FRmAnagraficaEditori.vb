@@ -347,7 +347,6 @@ Public Class FRmAnagraficaEditori
         ' with this code.
         oTemp.CODED = MaxCod + 1
         _CodiceEditoreSelezionato = oTemp.CODED
-        Nrecord += 1
 
         MenuTool.PutItem_InsertMod(ToolStrip)
 

@@ -338,7 +338,6 @@ Public Class FrmAnagraficaDistributore
                 UGiorniApertura.MettiInLettura(False, Me.StatoForm, "")
                 Dim ObjAnagrafica As New dbutility.CalriRia.Database.Mapping.ANADIS0F
                 ObjAnagrafica.Codice = iResult + 1
-                Nrecord = Nrecord + 1
                 Calriria.GestoreForm.Controlli.MenuTool.PutItem_InsertMod(ToolStrip)
 
             Case "MODIFICA"
