@@ -671,9 +671,9 @@ Public Class FrmAnagraficaGruppoEditori
     Private Function ControllaVincoli(ByVal Ianagrafica As ANREDI0F, ByVal StatoForm As String) As Boolean
 
         Dim MsgCampoObbligatorio As String = " Il Campo XXX è un dato necessario per il completamento dell'operazione" + vbCrLf + " Impossibile continuare!!!"
-        ' RAGGEDIT comes from the text box, which accepts upper case only. An empty name stops the
+        ' RAGGEDIT comes from the text box, which accepts upper case only. A blank name stops the
         ' save.
-        If Ianagrafica.RAGGEDIT.Length = 0 Then
+        If Ianagrafica.RAGGEDIT.Trim.Length = 0 Then
             MessageBox.Show("Attenzione  " + vbCrLf + MsgCampoObbligatorio.Replace("XXX", "DENOMINAZIONE"), "Errore : Dati non Completi", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return False
         Else
