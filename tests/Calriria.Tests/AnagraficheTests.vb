@@ -55,6 +55,7 @@ Public Class AnagraficheTests
             Application.DoEvents()
             Chiama(frm, "TAdd_Click", Nothing, EventArgs.Empty)
             Imposta(frm, "TxtDenominazione", "Text", "GRUPPO OMEGA J5")
+            Esegui("INSERT INTO APP_TRACCIATORECORDS (CodRed, FilePath, IsProprietario, NomeFile) VALUES (9552, 'ARNOLDO.XLS', 0, 'ARNOLDO.CSV')")
             Chiama(frm, "TSave_Click", Nothing, EventArgs.Empty)
             Campo(frm, "IGridGruppoEditori").CurRow = Riga(Campo(frm, "IGridGruppoEditori"), "RAGGEDIT", "GRUPPO OMEGA J5")
             Pilota.Esegui(Sub() Chiama(frm, "T_AddEditore_Click", Nothing, EventArgs.Empty),
@@ -63,6 +64,12 @@ Public Class AnagraficheTests
                               Return True
                           End Function, Clicca("SELEZIONA"))
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANEDI0F e JOIN ANREDI0F g ON e.RAGGEDI = g.CODRED WHERE e.CODED = 9551 AND g.RAGGEDIT = 'GRUPPO OMEGA J5'"))
+            ' a group stored with the Arnoldo format, then the new group: its Arnoldo box is not left ticked
+            Chiama(frm, "SelezionaRiga", 9552)
+            Dim bArnoldo As Boolean = Campo(frm, "ck_Arnoldo").Checked
+            Chiama(frm, "SelezionaRiga", Conta("SELECT CODRED FROM ANREDI0F WHERE RAGGEDIT = 'GRUPPO OMEGA J5'"))
+            Assert.Equal("True False", bArnoldo & " " & Campo(frm, "ck_Arnoldo").Checked)
+            Esegui("DELETE FROM APP_TRACCIATORECORDS WHERE CodRed = 9552")
             ' Cancella on the selected group, its question answered: gone from the table and the grid
             Pilota.Esegui(Sub() Chiama(frm, "TDel_Click", Nothing, EventArgs.Empty), Messaggio(1))
             Assert.Equal(0, Conta("SELECT COUNT(*) FROM ANREDI0F WHERE RAGGEDIT = 'GRUPPO OMEGA J5'"))
