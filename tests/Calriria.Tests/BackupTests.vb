@@ -70,6 +70,8 @@ Public Class BackupTests
     <Fact>
     Public Sub NuovoAnno_TieneLaCopiaDellAnnoPassatoESvuotaLeTabelleScelte()
         Dim sDb As String = NuovoDb()
+        ' The customers' counters are reset at the end, so the table must be there.
+        Esegui(sDb, "CREATE TABLE ANACLI0F (CODCLI INT PRIMARY KEY, Caparra FLOAT, RicevutoCedola1 BIT, RicevutoCedola2 BIT, CopertinaLibri BIT)")
         Dim oBackup As New Backup()
         Dim sErr As String = ""
         Assert.True(oBackup.Connect(m_sIstanza, sDb, Utente, Password, sErr), sErr)
