@@ -105,6 +105,7 @@ Public Class FormScaricaDB
                     Me.ClearGrid()
 
                     Me.m_sCurrentOp = "RUNSYNC"
+                    Me.m_sResult = String.Empty
                     Me.PanelExError.Visible = False
                     Me.WizardPageRun.CancelButtonVisible = eWizardButtonState.False
                     Me.WizardPageRun.FinishButtonEnabled = eWizardButtonState.True
