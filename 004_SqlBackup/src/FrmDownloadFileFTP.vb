@@ -25,6 +25,7 @@ Partial Public Class FrmDownloadFileFTP
     Private _sCliente As String = ""
     Private _sFileFilter As String = ""
     Private _sFolderDest As String = ""
+    Private m_bChiusuraRichiesta As Boolean = False
 
 
     ''' <summary>
@@ -188,6 +189,12 @@ Partial Public Class FrmDownloadFileFTP
     End Sub
 
     Private Sub WizardMain_CancelButtonClick(sender As Object, e As CancelEventArgs) Handles WizardMain.CancelButtonClick
+        If Me.BackgroundWorkerMain.IsBusy Then
+            ' The worker stops before its next file, and the form closes when it completes.
+            Me.m_bChiusuraRichiesta = True
+            Me.BackgroundWorkerMain.CancelAsync()
+            Return
+        End If
         ' The failure state is set before closing so the caller reads Esito as False.
         Me.m_bEsito = False
         Me.m_sResult = "Procedua annullata dall'utente."
@@ -231,6 +238,7 @@ Partial Public Class FrmDownloadFileFTP
         Select Case m_sCurrentOp.ToUpper
             Case "RUNSYNC"
                 Me.m_sCurrentOp = "SYNCCOMPLETED"
+                Me.m_sResult = String.Empty
                 Me.m_dateStart = Date.Now
                 Call Me.CalcolaTempoTrascorso()
                 Me.TimerWait.Enabled = True
@@ -241,7 +249,7 @@ Partial Public Class FrmDownloadFileFTP
                 Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.True
                 Me.BackgroundWorkerMain.RunWorkerAsync()
             Case "SYNCCOMPLETED"
-                Me.Close()
+                If Not Me.BackgroundWorkerMain.IsBusy Then Me.Close()
         End Select
 
     End Sub
@@ -265,6 +273,11 @@ Partial Public Class FrmDownloadFileFTP
         Me.m_iCurrentRow = 1
         Me.BackgroundWorkerMain.ReportProgress(7)
         For Each sFileName As String In objList
+            If Me.BackgroundWorkerMain.CancellationPending Then
+                e.Cancel = True
+                Me.m_sResult = "Procedua annullata dall'utente."
+                Return
+            End If
 
             Dim sFileDest As String = Me._sFolderDest
             If Not sFileDest.EndsWith(Path.DirectorySeparatorChar) Then sFileDest = sFileDest + Path.DirectorySeparatorChar
@@ -337,7 +350,8 @@ Partial Public Class FrmDownloadFileFTP
     ''' </summary>
     Private Sub BackgroundWorkerMain_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerMain.RunWorkerCompleted
         Me.TimerWait.Enabled = False
-        If e.Cancelled Then
+        If e.Error IsNot Nothing Then Me.m_sResult = e.Error.Message
+        If e.Cancelled OrElse e.Error IsNot Nothing Then
             Me.IGridMain.Rows(Me.m_iCurrentRow).Cells("ICONA").ImageIndex = 0
             Me.IGridMain.Rows(Me.m_iCurrentRow).Cells("RISULTATO").Value = "Operazione fallita."
             Me.IGridMain.Rows(Me.m_iCurrentRow).Cells("ERRORE").Value = Me.m_sResult
@@ -349,6 +363,7 @@ Partial Public Class FrmDownloadFileFTP
             Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.True
             Me.WizardMain.FinishButtonText = "Riprova"
             Me.m_sCurrentOp = "RUNSYNC"
+            If Me.m_bChiusuraRichiesta Then Me.Close()
             Return
         End If
 
@@ -367,6 +382,7 @@ Partial Public Class FrmDownloadFileFTP
         Me.WizardPageRun.BackButtonVisible = DevComponents.DotNetBar.eWizardButtonState.True
         Me.WizardPageRun.FinishButtonEnabled = DevComponents.DotNetBar.eWizardButtonState.True
         Me.WizardMain.FinishButtonText = "Chiudi"
+        If Me.m_bChiusuraRichiesta Then Me.Close()
       
     End Sub
     Private Function DeleteFTPFile(ByVal sFile As String, ByRef sErr As String) As Boolean
