@@ -234,6 +234,7 @@ Public Class FrmAggiornaWeb
 
         End If
         RegistraErrore()
+        If DatiNonRicevuti(TblEditori, "Archivio Editori") Then Exit Sub
 
 
 
@@ -418,6 +419,7 @@ Public Class FrmAggiornaWeb
 
         End If
         RegistraErrore()
+        If DatiNonRicevuti(TblDistributori, "Archivio Distributori") Then Exit Sub
 
 
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
@@ -496,6 +498,7 @@ Public Class FrmAggiornaWeb
             TblSpecializzazioni = objBOOK.BOOKREV_GetSpecializzazioni_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
         End If
         RegistraErrore()
+        If DatiNonRicevuti(TblSpecializzazioni, "Archivio Specializzazioni") Then Exit Sub
 
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
 
@@ -586,6 +589,7 @@ Public Class FrmAggiornaWeb
             TblGruppiEditoriali = objBOOK.BOOKREV_GetGruppiEditoriali_Trasformata("YOUR_SERVICE_KEY", oLic, _pErrore)
         End If
         RegistraErrore()
+        If DatiNonRicevuti(TblGruppiEditoriali, "Archivio Gruppi Editoriali") Then Exit Sub
 
         Label_Messaggistica.Text = "... i dati dal server sono stati letti ... sto allineando gli archivi ..."
 
@@ -842,8 +846,10 @@ Public Class FrmAggiornaWeb
         lblTitolo.Refresh()
         Application.DoEvents()
         _pErrore = ""
+        _sErroriAggiornamento = ""
 
         objAnaRed._CancellaTutti(_pErrore)
+        RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
         lblTitolo.Refresh()
@@ -851,6 +857,7 @@ Public Class FrmAggiornaWeb
         _pErrore = ""
 
         objAnaRed._InsertMassivo(dtCasa, _pErrore)
+        RegistraErrore()
         Label_Messaggistica.Text = "Salvataggio Scuole Terminato ... "
         lblTitolo.Refresh()
 
@@ -865,7 +872,11 @@ Public Class FrmAggiornaWeb
         Application.DoEvents()
 
 
-        MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If _sErroriAggiornamento <> "" Then
+            MessageBox.Show(_sErroriAggiornamento, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
 
 
     End Sub
@@ -887,6 +898,7 @@ Public Class FrmAggiornaWeb
     ''' </summary>
     Private Sub CmdArchivioGruppiEditoriali_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdArchivioGruppiEditoriali.Click
 
+        _sErroriAggiornamento = ""
         AggiornaGruppiEditoriali()
         CmdArchivioLibri.Enabled = True
 
@@ -896,7 +908,11 @@ Public Class FrmAggiornaWeb
         cmdEsci.Enabled = True
         ProgressBar_Caricamento.Visible = False
         Label_Messaggistica.Visible = False
-        MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If _sErroriAggiornamento <> "" Then
+            MessageBox.Show(_sErroriAggiornamento, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
 
     End Sub
 
