@@ -232,7 +232,7 @@ Public Class FrmLogin
                             End If
 
                         Catch ex As Exception
-                            Exit While
+                            Continue While
                         End Try
                         nrec += 1
                     End While
@@ -353,7 +353,7 @@ Public Class FrmLogin
             For index As Integer = 0 To dt_Prenotazioni.Rows.Count - 1
 
 
-                If CDbl(dt_Prenotazioni.Rows(index).Item("CAPARRA1").ToString) > 0 Then
+                If Not IsDBNull(dt_Prenotazioni.Rows(index).Item("CAPARRA1")) AndAlso CDbl(dt_Prenotazioni.Rows(index).Item("CAPARRA1").ToString) > 0 Then
                     Dim dr As DataRow = dt_Incassi.NewRow
 
                     dr.Item("FkCliente") = dt_Prenotazioni.Rows(index).Item("CodCli")
@@ -370,7 +370,7 @@ Public Class FrmLogin
                     dt_Incassi.Rows.Add(dr)
                 End If
 
-                If CDbl(dt_Prenotazioni.Rows(index).Item("CAPARRA2").ToString) > 0 Then
+                If Not IsDBNull(dt_Prenotazioni.Rows(index).Item("CAPARRA2")) AndAlso CDbl(dt_Prenotazioni.Rows(index).Item("CAPARRA2").ToString) > 0 Then
                     Dim dr As DataRow = dt_Incassi.NewRow
 
                     dr.Item("FkCliente") = dt_Prenotazioni.Rows(index).Item("CodCli")
@@ -387,7 +387,7 @@ Public Class FrmLogin
                     dt_Incassi.Rows.Add(dr)
                 End If
 
-                If CDbl(dt_Prenotazioni.Rows(index).Item("CAPARRA3").ToString) > 0 Then
+                If Not IsDBNull(dt_Prenotazioni.Rows(index).Item("CAPARRA3")) AndAlso CDbl(dt_Prenotazioni.Rows(index).Item("CAPARRA3").ToString) > 0 Then
                     Dim dr As DataRow = dt_Incassi.NewRow
 
                     dr.Item("FkCliente") = dt_Prenotazioni.Rows(index).Item("CodCli")
@@ -484,6 +484,7 @@ Public Class FrmLogin
             lblstato.Refresh()
             cnt += 1
         Next
+        PublicDataTable.pDWlibri.RowFilter = ""
 
     End Sub
 
@@ -515,7 +516,7 @@ Public Class FrmLogin
             For index As Integer = 0 To dtCDPAR.Rows.Count - 1
                 lblstato.Text = "Allineamento Riga " & (index + 1).ToString & " di " & dtCDPAR.Rows.Count.ToString
                 lblstato.Refresh()
-                PivotCDPAR = PivotCDPAR + (index + 1)
+                PivotCDPAR = ValoreCDPAR + 1 + index
                 AL_Map._updateCDPAR(dtCDPAR.Rows(index).Item("CODISBN").ToString, PivotCDPAR, _pErrore)
             Next
 
