@@ -26,7 +26,7 @@ Public Class Ordini
     Public Sub NormalizzaISBN()
 
         'vado a recuperare il codice isbn da mettere nell'ordine
-        Dim miaview As DataView = PublicDataTable.pLibri.DefaultView  'view che riferisce  pLibri
+        Dim miaview As DataView = New DataView(PublicDataTable.pLibri)  'view che riferisce  pLibri
         Dim _cdpar As Integer
         Dim _id As Integer
         Dim filtro As String = ""

@@ -24,9 +24,7 @@ Public Class Prenotazioni
 #End Region
 
     Public Sub NormalizzaISBN()
-        ' This is the catalogue's DefaultView, so every filter set here is shared with anything
-        ' else using that view, and the last one is still set after the loop.
-        Dim miaview As DataView = PublicDataTable.pLibri.DefaultView  'view che riferisce  pLibri
+        Dim miaview As DataView = New DataView(PublicDataTable.pLibri)  'view che riferisce  pLibri
         Dim _cdpar As Integer
         Dim _id As Integer
         Dim filtro As String = ""
