@@ -103,6 +103,28 @@ Public Class StrumentiTests
         Assert.Equal({"BOOKREV_VerificaPartitaIVa", "BOOKREV_Inserisci_Anagrafica"}, chiamate)
     End Sub
 
+    ''' <summary>Aggiorna Web against the licence service stand-in, which sends no archive: the refresh reports it and
+    ''' the local archives stay as they were.</summary>
+    <Fact>
+    Public Sub AggiornaWeb_SenzaDatiDalServizioGliArchiviRestano()
+        Dim err As String = ""
+        Dim comuni = PublicDataTable.pFiltriComuniLavoro
+        InfoAzienda._cAppConfig = New dbutility.CalriRia.Database.Mapping.APP_CONFIG(True, err)
+        PublicDataTable.pFiltriComuniLavoro = New DataTable()
+        PublicDataTable.pFiltriComuniLavoro.Columns.Add("IdProvincia")
+        PublicDataTable.pFiltriComuniLavoro.Rows.Add(51)
+        Dim archivi = Function() Conta("SELECT COUNT(*) FROM ANLIB0F") & "/" & Conta("SELECT COUNT(*) FROM ANASPE0F")
+        Dim prima = archivi()
+        Try
+            Using frm As New FrmAggiornaWeb(False)
+                Assert.Equal({"Errore"}, Titoli(Sub() Chiama(frm, "CmdArchivioLibri_Click", frm, EventArgs.Empty)))
+            End Using
+        Finally
+            PublicDataTable.pFiltriComuniLavoro = comuni
+        End Try
+        Assert.Equal(prima, archivi())
+    End Sub
+
     <Fact>
     Public Sub EsportaClientiInExcel_IntestazioniSonoLeDidascalie()
         Dim nome = "ABATE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
