@@ -87,7 +87,12 @@ Public Class FrmCodiciDistriBMultipli
         For i As Integer = 0 To fGrid.Rows.Count - 1
             CDistributore = New ANADIS0F(_ArraycodiceDistr(i))
             CDistributore.CodCli = CType(fGrid.Rows(i).Cells(2).Value, String).ToString.Trim
-            CDistributore._Modifica(CDistributore, _pErrore)
+            If CDistributore._Modifica(CDistributore, _pErrore) = 0 Then
+                MessageBox.Show("Errore durante il salvataggio del codice cliente per " & CType(fGrid.Rows(i).Cells(1).Value, String).ToString.Trim, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lblWait.Visible = False
+                lblWait.Refresh()
+                Exit Sub
+            End If
             ' Grows one slot per row, so the array ends with one code per distributor, in array
             ' order.
             Array.Resize(_ArrayCodCli, i + 1)
