@@ -96,6 +96,7 @@ Public Class ANACLI0F
         Catch ex As Exception
             Return False
         End Try
+        If dtResult Is Nothing Then Return False
 
         Try
             iResult = Convert.ToInt32(dtResult.Rows(0)(0))

@@ -14,6 +14,7 @@ Namespace Query
             Catch Ex As Exception
                 Return False
             End Try
+            If dt Is Nothing Then Return False
             Try
                 iResult = Convert.ToInt32(dt.Rows(0).Item(0))
             Catch ex As Exception

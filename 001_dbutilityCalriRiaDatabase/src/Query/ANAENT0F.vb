@@ -81,6 +81,7 @@ Public Class ANAENT0F
         Catch ex As Exception
             Return False
         End Try
+        If Dt Is Nothing Then Return False
 
         Try
             ' With no rows below 100000, MAX gives NULL and the conversion throws. The result is
