@@ -550,7 +550,7 @@ Public Class FrmAddCaricoReso
         _DwAutcompletamentoClienti = _DtClienti.DefaultView
         ' Prefix match on the upper-cased text, with quotes doubled so a name containing an
         ' apostrophe does not break the filter.
-        Dim StrFiltro As String = "  NOME Like '" & Me.txtCliente.Text.Replace("'", "''").ToUpper & "%'"
+        Dim StrFiltro As String = "  NOME Like '" & EscapeLike(Me.txtCliente.Text.Replace("'", "''").ToUpper) & "%'"
         _DwAutcompletamentoClienti.RowFilter = StrFiltro
         Select Case _DwAutcompletamentoClienti.Count
             ' No match shows a message but leaves _idCliente as it was, so an earlier selection

@@ -147,19 +147,6 @@ Partial Public Class FrmAnagraficaCli2
             SelezionaRiga(0)
         End If
     End Sub
-    ' Encloses LIKE wildcard and bracket characters in brackets so they match literally.
-    Private Function EscapeLike(ByVal testo As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In testo
-            Select Case c
-                Case "*"c, "%"c, "["c, "]"c
-                    sb.Append("[").Append(c).Append("]")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
     ''' <summary>
     ''' Columns are matched by their current caption, so this relies on the captions still being the
     ''' raw field names. On columns already renamed (for example "Codice"), no case matches, so a

@@ -223,16 +223,16 @@ Public Class FrmCercaScuole
             If TxtScuola.Text.Trim.Length > 0 Then
                 ' Doubling quotes keeps the typed text inside the filter literal. For example,
                 ' D'ANNUNZIO becomes 'D''ANNUNZIO'.
-                mFiltro = mFiltro + "trim(Scuola) Like '%" + TxtScuola.Text.Replace("'", "''").Trim.ToUpper + "%' AND "
+                mFiltro = mFiltro + "trim(Scuola) Like '%" + EscapeLike(TxtScuola.Text.Replace("'", "''").Trim.ToUpper) + "%' AND "
             End If
             If TxtSez_2Strip.Text.Trim.Length > 0 Then
-                mFiltro = mFiltro + "trim(Comune) Like '%" + TxtSez_2Strip.Text.Replace("'", "''").Trim.ToUpper + "%' AND "
+                mFiltro = mFiltro + "trim(Comune) Like '%" + EscapeLike(TxtSez_2Strip.Text.Replace("'", "''").Trim.ToUpper) + "%' AND "
             End If
             If TxtClasse.Text.Trim.Length > 0 Then
-                mFiltro = mFiltro + "Classe Like '%" + TxtClasse.Text.Replace("'", "''") + "%' AND "
+                mFiltro = mFiltro + "Classe Like '%" + EscapeLike(TxtClasse.Text.Replace("'", "''")) + "%' AND "
             End If
             If txtSezione.Text.Trim.Length > 0 Then
-                mFiltro = mFiltro + "SEZ Like '%" + txtSezione.Text.Replace("'", "''") + "%' AND "
+                mFiltro = mFiltro + "SEZ Like '%" + EscapeLike(txtSezione.Text.Replace("'", "''")) + "%' AND "
             End If
             ' Guards the cut below when every non-empty field held only spaces.
             If mFiltro.Trim.Length > 0 Then
@@ -262,14 +262,14 @@ Public Class FrmCercaScuole
             If TxtScuola.Text.Trim.Length > 0 Then
                 ' Both filters in this mode match as prefixes. For example, "ROM" matches "ROMA"
                 ' but not "SCUOLA DI ROMA".
-                mdv.RowFilter = "trim(Scuola) Like '" + TxtScuola.Text.Replace("'", "''").Trim.ToUpper + "%'"
+                mdv.RowFilter = "trim(Scuola) Like '" + EscapeLike(TxtScuola.Text.Replace("'", "''").Trim.ToUpper) + "%'"
                 ' The filtered rows go into a new view, so the Comune filter below narrows the
                 ' Scuola result instead of replacing it. Without this line the second RowFilter
                 ' would overwrite the first.
                 mdv = mdv.ToTable.DefaultView
             End If
             If TxtSez_2Strip.Text.Trim.Length > 0 Then
-                mdv.RowFilter = "trim(Scuola_Comune) Like '" + TxtSez_2Strip.Text.Replace("'", "''").Trim.ToUpper + "%'"
+                mdv.RowFilter = "trim(Scuola_Comune) Like '" + EscapeLike(TxtSez_2Strip.Text.Replace("'", "''").Trim.ToUpper) + "%'"
             End If
             mDt = mdv.ToTable()
         End If
@@ -289,13 +289,13 @@ Public Class FrmCercaScuole
             _DtGenerico = PublicDataTable.pFiltriScuoleUtilizzate.Copy()
         Else
             If TxtScuola.Text.Trim.Length > 0 Then
-                mdv.RowFilter = "trim(Scuola) Like '%" + TxtScuola.Text.Replace("'", "''").Trim.ToUpper + "%'"
+                mdv.RowFilter = "trim(Scuola) Like '%" + EscapeLike(TxtScuola.Text.Replace("'", "''").Trim.ToUpper) + "%'"
                 mdv = mdv.ToTable.DefaultView
             End If
             If TxtSez_2Strip.Text.Trim.Length > 0 Then
                 ' Comune is matched as a prefix here, while Scuola above is matched as a
                 ' substring.
-                mdv.RowFilter = "trim(Comune) Like '" + TxtSez_2Strip.Text.Replace("'", "''").Trim.ToUpper + "%'"
+                mdv.RowFilter = "trim(Comune) Like '" + EscapeLike(TxtSez_2Strip.Text.Replace("'", "''").Trim.ToUpper) + "%'"
             End If
             _DtGenerico = mdv.ToTable()
         End If

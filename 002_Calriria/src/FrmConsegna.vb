@@ -470,7 +470,7 @@ Public Class FrmConsegna
         If Me.TxtCli.Text.Trim.Length > 0 Then
             ' Quotes are doubled so a name containing an apostrophe does not break the RowFilter
             ' expression. The match is on the start of Denominazione using the upper-cased text.
-            _filtro = _filtro & "Denominazione LIKE '" & Me.TxtCli.Text.ToUpper.Replace("'", "''") & "%'"
+            _filtro = _filtro & "Denominazione LIKE '" & EscapeLike(Me.TxtCli.Text.ToUpper.Replace("'", "''")) & "%'"
         End If
         If Me._DvPrenotazioni Is Nothing Then Exit Sub
         Me._DvPrenotazioni.RowFilter = _filtro

@@ -133,7 +133,7 @@ Public Class FrmFatturazione
         If Me.TxtCliente.Text.Trim.Length > 0 Then
             ' Doubling quotes keeps a name like D'Amico a valid RowFilter literal, and the
             ' trailing % makes this a prefix match.
-            sSql = sSql & " CLIENTE LIKE '" & Me.TxtCliente.Text.Replace("'", "''").Trim & "%' AND"
+            sSql = sSql & " CLIENTE LIKE '" & EscapeLike(Me.TxtCliente.Text.Replace("'", "''").Trim) & "%' AND"
         End If
         If iFattura.Value.ToString.Trim.Length > 0 Then
             ' Zero means no number filter, which is what the clear button sets.

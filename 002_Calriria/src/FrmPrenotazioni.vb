@@ -261,7 +261,7 @@ Public Class FrmPrenotazioni
         If TxtCliente.Text.Trim().Length > 0 Then
             ' Single quotes are doubled so that a name containing an apostrophe does not break the
             ' RowFilter expression.
-            Stringa += " Denominazione LIKE '%" & TxtCliente.Text.Replace("'", "''").Trim() & "%' AND"
+            Stringa += " Denominazione LIKE '%" & EscapeLike(TxtCliente.Text.Replace("'", "''").Trim()) & "%' AND"
         End If
 
 

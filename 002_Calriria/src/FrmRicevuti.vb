@@ -35,8 +35,8 @@ Public Class FrmRicevuti
 
         ' Apostrophes are doubled so that a name such as D'Anna stays a valid filter literal. The
         ' trailing % makes the match a prefix match on the upper-cased text.
-        If txtEditore.Text.Trim.Length > 0 Then s &= " Editore LIKE '" & txtEditore.Text.Replace("'", "''").Trim & "%' AND"
-        If TxtDistributore.Text.Trim.Length > 0 Then s &= " Distributore LIKE '" & TxtDistributore.Text.Replace("'", "''").Trim & "%' AND"
+        If txtEditore.Text.Trim.Length > 0 Then s &= " Editore LIKE '" & EscapeLike(txtEditore.Text.Replace("'", "''").Trim) & "%' AND"
+        If TxtDistributore.Text.Trim.Length > 0 Then s &= " Distributore LIKE '" & EscapeLike(TxtDistributore.Text.Replace("'", "''").Trim) & "%' AND"
 
         ' The leading space on each clause is what makes this cut land right: Trim drops that
         ' space, so cutting Trim.Length - 3 characters from the untrimmed string removes the final

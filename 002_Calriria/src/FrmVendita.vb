@@ -155,7 +155,7 @@ Public Class FrmVendita
             ' This is a prefix match on the customer name. Apostrophes are doubled so the
             ' RowFilter literal stays valid, so d'a becomes Denominazione LIKE 'D''A%'. Empty text
             ' clears the filter.
-            sFIltro &= "Denominazione LIKE '" & Me.TxtCli.Text.ToUpper.Replace("'", "''") & "%'"
+            sFIltro &= "Denominazione LIKE '" & EscapeLike(Me.TxtCli.Text.ToUpper.Replace("'", "''")) & "%'"
         End If
 
         _DvPrenotazioni.RowFilter = sFIltro

@@ -337,7 +337,7 @@ Public Class UcIndirizzo
             ' 'SANT''ANNA%' in the filter expression. The match is a prefix match on the town
             ' name.
             Dim ParamFilter As String = "  Comune Like '" & _
-                        Me.TxtComune.Text.Replace("'", "''").ToUpper & "%'"
+                        EscapeLike(Me.TxtComune.Text.Replace("'", "''").ToUpper) & "%'"
 
             ' The view is shared, so whatever filter is set here stays on it after the handler
             ' ends.
@@ -420,7 +420,7 @@ Public Class UcIndirizzo
             Exit Sub
         End If
         Dim ParamFilter As String = "  Comune Like '" & _
-                               Me.TxtComune.Text.Replace("'", "''").ToUpper & "%'"
+                               EscapeLike(Me.TxtComune.Text.Replace("'", "''").ToUpper) & "%'"
 
         ' This filter is built the same way as in KeyDown: quotes are doubled and it is a prefix
         ' match.
