@@ -83,6 +83,8 @@ Public Class AnagraficheTests
         Using frm As New FrmAnagraficaDistributore()
             frm.Show()
             Application.DoEvents()
+            ' On show the selected distributor's card is filled.
+            Assert.NotEqual("", Campo(frm, "TxtDenominazione").Text)
             DoppioClicSullaRiga(frm, "DGVGrossisti", "CODICE", 9601, "CONSEGNA MARTEDI")
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANADIS0F WHERE CODICE = 9601 AND MEMO = 'CONSEGNA MARTEDI'"))
             ' Inserisci, Salva of ZETA, then of ALFA: right after its save ALFA is shown and its row selected.
