@@ -152,8 +152,8 @@ Namespace Mapping
             FAX = iTable.Rows(0)("FAX").ToString()
             EMAIL = iTable.Rows(0)("EMAIL").ToString()
             FLAG_DG = iTable.Rows(0)("FLAG_DG").ToString()
-            ' ADOZ and the GGAPER1 to GGAPER7 flags have no fallback. A null in any of them throws
-            ' out of the constructor, leaving a partly filled object unreachable.
+            ' ADOZ has no fallback. A null there throws out of the constructor, leaving a partly
+            ' filled object unreachable.
             ADOZ = CInt(iTable.Rows(0)("ADOZ"))
 
             Try
@@ -165,13 +165,17 @@ Namespace Mapping
 
 
             FLAGSTA = iTable.Rows(0)("FLAGSTA").ToString()
-            GGAPER1 = CBool(iTable.Rows(0)("GGAPER1"))
-            GGAPER2 = CBool(iTable.Rows(0)("GGAPER2"))
-            GGAPER3 = CBool(iTable.Rows(0)("GGAPER3"))
-            GGAPER4 = CBool(iTable.Rows(0)("GGAPER4"))
-            GGAPER5 = CBool(iTable.Rows(0)("GGAPER5"))
-            GGAPER6 = CBool(iTable.Rows(0)("GGAPER6"))
-            GGAPER7 = CBool(iTable.Rows(0)("GGAPER7"))
+            Try
+                ' A null opening-day flag leaves it and the ones after it False.
+                GGAPER1 = CBool(iTable.Rows(0)("GGAPER1"))
+                GGAPER2 = CBool(iTable.Rows(0)("GGAPER2"))
+                GGAPER3 = CBool(iTable.Rows(0)("GGAPER3"))
+                GGAPER4 = CBool(iTable.Rows(0)("GGAPER4"))
+                GGAPER5 = CBool(iTable.Rows(0)("GGAPER5"))
+                GGAPER6 = CBool(iTable.Rows(0)("GGAPER6"))
+                GGAPER7 = CBool(iTable.Rows(0)("GGAPER7"))
+            Catch ex As Exception
+            End Try
             MATTINADAL = iTable.Rows(0)("MATTINADAL").ToString()
             MATTINAAL = iTable.Rows(0)("MATTINAAL").ToString()
             POMERIGGIODAL = iTable.Rows(0)("POMERIGGIODAL").ToString()
