@@ -207,7 +207,7 @@ Partial Public Class FrmVenditeMultiple
         Application.DoEvents()
 
     End Sub
-    Private Sub Vendi()
+    Private Function Vendi() As Boolean
 
         Dim c As ANACLI0F
         Dim codCliOrdine As Integer
@@ -294,14 +294,20 @@ Partial Public Class FrmVenditeMultiple
         ' negative movements. It flips only positive values, so a second call leaves the table as
         ' it was.
         AggiustaQta()
+        _pErrore = ""
         _cMagazzino._InserisciMassivo(_DtMagazinoInsert, _pErrore)
+        If _pErrore <> "" Then
+            lblWait.Visible = False
+            MessageBox.Show("Attenzione " & vbCrLf & "scarico del magazzino non eseguito: " & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End If
 
         If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
             ObjPrenotazioneTemp._InserisciMassivo(dt, _pErrore)
         End If
 
-
-    End Sub
+        Return True
+    End Function
 
     Private Sub CambiaSelezioneSconto()
         If _InLoading Then Exit Sub

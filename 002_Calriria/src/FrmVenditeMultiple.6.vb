@@ -27,7 +27,7 @@ Partial Public Class FrmVenditeMultiple
             System.Windows.Forms.Application.DoEvents()
             ' The sale is recorded before the print dialog opens, so closing that dialog does not
             ' undo it.
-            Vendi() ' Vendo 
+            If Not Vendi() Then Exit Sub ' Vendo 
 
             ' Stampo
             Dim otab As New FrmStampaVendita("VENDITABANCO", _DtFrontEnd, "Vendita Al Banco", TxtNumDoc.Text, dDataCarico.Value)
@@ -220,7 +220,7 @@ Partial Public Class FrmVenditeMultiple
             lblWait.Visible = True
             System.Windows.Forms.Application.DoEvents()
 
-            Vendi()
+            If Not Vendi() Then Exit Sub
 
             _Esito = True
             Me.Hide()
