@@ -227,7 +227,12 @@ Public Class FrmVendita
         ' reservation.
         InserisciCassa(iCodCli, _iCdPar)
 
+        PublicVariabili._pErrore = ""
         InserisciRigaCarico()
+        If PublicVariabili._pErrore <> "" Then
+            MessageBox.Show("Attenzione " & vbCrLf & "scarico del magazzino non eseguito: " & PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         If Me.CkInPrenotazione.Checked = True Then
             ModificaPrenotazione(iID_Prenotazione, iCodCli)
