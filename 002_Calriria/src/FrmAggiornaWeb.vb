@@ -50,11 +50,7 @@ Public Class FrmAggiornaWeb
         AggiornaSpecializzazioni()
         AggiornaGruppiEditoriali()
 
-        If _sErroriAggiornamento <> "" Then
-            MessageBox.Show(_sErroriAggiornamento, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Else
-            MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        MostraEsito()
         _bAggiornamentoInCorso = False
         Me.Close()
         Me.Dispose()
@@ -65,6 +61,14 @@ Public Class FrmAggiornaWeb
     Private Sub RegistraErrore()
         If _pErrore <> "" Then _sErroriAggiornamento &= _pErrore & vbCrLf
         _pErrore = ""
+    End Sub
+
+    Private Sub MostraEsito()
+        If _sErroriAggiornamento <> "" Then
+            MessageBox.Show(_sErroriAggiornamento, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
     Private Function DatiNonRicevuti(ByVal Tbl As DataTable, ByVal sArchivio As String) As Boolean
@@ -872,11 +876,7 @@ Public Class FrmAggiornaWeb
         Application.DoEvents()
 
 
-        If _sErroriAggiornamento <> "" Then
-            MessageBox.Show(_sErroriAggiornamento, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Else
-            MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        MostraEsito()
 
 
     End Sub
@@ -908,11 +908,7 @@ Public Class FrmAggiornaWeb
         cmdEsci.Enabled = True
         ProgressBar_Caricamento.Visible = False
         Label_Messaggistica.Visible = False
-        If _sErroriAggiornamento <> "" Then
-            MessageBox.Show(_sErroriAggiornamento, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Else
-            MessageBox.Show("operazione Conclusa con successo", "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        MostraEsito()
 
     End Sub
 

@@ -155,7 +155,6 @@ Public Class FormInviaDB
         If BackgroundWorkerMain.IsBusy Then
             ' The worker stops at its next step, and the form closes when it completes.
             m_bChiusuraRichiesta = True
-            BackgroundWorkerMain.WorkerSupportsCancellation = True
             BackgroundWorkerMain.CancelAsync()
             Return
         End If
