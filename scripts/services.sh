@@ -6,16 +6,16 @@ mkdir -p "$RUN_DIR"
 SERVICE_PIDS=""
 
 # --- SQL Server stand-in (stubs/SqlServer) ---
-# Keeps the databases under <run>/sqldata; on first run it creates DbBookRev from 001's schema script.
+# Keeps the databases under <run>/sqldata; on first run it creates DbBookRev from the data layer's schema script.
 SQL_PORT=${SQL_PORT:-1433}
 _root="$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)"
 dotnet "$_root/stubs/SqlServer/bin/Debug/SqlServer.dll" --port $SQL_PORT --data "$RUN_DIR/sqldata" \
-  --init "$_root/001_dbutilityCalriRiaDatabase/sql/DbBookRev.sql" > "$RUN_DIR/sqlserver.log" 2>&1 &
+  --init "$_root/dbutility.CalriRia.Database/sql/DbBookRev.sql" > "$RUN_DIR/sqlserver.log" 2>&1 &
 SERVICE_PIDS="$SERVICE_PIDS $!"
 for _i in $(seq 100); do grep -q "listening" "$RUN_DIR/sqlserver.log" 2>/dev/null && break; sleep 0.2; done
 
 # --- FTP server (python3-pyftpdlib) ---
-# Root <run>/ftp, user bookrev/bookrev (002's App.config names them); NLST takes a wildcard in the
+# Root <run>/ftp, user bookrev/bookrev (the program's App.config names them); NLST takes a wildcard in the
 # file name ("*01_*.zip", as FormScaricaDB lists a branch's backups), SIZE also in ASCII mode.
 FTP_PORT=${FTP_PORT:-2121}
 FTP_ROOT="$RUN_DIR/ftp"
@@ -61,7 +61,7 @@ HTTP_ROOT="$RUN_DIR/http"
 mkdir -p "$HTTP_ROOT/BookRev"
 [ -e "$HTTP_ROOT/calriria.net" ] || ln -s "$FTP_ROOT/calriria.net" "$HTTP_ROOT/calriria.net"
 if [ ! -f "$HTTP_ROOT/BookRev/Ver.xml" ]; then
-  _ver=$(grep -rohP --include=*.vb 'Public Versione As String = "\K[0-9.]+' "$(dirname "${BASH_SOURCE[0]}")/../002_Calriria/src" 2>/dev/null | head -1)
+  _ver=$(grep -rohP --include=*.vb 'Public Versione As String = "\K[0-9.]+' "$(dirname "${BASH_SOURCE[0]}")/../Calriria/src" 2>/dev/null | head -1)
   printf '<?xml version="1.0" standalone="yes"?>\n<NewDataSet>\n  <Versione>\n    <Ver>%s</Ver>\n  </Versione>\n</NewDataSet>\n' "${_ver:-1.0.0}" > "$HTTP_ROOT/BookRev/Ver.xml"
   printf 'Novita.txt' > "$HTTP_ROOT/BookRev/file.Dat"
   printf 'Book Revolution: note di aggiornamento.\n' > "$HTTP_ROOT/BookRev/Novita.txt"

@@ -1,4 +1,4 @@
-' Stands in for the vendor's licence and registry web service, the SOAP service that 002's WS_BOOK1.Service calls
+' Stands in for the vendor's licence and registry web service, the SOAP service that the program's WS_BOOK1.Service calls
 ' (BOOKREV_* methods, document/literal, namespace http://tempuri.org/). It listens on 127.0.0.1 only, on the port
 ' given as first argument (else the setting LicenceServerPort, else 8731), answers every call the proxy makes and
 ' ALWAYS refuses: it keeps no customer and no licence, so it gives no unlock code, no invoice number, no

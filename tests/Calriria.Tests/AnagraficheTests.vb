@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports Calriria
 
 ''' <summary>
-''' The registries (issue 19 items 1-5, issue 16 item 3): books (J4), publishers (J5), distributors (J6), subjects and
-''' subject groups (J7), each walked through its form's own handlers.
+''' The registries: books, publishers, distributors, subjects and
+''' subject groups, each walked through its form's own handlers.
 ''' </summary>
 <Collection("SqlServer")>
 Public Class AnagraficheTests

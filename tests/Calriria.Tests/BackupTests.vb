@@ -5,7 +5,7 @@ Imports SqlBackup
 Imports SqlBackup.Utilities.FTP
 
 ''' <summary>
-''' Part 004 against the SQL Server stand-in and the local FTP server of scripts/services.sh. Each test
+''' SqlBackup against the SQL Server stand-in and the local FTP server of scripts/services.sh. Each test
 ''' works on a database of its own.
 ''' </summary>
 <Collection("SqlServer")>
@@ -19,7 +19,7 @@ Public Class BackupTests
     Private Const PasswordFtp As String = "bookrev"
     Private Shared m_sIstanza As String
 
-    ' 004's settings (Friend modules, read from the program's App.config) are set through reflection:
+    ' SqlBackup's settings (Friend modules, read from the program's App.config) are set through reflection:
     ' the FTP server of Backup Archivi and FrmInviaDB, and the stand-in's folder of the Windows paths.
     Public Sub New(server As SqlServerFixture)
         MyBase.New(server)

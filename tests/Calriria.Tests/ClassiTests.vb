@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' 002's own classes that need no window: fiscal code, file utilities, FTP download.
+''' The program's own classes that need no window: fiscal code, file utilities, FTP download.
 ''' </summary>
 Public Class ClassiTests
 

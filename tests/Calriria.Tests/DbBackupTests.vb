@@ -1,6 +1,6 @@
 Imports dbutility.CalriRia.Database
 
-''' <summary>BACKUP DATABASE, RESTORE FILELISTONLY and RESTORE DATABASE … WITH MOVE as part 004 sends them, through 001's classes.</summary>
+''' <summary>BACKUP DATABASE, RESTORE FILELISTONLY and RESTORE DATABASE … WITH MOVE as SqlBackup sends them, through the data layer's classes.</summary>
 <Collection("SqlServer")>
 Public Class DbBackupTests
     Inherits DbTestBase
@@ -9,7 +9,7 @@ Public Class DbBackupTests
         MyBase.New(server)
     End Sub
 
-    ' Dbbind.Popola is a Friend class of 001; the backup part reads FILELISTONLY through its own SqlManage.
+    ' Dbbind.Popola is a Friend class of the data layer; the backup part reads FILELISTONLY through its own SqlManage.
     Private Shared Function Popola(sql As String, ByRef err As String) As DataTable
         Dim t = GetType(Query.Connessione).Assembly.GetType("dbutility.CalriRia.Database.Query.Dbbind")
         Dim args As Object() = {sql, err}

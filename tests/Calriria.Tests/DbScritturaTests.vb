@@ -1,6 +1,6 @@
 Imports dbutility.CalriRia.Database
 
-''' <summary>Writes through 001's classes (parameters, bulk copy, the updatable CTE) read back from the stand-in.</summary>
+''' <summary>Writes through the data layer's classes (parameters, bulk copy, the updatable CTE) read back from the stand-in.</summary>
 <Collection("SqlServer")>
 Public Class DbScritturaTests
     Inherits DbTestBase

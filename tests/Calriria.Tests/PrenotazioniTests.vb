@@ -1,6 +1,6 @@
 Imports Calriria
 
-''' <summary>Job J15, bookings: a new customer's first booking (Archivio Clienti, Prenotazioni), saved with a deposit.</summary>
+''' <summary>Bookings: a new customer's first booking (Archivio Clienti, Prenotazioni), saved with a deposit.</summary>
 <Collection("SqlServer")>
 Public Class PrenotazioniTests
     Inherits DbTestBase

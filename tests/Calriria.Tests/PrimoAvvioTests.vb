@@ -2,7 +2,7 @@ Imports Calriria
 Imports dbutility.CalriRia.Database
 
 ''' <summary>
-''' A new install on the seeded data (issue 16): schools in a seeded town, the institute types, the adoption map with
+''' A new install on the seeded data: schools in a seeded town, the institute types, the adoption map with
 ''' specialisation 0, the distributors per province, and the purchase offered at the first start.
 ''' </summary>
 <Collection("SqlServer")>
@@ -13,7 +13,7 @@ Public Class PrimoAvvioTests
         MyBase.New(server)
     End Sub
 
-    ''' <summary>J2: Anagrafica Scuole → Scuole, a school in Cortona inserted, found in the list and edited later.</summary>
+    ''' <summary>Anagrafica Scuole → Scuole, a school in Cortona inserted, found in the list and edited later.</summary>
     <Fact>
     Public Sub Scuole_InseritaNelComuneSeminatoTrovataEModificata()
         InfoAzienda.IdProvinciaLavoro = "51"
@@ -59,7 +59,7 @@ Public Class PrimoAvvioTests
         End Using
     End Sub
 
-    ''' <summary>J3: Anagrafica Scuole → Tipi Istituti lists the seeded types and finds one by its description.</summary>
+    ''' <summary>Anagrafica Scuole → Tipi Istituti lists the seeded types and finds one by its description.</summary>
     <Fact>
     Public Sub TipiIstituti_ElencatiECercatiPerDescrizione()
         Using f As New FrmAnagraficaTipoScuola()
@@ -77,7 +77,7 @@ Public Class PrimoAvvioTests
         End Using
     End Sub
 
-    ''' <summary>J21: Adozioni → Mappa Adozioni lists a class adopted without a specialisation (SPE 0) and selects it.</summary>
+    ''' <summary>Adozioni → Mappa Adozioni lists a class adopted without a specialisation (SPE 0) and selects it.</summary>
     <Fact>
     Public Sub MappaAdozioni_ElencaLaClasseSenzaSpecializzazione()
         Esegui("INSERT INTO ANSCU0F (CodMeccanografico, Scuola, IdComune, IdProvincia, TipoIstituto) VALUES (@p0, @p1, 58091, 58, 'EE')", "RMEE16002Z", "SCUOLA PRIMARIA COLOSSEO")
@@ -92,7 +92,7 @@ Public Class PrimoAvvioTests
         End Using
     End Sub
 
-    ''' <summary>J26: Strumenti → Attribuzione with the distributors' registry open, the province Arezzo chosen, its publisher
+    ''' <summary>Strumenti → Attribuzione with the distributors' registry open, the province Arezzo chosen, its publisher
     ''' takes the distributor of that province and the publishers' registry comes up.</summary>
     <Fact>
     Public Sub Attribuzione_ProvinciaSceltaDaAlEditoreIlSuoDistributore()
@@ -107,7 +107,7 @@ Public Class PrimoAvvioTests
         End Using
     End Sub
 
-    ''' <summary>J34: the first start of an unregistered install offers the purchase; the licence service refuses it and
+    ''' <summary>the first start of an unregistered install offers the purchase; the licence service refuses it and
     ''' the install stays unregistered.</summary>
     <Fact>
     Public Sub PrimoAvvio_AcquistoOffertoERifiutatoDalServizioLicenze()

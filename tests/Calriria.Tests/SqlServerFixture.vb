@@ -7,7 +7,7 @@ Imports System.Net.Sockets
 
 ''' <summary>
 ''' Starts the SQL Server stand-in (stubs/SqlServer) on a free 127.0.0.1 port with a new data folder,
-''' which loads 001's schema script DbBookRev.sql on its first start, and stops it at the end.
+''' which loads the data layer's schema script DbBookRev.sql on its first start, and stops it at the end.
 ''' </summary>
 Public Class SqlServerFixture
     Implements IDisposable
@@ -28,7 +28,7 @@ Public Class SqlServerFixture
         DataDir = Path.Combine(Path.GetTempPath(), "sqlstandin-" & Guid.NewGuid().ToString("N"))
         Dim psi As New ProcessStartInfo("dotnet")
         psi.Arguments = """" & Path.Combine(root, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll") & """ --port " & Port &
-                        " --data """ & DataDir & """ --init """ & Path.Combine(root, "001_dbutilityCalriRiaDatabase", "sql", "DbBookRev.sql") & """"
+                        " --data """ & DataDir & """ --init """ & Path.Combine(root, "dbutility.CalriRia.Database", "sql", "DbBookRev.sql") & """"
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         psi.RedirectStandardError = True
@@ -73,7 +73,7 @@ Public MustInherit Class DbTestBase
         UsaDatabase(server.ConnectionString())
     End Sub
 
-    ' The data layer's connection string is a Friend module of 001, so it is set through reflection.
+    ' The data layer's connection string is a Friend module of the data layer, so it is set through reflection.
     Protected Shared Sub UsaDatabase(connectionString As String)
         Dim m = GetType(dbutility.CalriRia.Database.Query.Connessione).Assembly.GetType("dbutility.PublicVariabili.Connessione")
         m.GetField("VarConnectionString").SetValue(Nothing, connectionString)

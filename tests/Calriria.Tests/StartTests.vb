@@ -3,7 +3,7 @@ Imports Calriria
 Imports dbutility.CalriRia.Database
 
 ''' <summary>
-''' The program's start (issue 7): the splash through AvviaCaricamento to MDIMain as the demo, and the
+''' The program's start: the splash through AvviaCaricamento to MDIMain as the demo, and the
 ''' registration card that stores the company data and the working comuni.
 ''' </summary>
 <Collection("SqlServer")>
@@ -27,7 +27,7 @@ Public Class StartTests
             radice = Path.GetDirectoryName(radice.TrimEnd(Path.DirectorySeparatorChar))
         End While
         For Each png In {"ok.png", "Alarm.png"}
-            File.Copy(Path.Combine(radice, "002_Calriria", "src", "Img", "Title", png), Path.Combine(_cartella, "Img", "Title", png))
+            File.Copy(Path.Combine(radice, "Calriria", "src", "Img", "Title", png), Path.Combine(_cartella, "Img", "Title", png))
         Next
         ModuleFile.VarSettingsPathFile = Path.Combine(_cartella, "config_aut.Xml")
         ModuleFile.VarSettingsPathFileVer = Path.Combine(_cartella, "ver.xml")

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Calriria
 
 ''' <summary>
-''' Strumenti and the other small jobs (issues 20 and 21): remote assistance, registration check, machine code,
+''' Strumenti and the other small jobs: remote assistance, registration check, machine code,
 ''' the customers' Excel export, a print's report file fetched by FTP and the version check with its updater,
 ''' against the servers of scripts/services.sh (run folder $RUN_DIR, default run/ of the repository).
 ''' </summary>

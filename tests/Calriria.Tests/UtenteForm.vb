@@ -3,7 +3,7 @@ Imports System.Reflection
 ''' <summary>The user at the forms: a pilot for modal forms, its steps, and reflection on a form's own members.</summary>
 Friend Module UtenteForm
 
-    ' Plays the user of a modal form of the program or of 004: a timer takes the steps in turn (each step returns True
+    ' Plays the user of a modal form of the program or of SqlBackup: a timer takes the steps in turn (each step returns True
     ' once done) and closes the message boxes the form shows; after 60 s it closes what is open.
     Friend Class Pilota
         Private ReadOnly m_Passi As New Queue(Of Func(Of Form, Pilota, Boolean))

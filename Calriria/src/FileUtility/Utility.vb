@@ -3,7 +3,7 @@ Imports System.IO
 Namespace FileUtility
 
 ''' <summary>
-''' File helpers shared by BookRevolution and the updater (003 links this file).
+''' File helpers shared by BookRevolution and the updater (which links this file).
 ''' </summary>
 Public Class Utility
 

@@ -1,6 +1,6 @@
--- DbBookRev: the database of Book Revolution, as the data layer (001), the program (002) and the
--- backup part (004) use it. Columns and their order follow 001's Mapping _GetSchema builders (every
--- _InsertMassivo bulk copy fills columns by position); the tables only 002 and 004 name carry the
+-- DbBookRev: the database of Book Revolution, as the data layer, the program and the
+-- backup part (SqlBackup) use it. Columns and their order follow the data layer's Mapping _GetSchema builders (every
+-- _InsertMassivo bulk copy fills columns by position); the tables only the program and SqlBackup name carry the
 -- columns their SQL uses. Run it batch by batch at the GO lines, starting in master:
 --   the SQL Server stand-in runs it on its first start: SqlServer --data DIR --init DbBookRev.sql
 -- The install stays unregistered: APP_CONFIG has no serial, machine code or unlock code; IdCliente -1 and
@@ -803,51 +803,51 @@ CREATE TABLE [dbo].[TBL_UTENTIMENU] (
     [ContaClick] float
 )
 GO
--- discounts, emptied at the year end (002 FrmSceltaTabellaPassaggioAnno)
+-- discounts, emptied at the year end (FrmSceltaTabellaPassaggioAnno)
 CREATE TABLE [dbo].[TABSCO0F] (
     [CODICE] int,
     [DESCRI] varchar(255),
     [SCONTO] float
 )
 GO
--- branches (004 FormScaricaDB)
+-- branches (SqlBackup FormScaricaDB)
 CREATE TABLE [dbo].[Tbl_DecodificaFiliali] (
     [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CodiceFiliale] varchar(255),
     [NomeFiliale] varchar(255)
 )
 GO
--- messages, emptied at the year end (004)
+-- messages, emptied at the year end (SqlBackup)
 CREATE TABLE [dbo].[Tbl_Messaggi] (
     [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Data] datetime,
     [Messaggio] varchar(max)
 )
 GO
--- letter lists (004 year end)
+-- letter lists (SqlBackup year end)
 CREATE TABLE [dbo].[Tbl_TlistaLettere] (
     [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [dataaffidamentoda] datetime
 )
 GO
--- letter list rows (004 year end)
+-- letter list rows (SqlBackup year end)
 CREATE TABLE [dbo].[tbl_rlistalettere] (
     [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Datains] datetime
 )
 GO
--- code history (004 year end)
+-- code history (SqlBackup year end)
 CREATE TABLE [dbo].[Tbl_StoriadelCodice] (
     [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [data] datetime
 )
 GO
--- Excel work table (004 year end)
+-- Excel work table (SqlBackup year end)
 CREATE TABLE [dbo].[Tbl_TempExcel] (
     [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY
 )
 GO
--- due dates (004 year end)
+-- due dates (SqlBackup year end)
 CREATE TABLE [dbo].[Tbl_Scadenziario] (
     [id] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Data] datetime
