@@ -223,17 +223,17 @@ Public Class FrmAnagraficaDistributore
         ' code of the loaded record.
         If _InLoading Then Return -1
         Dim Selected As System.Data.DataRow = Nothing
-        Dim p As Integer = 0
+        Dim CodiceDistributore As Integer = 0
         ' A nonzero code bypasses the grid and loads that record directly.
         If CODICEGROS = 0 Then
             ' Each pass reads SelectedRows(0), so only the first selected row is ever used.
             For IRows As Integer = 0 To DGVGrossisti.PrimaryGrid.SelectedRowCount - 1
-                p = 0
+                CodiceDistributore = 0
                 Try
                     ' The cell value is converted to Integer. A null or non-numeric CODICE lands
                     ' in the Catch block.
-                    p = DGVGrossisti.PrimaryGrid.SelectedRows(0).cells("CODICE").VALUE
-                    _codiceSelezionato = p
+                    CodiceDistributore = DGVGrossisti.PrimaryGrid.SelectedRows(0).cells("CODICE").VALUE
+                    _codiceSelezionato = CodiceDistributore
                 Catch ex As Exception
                     MessageBox.Show("Selezione Errata. ", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return -1
@@ -244,16 +244,16 @@ Public Class FrmAnagraficaDistributore
            
 
         Else
-            p = CODICEGROS
-            _codiceSelezionato = p
+            CodiceDistributore = CODICEGROS
+            _codiceSelezionato = CodiceDistributore
         End If
-        If p > 0 Then
+        If CodiceDistributore > 0 Then
 
             _pErrore = ""
 
-            Dim idgrossisiDist As New dbutility.CalriRia.Database.Mapping.ANADIS0F(p)
+            Dim idgrossisiDist As New dbutility.CalriRia.Database.Mapping.ANADIS0F(CodiceDistributore)
             Me.TxtDenominazione.Text = idgrossisiDist.DESCRI
-            _CodiceInserito = p
+            _CodiceInserito = CodiceDistributore
 
 
             UIndirizzo.popola(idgrossisiDist)
@@ -268,7 +268,7 @@ Public Class FrmAnagraficaDistributore
                 DGVGrossisti.PrimaryGrid.SelectedRows(0).Cells("MEMO").Value = idgrossisiDist.MEMO
             End If
         End If
-        Return p
+        Return CodiceDistributore
 
     End Function
 
@@ -315,7 +315,7 @@ Public Class FrmAnagraficaDistributore
             Case "INSERIMENTO"
                 Dim iResult As Integer = 0
                 Dim Err As String = String.Empty
-                If Not GetMaxCodiceCliente(iResult, Err) Then
+                If Not GetMaxCodiceDistributore(iResult, Err) Then
                     MessageBox.Show(Err, "Nuovo")
                     Exit Sub
                 End If
@@ -363,7 +363,7 @@ Public Class FrmAnagraficaDistributore
 
     End Sub
 
-    Private Function GetMaxCodiceCliente(ByRef iResult As Integer, ByRef Err As String) As Boolean
+    Private Function GetMaxCodiceDistributore(ByRef iResult As Integer, ByRef Err As String) As Boolean
         Dim qNum As New dbutility.CalriRia.Database.Query.ANADIS0F
         If Not qNum.GetMaxCODICE(iResult, Err) Then
             Return False
@@ -392,9 +392,9 @@ Public Class FrmAnagraficaDistributore
         Select Case StatoForm
             Case "INSERIMENTO"
                 'devo recuperare Il max Codice
-                Dim iResult As New dbutility.CalriRia.Database.Query.ANADIS0F
+                Dim qNum As New dbutility.CalriRia.Database.Query.ANADIS0F
                 Dim MaxCodice As Integer = 0
-                If Not iResult.GetMaxCODICE(MaxCodice, _pErrore) Then
+                If Not qNum.GetMaxCODICE(MaxCodice, _pErrore) Then
                     MessageBox.Show(_pErrore, "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     If FlagInserimentoEsterno Then
                         ' E' un inserimento esterno e deve essere Chiuso 
