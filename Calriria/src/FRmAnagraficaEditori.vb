@@ -236,7 +236,7 @@ Public Class FRmAnagraficaEditori
 
     UIndirizzo.popola(oEditore)
     UExtra.popola(oEditore)
-    ' Index 0 is customer discounts and 1 is supplier discounts. GetValori at 1374 and 1375 must
+    ' Index 0 is customer discounts and 1 is supplier discounts. GetValori in SalvaAnagrafica must
     ' use the same indices.
     UscontiCli.popola(oEditore, 0)
     UScontiFor.popola(oEditore, 1)
@@ -395,7 +395,7 @@ Public Class FRmAnagraficaEditori
     _Anagrafica = New ANEDI0F(_CodiceEditoreSelezionato)
     _Anagrafica.EDITORE = TxtDenominazione.Text
 
-    ' SelectedItem is a row of the table bound at 1103, so "Codice" must stay that table's key
+    ' SelectedItem is a row of the table bound in ConnettiComboDistributori, so "Codice" must stay that table's key
     ' column.
     _Anagrafica.DISTRIB = ComboDistriburori.SelectedItem("Codice")
 
@@ -415,7 +415,7 @@ Public Class FRmAnagraficaEditori
       Case "INSERIMENTO"
 
         ' The code written on insert comes from GetNextCodEd at save time. The MaxCod+1 value
-        ' prepared when insert mode opened only decided which record was loaded at 1367.
+        ' prepared when insert mode opened only decided which record was loaded at the start of SalvaAnagrafica.
         _Anagrafica.CODED = _Anagrafica.GetNextCodEd(PublicVariabili._pErrore) + 1
         _Anagrafica.FlagModificaManuale = True
 
@@ -662,7 +662,7 @@ Public Class FRmAnagraficaEditori
     Return True
   End Function
 
-  Private Sub TSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPulisci.Click
+  Private Sub TPulisci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPulisci.Click
     ' Clearing every column's FilterExpr brings back all rows without reloading the data.
     For Each column As GridColumn In Me.DGVEditori.PrimaryGrid.Columns
       column.FilterExpr = Nothing
@@ -749,7 +749,7 @@ Public Class FRmAnagraficaEditori
   Private Sub T_HELP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
   End Sub
 
-  Private Sub DgvLibri_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVEditori.SelectionChanged
+  Private Sub DGVEditori_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVEditori.SelectionChanged
     ' Selection changes are ignored while loading and in search state.
     If (_InLoading = True) Then Exit Sub
     If StatoForm = "RICERCA" Then Exit Sub
