@@ -24,7 +24,7 @@ Public Class FrmAnagraficaEnte
         Me.FlagInserimentoEsterno = IFlagInserimentoEsterno
     End Sub
 
-    Private Sub FrmAnagraficaCli_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmAnagraficaEnte_Load(sender As Object, e As EventArgs) Handles Me.Load
         'se il form viene caricato dall'esterno per inserire un ente, predo i controlli e creo la modalita inserimento
         If Me.FlagInserimentoEsterno = True Then
             ' In external mode the grid is not loaded and the toolbar opens directly in insert
@@ -109,25 +109,25 @@ Public Class FrmAnagraficaEnte
     Private Function SelezionaRiga(Optional ByVal CODENTE As Integer = 0) As String
         Dim CODICE As Integer
         Dim row As DataGridViewRow
-        Dim ROWHello As DataRow = Nothing
+        Dim RigaEnte As DataRow = Nothing
 
         CODICE = 0
         If CODENTE = 0 Then
             For Each row In Me.DGVEnti.SelectedRows
-                ROWHello = Nothing
+                RigaEnte = Nothing
                 Try
 
                     Dim view = DirectCast(row.DataBoundItem, DataRowView)
-                    ROWHello = view.Row
+                    RigaEnte = view.Row
                 Catch ex As Exception
 
                 End Try
                 CODICE = 0
                 Try
 
-                    ' A row not bound to a DataRowView leaves ROWHello as Nothing, and this line
+                    ' A row not bound to a DataRowView leaves RigaEnte as Nothing, and this line
                     ' then fails into the warning.
-                    CODICE = Convert.ToInt32(ROWHello("CODENT"))
+                    CODICE = Convert.ToInt32(RigaEnte("CODENT"))
                 Catch ex As Exception
                     MessageBox.Show("Selezione Errata. ", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Return ""
@@ -177,7 +177,7 @@ Public Class FrmAnagraficaEnte
 
                 ' The code is fetched before any control is cleared. If the query fails, the form
                 ' stays on the current record and does not enter insert mode.
-                If Me.GetMaxCodiceCliente(iResult, ErrString) = False Then
+                If Me.GetMaxCodiceEnte(iResult, ErrString) = False Then
                     MessageBox.Show(ErrString, "Nuovo")
                     Exit Sub
                 End If
@@ -237,7 +237,7 @@ Public Class FrmAnagraficaEnte
         ' over the edited fields. ModalitaNormale enables it again.
         Me.DGVEnti.Enabled = False
     End Sub
-    Private Function GetMaxCodiceCliente(ByRef iResult As Integer, ByRef Err As String) As Boolean
+    Private Function GetMaxCodiceEnte(ByRef iResult As Integer, ByRef Err As String) As Boolean
         Dim MaxCodice As New dbutility.CalriRia.Database.Query.ANAENT0F
 
         If MaxCodice.GetMaxCODENT(iResult, Err) = False Then
@@ -481,7 +481,7 @@ Public Class FrmAnagraficaEnte
     Private Sub T_HELP_Click(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub DGVClienti_SelectionChanged(sender As Object, e As EventArgs) Handles DGVEnti.SelectionChanged
+    Private Sub DGVEnti_SelectionChanged(sender As Object, e As EventArgs) Handles DGVEnti.SelectionChanged
         If Me._LoadingForm = False Then Exit Sub
         Me.SelezionaRiga()
     End Sub
