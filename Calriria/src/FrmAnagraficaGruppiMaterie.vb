@@ -3,7 +3,7 @@ Public Class FrmAnagraficaGruppiMaterie
     '  *************************************************************************
     '      Variabili Private 
     '  *************************************************************************
-    Private ObjEnti As dbutility.CalriRia.Database.Mapping.ANGRU0F = New dbutility.CalriRia.Database.Mapping.ANGRU0F
+    Private ObjGruppiMaterie As dbutility.CalriRia.Database.Mapping.ANGRU0F = New dbutility.CalriRia.Database.Mapping.ANGRU0F
     Private Nrecord As Integer
     Private RecordCorrente As Integer
     Private StatoForm As String
@@ -38,7 +38,7 @@ Public Class FrmAnagraficaGruppiMaterie
             UGruppoMaterie.MettiInLettura(True, "", "")
             StatoForm = "LETTURA"
 
-            ConnettiDataGrid(ObjEnti, False)
+            ConnettiDataGrid(ObjGruppiMaterie, False)
             Nrecord = DGVGruppoMaterie.RowCount
             If Nrecord = 0 Then
                 GestoreForm.Controlli.MenuTool.PutItem_InRecordZero(ToolStrip)
@@ -53,9 +53,9 @@ Public Class FrmAnagraficaGruppiMaterie
     End Sub
 
     Private Sub EseguiRicerca(ByVal FlagRunTime As Boolean)
-        Dim oEnti As dbutility.CalriRia.Database.Mapping.ANGRU0F = New dbutility.CalriRia.Database.Mapping.ANGRU0F
-        oEnti = UGruppoMaterie.GetValori(oEnti)
-        ConnettiDataGrid(oEnti, True)
+        Dim oGruppoMaterie As dbutility.CalriRia.Database.Mapping.ANGRU0F = New dbutility.CalriRia.Database.Mapping.ANGRU0F
+        oGruppoMaterie = UGruppoMaterie.GetValori(oGruppoMaterie)
+        ConnettiDataGrid(oGruppoMaterie, True)
         ' A record is loaded automatically only when exactly one row matches.
         If DGVGruppoMaterie.RowCount = 1 Then
             DGVGruppoMaterie.Rows(0).Selected = True
@@ -93,12 +93,12 @@ Public Class FrmAnagraficaGruppiMaterie
 
     End Sub
 
-    Private Sub ConnettiDataGrid(ByVal oEnti As dbutility.CalriRia.Database.Mapping.ANGRU0F, ByVal IflagLike As Boolean)
-        Dim ObjislobffTabellaOrigine As dbutility.CalriRia.Database.Mapping.ANGRU0F = New dbutility.CalriRia.Database.Mapping.ANGRU0F
+    Private Sub ConnettiDataGrid(ByVal oGruppoMaterie As dbutility.CalriRia.Database.Mapping.ANGRU0F, ByVal IflagLike As Boolean)
+        Dim ObjTabellaOrigine As dbutility.CalriRia.Database.Mapping.ANGRU0F = New dbutility.CalriRia.Database.Mapping.ANGRU0F
         Dim dtResult As DataTable = New DataTable("GMaterie")
         _pErrore = ""
 
-        dtResult = ObjislobffTabellaOrigine.GetRecord_AsDataTable(oEnti, _pErrore, IflagLike)
+        dtResult = ObjTabellaOrigine.GetRecord_AsDataTable(oGruppoMaterie, _pErrore, IflagLike)
         DGVGruppoMaterie.DataSource = dtResult
 
         ' DataSource is assigned before this check, so a table of Nothing leaves the grid without
@@ -119,12 +119,12 @@ Public Class FrmAnagraficaGruppiMaterie
         Dim CodiceSel As Integer = 0
 
         If CODE = 0 Then
-            For Each oridataGrid As DataGridViewRow In DGVGruppoMaterie.SelectedRows
+            For Each RigaGriglia As DataGridViewRow In DGVGruppoMaterie.SelectedRows
                 Row = Nothing
                 Try
                     ' A failed cast leaves Row as Nothing. The COD read below then fails and shows
                     ' the selection error.
-                    Dim dataRowView As DataRowView = DirectCast(oridataGrid.DataBoundItem, DataRowView)
+                    Dim dataRowView As DataRowView = DirectCast(RigaGriglia.DataBoundItem, DataRowView)
                     Row = dataRowView.Row
                 Catch ex As Exception
                 End Try
@@ -146,8 +146,8 @@ Public Class FrmAnagraficaGruppiMaterie
 
         If CodiceSel > 0 Then
             _pErrore = ""
-            Dim oEnti As New dbutility.CalriRia.Database.Mapping.ANGRU0F(CodiceSel)
-            UGruppoMaterie.popola(oEnti)
+            Dim oGruppoMaterie As New dbutility.CalriRia.Database.Mapping.ANGRU0F(CodiceSel)
+            UGruppoMaterie.popola(oGruppoMaterie)
 
         End If
 
@@ -182,13 +182,13 @@ Public Class FrmAnagraficaGruppiMaterie
                 End If
                 UGruppoMaterie.SetTipoOperazione = "INSERIMENTO"
                 UGruppoMaterie.MettiInLettura(False, StatoForm, "")
-                Dim oEnti As New dbutility.CalriRia.Database.Mapping.ANGRU0F
+                Dim oGruppoMaterie As New dbutility.CalriRia.Database.Mapping.ANGRU0F
                 ' The new code is the current maximum plus one. For example, a maximum of 12 gives
                 ' 13. If the maximum cannot be read, insert mode is never entered and the grid
                 ' stays enabled.
-                oEnti.COD = IdMAX + 1
+                oGruppoMaterie.COD = IdMAX + 1
 
-                UGruppoMaterie.popola(oEnti)
+                UGruppoMaterie.popola(oGruppoMaterie)
 
                 UGruppoMaterie.SetTipoOperazione = "INSERIMENTO"
                 GestoreForm.Controlli.MenuTool.PutItem_InsertMod(ToolStrip)
@@ -291,7 +291,7 @@ Public Class FrmAnagraficaGruppiMaterie
         ' shows the saved record even if its row has moved.
         If StatoForm = "MODIFICA" Then IdeDaSelezionare = UGruppoMaterie.SetCodice
 
-        ConnettiDataGrid(ObjEnti, False)
+        ConnettiDataGrid(ObjGruppiMaterie, False)
 
         UGruppoMaterie.MettiInLettura(True, StatoForm, "")
         Select Case StatoForm
@@ -424,13 +424,13 @@ Public Class FrmAnagraficaGruppiMaterie
         Dim NomeAnagrafica As String = String.Empty
         Try
             If DGVGruppoMaterie.SelectedRows.Count = 0 Then Exit Sub
-            Dim oEnti As New dbutility.CalriRia.Database.Mapping.ANGRU0F
-            oEnti.COD = CInt(DGVGruppoMaterie.SelectedRows(0).Cells("COD").Value)
+            Dim oGruppoMaterie As New dbutility.CalriRia.Database.Mapping.ANGRU0F
+            oGruppoMaterie.COD = CInt(DGVGruppoMaterie.SelectedRows(0).Cells("COD").Value)
             NomeAnagrafica = DGVGruppoMaterie.SelectedRows(0).Cells("DESCRI").Value.ToString
             ' Answering No leaves the record untouched.
             If MessageBox.Show("Sicuro di voler cancellare il gruppo materie " & NomeAnagrafica & " ?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
-            oEnti._Cancella(oEnti, False, _pErrore, False)
-            ConnettiDataGrid(ObjEnti, False)
+            oGruppoMaterie._Cancella(oGruppoMaterie, False, _pErrore, False)
+            ConnettiDataGrid(ObjGruppiMaterie, False)
             Nrecord = DGVGruppoMaterie.RowCount
             ModalitaNormale()
         Catch ex As Exception
@@ -460,7 +460,7 @@ Public Class FrmAnagraficaGruppiMaterie
 
     End Sub
 
-    Private Sub DGVClienti_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVGruppoMaterie.SelectionChanged
+    Private Sub DGVGruppoMaterie_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVGruppoMaterie.SelectionChanged
         ' While searching, a selection change must not overwrite the criteria typed into the
         ' control with the selected row's data.
         If DGVGruppoMaterie.SelectedRows.Count > 0 Then RecordCorrente = DGVGruppoMaterie.SelectedRows(0).Index
