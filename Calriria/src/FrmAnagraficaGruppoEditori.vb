@@ -34,7 +34,7 @@ Public Class FrmAnagraficaGruppoEditori
         InitializeComponent()
         FlagInserimentoEsterno = IFlagInserimentoEsterno
     End Sub
-    Private Sub FrmAnagraficaGruppiMaterie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmAnagraficaGruppoEditori_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' In external mode the form starts in INSERIMENTO and the name box stays editable, so Save
         ' inserts straight away.
         If FlagInserimentoEsterno Then
@@ -106,7 +106,7 @@ Public Class FrmAnagraficaGruppoEditori
     Private Function SelezionaRiga(Optional ByVal CODRED As Integer = 0) As String
 
         Dim _DRow As DataRow = Nothing
-        Dim _Coded As Integer = 0
+        Dim _CodRed As Integer = 0
 
         If IGridGruppoEditori.Rows.Count = 0 Then
             Return ""
@@ -132,30 +132,30 @@ Public Class FrmAnagraficaGruppoEditori
             If CODRED = 0 Then
                 ' With several rows selected the last one wins.
                 For indice As Integer = 0 To IGridGruppoEditori.SelectedRows.Count - 1
-                    _Coded = 0
+                    _CodRed = 0
                     Try
-                        _Coded = Convert.ToInt32(IGridGruppoEditori.SelectedRows(indice).Cells("CODRED").Value.ToString())
-                        _codiceSelezionato = _Coded
+                        _CodRed = Convert.ToInt32(IGridGruppoEditori.SelectedRows(indice).Cells("CODRED").Value.ToString())
+                        _codiceSelezionato = _CodRed
                     Catch ex As Exception
                         MessageBox.Show("Selezione Errata. ", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Return ""
                     End Try
                 Next
             Else
-                _Coded = CODRED
-                _codiceSelezionato = _Coded
+                _CodRed = CODRED
+                _codiceSelezionato = _CodRed
             End If
 
             ' A code of 0 or less stops here, with the boxes already cleared.
-            If _Coded <= 0 Then Return _Coded
+            If _CodRed <= 0 Then Return _CodRed
 
             _pErrore = ""
-            Dim _ANREDI0F As New ANREDI0F(_Coded)
+            Dim _ANREDI0F As New ANREDI0F(_CodRed)
 
             For Each _CercaTracciati As Strutture.TracciatiRecord.Editori.Tracciati In InfoTracciati.ListaTracciati
 
                 ' Only the first entry for this code is used.
-                If _CercaTracciati.Coded = _Coded Then
+                If _CercaTracciati.Coded = _CodRed Then
 
                     CK_ESPORTAFILE.Checked = True
                     ' Compared in upper case, with two spellings accepted for Loescher and Leaweb.
@@ -198,11 +198,11 @@ Public Class FrmAnagraficaGruppoEditori
             Dim _ANEDI0F As New ANEDI0F
             ' Publishers are filtered by RAGGEDI, the link field that T_AddEditore sets and
             ' T_deLEditore resets to 0.
-            _ANEDI0F.RAGGEDI = _Coded
+            _ANEDI0F.RAGGEDI = _CodRed
             _DtEditori = _ANEDI0F.GetRecord_AsDataTable(_ANEDI0F, _pErrore, False)
             IGridEditori.FillWithData(_DtEditori)
             ModificaLayoutDataGridEditori()
-            Return _Coded
+            Return _CodRed
         End If
 
 
@@ -263,9 +263,9 @@ Public Class FrmAnagraficaGruppoEditori
         Select Case stato
             Case "INSERIMENTO"
                 Dim Err As String = String.Empty
-                Dim _index As Integer = 0
+                Dim MaxCodice As Integer = 0
                 ' If the highest code can't be read, insert mode is not entered.
-                If Not GetMaxCodiceGruppo(_index, Err) Then
+                If Not GetMaxCodiceGruppo(MaxCodice, Err) Then
                     MessageBox.Show(Err, "Nuovo")
                     Exit Sub
                 Else
@@ -275,7 +275,7 @@ Public Class FrmAnagraficaGruppoEditori
                     grEsporta.Enabled = True
 
                     Dim _Agg As New ANREDI0F
-                    _Agg.CODRED = _index + 1
+                    _Agg.CODRED = MaxCodice + 1
                     _Agg.RAGGEDIT = TxtDenominazione.Text
 
                     GestoreForm.Controlli.MenuTool.PutItem_InsertMod(ToolStrip)
@@ -315,7 +315,7 @@ Public Class FrmAnagraficaGruppoEditori
 
     Private Function SalvaAnagrafica() As Boolean
 
-        Dim _Errore As Boolean
+        Dim _Esito As Boolean
         Dim Ianagrafica As New ANREDI0F
         Ianagrafica.RAGGEDIT = TxtDenominazione.Text
         Ianagrafica.UTENTE = Utente.Denominazione
@@ -339,8 +339,8 @@ Public Class FrmAnagraficaGruppoEditori
                 Dim msgE As String = ""
                 ' A nonzero return from _Inserisci counts as success. Zero shows the failure
                 ' message with the text left in msgE.
-                _Errore = (Ianagrafica._Inserisci(Ianagrafica, msgE) <> 0)
-                If Not _Errore Then
+                _Esito = (Ianagrafica._Inserisci(Ianagrafica, msgE) <> 0)
+                If Not _Esito Then
                     MessageBox.Show("Attenzione !!! " + vbCrLf + "L'inserimento non è andato a buon fine" + vbCrLf + "Controllare La connessione al Server " + vbCrLf + "Errore : " + msgE, "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' In external mode the form is hidden, not closed, and _CodiceInserito reports
                     ' the outcome: -1 after a failed insert.
@@ -356,7 +356,7 @@ Public Class FrmAnagraficaGruppoEditori
 
                 _pErrore = ""
 
-                If _Errore Then
+                If _Esito Then
                     Nrecord += 1
                 End If
 
@@ -370,9 +370,9 @@ Public Class FrmAnagraficaGruppoEditori
                 Ianagrafica.RAGGEDIT = TxtDenominazione.Text
                 Ianagrafica.UTENTE = Utente.Denominazione
                 _pErrore = ""
-                _Errore = (Ianagrafica._Modifica(Ianagrafica, _pErrore) <> 0)
+                _Esito = (Ianagrafica._Modifica(Ianagrafica, _pErrore) <> 0)
 
-                If Not _Errore Then
+                If Not _Esito Then
                     MessageBox.Show("Attenzione !!! " + vbCrLf + "La modifica di " & Ianagrafica.RAGGEDIT & " non è andato a buon fine" + vbCrLf + "Controllare La connessione al Server ", "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' In external mode _CodiceInserito is 0 after a failed modify and the group
                     ' code after a successful one.
@@ -644,9 +644,9 @@ Public Class FrmAnagraficaGruppoEditori
         Catch ex As Exception
         End Try
 
-        Dim _Coded As Integer = -1
+        Dim _CodRed As Integer = -1
         If StatoForm = "MODIFICA" Then
-            _Coded = _codiceSelezionato
+            _CodRed = _codiceSelezionato
         End If
 
         CaricaDataSet()
@@ -660,7 +660,7 @@ Public Class FrmAnagraficaGruppoEditori
             Case "INSERIMENTO"
                 SelezionaRiga(_CodiceInserito)
             Case "MODIFICA"
-                SelezionaRiga(_Coded)
+                SelezionaRiga(_CodRed)
             Case Else
                 Return False
         End Select
@@ -770,7 +770,7 @@ Public Class FrmAnagraficaGruppoEditori
         If IGridGruppoEditori.SelectedRows.Count = 0 Then
             MessageBox.Show("Selezionare una Riga", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            Dim _Coded As String = IGridGruppoEditori.SelectedRows(0).Cells("CODRED").Value.ToString()
+            Dim _CodRed As String = IGridGruppoEditori.SelectedRows(0).Cells("CODRED").Value.ToString()
             Dim Frm As New FrmCercaGenerico("Cerca Editore da in inserire ", "", "", "TIPO_EDITORE")
             Frm.ShowDialog()
             Dim _code As Integer = Frm._id
@@ -779,7 +779,7 @@ Public Class FrmAnagraficaGruppoEditori
             Dim _ANEDI0F As New ANEDI0F(_code)
             ' Linking sets the publisher's RAGGEDI to the selected group's CODRED. SelezionaRiga
             ' then refreshes the publisher list.
-            _ANEDI0F.RAGGEDI = _Coded
+            _ANEDI0F.RAGGEDI = _CodRed
             _ANEDI0F._Modifica(_ANEDI0F, _pErrore)
             SelezionaRiga()
 
