@@ -37,7 +37,7 @@ Public Class FrmAnagraficaLibrixTitolo
         FlagInserimentoEsterno = IFlagInserimentoEsterno
 
     End Sub
-    Private Sub FRmAnagraficaEditori_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmAnagraficaLibrixTitolo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         '------------------------------------------------------------
         'Inserimento da Esterna
         '------------------------------------------------------------
@@ -194,7 +194,7 @@ Public Class FrmAnagraficaLibrixTitolo
         If Me._InLoading = True Then Return -1
         ' An empty selection returns -1 and leaves the buttons in their previous state.
         If Me.DgvLibri.PrimaryGrid.SelectedRowCount = 0 Then Return -1
-        Dim itemp As Integer = 0
+        Dim CodiceLibro As Integer = 0
         Dim codice As String = ""
 
         ' Zero means read the code from the selection. Any other value is returned as it is,
@@ -203,11 +203,11 @@ Public Class FrmAnagraficaLibrixTitolo
             ' MultiSelect is False, so this runs at most once in practice. With more rows the last
             ' one would win.
             For i As Integer = 0 To Me.DgvLibri.PrimaryGrid.SelectedRowCount - 1
-                itemp = 0
+                CodiceLibro = 0
                 Try
                     ' A Nothing or non-numeric CDPAR makes ToString or ToInt32 throw. The catch
                     ' disables Modifica and Scheda Libro and returns -1.
-                    itemp = Convert.ToInt32(Me.DgvLibri.PrimaryGrid.SelectedRows.Cast(Of Object)(i).Cells("CDPAR").value.ToString)
+                    CodiceLibro = Convert.ToInt32(Me.DgvLibri.PrimaryGrid.SelectedRows.Cast(Of Object)(i).Cells("CDPAR").value.ToString)
                     codice = Me.DgvLibri.PrimaryGrid.SelectedRows.Cast(Of Object)(i).Cells(1).Value.ToString
                 Catch ex As Exception
                     Me.TModifica.Enabled = False
@@ -217,14 +217,14 @@ Public Class FrmAnagraficaLibrixTitolo
             Next
 
         Else
-            itemp = iCodiceLibro
+            CodiceLibro = iCodiceLibro
         End If
         ' Buttons are enabled even for a code of 0. Callers reject only negative results, so 0 is
         ' passed on.
-        If itemp > 0 Then PublicVariabili._pErrore = ""
+        If CodiceLibro > 0 Then PublicVariabili._pErrore = ""
         Me.TModifica.Enabled = True
         Me.TDettaglio.Enabled = True
-        Return itemp
+        Return CodiceLibro
     End Function
     Private Sub ModalitaNormale()
         StatoForm = "LETTURA"
@@ -239,7 +239,7 @@ Public Class FrmAnagraficaLibrixTitolo
                 '----------------------------------------------------------
                 'CONTROLLO CHE SIA POSSIBILE PRELEVARE IL MASSIMO CODICE
                 '---------------------------------------------------------
-                If Me.GetMaxCodiceEditore(iResult, Erroreintrasnazione) = False Then
+                If Me.GetMaxCodiceLibro(iResult, Erroreintrasnazione) = False Then
                     MessageBox.Show(Erroreintrasnazione, "Nuovo")
                     Exit Sub
                 End If
@@ -260,7 +260,7 @@ Public Class FrmAnagraficaLibrixTitolo
         ' The grid stays disabled in every mode until ModalitaNormale enables it again.
         Me.DgvLibri.Enabled = False
     End Sub
-    Private Function GetMaxCodiceEditore(ByRef iResult As Integer, ByRef Err As String) As Boolean
+    Private Function GetMaxCodiceLibro(ByRef iResult As Integer, ByRef Err As String) As Boolean
         'GETMAXCODICEANAGRAFE:FUNZIONE CHE MI RITORNA IL MASSIMO CODICE
         'DI TUTTI QUELLI INSERITI NEL DATABASE 
         Dim Execute As New dbutility.CalriRia.Database.Query.ANLIB0F()
@@ -295,16 +295,16 @@ Public Class FrmAnagraficaLibrixTitolo
 
 
         If StatoForm = "INSERIMENTO" Then
-            Dim ObjsimileEditore As New dbutility.CalriRia.Database.Mapping.ANLIB0F
+            Dim ObjLibroSimile As New dbutility.CalriRia.Database.Mapping.ANLIB0F
             ' Titles of 7 characters or fewer skip the similarity check. "Il nome della rosa" (18
             ' characters) is searched with its first 11, "Il nome del".
             If Ianagrafica.TITOLO.Length > 7 Then
 
                 ' rimuovo gli ultimi 7 caratterri e verifico la ocntriinsidebza 
-                ObjsimileEditore.TITOLO = Ianagrafica.TITOLO.Substring(0, Ianagrafica.TITOLO.Length - 7)
+                ObjLibroSimile.TITOLO = Ianagrafica.TITOLO.Substring(0, Ianagrafica.TITOLO.Length - 7)
                 ' Cleared so that an error left by the lookup below comes only from this call.
                 PublicVariabili._pErrore = ""
-                Dim srecord As DataTable = ObjsimileEditore.GetRecord_AsDataTable(ObjsimileEditore, PublicVariabili._pErrore, True)
+                Dim srecord As DataTable = ObjLibroSimile.GetRecord_AsDataTable(ObjLibroSimile, PublicVariabili._pErrore, True)
                 ' Nothing or zero rows count as no match. With matches, No cancels the save and
                 ' Yes continues.
                 If Not (srecord Is Nothing) AndAlso srecord.Rows.Count > 0 Then
@@ -404,14 +404,14 @@ Public Class FrmAnagraficaLibrixTitolo
         '-------------------------------------------------------------
         'Catturo il Codice Anagrafico Selezionato : 
         '-------------------------------------------------------------
-        Dim riga As Integer = Me.DgvLibri.PrimaryGrid.SelectedRows.Cast(Of Object)(0).Cells("CDPAR").value
-        If riga < 0 Then
+        Dim CodiceLibro As Integer = Me.DgvLibri.PrimaryGrid.SelectedRows.Cast(Of Object)(0).Cells("CDPAR").value
+        If CodiceLibro < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", _
                                   "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         ' VADO ALLA MODIFICA 
-        Dim Nuovalibro As New FrmAddLibro(riga)
+        Dim Nuovalibro As New FrmAddLibro(CodiceLibro)
         ' Unlike TAdd, the list is reloaded whatever the dialog outcome.
         Nuovalibro.ShowDialog()
         '
@@ -501,7 +501,7 @@ Public Class FrmAnagraficaLibrixTitolo
 
 
 
-    Private Sub DgvLibri_DoubleClick_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvLibri.DoubleClick
+    Private Sub DgvLibri_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvLibri.DoubleClick
         ' Same path as Scheda Libro but without the empty-selection message. SelezionaRiga returns
         ' -1 in that case, which the check below handles.
         Dim Selezionato As Integer = Me.SelezionaRiga(0)
