@@ -54,10 +54,10 @@ Public Class FrmAnagraficaMaterie
 #Region " Gestione Operazioni Principali "
 
     Private Sub EseguiRicerca(ByVal FlagRunTime As Boolean)
-        Dim iric10 As New dbutility.CalriRia.Database.Mapping.ANMAT0F
-        iric10 = UMaterie.GetValori(iric10)
-        iric10 = UAltridatiMaterie.GetValori(iric10)
-        ConnettiDataGrid(iric10, True)
+        Dim oRicerca As New dbutility.CalriRia.Database.Mapping.ANMAT0F
+        oRicerca = UMaterie.GetValori(oRicerca)
+        oRicerca = UAltridatiMaterie.GetValori(oRicerca)
+        ConnettiDataGrid(oRicerca, True)
         ' A row is loaded into the controls only when the search finds exactly one match.
         If (DGVMaterie.RowCount = 1) Then
             DGVMaterie.Rows(0).Selected = True
@@ -233,19 +233,19 @@ Public Class FrmAnagraficaMaterie
     End Function
 
     Private Function SalvaAnagrafica() As Boolean
-        Dim iDgvMaterie As New dbutility.CalriRia.Database.Mapping.ANMAT0F
-        iDgvMaterie = UMaterie.GetValori(iDgvMaterie)
-        iDgvMaterie = UAltridatiMaterie.GetValori(iDgvMaterie)
-        iDgvMaterie.UTENTE = Utente.Denominazione
+        Dim oMateria As New dbutility.CalriRia.Database.Mapping.ANMAT0F
+        oMateria = UMaterie.GetValori(oMateria)
+        oMateria = UAltridatiMaterie.GetValori(oMateria)
+        oMateria.UTENTE = Utente.Denominazione
 
         'CONTROLLO VINCOLI
-        If Not ControllaVincoli(iDgvMaterie, StatoForm) Then Exit Function
+        If Not ControllaVincoli(oMateria, StatoForm) Then Exit Function
 
         Select Case StatoForm
             Case "INSERIMENTO"
                 Dim Err As String = ""
                 ' A return of 0 from _Inserisci means failure, with the reason in Err.
-                Dim Result As Boolean = (iDgvMaterie._Inserisci(iDgvMaterie, Err) <> 0)
+                Dim Result As Boolean = (oMateria._Inserisci(oMateria, Err) <> 0)
                 If Not Result Then
                     MessageBox.Show("Attenzione !!! " & vbCrLf & "L'inserimento non è andato a buon fine" & vbCrLf & "Controllare La connessione al Server " & vbCrLf & "Errore : " & Err, "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' In external insert mode the form is hidden, not closed, and _CodiceInserito
@@ -257,7 +257,7 @@ Public Class FrmAnagraficaMaterie
                     Return False
                 Else
                     If FlagInserimentoEsterno Then
-                        _CodiceInserito = iDgvMaterie.COD
+                        _CodiceInserito = oMateria.COD
                         Me.Hide()
                         Return True
                     Else
@@ -271,14 +271,14 @@ Public Class FrmAnagraficaMaterie
                 _pErrore = ""
                 ' The record is rebuilt from the code shown in UMaterie, and the values from both
                 ' controls are then laid over it.
-                iDgvMaterie = New dbutility.CalriRia.Database.Mapping.ANMAT0F(UMaterie.SetCodice)
-                iDgvMaterie = UMaterie.GetValori(iDgvMaterie)
-                iDgvMaterie = UAltridatiMaterie.GetValori(iDgvMaterie)
-                iDgvMaterie.UTENTE = Utente.Denominazione
+                oMateria = New dbutility.CalriRia.Database.Mapping.ANMAT0F(UMaterie.SetCodice)
+                oMateria = UMaterie.GetValori(oMateria)
+                oMateria = UAltridatiMaterie.GetValori(oMateria)
+                oMateria.UTENTE = Utente.Denominazione
                 _pErrore = ""
-                Dim Result As Boolean = (iDgvMaterie._Modifica(iDgvMaterie, _pErrore) <> 0)
+                Dim Result As Boolean = (oMateria._Modifica(oMateria, _pErrore) <> 0)
                 If Not Result Then
-                    MessageBox.Show("Attenzione !!! " & vbCrLf & "La modifica di " & iDgvMaterie.DESCRI & " non è andato a buon fine" & vbCrLf & "Controllare La connessione al Server ", "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("Attenzione !!! " & vbCrLf & "La modifica di " & oMateria.DESCRI & " non è andato a buon fine" & vbCrLf & "Controllare La connessione al Server ", "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     If FlagInserimentoEsterno Then
                         _CodiceInserito = 0
                         Me.Hide()
@@ -286,7 +286,7 @@ Public Class FrmAnagraficaMaterie
                     Return False
                 Else
                     If FlagInserimentoEsterno Then
-                        _CodiceInserito = iDgvMaterie.COD
+                        _CodiceInserito = oMateria.COD
                         Me.Hide()
                         Return True
                     End If
@@ -295,13 +295,13 @@ Public Class FrmAnagraficaMaterie
 
         ' The row index and code are read before ConnettiDataGrid rebinds the grid, because
         ' rebinding discards the current selection.
-        Dim jj As Integer = 0
+        Dim RigaSelezionata As Integer = 0
         If DGVMaterie.RowCount > 0 Then
-            jj = DGVMaterie.SelectedRows(0).Index
+            RigaSelezionata = DGVMaterie.SelectedRows(0).Index
         End If
-        Dim jmart As Integer = -1
+        Dim CodiceMateria As Integer = -1
         If StatoForm = "MODIFICA" Then
-            jmart = Me.UMaterie.SetCodice
+            CodiceMateria = Me.UMaterie.SetCodice
         End If
         ' The filter object is empty and partial matching is off, so this reloads the full list.
         ConnettiDataGrid(ObjMaterie, False)
@@ -317,9 +317,9 @@ Public Class FrmAnagraficaMaterie
                 SelezionaRiga()
                 Return True
             Case "MODIFICA"
-                DGVMaterie.Rows(jj).Selected = True
-                DGVMaterie.CurrentCell = DGVMaterie.Item(4, jj)
-                SelezionaRiga(jmart)
+                DGVMaterie.Rows(RigaSelezionata).Selected = True
+                DGVMaterie.CurrentCell = DGVMaterie.Item(4, RigaSelezionata)
+                SelezionaRiga(CodiceMateria)
                 Return True
         End Select
 
@@ -344,11 +344,11 @@ Public Class FrmAnagraficaMaterie
                 ' Applicata"; names of three characters or fewer are not checked.
                 iDescri.DESCRI = Ianagrafica.DESCRI.Substring(0, Ianagrafica.DESCRI.Length - 3)
                 _pErrore = ""
-                Dim oDataSet As DataTable = iDescri.GetRecord_AsDataTable(iDescri, _pErrore, True)
-                If oDataSet IsNot Nothing Then
-                    If oDataSet.Rows.Count > 0 Then
+                Dim oDataTable As DataTable = iDescri.GetRecord_AsDataTable(iDescri, _pErrore, True)
+                If oDataTable IsNot Nothing Then
+                    If oDataTable.Rows.Count > 0 Then
                         ' The user may still go ahead despite the similar records found.
-                        If MessageBox.Show("Attenzione " & vbCrLf & "l'anagrafica Materie, presenta forti similituini con altri " & oDataSet.Rows.Count & " Record" & vbCrLf & "Continuare con l'inserimento ? ", "Anagrafica Simile ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
+                        If MessageBox.Show("Attenzione " & vbCrLf & "l'anagrafica Materie, presenta forti similituini con altri " & oDataTable.Rows.Count & " Record" & vbCrLf & "Continuare con l'inserimento ? ", "Anagrafica Simile ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
                             Return False
                         End If
                     End If
@@ -469,7 +469,7 @@ Public Class FrmAnagraficaMaterie
 
 #End Region
 
-    Private Sub DGVClienti_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVMaterie.SelectionChanged
+    Private Sub DGVMaterie_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGVMaterie.SelectionChanged
         ' In search mode the controls hold the search criteria, and reloading a row would
         ' overwrite them.
         If DGVMaterie.SelectedRows.Count > 0 Then RecordCorrente = DGVMaterie.SelectedRows(0).Index
