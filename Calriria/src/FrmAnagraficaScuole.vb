@@ -33,7 +33,7 @@ Public Class FrmAnagraficaScuole
     ''' External insert mode opens straight into INSERIMENTO and leaves _FlagLoad True. Grid clicks
     ''' then never load a row over the fields being typed. Only read mode clears _FlagLoad.
     ''' </summary>
-    Private Sub FrmAnagraficaCli_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FrmAnagraficaScuole_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Me.UExtra.SetInterfaccia = "TIPO_SCUOLE"
         Me.UAltridati_DISTR.SetInterfaccia = "TIPO_SCUOLE"
         If FlagInserimentoEsterno Then
@@ -240,7 +240,7 @@ Public Class FrmAnagraficaScuole
                 Dim iErr As String = String.Empty
                 ' If the highest code cannot be read, insert mode is abandoned before any field is
                 ' cleared.
-                If Not GetMaxCodiceCliente(iRes, iErr) Then
+                If Not GetMaxCodiceScuola(iRes, iErr) Then
                     MessageBox.Show(iErr, "Nuovo")
                     Exit Sub
                 End If
@@ -260,12 +260,12 @@ Public Class FrmAnagraficaScuole
                 Me.UAltridati_DISTR.MettiInLettura(False, "INSERIMENTO", "")
                 Me.UExtra.PulisciControlli(False)
 
-                Dim ALZLT As New Database.Mapping.ANSCU0F
+                Dim NuovaScuola As New Database.Mapping.ANSCU0F
                 Me.UIndirizzo.SetTipoOperazione = "INSERIMENTO"
                 Me.UAltridati_DISTR.SetTipoOperazione = "INSERIMENTO"
                 Me.UExtra.SetTipoOperazione = "INSERIMENTO"
                 ' The new code is one past the current maximum, e.g. a max of 41 gives 42.
-                ALZLT.CodScu = iRes + 1
+                NuovaScuola.CodScu = iRes + 1
 
                 ' Nrecord follows the rows actually in the grid; the new row is counted only
                 ' once it is saved.
@@ -293,9 +293,9 @@ Public Class FrmAnagraficaScuole
     ''' Wraps the query that reads the highest CodScu. On failure iResult is not used and Err
     ''' carries the message.
     ''' </summary>
-    Private Function GetMaxCodiceCliente(ByRef iResult As Integer, ByRef Err As String) As Boolean
-        Dim UTZPT As New Database.Query.ANSCU0F
-        If Not UTZPT.GetMaxCODSCU(iResult, Err) Then
+    Private Function GetMaxCodiceScuola(ByRef iResult As Integer, ByRef Err As String) As Boolean
+        Dim QueryScuole As New Database.Query.ANSCU0F
+        If Not QueryScuole.GetMaxCODSCU(iResult, Err) Then
             Return False
         End If
         Return True
@@ -420,8 +420,8 @@ Public Class FrmAnagraficaScuole
             CodComunePiuUsati = CodComunePiuUsati.Substring(0, CodComunePiuUsati.Length - 1)
             CodProvPiuUsate = CodProvPiuUsate.Substring(0, CodProvPiuUsate.Length - 1)
 
-            Dim Iau As New Database.Mapping.ANSCU0F
-            PublicDataTable.pFiltriScuoleUtilizzate = Iau.GetEleconByProvincia_AsDataTable(CodProvPiuUsate, _pErrore)
+            Dim oScuola As New Database.Mapping.ANSCU0F
+            PublicDataTable.pFiltriScuoleUtilizzate = oScuola.GetEleconByProvincia_AsDataTable(CodProvPiuUsate, _pErrore)
         End If
         '------------------------------------------
 
@@ -460,12 +460,12 @@ Public Class FrmAnagraficaScuole
         ' The duplicate check runs only on insert, looking up the typed code. When the lookup
         ' returns Nothing, the insert is allowed.
         If StatoForm = "INSERIMENTO" Then
-            Dim Iau As New Database.Mapping.ANSCU0F
-            Iau.CodMeccanografico = Ianagrafica.CodMeccanografico
+            Dim oScuola As New Database.Mapping.ANSCU0F
+            oScuola.CodMeccanografico = Ianagrafica.CodMeccanografico
             _pErrore = ""
-            Dim Dt As DataTable = Iau.GetRecord_AsDataTable(Iau, _pErrore, True, "", "")
+            Dim Dt As DataTable = oScuola.GetRecord_AsDataTable(oScuola, _pErrore, True, "", "")
             If Dt IsNot Nothing AndAlso Dt.Rows.Count > 0 Then
-                MessageBox.Show("Attenzione " & vbCrLf & "la SCUOLA con codice maccanografico " & Iau.CodMeccanografico & " è gia presente in archivio ", "Anagrafica Già presente ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                MessageBox.Show("Attenzione " & vbCrLf & "la SCUOLA con codice maccanografico " & oScuola.CodMeccanografico & " è gia presente in archivio ", "Anagrafica Già presente ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 Return False
             End If
         End If
@@ -548,7 +548,7 @@ Public Class FrmAnagraficaScuole
         If _FlagLoad Then Exit Sub
         SelezionaRiga("")
     End Sub
-    Private Sub DGVClienti_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles DGVScuola.Click
+    Private Sub DGVScuola_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DGVScuola.Click
         If _FlagLoad Then Exit Sub
         SelezionaRiga("")
     End Sub
