@@ -47,7 +47,7 @@ Public Class FrmAnagraficaTipoScuola
 
     End Sub
 
-    Private Sub FrmAnagraficaCli_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAnagraficaTipoScuola_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set before any other call on the control, since every later call depends on the
         ' interface it is configured for.
         Me.UTipoIstituto.SetInterfaccia = "TIPO_ISTITUTO"
@@ -141,43 +141,43 @@ Public Class FrmAnagraficaTipoScuola
             Return ""
         End If
 
-        Dim RecordCliente As DataRow = Nothing
-        Dim _CODENT As String = ""
+        Dim RigaIstituto As DataRow = Nothing
+        Dim CodiceTipo As String = ""
 
         ' With an empty argument the code comes from the selected grid row. MultiSelect is False,
         ' so the loop runs at most once.
         If (TIPOIST.Trim.Length = 0) Then
             For Each rowprev As DataGridViewRow In DGVTipoIstituto.SelectedRows
-                RecordCliente = Nothing
+                RigaIstituto = Nothing
                 Try
                     Dim _row As DataRowView = rowprev.DataBoundItem
-                    RecordCliente = _row.Row
+                    RigaIstituto = _row.Row
                 Catch ex As Exception
                 End Try
 
-                _CODENT = 0
-                ' If the row has no DataRowView, RecordCliente stays Nothing and reading TIPO
+                CodiceTipo = 0
+                ' If the row has no DataRowView, RigaIstituto stays Nothing and reading TIPO
                 ' throws, which ends in the warning.
                 Try
-                    _CODENT = RecordCliente.Item("TIPO").ToString.Trim
+                    CodiceTipo = RigaIstituto.Item("TIPO").ToString.Trim
                 Catch ex As Exception
                     MessageBox.Show("Selezione Errata. ", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Return ""
                 End Try
             Next
         Else
-            _CODENT = TIPOIST
+            CodiceTipo = TIPOIST
         End If
 
         ' With no selected row the code stays empty and the control keeps its current contents.
-        If _CODENT.Trim.Length > 0 Then
+        If CodiceTipo.Trim.Length > 0 Then
             'Carica l'Anagrafia Associataa
             _pErrore = ""
-            Dim NewIstituto As New ISTITUTO(_CODENT)
+            Dim NewIstituto As New ISTITUTO(CodiceTipo)
             Me.UTipoIstituto.popola(NewIstituto)
         End If
 
-        Return _CODENT
+        Return CodiceTipo
     End Function
 
     Private Sub ModalitaNormale()
@@ -371,11 +371,11 @@ Public Class FrmAnagraficaTipoScuola
         If StatoForm = "INSERIMENTO" Then
             Dim codact As Integer = 0
 
-            Dim ESTCL As New ISTITUTO(Ianagrafica.Tipo)
+            Dim IstitutoEsistente As New ISTITUTO(Ianagrafica.Tipo)
             ' A Cod greater than zero means a record with this Tipo already exists, so a duplicate
             ' code blocks the insert outright, while a similar name only asks for confirmation.
-            If ESTCL.Cod > 0 Then
-                MessageBox.Show("Attenzione il Tipo Istituto risulta essere assegnato al Tipo Istituto : " & ESTCL.Istituto, _
+            If IstitutoEsistente.Cod > 0 Then
+                MessageBox.Show("Attenzione il Tipo Istituto risulta essere assegnato al Tipo Istituto : " & IstitutoEsistente.Istituto, _
                     "Attenzione : Tipo istituto presente in archivio ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Return False
             End If
@@ -383,9 +383,9 @@ Public Class FrmAnagraficaTipoScuola
             ' prefix from being empty.
             If Ianagrafica.Istituto.Length > 3 Then
                 'cerca istituti simili....non posso dare l'errore!! ma deve chiederesicuro?continuare?.
-                ESTCL.Istituto = Ianagrafica.Istituto.Substring(0, Ianagrafica.Istituto.Length - 3)
+                IstitutoEsistente.Istituto = Ianagrafica.Istituto.Substring(0, Ianagrafica.Istituto.Length - 3)
                 _pErrore = ""
-                Dim t As DataTable = ESTCL.GetRecord_AsDataTable(ESTCL, _pErrore, True)
+                Dim t As DataTable = IstitutoEsistente.GetRecord_AsDataTable(IstitutoEsistente, _pErrore, True)
                 If Not t Is Nothing Then
                     If (t.Rows.Count > 0) Then
                         If MessageBox.Show("Attenzione " & vbCrLf &
@@ -495,7 +495,7 @@ Public Class FrmAnagraficaTipoScuola
     Private Sub T_HELP_Click(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub DGVClienti_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVTipoIstituto.SelectionChanged
+    Private Sub DGVTipoIstituto_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGVTipoIstituto.SelectionChanged
         ' While searching, selection changes must not overwrite the filter values typed in the
         ' control.
         If DGVTipoIstituto.SelectedRows.Count > 0 Then RecordCorrente = DGVTipoIstituto.SelectedRows(0).Index
