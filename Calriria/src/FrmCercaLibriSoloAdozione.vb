@@ -643,7 +643,7 @@ Public Class FrmCercaLibriSoloAdozione
 
     End Sub
 
-    Private Sub TConsegnaTutto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSelezionaTutto.Click
+    Private Sub TSelezionaTutto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSelezionaTutto.Click
         Me.Cursor = Cursors.WaitCursor
         Me.Enabled = False
 
@@ -780,18 +780,18 @@ Public Class FrmCercaLibriSoloAdozione
         Dim oFrm As New FrmCercaScuole("TIPO_ADOZIONICONCLASSE", -1, "", True)
         oFrm.ShowDialog()
 
-        Dim oSc As Integer = oFrm._idScuola
+        Dim oIdScuola As Integer = oFrm._idScuola
         Dim Codicestr As String = oFrm._Codicestr
-        Dim oc As String = oFrm._Descrizione1
-        Dim oCap As String = oFrm._Descrizione2
+        Dim oClasse As String = oFrm._Descrizione1
+        Dim oSezione As String = oFrm._Descrizione2
 
         oFrm.Close()
         oFrm.Dispose()
 
-        If oSc > 0 Then
+        If oIdScuola > 0 Then
             ' Setting the school raises SelectedIndexChanged, which rebinds the class combo before
             ' it is searched below. Only a positive id is applied.
-            ComboScuole.SelectedValue = oSc
+            ComboScuole.SelectedValue = oIdScuola
 
 
             If ComboScuole.Items.Count > 0 Then
@@ -801,8 +801,8 @@ Public Class FrmCercaLibriSoloAdozione
                     ' Rows with an empty CLASSE, such as the placeholder, are skipped. A class is
                     ' chosen only when CLASSE, SEZ and COD all match the search result.
                     If s.Length > 0 Then
-                        If ComboClasseSpec.Items(i)("CLASSE") = oc Then
-                            If ComboClasseSpec.Items(i)("SEZ") = oCap Then
+                        If ComboClasseSpec.Items(i)("CLASSE") = oClasse Then
+                            If ComboClasseSpec.Items(i)("SEZ") = oSezione Then
                                 If ComboClasseSpec.Items(i)("COD") = Codicestr Then
                                     ComboClasseSpec.SelectedIndex = i
                                     Exit For
