@@ -18,12 +18,12 @@ Public Class FrmCodiciDistriBMultipli
         CostruisciTabella()
     End Sub
 
-    Private Sub FrmCodiceDistrib_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmCodiciDistriBMultipli_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         lblTitolo.Text = "E' NECESSARIO INSERIRE IL CODICE CLIENTE PER I SEGUENTI DISTRIBUTORE "
         PopolaTabella()
     End Sub
 
-    Private Sub FrmCodiceDistrib_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
+    Private Sub FrmCodiciDistriBMultipli_Shown(sender As Object, e As System.EventArgs) Handles MyBase.Shown
         fGrid.Focus()
     End Sub
 
