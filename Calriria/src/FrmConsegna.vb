@@ -182,7 +182,7 @@ Public Class FrmConsegna
         Dim iCodCliente As Integer = iCodCli
         'legge la prenotazione ed aggiorna lo stato
         Dim objPrenotazioneSingola As New Mapping.TBL_PRENOTAZIONI(iID_Prenotazione)
-        objPrenotazioneSingola.FkStato = 500
+        objPrenotazioneSingola.FkStato = Strutture.Prenotazioni.Stato.EVASO
         objPrenotazioneSingola.Stato = "Prenotazione Evasa"
         ' An arrival date already recorded is kept. Only a year before 1900 counts as not yet
         ' received, and then now is used.
@@ -352,11 +352,11 @@ Public Class FrmConsegna
         'modifica stato di prenotazione ed ordine
         Select Case objPrenotazioneSingola.CodCli
             Case 9999
-                objPrenotazioneSingola.FkStato = 500
+                objPrenotazioneSingola.FkStato = Strutture.Prenotazioni.Stato.EVASO
                 objPrenotazioneSingola.Stato = "Prenotazione Evasa"
                 objPrenotazioneSingola.DataConsegna = Now
             Case Else
-                objPrenotazioneSingola.FkStato = 200
+                objPrenotazioneSingola.FkStato = Strutture.Prenotazioni.Stato.RICEVUTO
                 objPrenotazioneSingola.Stato = "Ricevuto"
         End Select
         ' The reservation keeps only the quantity that arrived. With 5 reserved and 3 arrived it
