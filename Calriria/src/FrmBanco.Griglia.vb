@@ -9,16 +9,16 @@ Partial Public Class FrmBanco
 #Region " Seleziona "
     Private Sub Tscheda_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tscheda.Click
 
-        Dim rw As Integer
+        Dim CdPar As Integer
 
         ' A negative row means nothing is selected; the card opens only for a valid row.
-        rw = SelezionaRiga(0)
-        If rw < 0 Then
+        CdPar = SelezionaRiga(0)
+        If CdPar < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         PublicVariabili._cStack.addItem("FrmSchedaLibro")
-        Using O As New FrmSchedaLibro(rw)
+        Using O As New FrmSchedaLibro(CdPar)
             O.ShowDialog()
         End Using
 
@@ -90,15 +90,15 @@ Partial Public Class FrmBanco
 
     Private Sub DgvLibri_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvLibri.DoubleClick
 
-        Dim rw As Integer
+        Dim CdPar As Integer
 
-        rw = SelezionaRiga(0)
-        If rw < 0 Then
+        CdPar = SelezionaRiga(0)
+        If CdPar < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         PublicVariabili._cStack.addItem("FrmSchedaLibro")
-        Dim O As New FrmSchedaLibro(rw)
+        Dim O As New FrmSchedaLibro(CdPar)
         O.ShowDialog()
 
     End Sub
