@@ -247,26 +247,22 @@ Namespace Mapping
         ''' </summary>
         Public Function GetRecordElenco_AsDataTable(ByVal iFilter As ANADIS0F, ByRef Err As String, ByVal IflagLike As Boolean) As Data.DataTable
             Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim iTable As Data.DataTable = Dlg.GetRecordElenco(iFilter, Err, IflagLike)
-            Return iTable
+            Return Dlg.GetRecordElenco(iFilter, Err, IflagLike)
         End Function
 
         Public Function GetRecord_AsDataTable(ByVal iFilter As ANADIS0F, ByRef Err As String, ByVal IflagLike As Boolean) As Data.DataTable
             Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim iTable As Data.DataTable = Dlg.GetRecord(iFilter, Err, IflagLike)
-            Return iTable
+            Return Dlg.GetRecord(iFilter, Err, IflagLike)
         End Function
 
         Public Function GetRecord_AsDataTable(ByVal iCodice As Double, ByRef Err As String) As Data.DataTable
             Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim iTable As Data.DataTable = Dlg.GetRecord(iCodice, Err)
-            Return iTable
+            Return Dlg.GetRecord(iCodice, Err)
         End Function
 
         Public Function GetRecordConAdozione_AsDataTable(ByVal iFilter As ANADIS0F, ByRef Err As String, ByVal iFlagLike As Boolean) As Data.DataTable
             Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim iTable As Data.DataTable = Dlg.GetRecordConAdozione(iFilter, Err, iFlagLike)
-            Return iTable
+            Return Dlg.GetRecordConAdozione(iFilter, Err, iFlagLike)
         End Function
         ''' <summary>
         ''' An empty or missing result gives an empty list, never Nothing.

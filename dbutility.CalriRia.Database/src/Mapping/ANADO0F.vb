@@ -72,13 +72,11 @@ Public Class ANADO0F
     ''' </summary>
     Public Function GetRecordJoinRicerca_AsDataTable(ByVal iFilterADO As ANADO0F, ByVal IfilterLIB As ANLIB0F, ByRef Err As String, ByVal IFlaglike As Boolean) As DataTable
         Dim db As New Query.ANADO0F
-        Dim Dt As DataTable = db.GetRecordJoinRicerca(iFilterADO, IfilterLIB, Err, IFlaglike)
-        Return Dt
+        Return db.GetRecordJoinRicerca(iFilterADO, IfilterLIB, Err, IFlaglike)
     End Function
     Public Function GetRecordJoinRicerca_AsDataTableGroupBy(ByVal iFilterADO As ANADO0F, ByVal IfilterLIB As ANLIB0F, ByVal idComune As Integer, ByRef Err As String, ByVal IFlaglike As Boolean) As DataTable
         Dim db As New Query.ANADO0F
-        Dim Dt As DataTable = db.GetRecordJoinRicercaGroupBy(iFilterADO, IfilterLIB, idComune, Err, IFlaglike)
-        Return Dt
+        Return db.GetRecordJoinRicercaGroupBy(iFilterADO, IfilterLIB, idComune, Err, IFlaglike)
     End Function
     ''' <summary>
     ''' Returns a count, not a table. Commune and province are passed as strings here, while
@@ -86,36 +84,30 @@ Public Class ANADO0F
     ''' </summary>
     Public Function GetCountAdozioni_AsDataTable_2(ByVal isbn As String, ByVal iCdPAr As Integer, ByVal iidComune As String, ByVal iidProvincia As String, ByVal iFlagEscludiComuneDaProvincia As Boolean, ByVal iFlagPersonali As Boolean, ByRef Err As String) As Integer
         Dim db As New Query.ANADO0F
-        Dim Dt As Integer = db.GetCountAdozioni_2(isbn, iCdPAr, iidComune, iidProvincia, iFlagEscludiComuneDaProvincia, iFlagPersonali, Err)
-        Return Dt
+        Return db.GetCountAdozioni_2(isbn, iCdPAr, iidComune, iidProvincia, iFlagEscludiComuneDaProvincia, iFlagPersonali, Err)
     End Function
     Public Function GetElencoScuolePerAdozioneLibro(ByVal iCodiceLibro As Integer, ByVal iidComune As Integer, ByVal iidProvincia As Integer, ByRef err As String) As DataTable
         Dim db As New Query.ANADO0F
-        Dim dt As DataTable = db.GetElencoScuolePerAdozioneLibro(iCodiceLibro, iidComune, iidProvincia, err)
-        Return dt
+        Return db.GetElencoScuolePerAdozioneLibro(iCodiceLibro, iidComune, iidProvincia, err)
     End Function
     Public Function GetElencoScuoleConAdozioneRicerca_AsDataTable(ByVal iFilterADO As ANADO0F, ByRef Err As String, ByVal IFlaglike As Boolean) As DataTable
         Dim db As New Query.ANADO0F
-        Dim Dt As DataTable = db.GetElencoScuoleConAdozioneRicerca(iFilterADO, Err, IFlaglike)
-        Return Dt
+        Return db.GetElencoScuoleConAdozioneRicerca(iFilterADO, Err, IFlaglike)
     End Function
     ''' <summary>
     ''' This overload adds commune, province and personal filters to the search above.
     ''' </summary>
     Public Function GetElencoScuoleConAdozioneRicerca_AsDataTable(ByVal iFilterADO As ANADO0F, ByVal IidComune As Integer, IidProvincia As Integer, ByVal iFlagPersonali As Boolean, ByRef Err As String, ByVal IFlaglike As Boolean) As DataTable
         Dim db As New Query.ANADO0F
-        Dim Dt As DataTable = db.GetElencoScuoleConAdozioneRicerca(iFilterADO, IidComune, IidProvincia, iFlagPersonali, Err, IFlaglike)
-        Return Dt
+        Return db.GetElencoScuoleConAdozioneRicerca(iFilterADO, IidComune, IidProvincia, iFlagPersonali, Err, IFlaglike)
     End Function
     Public Function GetRecord_AsDataTable(ByVal iFilter As ANADO0F, ByRef Err As String) As DataTable
         Dim db As New Query.ANADO0F
-        Dim Dt As DataTable = db.GetRecord(iFilter, Err)
-        Return Dt
+        Return db.GetRecord(iFilter, Err)
     End Function
     Public Function GetCount(ByRef Err As String) As Integer
         Dim db As New Query.ANADO0F
-        Dim vAns As Integer = db.GetCount(Err)
-        Return vAns
+        Return db.GetCount(Err)
     End Function
     ''' <summary>
     ''' Nothing and zero rows both give an empty list, never Nothing. Check Err to tell a failed

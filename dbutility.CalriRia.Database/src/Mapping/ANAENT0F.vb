@@ -92,8 +92,7 @@ Public Class ANAENT0F
     ''' </summary>
     Public Function GetRecord_AsDataTable(ByVal iFilter As ANAENT0F, ByRef Err As String, iFlagLike As Boolean) As DataTable
         Dim db As New Query.ANAENT0F
-        Dim Dt As DataTable = db.GetRecord(iFilter, Err, iFlagLike)
-        Return Dt
+        Return db.GetRecord(iFilter, Err, iFlagLike)
     End Function
     ''' <summary>
     ''' Nothing and zero rows both give an empty list. Err is the only sign of a failed query.

@@ -160,8 +160,7 @@ Public Class ANAGEN0F
     ''' </summary>
     Public Function GetRecord_AsDataTable(ByVal iFilter As ANAGEN0F, ByRef Err As String) As DataTable
         Dim queryANAGEN0F As New dbutility.CalriRia.Database.Query.ANAGEN0F
-        Dim oTable As DataTable = queryANAGEN0F.GetRecord(iFilter, Err)
-        Return oTable
+        Return queryANAGEN0F.GetRecord(iFilter, Err)
     End Function
     ''' <summary>
     ''' Never returns Nothing. A missing table or zero rows both give an empty list.
@@ -203,8 +202,7 @@ Public Class ANAGEN0F
     ''' </summary>
     Public Function _InsertMassivo(ByRef DtANAGEN0F As DataTable, ByRef Err As String) As Boolean
         Dim oquery As New dbutility.CalriRia.Database.Query.ANAGEN0F
-        Dim Ris As Boolean = oquery.InsertMassivo(DtANAGEN0F, Err)
-        Return Ris
+        Return oquery.InsertMassivo(DtANAGEN0F, Err)
     End Function
     ''' <summary>
     ''' The result is whatever the query layer returns. It is 0 only if the query layer returns 0.

@@ -74,8 +74,7 @@ Public Class ANASPEOF
             End If
 
         End If
-        Dim oTable As DataTable = queryANASPEOF.GetRecord(iFilter, Err)
-        Return oTable
+        Return queryANASPEOF.GetRecord(iFilter, Err)
     End Function
 
     Public Function GetLastCod(ByRef Err As String) As Integer
@@ -87,13 +86,11 @@ Public Class ANASPEOF
     ''' </summary>
     Public Function GetRecordJoinAdozioni_AsDataTable(ByVal iFilter As ANADO0F, ByRef Err As String) As DataTable
         Dim queryANASPEOF As New dbutility.CalriRia.Database.Query.Anaspe0F
-        Dim oTable As DataTable = queryANASPEOF.GetRecordJoinAdozioni(iFilter, Err)
-        Return oTable
+        Return queryANASPEOF.GetRecordJoinAdozioni(iFilter, Err)
     End Function
     Public Function _InsertMassivo(ByRef DtAnaSpeOF As DataTable, ByRef Err As String) As Boolean
         Dim oquery As New dbutility.CalriRia.Database.Query.Anaspe0F
-        Dim Ris As Boolean = oquery.InsertMassivo(DtAnaSpeOF, Err)
-        Return Ris
+        Return oquery.InsertMassivo(DtAnaSpeOF, Err)
     End Function
     Public Function _Inserisci(ByVal iRecord As ANASPEOF, ByRef Err As String) As Integer
         Dim Ris As Integer = 0

@@ -290,15 +290,11 @@ Namespace Mapping
         ''' </summary>
         Public Function GetRecord_AsDataTable(ByVal iFilter As ANSCU0F, ByRef Err As String, ByVal IFlagLike As Boolean, Optional ByVal IFilterComune As String = "", Optional ByVal iFiltroPRovincia As String = "") As DataTable
             Dim DBTABLE As New Database.Query.ANSCU0F
-            Dim dtRecord As DataTable
-            dtRecord = DBTABLE.GetRecord(iFilter, Err, IFlagLike, IFilterComune, iFiltroPRovincia)
-            Return dtRecord
+            Return DBTABLE.GetRecord(iFilter, Err, IFlagLike, IFilterComune, iFiltroPRovincia)
         End Function
         Public Function GetEleconByComuneEProv_AsDataTable(ByVal iFilterIdComune As String, ByVal IFilterIdProvincia As String, ByRef Err As String) As DataTable
             Dim DBTABLE As New Database.Query.ANSCU0F
-            Dim dtRecord As DataTable
-            dtRecord = DBTABLE.GetFilterByComuneEProvincia(iFilterIdComune, IFilterIdProvincia, Err)
-            Return dtRecord
+            Return DBTABLE.GetFilterByComuneEProvincia(iFilterIdComune, IFilterIdProvincia, Err)
         End Function
         Public Function GetMaxCod(ByRef Err As String) As Integer
             Dim DBTABLE As New Database.Query.ANSCU0F
@@ -306,22 +302,16 @@ Namespace Mapping
         End Function
         Public Function GetEleconByComune_AsDataTable(ByVal iFilterIdComune As String, ByRef Err As String) As DataTable
             Dim DBTABLE As New Database.Query.ANSCU0F
-            Dim dtRecord As DataTable
-            dtRecord = DBTABLE.GetFilterByComune(iFilterIdComune, Err)
-            Return dtRecord
+            Return DBTABLE.GetFilterByComune(iFilterIdComune, Err)
         End Function
 
         Public Function GetEleconByProvincia_AsDataTable(ByVal iFilterIdProvincia As String, ByRef Err As String) As DataTable
             Dim DBTABLE As New Database.Query.ANSCU0F
-            Dim dtRecord As DataTable
-            dtRecord = DBTABLE.GetFilterByProvincia(iFilterIdProvincia, Err)
-            Return dtRecord
+            Return DBTABLE.GetFilterByProvincia(iFilterIdProvincia, Err)
         End Function
         Public Function GetElencoScuoleConAdozione_AsDataTable(ByRef Err As String) As DataTable
             Dim DBTABLE As New Database.Query.ANSCU0F
-            Dim dtRecord As DataTable
-            dtRecord = DBTABLE.GetRecordElencoScuoleConAdozione(Err)
-            Return dtRecord
+            Return DBTABLE.GetRecordElencoScuoleConAdozione(Err)
         End Function
 
         ''' <summary>

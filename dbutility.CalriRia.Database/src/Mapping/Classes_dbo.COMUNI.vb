@@ -76,9 +76,7 @@ Namespace Mapping
         End Sub
         Public Function GetRecord_AsDataTable(ByVal iFilter As COMUNI, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
             Dim DBTABLE As New Database.Query.COMUNI
-            Dim dtRecord As DataTable
-            dtRecord = DBTABLE.GetRecord(iFilter, Err, IFlagLike)
-            Return dtRecord
+            Return DBTABLE.GetRecord(iFilter, Err, IFlagLike)
         End Function
     End Class
 End Namespace

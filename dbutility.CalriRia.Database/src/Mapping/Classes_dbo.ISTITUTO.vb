@@ -90,9 +90,7 @@ Namespace Mapping
 
         Public Function GetRecord_AsDataTable(ByVal iFilter As ISTITUTO, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
             Dim DBTABLE As New Database.Query.ISTITUTO
-            Dim dtRecord As DataTable
-            dtRecord = DBTABLE.GetRecord(iFilter, Err, iFlagLike)
-            Return dtRecord
+            Return DBTABLE.GetRecord(iFilter, Err, iFlagLike)
         End Function
         Public Function _Inserisci(ByVal iRecord As ISTITUTO, ByRef Err As String) As Integer
             Dim Out As Integer = 0

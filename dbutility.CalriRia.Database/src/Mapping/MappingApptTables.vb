@@ -49,8 +49,7 @@ Public Class APP_MENU
     End Function
     Public Function GetMenu_AsDataTable(ByRef Err As String) As DataTable
         Dim cMenu As New AppMenu
-        Dim res As DataTable = cMenu.GetRecord(Err)
-        Return res
+        Return cMenu.GetRecord(Err)
     End Function
 
 End Class
@@ -63,13 +62,11 @@ Public Class APP_TRACCIATORECORD
 
     Public Function GetMenu_AsDataTable(ByVal iclasse As APP_TRACCIATORECORD, ByRef Err As String) As DataTable
         Dim cMenu As New TracciatoRecord
-        Dim res As DataTable = cMenu.GetRecord(iclasse, Err)
-        Return res
+        Return cMenu.GetRecord(iclasse, Err)
     End Function
 Public Function GetRecord_Parametrico(ByVal iSelect As String, ByVal iWhere As String, ByRef Err As String) As DataTable
         Dim cMenu As New TracciatoRecord
-        Dim res As DataTable = cMenu.GetRecord_Parametrico(iSelect, iWhere, Err)
-        Return res
+        Return cMenu.GetRecord_Parametrico(iSelect, iWhere, Err)
     End Function
     Public Function _Inserisci(ByVal iRecord As APP_TRACCIATORECORD, ByRef Err As String) As Integer
         Dim cRecord As New TracciatoRecord

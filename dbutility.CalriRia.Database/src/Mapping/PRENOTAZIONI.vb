@@ -260,39 +260,33 @@ Public Class TBL_ORDINI
     ''' </summary>
     Public Function _GetRecord_AsDataTable(iFilter As TBL_ORDINI, ByRef Err As String, IflagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecord(iFilter, Err, IflagLike)
-        Return dt
+        Return Query.GetRecord(iFilter, Err, IflagLike)
     End Function
 
     Public Function _GetRecordJoinLibri_AsDataTable(iFilter As TBL_ORDINI, ByRef Err As String, IflagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordJoinLibri(iFilter, Err, IflagLike)
-        Return dt
+        Return Query.GetRecordJoinLibri(iFilter, Err, IflagLike)
     End Function
 
     Public Function _GetRecordJoinLibriGroupBy_AsDataTable(iFilter As TBL_ORDINI, iArrayStati As Integer(), iArryCodiciDistribuori As Integer(), ByRef Err As String, IflagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordJoinLibri_GroupBy(iFilter, iArrayStati, iArryCodiciDistribuori, Err, IflagLike)
-        Return dt
+        Return Query.GetRecordJoinLibri_GroupBy(iFilter, iArrayStati, iArryCodiciDistribuori, Err, IflagLike)
     End Function
 
     Public Function _GetRecordJoinLibriGroupBy_PerStampaTuttiIRIghi_AsDataTable(iFilter As TBL_ORDINI, iArrayStati As Integer(), iArryCodiciDistribuori As Integer(), ByRef Err As String, IflagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordJoinLibri_GroupBy_PerStampaTuttiiRighi(iFilter, iArrayStati, iArryCodiciDistribuori, Err, IflagLike)
-        Return dt
+        Return Query.GetRecordJoinLibri_GroupBy_PerStampaTuttiiRighi(iFilter, iArrayStati, iArryCodiciDistribuori, Err, IflagLike)
     End Function
 
 
     Public Function _GetRecordJoinLibriGroupByDettaglio_AsDataTable(iFilter As TBL_ORDINI, iArrayStati As Integer(), iArryCodiciDistribuori As Integer(), ByRef Err As String, IflagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordJoinLibriDettaglio_GroupBy(iFilter, iArrayStati, iArryCodiciDistribuori, Err, IflagLike)
-        Return dt
+        Return Query.GetRecordJoinLibriDettaglio_GroupBy(iFilter, iArrayStati, iArryCodiciDistribuori, Err, IflagLike)
     End Function
 
     Public Function _GetElencoDateOrdini_AsDataTable(ByRef err As String, IflagincludiOrdineEvaso As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetElencoDateOrdine(err, IflagincludiOrdineEvaso)
-        Return dt
+        Return Query.GetElencoDateOrdine(err, IflagincludiOrdineEvaso)
     End Function
 
     Public Function _GetCountOrdiniInDataPerISBN(iiSbn As String, iData As Date, iStato As String, iCodCli As Integer, ByRef err As String) As Integer
@@ -313,40 +307,34 @@ Public Class TBL_ORDINI
 
     Public Function _GetElencoPrenotazioniJOIN_asDataTable(IPrenotazioni As TBL_PRENOTAZIONI, iArrayStati As Integer(), ICodiceDistributore As Integer, ByRef Err As String, iFlagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordBYFiltriJoinDaPrenotazioni(IPrenotazioni, iArrayStati, ICodiceDistributore, Err, iFlagLike)
-        Return dt
+        Return Query.GetRecordBYFiltriJoinDaPrenotazioni(IPrenotazioni, iArrayStati, ICodiceDistributore, Err, iFlagLike)
     End Function
 
     Public Function _OLD_GetElencoOrdiniDaEvadereJOIN_asDataTable(iLibri As Mapping.ANLIB0F, iArrayStati As Integer(), ByRef Err As String, iFlagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordBYOrdiniDaEvadereJOIN(iLibri, iArrayStati, Err, iFlagLike)
-        Return dt
+        Return Query.GetRecordBYOrdiniDaEvadereJOIN(iLibri, iArrayStati, Err, iFlagLike)
     End Function
 
     Public Function _GetElencoOrdiniDaEvadereJOIN_NOTSTATI_asDataTable(iLibri As Mapping.ANLIB0F, iArrayStati As Integer(), ByRef Err As String, iFlagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordBYOrdiniDaEvadereJOIN_NOTSTATI(iLibri, iArrayStati, Err, iFlagLike)
-        Return dt
+        Return Query.GetRecordBYOrdiniDaEvadereJOIN_NOTSTATI(iLibri, iArrayStati, Err, iFlagLike)
     End Function
 
     Public Function _GetElencoOrdiniDaEvaderePER_STATI_asDataTable(iOrdini As Mapping.TBL_ORDINI, iArrayStati As Integer(), ByRef Err As String, iFlagLike As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordBYOrdiniDaEvaderePerSTati(iOrdini, iArrayStati, Err, iFlagLike)
-        Return dt
+        Return Query.GetRecordBYOrdiniDaEvaderePerSTati(iOrdini, iArrayStati, Err, iFlagLike)
 
     End Function
 
 
     Public Function _GetElencoOrdiniGroupBY_asDataTable(iOrdini As Mapping.TBL_ORDINI, iArrayStati As Integer(), ByRef Err As String, iFlagLike As Boolean, iFlagGroupByStato As Boolean, IflagGropByConEditore As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordManutenzioneBYGRoupBy_JOIN(iOrdini, iArrayStati, Err, iFlagLike, iFlagGroupByStato, IflagGropByConEditore)
-        Return dt
+        Return Query.GetRecordManutenzioneBYGRoupBy_JOIN(iOrdini, iArrayStati, Err, iFlagLike, iFlagGroupByStato, IflagGropByConEditore)
     End Function
 
     Public Function _GetElencoOrdiniGroupBYConIsbn_asDataTable(iOrdini As Mapping.TBL_ORDINI, iArrayStati As Integer(), ByRef Err As String, iFlagLike As Boolean, iFlagGroupByStato As Boolean, IflagGropByConEditore As Boolean) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordManutenzioneBYGRoupBy_JOINConISNB(iOrdini, iArrayStati, Err, iFlagLike, iFlagGroupByStato, IflagGropByConEditore)
-        Return dt
+        Return Query.GetRecordManutenzioneBYGRoupBy_JOINConISNB(iOrdini, iArrayStati, Err, iFlagLike, iFlagGroupByStato, IflagGropByConEditore)
     End Function
 
     ''' <summary>
@@ -360,8 +348,7 @@ Public Class TBL_ORDINI
 
     Public Function _GetElencoOrdini_asDataTable(iOrdini As TBL_ORDINI, ByRef Err As String, iFlagLike As Boolean, Optional iArrayNotInStato As Integer() = Nothing) As DataTable
         Dim Query As New Query.tbl_Ordini
-        Dim dt As DataTable = Query.GetRecordBYFiltri(iOrdini, Err, iFlagLike, iArrayNotInStato)
-        Return dt
+        Return Query.GetRecordBYFiltri(iOrdini, Err, iFlagLike, iArrayNotInStato)
     End Function
 
 
@@ -514,8 +501,7 @@ Public Class TBL_CASSAGIORNALIERA
     ''' </summary>
     Public Function _GetElencoPrenotazioniJOIN_asDataTable(IPrenotazioni As TBL_PRENOTAZIONI, ByRef Err As String, iFlagLike As Boolean) As DataTable
         Dim Query As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = Query.GetRecordBYFiltriJoin(IPrenotazioni, False, Err, iFlagLike)
-        Return dt
+        Return Query.GetRecordBYFiltriJoin(IPrenotazioni, False, Err, iFlagLike)
     End Function
 
     ''' <summary>

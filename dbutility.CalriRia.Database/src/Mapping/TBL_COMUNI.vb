@@ -109,13 +109,11 @@ Public Class TBL_COMUNI
 	''' </summary>
 	Public Function _GetElencoCitta_asDataTable(ByRef Err As String, Optional Icitta As String = "") As DataTable
 		Dim TblComuni As New dbutility.CalriRia.Database.Query.Tbl_Comuni
-		Dim dt As DataTable = TblComuni.GetRecordBYCitta(Icitta, Err)
-		Return dt
+		Return TblComuni.GetRecordBYCitta(Icitta, Err)
 	End Function
 	Public Function _GetElencoCitta_asDataTable(IComume As TBL_COMUNI, ByRef Err As String, iFlagLike As Boolean) As DataTable
 		Dim TblComuni As New dbutility.CalriRia.Database.Query.Tbl_Comuni
-		Dim dt As DataTable = TblComuni.GetRecordBYFiltri(IComume, Err, iFlagLike)
-		Return dt
+		Return TblComuni.GetRecordBYFiltri(IComume, Err, iFlagLike)
 	End Function
 
 End Class

@@ -194,8 +194,7 @@ Public Class TBL_FATTURAZIONE
 
     Public Function _GetHeaderFatturazione(ByVal iFatturazione As TBL_FATTURAZIONE, ByVal iAnno As Integer, ByRef iErrore As String) As DataTable
         Dim q As New Tbl_Fattuazioni
-        Dim dt As DataTable = q.SelezionaFattureGroupBy_PerFiltri(iFatturazione, iAnno, iErrore)
-        Return dt
+        Return q.SelezionaFattureGroupBy_PerFiltri(iFatturazione, iAnno, iErrore)
     End Function
 
     ''' <summary>
@@ -212,8 +211,7 @@ Public Class TBL_FATTURAZIONE
                                                  ByVal iFlagLike As Boolean) As DataTable
 
         Dim Q As New Tbl_Fattuazioni
-        Dim dt As DataTable = Q.GetRecordBYFiltri(iFatturazione, iAnno, Err, iFlagLike)
-        Return dt
+        Return Q.GetRecordBYFiltri(iFatturazione, iAnno, Err, iFlagLike)
     End Function
 
     ''' <summary>

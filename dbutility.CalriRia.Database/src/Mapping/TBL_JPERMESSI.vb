@@ -86,21 +86,15 @@ Namespace Mapping
         ''' </summary>
         Public Function GetElencoPermessi_asDatatable(ByVal FkLogin As Integer, ByRef Err As String) As DataTable
             Dim ObjDb As New Query.Tbl_jPermessi
-            Dim Dt As DataTable
-            Dt = ObjDb.GetRecordservizi(FkLogin, Err)
-            Return Dt
+            Return ObjDb.GetRecordservizi(FkLogin, Err)
         End Function
         Public Function GetElencoPermessi_asDatatable(ByRef Err As String) As DataTable
             Dim ObjDb As New Query.Tbl_jPermessi
-            Dim Dt As DataTable
-            Dt = ObjDb.GetRecordservizi(Me.FkOperatore, Err)
-            Return Dt
+            Return ObjDb.GetRecordservizi(Me.FkOperatore, Err)
         End Function
         Public Function GetElencoPermessiByFkMenu(ByVal iFkMenu As Integer, ByRef Err As String) As DataTable
             Dim ObjDb As New Query.Tbl_jPermessi
-            Dim Dt As DataTable
-            Dt = ObjDb.GetRecordPermessiByFkMenu(iFkMenu, Err)
-            Return Dt
+            Return ObjDb.GetRecordPermessiByFkMenu(iFkMenu, Err)
         End Function
 
         Public Function _Inserisci(ByVal iPermesso As TBL_JPERMESSI, ByRef Err As String) As Boolean

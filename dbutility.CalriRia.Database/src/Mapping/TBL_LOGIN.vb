@@ -124,9 +124,7 @@ Public Class TBL_LOGIN
     End Function
     Public Function GetRecord_AsDataTable(ByVal iFilter As TBL_LOGIN, ByRef Err As String) As DataTable
         Dim manager As New Query.Tbl_Login
-        Dim DtTbl_Login As DataTable
-        DtTbl_Login = manager.GetRecord(iFilter, Err)
-        Return DtTbl_Login
+        Return manager.GetRecord(iFilter, Err)
     End Function
     Public Function _InsertMassivo(ByRef DtTbl_Login As DataTable, ByRef Err As String) As Boolean
         Dim manager As New Query.Tbl_Login

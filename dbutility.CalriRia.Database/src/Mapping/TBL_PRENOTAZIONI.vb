@@ -264,37 +264,31 @@ Public Class TBL_PRENOTAZIONI
 
     Public Function _GetElencoCDPAR_NonCoerenti(ByRef Err As String) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetElencoCdPar_NOT_Coerenti(Err)
-        Return dt
+        Return TblPre.GetElencoCdPar_NOT_Coerenti(Err)
     End Function
     Public Function _GetElencoPrenotazioniGroupBy_asDataTable(ByVal IPrenotazioni As TBL_PRENOTAZIONI, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetGroupByFiltri(IPrenotazioni, Err, iFlagLike)
-        Return dt
+        Return TblPre.GetGroupByFiltri(IPrenotazioni, Err, iFlagLike)
     End Function
 
     Public Function _GetElencoPrenotazioniByArrayId(iArrayPrenotazioni As Integer(), ByRef Err As String) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetRecord_ByArrayId(iArrayPrenotazioni, Err)
-        Return dt
+        Return TblPre.GetRecord_ByArrayId(iArrayPrenotazioni, Err)
     End Function
 
     Public Function _GetElencoPrenotazioni_asDataTable(ByVal IPrenotazioni As TBL_PRENOTAZIONI, ByRef Err As String, ByVal iFlagLike As Boolean, ByVal FlagUsaArrayConClausolaNOT As Boolean, iArrayNotInStato As Integer()) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetRecordBYFiltri(IPrenotazioni, Err, iFlagLike, FlagUsaArrayConClausolaNOT, iArrayNotInStato)
-        Return dt
+        Return TblPre.GetRecordBYFiltri(IPrenotazioni, Err, iFlagLike, FlagUsaArrayConClausolaNOT, iArrayNotInStato)
     End Function
     Public Function _GetElencoPrenotazioniJOIN_asDataTable(ByVal IPrenotazioni As TBL_PRENOTAZIONI, ByVal iFlagEscludPrenotazioniEvase As Boolean, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetRecordBYFiltriJoin(IPrenotazioni, iFlagEscludPrenotazioniEvase, Err, iFlagLike)
 
-        Return dt
+        Return TblPre.GetRecordBYFiltriJoin(IPrenotazioni, iFlagEscludPrenotazioniEvase, Err, iFlagLike)
     End Function
     Public Function _GetElencoPrenotazioniJOIN_asDataTable(ByVal IPrenotazioni As TBL_PRENOTAZIONI, iArrayStati As Integer(), ICodiceDistriburore As Integer, ByVal iDataDA As Date, ByVal iDataA As Date, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetRecordBYFiltriJoin(IPrenotazioni, iArrayStati, ICodiceDistriburore, iDataDA, iDataA, Err, iFlagLike)
 
-        Return dt
+        Return TblPre.GetRecordBYFiltriJoin(IPrenotazioni, iArrayStati, ICodiceDistriburore, iDataDA, iDataA, Err, iFlagLike)
     End Function
 
     ''' <summary>
@@ -336,14 +330,12 @@ Public Class TBL_PRENOTAZIONI
 
     Public Function _GetIsbnDaPrenotazioni(iArrayStati As Integer(), ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetElencoISbnDaPrenotazioni(iArrayStati, Err, iFlagLike)
-        Return dt
+        Return TblPre.GetElencoISbnDaPrenotazioni(iArrayStati, Err, iFlagLike)
     End Function
 
     Public Function _GetElencoPrenotazioniDaRicevere(ByVal iLibri As ANLIB0F, iArrayStati As Integer(), ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
         Dim TblPre As New Query.Tbl_Prenotazioni
-        Dim dt As DataTable = TblPre.GetElencoPrenotazioniDaRicevere(iLibri, iArrayStati, Err, iFlagLike)
-        Return dt
+        Return TblPre.GetElencoPrenotazioniDaRicevere(iLibri, iArrayStati, Err, iFlagLike)
     End Function
     ''' <summary>
     ''' Returns whatever InsertMassivo reports. iDtInsert is passed through without any check here.

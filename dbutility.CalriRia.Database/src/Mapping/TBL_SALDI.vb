@@ -108,9 +108,7 @@ Public Class TBL_SALDI
     ''' </summary>
     Public Function GetRecord_AsDataTable(ByVal iFilter As TBL_SALDI, ByRef Err As String) As DataTable
         Dim manager As New Query.Tbl_Saldi
-        Dim Dt_Saldi As DataTable
-        Dt_Saldi = manager.GetRecord(iFilter, Err)
-        Return Dt_Saldi
+        Return manager.GetRecord(iFilter, Err)
     End Function
     ''' <summary>
     ''' The table is passed ByRef and handed unchanged to the query layer. Its columns are expected

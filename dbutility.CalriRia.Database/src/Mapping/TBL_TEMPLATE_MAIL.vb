@@ -63,8 +63,7 @@ Namespace Mapping
         End Function
         Public Function _GetRecord_AsDataTable(ByVal iFilter As TBL_TEMPLATE_MAIL, ByRef Err As String) As DataTable
             Dim obJdb As New Query.tbl_Template_Mail
-            Dim dt As DataTable = obJdb.GetRecord(iFilter, Err)
-            Return dt
+            Return obJdb.GetRecord(iFilter, Err)
         End Function
         Public Function _GetParametrico(ByVal iCampiSelect As String, iCampiWhere As String, ByRef iErrore As String) As DataTable
             Dim objdb As New Query.tbl_Template_Mail

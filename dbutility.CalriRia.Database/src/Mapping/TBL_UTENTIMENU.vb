@@ -61,8 +61,7 @@ Namespace Mapping
         End Function
         Public Function GetRecord_AsDataTable(ByVal iFilter As TBL_UTENTIMENU, ByRef Err As String) As DataTable
             Dim obJdb As New Query.Tbl_UtentiMenu
-            Dim dt As DataTable = obJdb.GetRecord(iFilter, Err)
-            Return dt
+            Return obJdb.GetRecord(iFilter, Err)
         End Function
         ''' <summary>
         ''' Returns an empty list, never Nothing, on a failed query or no match. Every row needs

@@ -84,8 +84,7 @@ Public Class ANADO0F
         End If
         Sql &= " ORDER BY NPROG "
         Try
-            Dim dt As DataTable = Dbbind.Popola(Sql, Err)
-            Return dt
+            Return Dbbind.Popola(Sql, Err)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -131,8 +130,7 @@ Public Class ANADO0F
 
         Sql &= " Order By Anlib0F.Autore,ANEDI0F.Editore,Anlib0F.TITOLO ,ANADO0F.IdAdozioni "
         Try
-            Dim dt As DataTable = Dbbind.Popola(Sql, Err)
-            Return dt
+            Return Dbbind.Popola(Sql, Err)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -190,8 +188,7 @@ Public Class ANADO0F
                 "              , Anlib0F.EURO ,ANADO0F.Possesso,ANADO0F.Consigliato"
         Sql &= " Order By Anlib0F.CODISBN "
         Try
-            Dim dt As DataTable = Dbbind.Popola(Sql, Err)
-            Return dt
+            Return Dbbind.Popola(Sql, Err)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -275,8 +272,7 @@ Public Class ANADO0F
            " ORDER BY CODSCU,CLASSE,SEZ"
 
         Try
-            Dim dt As DataTable = Dbbind.Popola(Sql, Err)
-            Return dt
+            Return Dbbind.Popola(Sql, Err)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -304,8 +300,7 @@ Public Class ANADO0F
         Sql &= " Order By ANSCU0F.Scuola,ANSCU0F.TipoIstituto, ANADO0F.CLASSE , ANADO0F.SEZ "
 
         Try
-            Dim dt As DataTable = Dbbind.Popola(Sql, Err)
-            Return dt
+            Return Dbbind.Popola(Sql, Err)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -334,8 +329,7 @@ Public Class ANADO0F
         Sql &= IIf(iFilterADO.SPE > 0, " AND (ANADO0F.SPE=" & iFilterADO.SPE & ")", "")
 
         Try
-            Dim dt As DataTable = Dbbind.Popola(Sql, Err)
-            Return dt
+            Return Dbbind.Popola(Sql, Err)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -353,8 +347,7 @@ Public Class ANADO0F
         Sql &= CreateWhereCond(iFilter)
         Sql &= " ORDER BY IdAdozioni "
         Try
-            Dim dt As DataTable = Dbbind.Popola(Sql, Err)
-            Return dt
+            Return Dbbind.Popola(Sql, Err)
         Catch ex As Exception
             Return Nothing
         End Try

@@ -11,9 +11,7 @@ Public Class Tbl_Fattuazioni
                     "  From Tbl_Fatturazione  " & _
                     "  Where id =" & Codice
         Try
-            Dim tbltemp As DataTable
-            tbltemp = Dbbind.Popola(sQuery, Err)
-            Return tbltemp
+            Return Dbbind.Popola(sQuery, Err)
         Catch ex As Exception
             Err = ex.ToString
             Return Nothing
