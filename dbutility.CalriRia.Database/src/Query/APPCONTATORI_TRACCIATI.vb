@@ -42,7 +42,7 @@ Public Class APPCONTATORI_TRACCIATI
             cmd.CommandText = SSQL
             cmd.Connection = Mycn
             cmd.ExecuteNonQuery()
-            If Mycn.State <> 0 Then Mycn.Close()
+            If Mycn.State <> ConnectionState.Closed Then Mycn.Close()
 
             Return True
             End Using

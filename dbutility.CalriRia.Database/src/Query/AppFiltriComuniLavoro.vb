@@ -39,7 +39,7 @@ Public Class AppFiltriComuniLavoro
             Try
                 cmd.ExecuteNonQuery()
             Finally
-                If Mycn.State <> 0 Then Mycn.Close()
+                If Mycn.State <> ConnectionState.Closed Then Mycn.Close()
             End Try
 
             Return True
@@ -76,7 +76,7 @@ Public Class AppFiltriComuniLavoro
             Try
                 cmd.ExecuteNonQuery()
             Finally
-                If Mycn.State <> 0 Then Mycn.Close()
+                If Mycn.State <> ConnectionState.Closed Then Mycn.Close()
             End Try
 
             Return True
@@ -112,7 +112,7 @@ Public Class AppFiltriComuniLavoro
             Try
                 cmd.ExecuteNonQuery()
             Finally
-                If Mycn.State <> 0 Then Mycn.Close()
+                If Mycn.State <> ConnectionState.Closed Then Mycn.Close()
             End Try
 
             Return True

@@ -62,7 +62,7 @@ Public Class TracciatoRecord
             Try
                 cmd.ExecuteNonQuery()
             Finally
-                If Mycn.State <> 0 Then Mycn.Close()
+                If Mycn.State <> ConnectionState.Closed Then Mycn.Close()
             End Try
 
             Return True
@@ -97,7 +97,7 @@ Public Class TracciatoRecord
             Try
                 cmd.ExecuteNonQuery()
             Finally
-                If Mycn.State <> 0 Then Mycn.Close()
+                If Mycn.State <> ConnectionState.Closed Then Mycn.Close()
             End Try
 
             Return True
@@ -132,7 +132,7 @@ Public Class TracciatoRecord
             Try
                 cmd.ExecuteNonQuery()
             Finally
-                If Mycn.State <> 0 Then Mycn.Close()
+                If Mycn.State <> ConnectionState.Closed Then Mycn.Close()
             End Try
 
             Return True
