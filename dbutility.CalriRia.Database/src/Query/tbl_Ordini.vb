@@ -847,7 +847,7 @@ Namespace Query
             Dim sqlQuery As String = "UPDATE TBL_ORDINI " & _
                                                         " SET DataOrd='" & iNewdata.ToString("yyyyMMdd") & "'" & _
                                                         "    ,DataMod='" & Now.ToString("yyyyMMdd") & "'" & _
-                                                        "    ,Anno=" & CType(iNewdata.Year, Integer) & _
+                                                        "    ,Anno=" & iNewdata.Year & _
      " Where DataOrd>='" & iRecord.DATAORD.ToString("yyyyMMdd") & "'" & _
      "   And DataOrd<'" & iRecord.DATAORD.AddDays(1).ToString("yyyyMMdd") & "'" & _
      "   And Fkstato in (0,50,100)"
