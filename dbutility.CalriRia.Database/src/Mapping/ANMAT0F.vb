@@ -88,19 +88,19 @@ Public Class ANMAT0F
 
 
     Public Function GetRecord_AsDataTable(ByVal iFilter As ANMAT0F, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
-        Dim ALF As New Database.Query.ANMAT0F
-        Return ALF.GetRecord(iFilter, Err, IFlagLike)
+        Dim db As New Database.Query.ANMAT0F
+        Return db.GetRecord(iFilter, Err, IFlagLike)
     End Function
     Public Function GetRecordJoin_AsDataTable(ByVal iFilter As ANMAT0F, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
-        Dim ALF As New Database.Query.ANMAT0F
-        Return ALF.GetRecord(iFilter, Err, IFlagLike)
+        Dim db As New Database.Query.ANMAT0F
+        Return db.GetRecord(iFilter, Err, IFlagLike)
     End Function
     Public Function GetRecord_Aslist(ByVal iFilter As ANMAT0F, ByRef Err As String, ByVal IFlagLike As Boolean) As List(Of ANMAT0F)
 
         Dim mList As New List(Of ANMAT0F)
 
-        Dim DAF As New Database.Query.ANMAT0F
-        Dim dtM As DataTable = DAF.GetRecord(iFilter, Err, IFlagLike)
+        Dim db As New Database.Query.ANMAT0F
+        Dim dtM As DataTable = db.GetRecord(iFilter, Err, IFlagLike)
 
         ' An empty or failed query gives an empty list, never Nothing. Any message comes back in
         ' Err.
@@ -135,18 +135,18 @@ Public Class ANMAT0F
     End Function
 
     Public Function _Inserisci(ByVal iRecord As ANMAT0F, ByRef Err As String) As Integer
-        Dim ATX As New Database.Query.ANMAT0F
-        Return ATX.Inserisci(iRecord, Err)
+        Dim db As New Database.Query.ANMAT0F
+        Return db.Inserisci(iRecord, Err)
     End Function
 
     Public Function _Modifica(ByVal iRecord As ANMAT0F, ByRef Err As String) As Integer
-        Dim ATX As New Database.Query.ANMAT0F
-        Return ATX.Modifica(iRecord, Err)
+        Dim db As New Database.Query.ANMAT0F
+        Return db.Modifica(iRecord, Err)
     End Function
 
     Public Function _Cancella(ByVal iFilter As ANMAT0F, ByVal bDeleteAll As Boolean, ByRef Err As String) As Integer
-        Dim ATX As New Database.Query.ANMAT0F
-        Return ATX.Cancella(iFilter, bDeleteAll, Err)
+        Dim db As New Database.Query.ANMAT0F
+        Return db.Cancella(iFilter, bDeleteAll, Err)
     End Function
     
 End Class

@@ -74,46 +74,46 @@ Public Class ANRDIS0F
 
 
     Public Function GetRecordJoinANAEDI(ByVal iFilter As ANRDIS0F, ByRef Err As String) As DataTable
-        Dim DAF As New Database.Query.ANRDIS0F
-        Return DAF._GetRecordJoinANEDI(iFilter, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db._GetRecordJoinANEDI(iFilter, Err)
     End Function
 
     Public Function _GetRecord(ByVal iFilter As ANRDIS0F, ByRef Err As String) As DataTable
-        Dim TX As New Database.Query.ANRDIS0F
-        Return TX._GetRecord(iFilter, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db._GetRecord(iFilter, Err)
     End Function
     Public Function _GetLastID(ByRef Err As String) As Integer
-        Dim ALT As New Database.Query.ANRDIS0F
-        Return ALT._GetLastId(Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db._GetLastId(Err)
     End Function
     Public Function _GetRecordCount(ByRef Err As String) As Integer
-        Dim ALT As New Database.Query.ANRDIS0F
-        Return ALT._GetRecordCount(Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db._GetRecordCount(Err)
     End Function
 
     Public Function _Inserisci(ByVal iRecord As ANRDIS0F, ByRef Err As String) As Integer
-        Dim TX As New Database.Query.ANRDIS0F
-        Return TX.Inserisci(iRecord, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db.Inserisci(iRecord, Err)
     End Function
 
     Public Function _InsertMassivo(ByRef dt As DataTable, ByRef Err As String) As Boolean
-        Dim TX As New Database.Query.ANRDIS0F
-        Return TX.InsertMassivo(dt, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db.InsertMassivo(dt, Err)
     End Function
 
     Public Function _Modifica(ByVal iRecord As ANRDIS0F, ByRef Err As String) As Integer
-        Dim TX As New Database.Query.ANRDIS0F
-        Return TX.Modifica(iRecord, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db.Modifica(iRecord, Err)
     End Function
 
     Public Function _Cancella(ByVal iFilter As ANRDIS0F, ByVal bDeleteAll As Boolean, ByRef Err As String) As Integer
-        Dim TX As New Database.Query.ANRDIS0F
-        Return TX.Cancella(iFilter, bDeleteAll, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db.Cancella(iFilter, bDeleteAll, Err)
     End Function
 
     Public Function _CancellaParametrico(iFilter As String, ByRef Err As String) As Integer
-        Dim TX As New Database.Query.ANRDIS0F
-        Return TX.CancellaParametrico(iFilter, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Return db.CancellaParametrico(iFilter, Err)
     End Function
 End Class
 

@@ -66,23 +66,23 @@ Public Class ANREDI0F
         End Try
     End Function
     Public Function GetMaxCod(ByRef Err As String) As Integer
-        Dim xTX As New Database.Query.ANREDI0F
+        Dim db As New Database.Query.ANREDI0F
         ' The function's own return variable is passed in. The result is whatever that variable
         ' holds after the call, and 0 if it is never set.
-        xTX.GetMaxCOD(GetMaxCod, Err)
+        db.GetMaxCOD(GetMaxCod, Err)
     End Function
 
     Public Function GetRecord_AsDataTable(ByVal iFilter As ANREDI0F, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
-        Dim ALF As New Database.Query.ANREDI0F
-        Return ALF.GetRecord(iFilter, Err, IFlagLike)
+        Dim db As New Database.Query.ANREDI0F
+        Return db.GetRecord(iFilter, Err, IFlagLike)
     End Function
 
     Public Function GetRecord_Aslist(ByVal iFilter As ANREDI0F, ByRef Err As String, ByVal IflagLike As Boolean) As List(Of ANREDI0F)
 
         Dim mList As New List(Of ANREDI0F)
 
-        Dim DAF As New Database.Query.ANREDI0F
-        Dim dtM As DataTable = DAF.GetRecord(iFilter, Err, IflagLike)
+        Dim db As New Database.Query.ANREDI0F
+        Dim dtM As DataTable = db.GetRecord(iFilter, Err, IflagLike)
 
         If dtM Is Nothing OrElse dtM.Rows.Count = 0 Then
             Return mList
@@ -107,28 +107,28 @@ Public Class ANREDI0F
     End Function
 
     Public Function _Inserisci(ByVal iRecord As ANREDI0F, ByRef Err As String) As Integer
-        Dim ATX As New Database.Query.ANREDI0F
-        Return ATX.Inserisci(iRecord, Err)
+        Dim db As New Database.Query.ANREDI0F
+        Return db.Inserisci(iRecord, Err)
     End Function
 
     Public Function _InsertMassivo(ByRef dt As DataTable, ByRef Err As String) As Boolean
-        Dim TX As New Database.Query.ANREDI0F
-        Return TX.InsertMassivo(dt, Err)
+        Dim db As New Database.Query.ANREDI0F
+        Return db.InsertMassivo(dt, Err)
     End Function
 
     Public Function _Modifica(ByVal iRecord As ANREDI0F, ByRef Err As String) As Integer
-        Dim ATX As New Database.Query.ANREDI0F
-        Return ATX.Modifica(iRecord, Err)
+        Dim db As New Database.Query.ANREDI0F
+        Return db.Modifica(iRecord, Err)
     End Function
 
     Public Function _Cancella(ByVal iFilter As ANREDI0F, ByVal bDeleteAll As Boolean, ByRef Err As String) As Integer
-        Dim ATX As New Database.Query.ANREDI0F
-        Return ATX.Cancella(iFilter, bDeleteAll, Err)
+        Dim db As New Database.Query.ANREDI0F
+        Return db.Cancella(iFilter, bDeleteAll, Err)
     End Function
     
     Public Function _CancellaParametrico(iFilter As String, ByRef Err As String) As Integer
-        Dim ATX As New Database.Query.ANREDI0F
-        Return ATX.CancellaParametrico(iFilter, Err)
+        Dim db As New Database.Query.ANREDI0F
+        Return db.CancellaParametrico(iFilter, Err)
     End Function
     
 End Class
