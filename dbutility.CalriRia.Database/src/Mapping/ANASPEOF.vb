@@ -109,8 +109,8 @@ Public Class ANASPEOF
     ''' </summary>
     Public Function _CancellaAll(ByRef Err As String) As Integer
         Dim Ris As Integer = 0
-        Dim queryANAGEN0F As New dbutility.CalriRia.Database.Query.Anaspe0F
-        Ris = queryANAGEN0F.CancellaAll(Err)
+        Dim queryANASPEOF As New dbutility.CalriRia.Database.Query.Anaspe0F
+        Ris = queryANASPEOF.CancellaAll(Err)
         Return Ris
     End Function
 

@@ -61,12 +61,12 @@ Public Class APP_TRACCIATORECORD
     Public NomeFile As String = ""
 
     Public Function GetMenu_AsDataTable(ByVal iclasse As APP_TRACCIATORECORD, ByRef Err As String) As DataTable
-        Dim cMenu As New TracciatoRecord
-        Return cMenu.GetRecord(iclasse, Err)
+        Dim cRecord As New TracciatoRecord
+        Return cRecord.GetRecord(iclasse, Err)
     End Function
 Public Function GetRecord_Parametrico(ByVal iSelect As String, ByVal iWhere As String, ByRef Err As String) As DataTable
-        Dim cMenu As New TracciatoRecord
-        Return cMenu.GetRecord_Parametrico(iSelect, iWhere, Err)
+        Dim cRecord As New TracciatoRecord
+        Return cRecord.GetRecord_Parametrico(iSelect, iWhere, Err)
     End Function
     Public Function _Inserisci(ByVal iRecord As APP_TRACCIATORECORD, ByRef Err As String) As Integer
         Dim cRecord As New TracciatoRecord
