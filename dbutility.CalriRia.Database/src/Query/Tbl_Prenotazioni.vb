@@ -675,10 +675,10 @@ Namespace Query
             sSql &= " WHERE ID=" & iPrenotazione.id
             Try
                 Dim s_ConnectionString = PublicVariabili.Connessione.VarConnectionString
-                Dim ConnectionString As SqlConnection
+                Dim Connessioneobj As SqlConnection
                 Dim Cmd As SqlCommand
-                ConnectionString = New SqlConnection
-                ConnectionString.ConnectionString = s_ConnectionString
+                Connessioneobj = New SqlConnection
+                Connessioneobj.ConnectionString = s_ConnectionString
 
 
                 '-----------------------------------------------------------
@@ -686,19 +686,19 @@ Namespace Query
                 '-----------------------------------------------------------
 
                 Try
-                    If ConnectionString.State = ConnectionState.Closed Then ConnectionString.Open()
+                    If Connessioneobj.State = ConnectionState.Closed Then Connessioneobj.Open()
                 Catch ex As Exception
                     iErrore = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                     Return False
                 End Try
 
-                Cmd = ConnectionString.CreateCommand
+                Cmd = Connessioneobj.CreateCommand
                 Cmd.CommandText = sSql
-                Cmd.Connection = ConnectionString
+                Cmd.Connection = Connessioneobj
                 Try
                     Cmd.ExecuteNonQuery()
                 Finally
-                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                    If Connessioneobj.State = ConnectionState.Open Then Connessioneobj.Close()
                 End Try
                 Return True
             Catch ex As Exception
@@ -746,10 +746,10 @@ Namespace Query
             sSql &= " WHERE " & iCondizioneWhere
             Try
                 Dim s_ConnectionString = PublicVariabili.Connessione.VarConnectionString
-                Dim ConnectionString As SqlConnection
+                Dim Connessioneobj As SqlConnection
                 Dim Cmd As SqlCommand
-                ConnectionString = New SqlConnection
-                ConnectionString.ConnectionString = s_ConnectionString
+                Connessioneobj = New SqlConnection
+                Connessioneobj.ConnectionString = s_ConnectionString
 
 
                 '-----------------------------------------------------------
@@ -757,20 +757,20 @@ Namespace Query
                 '-----------------------------------------------------------
 
                 Try
-                    If ConnectionString.State = ConnectionState.Closed Then ConnectionString.Open()
+                    If Connessioneobj.State = ConnectionState.Closed Then Connessioneobj.Open()
                 Catch ex As Exception
                     iErrore = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                     Return False
                 End Try
 
-                Cmd = ConnectionString.CreateCommand
+                Cmd = Connessioneobj.CreateCommand
                 Cmd.CommandText = sSql
                 Cmd.Parameters.AddRange(Parametri.ToArray)
-                Cmd.Connection = ConnectionString
+                Cmd.Connection = Connessioneobj
                 Try
                     Cmd.ExecuteNonQuery()
                 Finally
-                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                    If Connessioneobj.State = ConnectionState.Open Then Connessioneobj.Close()
                 End Try
                 Return True
             Catch ex As Exception
@@ -815,10 +815,10 @@ Namespace Query
 
             Try
                 Dim s_ConnectionString = PublicVariabili.Connessione.VarConnectionString
-                Dim ConnectionString As SqlConnection
+                Dim Connessioneobj As SqlConnection
                 Dim Cmd As SqlCommand
-                ConnectionString = New SqlConnection
-                ConnectionString.ConnectionString = s_ConnectionString
+                Connessioneobj = New SqlConnection
+                Connessioneobj.ConnectionString = s_ConnectionString
 
 
                 '-----------------------------------------------------------
@@ -826,17 +826,17 @@ Namespace Query
                 '-----------------------------------------------------------
 
                 Try
-                    If ConnectionString.State = ConnectionState.Closed Then ConnectionString.Open()
+                    If Connessioneobj.State = ConnectionState.Closed Then Connessioneobj.Open()
                 Catch ex As Exception
                     iErrore = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                     Return False
                 End Try
 
-                Cmd = ConnectionString.CreateCommand
+                Cmd = Connessioneobj.CreateCommand
                 Cmd.CommandText = Query
-                Cmd.Connection = ConnectionString
+                Cmd.Connection = Connessioneobj
                 Cmd.ExecuteNonQuery()
-                If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                If Connessioneobj.State = ConnectionState.Open Then Connessioneobj.Close()
                 Return True
             Catch ex As Exception
                 Return False
@@ -862,10 +862,10 @@ Namespace Query
             sSql &= " WHERE ID=" & idPrenotazione
             Try
                 Dim s_ConnectionString = PublicVariabili.Connessione.VarConnectionString
-                Dim ConnectionString As SqlConnection
+                Dim Connessioneobj As SqlConnection
                 Dim Cmd As SqlCommand
-                ConnectionString = New SqlConnection
-                ConnectionString.ConnectionString = s_ConnectionString
+                Connessioneobj = New SqlConnection
+                Connessioneobj.ConnectionString = s_ConnectionString
 
 
                 '-----------------------------------------------------------
@@ -873,19 +873,19 @@ Namespace Query
                 '-----------------------------------------------------------
 
                 Try
-                    If ConnectionString.State = ConnectionState.Closed Then ConnectionString.Open()
+                    If Connessioneobj.State = ConnectionState.Closed Then Connessioneobj.Open()
                 Catch ex As Exception
                     iErrore = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                     Return False
                 End Try
 
-                Cmd = ConnectionString.CreateCommand
+                Cmd = Connessioneobj.CreateCommand
                 Cmd.CommandText = sSql
-                Cmd.Connection = ConnectionString
+                Cmd.Connection = Connessioneobj
                 Try
                     Cmd.ExecuteNonQuery()
                 Finally
-                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                    If Connessioneobj.State = ConnectionState.Open Then Connessioneobj.Close()
                 End Try
                 Return True
             Catch ex As Exception
@@ -903,10 +903,10 @@ Namespace Query
                     " FROM tbl_prenotazioni p1 inner join anlib0f p2 on p1.ISBN=p2.codisbn"
             Try
                 Dim s_ConnectionString = PublicVariabili.Connessione.VarConnectionString
-                Dim ConnectionString As SqlConnection
+                Dim Connessioneobj As SqlConnection
                 Dim Cmd As SqlCommand
-                ConnectionString = New SqlConnection
-                ConnectionString.ConnectionString = s_ConnectionString
+                Connessioneobj = New SqlConnection
+                Connessioneobj.ConnectionString = s_ConnectionString
 
 
                 '-----------------------------------------------------------
@@ -914,19 +914,19 @@ Namespace Query
                 '-----------------------------------------------------------
 
                 Try
-                    If ConnectionString.State = ConnectionState.Closed Then ConnectionString.Open()
+                    If Connessioneobj.State = ConnectionState.Closed Then Connessioneobj.Open()
                 Catch ex As Exception
                     iErrore = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                     Return False
                 End Try
 
-                Cmd = ConnectionString.CreateCommand
+                Cmd = Connessioneobj.CreateCommand
                 Cmd.CommandText = sSql
-                Cmd.Connection = ConnectionString
+                Cmd.Connection = Connessioneobj
                 Try
                     Cmd.ExecuteNonQuery()
                 Finally
-                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                    If Connessioneobj.State = ConnectionState.Open Then Connessioneobj.Close()
                 End Try
                 Return True
             Catch ex As Exception
@@ -940,10 +940,10 @@ Namespace Query
                    " Where Id=" & iPrenotazione.id
             Try
                 Dim s_ConnectionString = PublicVariabili.Connessione.VarConnectionString
-                Dim ConnectionString As SqlConnection
+                Dim Connessioneobj As SqlConnection
                 Dim Cmd As SqlCommand
-                ConnectionString = New SqlConnection
-                ConnectionString.ConnectionString = s_ConnectionString
+                Connessioneobj = New SqlConnection
+                Connessioneobj.ConnectionString = s_ConnectionString
 
 
                 '-----------------------------------------------------------
@@ -951,19 +951,19 @@ Namespace Query
                 '-----------------------------------------------------------
 
                 Try
-                    If ConnectionString.State = ConnectionState.Closed Then ConnectionString.Open()
+                    If Connessioneobj.State = ConnectionState.Closed Then Connessioneobj.Open()
                 Catch ex As Exception
                     iErrore = "Attenzione !!!" & vbCrLf & " Non risulta esserci connessione con il Server" & vbCrLf & "Impossibile continuare "
                     Return False
                 End Try
 
-                Cmd = ConnectionString.CreateCommand
+                Cmd = Connessioneobj.CreateCommand
                 Cmd.CommandText = sSql
-                Cmd.Connection = ConnectionString
+                Cmd.Connection = Connessioneobj
                 Try
                     Cmd.ExecuteNonQuery()
                 Finally
-                    If ConnectionString.State = ConnectionState.Open Then ConnectionString.Close()
+                    If Connessioneobj.State = ConnectionState.Open Then Connessioneobj.Close()
                 End Try
                 Return True
             Catch ex As Exception
