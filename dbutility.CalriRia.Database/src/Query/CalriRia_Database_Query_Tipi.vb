@@ -13,15 +13,15 @@ Public Class DIZ_STATIPRENOTAZIONI
             Return Nothing
         End Try
     End Function
-    Public Function GetRecordBYFiltri(ByVal iTipoStampe As dbutility.CalriRia.Database.Mapping.DIZ_STATIPRENOTAZIONE, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
+    Public Function GetRecordBYFiltri(ByVal iStatoPrenotazione As dbutility.CalriRia.Database.Mapping.DIZ_STATIPRENOTAZIONE, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
         ' "Where 1=1" lets every optional filter start with " And". With no filters set, all rows
         ' are returned.
         Dim Strsql As String = "Select ID,Descrizione  From DIZ_STATIPRENOTAZIONE  Where 1=1"
         ' An id of 0 or less means no id filter.
-        Strsql &= IIf(iTipoStampe.id > 0, " And Id=" & iTipoStampe.id, "")
+        Strsql &= IIf(iStatoPrenotazione.id > 0, " And Id=" & iStatoPrenotazione.id, "")
         ' Both sides are trimmed and uppercased, so the match ignores case and outer spaces.
         ' IFlagLike = True turns it into a prefix match through the trailing %.
-        Strsql &= IIf(iTipoStampe.Descrizione.Trim.Length > 0, IIf(IFlagLike = True, " And Upper(Ltrim(Rtrim(Descrizione))) like '" & iTipoStampe.Descrizione.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(Descrizione))) = '" & iTipoStampe.Descrizione.Trim.ToUpper.Replace("'", "''") & "'"), "")
+        Strsql &= IIf(iStatoPrenotazione.Descrizione.Trim.Length > 0, IIf(IFlagLike = True, " And Upper(Ltrim(Rtrim(Descrizione))) like '" & iStatoPrenotazione.Descrizione.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(Descrizione))) = '" & iStatoPrenotazione.Descrizione.Trim.ToUpper.Replace("'", "''") & "'"), "")
         Try
             Return Dbbind.Popola(Strsql, Err)
         Catch ex As Exception
@@ -41,10 +41,10 @@ Public Class DIZ_STATIORDINI
             Return Nothing
         End Try
     End Function
-    Public Function GetRecordBYFiltri(ByVal iTipoStampe As dbutility.CalriRia.Database.Mapping.DIZ_STATIORDINI, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
+    Public Function GetRecordBYFiltri(ByVal iStatoOrdine As dbutility.CalriRia.Database.Mapping.DIZ_STATIORDINI, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
         Dim Strsql As String = "Select ID,Descrizione  From DIZ_STATIORDINE  Where 1=1"
-        Strsql &= IIf(iTipoStampe.id > 0, " And Id=" & iTipoStampe.id, "")
-        Strsql &= IIf(iTipoStampe.Descrizione.Trim.Length > 0, IIf(IFlagLike = True, " And Upper(Ltrim(Rtrim(Descrizione))) like '" & iTipoStampe.Descrizione.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(Descrizione))) = '" & iTipoStampe.Descrizione.Trim.ToUpper.Replace("'", "''") & "'"), "")
+        Strsql &= IIf(iStatoOrdine.id > 0, " And Id=" & iStatoOrdine.id, "")
+        Strsql &= IIf(iStatoOrdine.Descrizione.Trim.Length > 0, IIf(IFlagLike = True, " And Upper(Ltrim(Rtrim(Descrizione))) like '" & iStatoOrdine.Descrizione.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(Descrizione))) = '" & iStatoOrdine.Descrizione.Trim.ToUpper.Replace("'", "''") & "'"), "")
         Try
             Return Dbbind.Popola(Strsql, Err)
         Catch ex As Exception
@@ -90,13 +90,13 @@ Public Class DIZ_TIPOSOGGETTO
             Return Nothing
         End Try
     End Function
-    Public Function GetRecordBYFiltri(ByVal iTipoStampe As dbutility.CalriRia.Database.Mapping.DIZ_TIPOSOGGETTO, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
+    Public Function GetRecordBYFiltri(ByVal iTipoSoggetto As dbutility.CalriRia.Database.Mapping.DIZ_TIPOSOGGETTO, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
         Dim Strsql As String = "SELECT CODICE,DESCRIZIONE,TABELLA  From DIZ_TIPOSOGGETTO Where 1=1"
-        Strsql &= IIf(iTipoStampe.Codice.Trim.Length > 0, " And Ltrim(Rtrim(Codice))='" & iTipoStampe.Codice.Replace("'", "''") & "'", "")
-        Strsql &= IIf(iTipoStampe.Descrizione.Trim.Length > 0, IIf(IFlagLike = True, " And Upper(Ltrim(Rtrim(Descrizione))) like '" & iTipoStampe.Descrizione.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(Descrizione))) = '" & iTipoStampe.Descrizione.Trim.ToUpper.Replace("'", "''") & "'"), "")
+        Strsql &= IIf(iTipoSoggetto.Codice.Trim.Length > 0, " And Ltrim(Rtrim(Codice))='" & iTipoSoggetto.Codice.Replace("'", "''") & "'", "")
+        Strsql &= IIf(iTipoSoggetto.Descrizione.Trim.Length > 0, IIf(IFlagLike = True, " And Upper(Ltrim(Rtrim(Descrizione))) like '" & iTipoSoggetto.Descrizione.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(Descrizione))) = '" & iTipoSoggetto.Descrizione.Trim.ToUpper.Replace("'", "''") & "'"), "")
         ' Rows whose Tabella is '*' match any requested table, so shared types come back alongside
         ' the table-specific ones.
-        Strsql &= IIf(iTipoStampe.TipoTabella.Trim.Length > 0, " AND UPPER(ltrim(ltrim(Tabella))) in ('" & iTipoStampe.TipoTabella.Trim.ToUpper.Replace("'", "''") & "','*')", "")
+        Strsql &= IIf(iTipoSoggetto.TipoTabella.Trim.Length > 0, " AND UPPER(ltrim(ltrim(Tabella))) in ('" & iTipoSoggetto.TipoTabella.Trim.ToUpper.Replace("'", "''") & "','*')", "")
         Try
             Return Dbbind.Popola(Strsql, Err)
         Catch ex As Exception
