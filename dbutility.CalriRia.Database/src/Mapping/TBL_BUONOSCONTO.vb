@@ -60,11 +60,9 @@ Public Class TBL_BUONOSCONTO
 
 	Public Function _GetRecordBycodice(ByVal ICodiceSconto As String, ByRef Err As String) As DataTable
 		Dim m_BuonoSconto As New dbutility.CalriRia.Database.Query.Tbl_BuonoSconto
-		Dim dt As DataTable
 		' The code must be numeric. CInt throws on empty or non-numeric text, and "00123" is
 		' looked up as 123.
-		dt = m_BuonoSconto.GetRecordBycodice(CInt(ICodiceSconto), Err)
-		Return dt
+		Return m_BuonoSconto.GetRecordBycodice(CInt(ICodiceSconto), Err)
 	End Function
 
 	Public Function _InserisciMassivo(iDtInsert As DataTable, ByRef Err As String) As Boolean
