@@ -79,7 +79,7 @@ Public Class ANASPEOF
 
     Public Function GetLastCod(ByRef Err As String) As Integer
         Dim queryANASPEOF As New dbutility.CalriRia.Database.Query.Anaspe0F
-        Return queryANASPEOF.GetLadtCod(Err)
+        Return queryANASPEOF.GetLastCod(Err)
     End Function
     ''' <summary>
     ''' The filter here is an ANADO0F record, not an ANASPEOF.

@@ -54,7 +54,7 @@ Public Class Anaspe0F
 		End Try
 	End Function
 
-	Public Function GetLadtCod(ByRef Err As String) As Integer
+	Public Function GetLastCod(ByRef Err As String) As Integer
 		Dim MySQL As String = "SELECT Top 1 COD " & _
 		 "  FROM Anaspe0F " & _
 		 " ORDER BY COD Desc"
