@@ -66,14 +66,14 @@ Public Class FormScaricaDB
     End Sub
 #End Region
 
-    Private Sub FormRunSync_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormScaricaDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.LoadFiliali()
     End Sub
 
-    Private Sub FormRunSync_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FormScaricaDB_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
     End Sub
 
-    Private Sub FormRunSync_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub FormScaricaDB_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Dim sErr As String = String.Empty
 
         Me.Focus()

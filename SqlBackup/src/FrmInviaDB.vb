@@ -69,17 +69,17 @@ Public Class FrmInviaDB
     End Sub
 
 
-    Private Sub FormBackup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmInviaDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
     End Sub
 
 
 
-    Private Sub FormBackup_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmInviaDB_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
-    Private Sub FormBackup_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmInviaDB_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         Dim sErr As String = String.Empty
         Me.Focus()
