@@ -281,30 +281,30 @@ Public Class FrmInviaDB
             MessageBox.Show("errore")
             Return False
         End If
-        Dim whereDir As String = ""
+        Dim bakPath As String = ""
         ' For example, a log at C:\SQL\DATA\Sales_log.ldf becomes C:\SQL\BACKUP\BCK_Sales_....bak.
         ' This only finds the file when the backup folder sits beside DATA.
-        whereDir = PhysicalNameLog.Substring(0, PhysicalNameLog.LastIndexOf("\") + 1) & sFileBackup
-        whereDir = whereDir.Replace("\DATA\", "\BACKUP\")
+        bakPath = PhysicalNameLog.Substring(0, PhysicalNameLog.LastIndexOf("\") + 1) & sFileBackup
+        bakPath = bakPath.Replace("\DATA\", "\BACKUP\")
         ' Only the last path segment is kept, so the zip is written to the application folder.
-        Dim fileToZip As String = Application.StartupPath + Path.DirectorySeparatorChar
+        Dim zipPath As String = Application.StartupPath + Path.DirectorySeparatorChar
         'Prendo l'ultimo valore dell'array
-        fileToZip = fileToZip + whereDir.Replace("bak", "zip").Split("\"c).Last()
+        zipPath = zipPath + bakPath.Replace("bak", "zip").Split("\"c).Last()
 
         ' The package holds a single part named after the zip file itself.
-        Dim myPackage As Package = Package.Open(fileToZip, FileMode.OpenOrCreate, FileAccess.ReadWrite)
+        Dim myPackage As Package = Package.Open(zipPath, FileMode.OpenOrCreate, FileAccess.ReadWrite)
         Try
             Dim zipMIMEType As String = "application/zip"
-            Dim partUriZip As String = "/" & Path.GetFileName(fileToZip)
+            Dim partUriZip As String = "/" & Path.GetFileName(zipPath)
             Dim partZip As PackagePart = myPackage.CreatePart(New Uri(partUriZip, UriKind.Relative), zipMIMEType, CompressionOption.Normal)
             ' The whole backup is read into one byte array in memory.
-            Dim bites As Byte() = System.IO.File.ReadAllBytes(PercorsoLocale(whereDir))
+            Dim bites As Byte() = System.IO.File.ReadAllBytes(PercorsoLocale(bakPath))
             partZip.GetStream().Write(bites, 0, bites.Length)
 
             'Close package to free memory
             myPackage.Close()
             ' ZipPathRef is set only after Close has written the package to disk.
-            ZipPathRef = fileToZip
+            ZipPathRef = zipPath
             Return True
 
         Catch ex As Exception
@@ -339,9 +339,7 @@ Public Class FrmInviaDB
         End If
 
         'INVIO DEL ZIP SUL SERVER
-        Dim path As String = ""
-        path = sFileFTP
-        Dim FileInfoPut As New FileInfo(path)
+        Dim FileInfoPut As New FileInfo(sFileFTP)
         'Controllo se esiste il file
         If Not FileInfoPut.Exists Then
             ' sErr is left untouched here. After a successful zip it is empty, so Result is empty
