@@ -302,22 +302,22 @@ Public Class FormNuovoAnno
 
 
         ' creazione nomi database e file della copia
-        Dim sAnnoAttuale As String = (DateTime.Now.Year - 1).ToString("0000")
+        Dim sAnnoPrecedente As String = (DateTime.Now.Year - 1).ToString("0000")
 
-        Dim sDatabasePrecedente As String = Me.m_SqlManage.Database & "_" & sAnnoAttuale
+        Dim sDatabasePrecedente As String = Me.m_SqlManage.Database & "_" & sAnnoPrecedente
 
         ' Drops the last four characters, taken as the extension, and adds the year. Example:
         ' "D:\Data\Shop.mdf" becomes "D:\Data\Shop_2024.mdf". A physical name shorter than four
         ' characters throws here.
-        Dim sPhysicalAttualeDb As String = sPhysicalNameDb.Substring(0, sPhysicalNameDb.Length - 4) & "_" & sAnnoAttuale & ".mdf"
-        Dim sPhysicalAttualeLog As String = sPhysicalNameLog.Substring(0, sPhysicalNameLog.Length - 4) & "_" & sAnnoAttuale & ".ldf"
+        Dim sPhysicalPrecedenteDb As String = sPhysicalNameDb.Substring(0, sPhysicalNameDb.Length - 4) & "_" & sAnnoPrecedente & ".mdf"
+        Dim sPhysicalPrecedenteLog As String = sPhysicalNameLog.Substring(0, sPhysicalNameLog.Length - 4) & "_" & sAnnoPrecedente & ".ldf"
 
         ' MOVE gives the copy its own data and log files, so the restore does not overwrite the
         ' files of the database that is still in use.
         Dim sQuery As String = "RESTORE DATABASE [" & Replace(sDatabasePrecedente, "]", "]]") & "] "
         sQuery += "FROM DISK = '" & Replace(sFileBackup, "'", "''") & "' "
-        sQuery += "WITH MOVE '" & Replace(sLogicalNameDb, "'", "''") & "' TO '" & Replace(sPhysicalAttualeDb, "'", "''") & "', "
-        sQuery += "MOVE '" & Replace(sLogicalNameLog, "'", "''") & "' TO '" & Replace(sPhysicalAttualeLog, "'", "''") & "' "
+        sQuery += "WITH MOVE '" & Replace(sLogicalNameDb, "'", "''") & "' TO '" & Replace(sPhysicalPrecedenteDb, "'", "''") & "', "
+        sQuery += "MOVE '" & Replace(sLogicalNameLog, "'", "''") & "' TO '" & Replace(sPhysicalPrecedenteLog, "'", "''") & "' "
 
         ' Effettua il restore dal file di backup al database precedente
         If Not Me.m_SqlManage.ExecQuery(sQuery, Dataset, "RestoreCloneQuery", sErr) Then
