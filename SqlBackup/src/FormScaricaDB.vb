@@ -23,7 +23,7 @@ Public Class FormScaricaDB
     Private m_sFTPDirectory As String = String.Empty
     Private m_sFTPUser As String = String.Empty
     Private m_sFTPPassword As String = String.Empty
-    Private m_iTotalSizeUploaded As Integer = 0
+    Private m_iTotalSizeDownloaded As Integer = 0
     Private m_iTotalSize As Integer = 0
     Private m_sNomeMaster As String = String.Empty
     Private m_sNomeFiliale As String = String.Empty
@@ -359,26 +359,26 @@ Public Class FormScaricaDB
             Return False
         End If
 
-        Dim sData As String() = sFilename.Split("_"c)
-        Dim sData2 As String = String.Empty
+        Dim aCampi As String() = sFilename.Split("_"c)
+        Dim sDataBackup As String = String.Empty
         Try
             ' Field 3 "12345678" becomes "12/34/5678", and field 4 "123456" becomes "12:34:56". If
             ' the name has fewer fields, that part is omitted and the text may stay just "Backup".
-            sData2 = sData(3).Substring(0, 2) & "/" & sData(3).Substring(2, 2) & "/" & sData(3).Substring(4)
+            sDataBackup = aCampi(3).Substring(0, 2) & "/" & aCampi(3).Substring(2, 2) & "/" & aCampi(3).Substring(4)
         Catch ex As Exception
 
         End Try
         Dim sOra As String = String.Empty
         Try
-            sOra = sData(4).Substring(0, 2) & ":" & sData(4).Substring(2, 2) & ":" & sData(4).Substring(4, 2)
+            sOra = aCampi(4).Substring(0, 2) & ":" & aCampi(4).Substring(2, 2) & ":" & aCampi(4).Substring(4, 2)
         Catch ex As Exception
 
         End Try
         Dim sTesto As String = "Backup"
-        If String.IsNullOrEmpty(sData2) = False Then
+        If String.IsNullOrEmpty(sDataBackup) = False Then
             If String.IsNullOrEmpty(sTesto) = False Then sTesto &= " "
             sTesto &= "del "
-            sTesto &= sData2
+            sTesto &= sDataBackup
         End If
         If String.IsNullOrEmpty(sOra) = False Then
             If String.IsNullOrEmpty(sTesto) = False Then sTesto &= " "
@@ -458,18 +458,18 @@ Public Class FormScaricaDB
         Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
         Dim streamReader As New StreamReader(response.GetResponseStream())
 
-        Dim ferr As String
+        Dim sElencoFile As String
         Try
-            ferr = streamReader.ReadToEnd()
+            sElencoFile = streamReader.ReadToEnd()
         Finally
             streamReader.Close()
             response.Close()
         End Try
         ' Blank entries produced by the split are skipped. Names are stored as split, and the
         ' download steps trim them before building paths.
-        Dim ferr1 As String() = ferr.Split(Environment.NewLine)
+        Dim aElencoFile As String() = sElencoFile.Split(Environment.NewLine)
         m_SourceFiles.Clear()
-        For Each oItem As String In ferr1
+        For Each oItem As String In aElencoFile
             If String.IsNullOrEmpty(oItem.Trim) = False Then
                 m_SourceFiles.Add(oItem)
             End If
@@ -497,14 +497,14 @@ Public Class FormScaricaDB
     End Sub
 
     Private Function ValidateFiliale() As Boolean
-        Dim sCodFiliale As String = String.Empty
+        Dim sFileBackup As String = String.Empty
         Try
             ' Validation checks that a backup file name is in the source Tag, not the branch code.
-            sCodFiliale = Me.TextBoxXSource.Tag.ToString
+            sFileBackup = Me.TextBoxXSource.Tag.ToString
         Catch ex As Exception
 
         End Try
-        If String.IsNullOrEmpty(sCodFiliale) Then
+        If String.IsNullOrEmpty(sFileBackup) Then
             MessageBox.Show("Nessun backup selezionato.")
             Return False
         End If
@@ -541,7 +541,7 @@ Public Class FormScaricaDB
         ' This path uses the trimmed name, the same one DownloadFTP requests.
         Dim sFileDest As String = sPathDest & sFileSource.Trim
 
-        m_iTotalSizeUploaded = 0
+        m_iTotalSizeDownloaded = 0
         m_iTotalSize = 0
         If GetFileSize(sFileSource, m_iTotalSize) = False Then
             e.Cancel = True
@@ -577,19 +577,19 @@ Public Class FormScaricaDB
 
         ' The copy and the restore share row 2, because no code 2 is sent between them.
         Dim sNomeFile As String = FileIO.FileSystem.GetFileInfo(sFileDecomp).Name
-        Dim sFileDecodificato As String = m_sPathRestore
-        If sFileDecodificato.EndsWith("\") = False Then sFileDecodificato &= "\"
-        sFileDecodificato &= sNomeFile
+        Dim sFileRestore As String = m_sPathRestore
+        If sFileRestore.EndsWith("\") = False Then sFileRestore &= "\"
+        sFileRestore &= sNomeFile
 
         Try
-            FileIO.FileSystem.CopyFile(sFileDecomp, PercorsoLocale(sFileDecodificato), True)
+            FileIO.FileSystem.CopyFile(sFileDecomp, PercorsoLocale(sFileRestore), True)
         Catch ex As Exception
             e.Cancel = True
             Me.m_sResult = ex.Message
             Exit Sub
         End Try
 
-        If Me.RunRestoreFiliale(sFileDecodificato, sErr) = False Then
+        If Me.RunRestoreFiliale(sFileRestore, sErr) = False Then
             e.Cancel = True
             Me.m_sResult = sErr
             Exit Sub
@@ -639,7 +639,7 @@ Public Class FormScaricaDB
             m_iCurrentRow += 1
         End If
         If e.ProgressPercentage = 7 Then
-            Dim sRisultato As String = m_iTotalSizeUploaded.ToString & " su " & m_iTotalSize.ToString & " bytes"
+            Dim sRisultato As String = m_iTotalSizeDownloaded.ToString & " su " & m_iTotalSize.ToString & " bytes"
             Me.IGridMain.Rows(m_iCurrentRow).Cells("ICONA").ImageIndex = 3
             Me.IGridMain.Rows(m_iCurrentRow).Cells("RISULTATO").Value = "Scaricati " & sRisultato
             Me.IGridMain.Rows(m_iCurrentRow).Cells("ERRORE").Value = ""
@@ -968,7 +968,7 @@ Public Class FormScaricaDB
                 sErr = ex.Message
                 Return False
             End Try
-            Me.m_iTotalSizeUploaded += bytesRead
+            Me.m_iTotalSizeDownloaded += bytesRead
 
             ' Code 7 refreshes the byte counter on the current row. The UI thread reads the
             ' running totals when it handles the report, not when it was sent.
