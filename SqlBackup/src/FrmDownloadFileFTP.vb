@@ -16,7 +16,7 @@ Partial Public Class FrmDownloadFileFTP
     ''' Grid row index: 0 is the listing row and 1 the download row. It stays -1 until a run starts.
     ''' </summary>
     Private m_iCurrentRow As Integer = -1
-    Private m_iTotalFilesUploaded As Integer = 0
+    Private m_iTotalFilesDownloaded As Integer = 0
     Private m_iTotalFiles As Integer = 0
     Private _sFTPServer As String = String.Empty
     Private _sFTPDirectory As String = String.Empty
@@ -48,7 +48,7 @@ Partial Public Class FrmDownloadFileFTP
     ''' <summary>
     ''' Requires only a non-empty path. Existence of the folder is not checked here.
     ''' </summary>
-    Private Function ValidateFiliale() As Boolean
+    Private Function ValidateCartella() As Boolean
         Dim sFolderSource As String = String.Empty
         Try
             sFolderSource = Me.TextBoxXSource.Text
@@ -176,7 +176,7 @@ Partial Public Class FrmDownloadFileFTP
     End Sub
     Private Sub ButtonSfoglia_Click(sender As Object, e As EventArgs) Handles ButtonSfoglia.Click
         ' The dialog result is ignored. After Cancel, SelectedPath still replaces the text, and an
-        ' empty path is then rejected by ValidateFiliale.
+        ' empty path is then rejected by ValidateCartella.
         Call Me.FolderFileDialog.ShowDialog()
         Try
             Me.TextBoxXSource.Text = Me.FolderFileDialog.SelectedPath
@@ -216,7 +216,7 @@ Partial Public Class FrmDownloadFileFTP
         End Select
 
         If e.NewPage.Name.ToUpper = "WIZARDPAGERUN" Then
-            If Me.ValidateFiliale = False Then
+            If Me.ValidateCartella = False Then
                 e.Cancel = True
                 Return
             End If
@@ -268,7 +268,7 @@ Partial Public Class FrmDownloadFileFTP
             Me.m_sResult = sErr
             Return
         End If
-        Me.m_iTotalFilesUploaded = 0
+        Me.m_iTotalFilesDownloaded = 0
         Me.m_iTotalFiles = Me.objList.Count
         Me.m_iCurrentRow = 1
         Me.BackgroundWorkerMain.ReportProgress(7)
@@ -331,7 +331,7 @@ Partial Public Class FrmDownloadFileFTP
             Me.m_iCurrentRow += 1
         End If
         If e.ProgressPercentage = 7 Then
-            Dim sInfoFile As String = Me.m_iTotalFilesUploaded.ToString & " di " & Me.m_iTotalFiles.ToString & " files."
+            Dim sInfoFile As String = Me.m_iTotalFilesDownloaded.ToString & " di " & Me.m_iTotalFiles.ToString & " files."
             Me.IGridMain.Rows(Me.m_iCurrentRow).Cells("ICONA").ImageIndex = 3
             Me.IGridMain.Rows(Me.m_iCurrentRow).Cells("RISULTATO").Value = "Scaricati " & sInfoFile
             Me.IGridMain.Rows(Me.m_iCurrentRow).Cells("ERRORE").Value = ""
@@ -546,18 +546,18 @@ Partial Public Class FrmDownloadFileFTP
     Private Function DownloadFile(ByRef request As FtpWebRequest, ByVal sFileSource As String, ByVal sFileDest As String, ByRef sErr As String) As Boolean
         Application.DoEvents()
         If request Is Nothing Then Return False
-        Dim objWebPageSource As Net.FtpWebResponse = Nothing
+        Dim objNetResponse As Net.FtpWebResponse = Nothing
         Try
-            objWebPageSource = request.GetResponse()
+            objNetResponse = request.GetResponse()
         Catch ex As Exception
             sErr = ex.Message
             Return False
         End Try
         Dim IncomingStream As Stream = Nothing ' Recupera lo stream della risposta.
         Try
-            IncomingStream = objWebPageSource.GetResponseStream()
+            IncomingStream = objNetResponse.GetResponseStream()
         Catch ex As Exception
-            objWebPageSource.Close()
+            objNetResponse.Close()
             sErr = ex.Message
             Return False
         End Try
@@ -567,18 +567,18 @@ Partial Public Class FrmDownloadFileFTP
             OutFileStream = New FileStream(sFileDest, FileMode.Create)
         Catch ex As Exception
             IncomingStream.Close()
-            objWebPageSource.Close()
+            objNetResponse.Close()
             sErr = ex.Message
             Return False
         End Try
 
         ' A VB array declared with upper bound N holds N+1 bytes.
         Dim buffer(PublicVariabili.VarSizeFtp) As Byte
-        Dim iBytView As Integer = 0
+        Dim iBytesRead As Integer = 0
         ' Read returns 0 only at end of stream. The last Write of zero bytes changes nothing.
         Do
             Try
-                iBytView = IncomingStream.Read(buffer, 0, buffer.Length)
+                iBytesRead = IncomingStream.Read(buffer, 0, buffer.Length)
             Catch ex As Exception
                 OutFileStream.Close()
                 Try
@@ -586,12 +586,12 @@ Partial Public Class FrmDownloadFileFTP
                 Catch ex2 As Exception
 
                 End Try
-                objWebPageSource.Close()
+                objNetResponse.Close()
                 sErr = ex.Message
                 Return False
             End Try
             Try
-                OutFileStream.Write(buffer, 0, iBytView) ' Scrive.
+                OutFileStream.Write(buffer, 0, iBytesRead) ' Scrive.
             Catch ex As Exception
                 OutFileStream.Close()
                 Try
@@ -599,16 +599,16 @@ Partial Public Class FrmDownloadFileFTP
                 Catch ex2 As Exception
 
                 End Try
-                objWebPageSource.Close()
+                objNetResponse.Close()
                 sErr = ex.Message
                 Return False
             End Try
-        Loop While iBytView <> 0 ' Ripete fino alla fine dello stream.
+        Loop While iBytesRead <> 0 ' Ripete fino alla fine dello stream.
         OutFileStream.Flush()
         OutFileStream.Close()
         IncomingStream.Close()
-        objWebPageSource.Close()
-        Me.m_iTotalFilesUploaded += 1
+        objNetResponse.Close()
+        Me.m_iTotalFilesDownloaded += 1
         Me.BackgroundWorkerMain.ReportProgress(7)
         sErr = ""
         Return True
