@@ -360,11 +360,11 @@ Public Class FormScaricaDB
         End If
 
         Dim aCampi As String() = sFilename.Split("_"c)
-        Dim sDataBackup As String = String.Empty
+        Dim sDataBckp As String = String.Empty
         Try
             ' Field 3 "12345678" becomes "12/34/5678", and field 4 "123456" becomes "12:34:56". If
             ' the name has fewer fields, that part is omitted and the text may stay just "Backup".
-            sDataBackup = aCampi(3).Substring(0, 2) & "/" & aCampi(3).Substring(2, 2) & "/" & aCampi(3).Substring(4)
+            sDataBckp = aCampi(3).Substring(0, 2) & "/" & aCampi(3).Substring(2, 2) & "/" & aCampi(3).Substring(4)
         Catch ex As Exception
 
         End Try
@@ -375,10 +375,10 @@ Public Class FormScaricaDB
 
         End Try
         Dim sTesto As String = "Backup"
-        If String.IsNullOrEmpty(sDataBackup) = False Then
+        If String.IsNullOrEmpty(sDataBckp) = False Then
             If String.IsNullOrEmpty(sTesto) = False Then sTesto &= " "
             sTesto &= "del "
-            sTesto &= sDataBackup
+            sTesto &= sDataBckp
         End If
         If String.IsNullOrEmpty(sOra) = False Then
             If String.IsNullOrEmpty(sTesto) = False Then sTesto &= " "

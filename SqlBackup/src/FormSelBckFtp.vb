@@ -76,15 +76,15 @@ Public Partial Class FormSelBckFtp
 
         ' Field 3 gives the date and field 4 the time, e.g. "a_b_c_25122023_143000" shows "Backup
         ' del 25/12/2023 14:30:00".
-        Dim array() As String = sFilename.Split("_"c)
+        Dim aCampi() As String = sFilename.Split("_"c)
 
         Dim sDataBckp As String = String.Empty
         Try
-            sDataBckp = array(3).Substring(0, 2) & _
+            sDataBckp = aCampi(3).Substring(0, 2) & _
                         "/" & _
-                        array(3).Substring(2, 2) & _
+                        aCampi(3).Substring(2, 2) & _
                         "/" & _
-                        array(3).Substring(4)
+                        aCampi(3).Substring(4)
         Catch ex As Exception
             'do nothing
         End Try
@@ -92,31 +92,31 @@ Public Partial Class FormSelBckFtp
         ' A time field under six characters throws here and drops the time; with neither field the
         ' text is just "Backup".
         Try
-            sOraBckp = array(4).Substring(0, 2) & _
+            sOraBckp = aCampi(4).Substring(0, 2) & _
                        ":" & _
-                       array(4).Substring(2, 2) & _
+                       aCampi(4).Substring(2, 2) & _
                        ":" & _
-                       array(4).Substring(4, 2)
+                       aCampi(4).Substring(4, 2)
         Catch ex As Exception
             'do nothing
         End Try
 
-        Dim sTemp As String = "Backup"
+        Dim sDescrizione As String = "Backup"
         If String.IsNullOrEmpty(sDataBckp) = False Then
-            If String.IsNullOrEmpty(sTemp) = False Then
-                sTemp = sTemp & " "
+            If String.IsNullOrEmpty(sDescrizione) = False Then
+                sDescrizione = sDescrizione & " "
             End If
-            sTemp = sTemp & "del "
-            sTemp = sTemp & sDataBckp
+            sDescrizione = sDescrizione & "del "
+            sDescrizione = sDescrizione & sDataBckp
         End If
         If String.IsNullOrEmpty(sOraBckp) = False Then
-            If String.IsNullOrEmpty(sTemp) = False Then
-                sTemp = sTemp & " "
+            If String.IsNullOrEmpty(sDescrizione) = False Then
+                sDescrizione = sDescrizione & " "
             End If
-            sTemp = sTemp & sOraBckp
+            sDescrizione = sDescrizione & sOraBckp
         End If
 
-        sResult = sTemp
+        sResult = sDescrizione
 
         Return True
 
@@ -131,11 +131,11 @@ Public Partial Class FormSelBckFtp
         For i As Integer = 0 To m_objSourceFiles.Count - 1
 
             If String.IsNullOrEmpty(m_objSourceFiles.Item(i).Trim) = False Then
-                Dim sTempCod As String = String.Empty
+                Dim sDescrizione As String = String.Empty
 
-                If LoadRiferimentoFiliale(m_objSourceFiles.Item(i).Trim, sTempCod) = True Then
+                If LoadRiferimentoFiliale(m_objSourceFiles.Item(i).Trim, sDescrizione) = True Then
                     
-                    ListBoxBackup.Items.Add(sTempCod)
+                    ListBoxBackup.Items.Add(sDescrizione)
                     m_objRowIndex.Add(i)
 
                 End If
