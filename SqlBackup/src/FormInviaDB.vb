@@ -193,8 +193,7 @@ Public Class FormInviaDB
         If Not String.IsNullOrEmpty(m_sResult) Then
             MessageBox.Show(m_sResult, "Pubblica Backup Database", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            Dim sInfo As String = "Pubblicazione completata con successo."
-            MessageBox.Show(sInfo, "Pubblica Backup Database", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Pubblicazione completata con successo.", "Pubblica Backup Database", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         Return
     End Sub
@@ -211,8 +210,7 @@ Public Class FormInviaDB
 
     Private Sub CalcolaTempoTrascorso()
 
-        Dim dateAdesso As Date = Date.Now
-        Dim tDiff As TimeSpan = dateAdesso.Subtract(m_dateStart)
+        Dim tDiff As TimeSpan = Date.Now.Subtract(m_dateStart)
         ' Shows days:hours:minutes:seconds. For example, 1 h 2 min 5 s gives 00:01:02:05.
         LabelXWait.Text = "Tempo trascorso: <b>"
         LabelXWait.Text &= tDiff.Days.ToString("00")

@@ -124,8 +124,7 @@ Partial Public Class FrmDownloadFileFTP
     ''' "00:01:02:05".
     ''' </summary>
     Private Sub CalcolaTempoTrascorso()
-        Dim objNow As DateTime = Date.Now
-        Dim objTimeSpan As TimeSpan = objNow.Subtract(Me.m_dateStart)
+        Dim objTimeSpan As TimeSpan = Date.Now.Subtract(Me.m_dateStart)
         Me.LabelXWait.Text = "Tempo trascorso: <b>"
         Me.LabelXWait.Text = Me.LabelXWait.Text & objTimeSpan.Days.ToString("00")
         Me.LabelXWait.Text = Me.LabelXWait.Text & ":"
