@@ -1,5 +1,5 @@
 ' Stands in for Microsoft SQL Server's network side: TDS 7.4 packets and tokens as Mono 6.8's
-' System.Data.SqlClient (corefx managed SNI) sends and reads them. Written from the wire facts in shared/DESIGN.md.
+' System.Data.SqlClient (corefx managed SNI) sends and reads them.
 Imports System.Net.Sockets
 
 Public Class TdsMessage

@@ -1,5 +1,5 @@
 ' Stands in for SQL Server's T-SQL parser: turns the T-SQL that the project sends into SQLite SQL.
-' It knows only the constructs the project uses (shared/inventory/part001.md section 4).
+' It knows only the constructs the project uses.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 
