@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft Excel's automation object "Excel.Application", which the program makes with
-' CreateObject("Excel.Application") and drives late bound (FrmManutenzioneOrdini.5.vb). Only the
+' CreateObject("Excel.Application") and drives late bound (FrmManutenzioneOrdini's trasfomaInExcel). Only the
 ' members it calls: a new workbook, cells of the first sheet with value and number format, and
 ' SaveAs, which writes the workbook (as an .xlsx package, through ClosedXML) to the file name given.
 

@@ -1,5 +1,5 @@
 ' Stand-in for the in-house SupportManage library's SupportManage.Excel.Export.CExportExcel, which
-' the customers' export (FrmAnagraficaCli2.4.vb) uses: Sorgente takes a DataTable and SaveToExcel
+' the customers' export (FrmAnagraficaCli2's TEsportaExcel_Click) uses: Sorgente takes a DataTable and SaveToExcel
 ' writes it, a header row of column captions and a row per data row, to an .xlsx file (ClosedXML) in
 ' the program's temp folder, Path.GetTempPath()/<program name>/, and returns the file name.
 
