@@ -416,7 +416,7 @@ Namespace TenTec.Windows.iGridLib
                     If n > 0 Then
                         Dim vals(n - 1) As Object
                         For lvl As Integer = 0 To n - 1
-                            vals(lvl) = keyOf2(r, gcols(lvl))
+                            vals(lvl) = GroupValue(r, gcols(lvl))
                         Next
                         Dim first As Integer = n
                         For lvl As Integer = 0 To n - 1
@@ -445,7 +445,7 @@ Namespace TenTec.Windows.iGridLib
             RaiseEvent AfterContentsGrouped(Me, EventArgs.Empty)
         End Sub
 
-        Private Shared Function keyOf2(ByVal r As DataGridViewRow, ByVal c As iGCol) As Object
+        Private Shared Function GroupValue(ByVal r As DataGridViewRow, ByVal c As iGCol) As Object
             Return r.Cells(c.Column.Index).Value
         End Function
 
@@ -561,7 +561,7 @@ Namespace TenTec.Windows.iGridLib
         End Sub
 
         ' A check cell is committed as soon as it is clicked (Mono's grid raises no CurrentCellDirtyStateChanged
-        ' for it, so the tick stayed out of the cell's value until the cell was left). One the user may not change
+        ' for it, so the tick would stay out of the cell's value until the cell is left). One the user may not change
         ' keeps its box as its value: Mono's grid ticks the box on the click all the same, without the value.
         Private Sub Inner_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
             Dim c As DataGridViewCheckBoxCell = TryCast(InnerGrid.CurrentCell, DataGridViewCheckBoxCell)
