@@ -179,9 +179,9 @@ Partial Public Class SqlContext
         While i < t.Count
             If i + 2 < t.Count AndAlso t(i).IsName AndAlso t(i).Text.Equals("sys", StringComparison.OrdinalIgnoreCase) AndAlso t(i + 1).IsOp(".") AndAlso t(i + 2).IsName AndAlso t(i + 2).Text.Equals("objects", StringComparison.OrdinalIgnoreCase) Then
                 t.RemoveRange(i, 3)
-                Dim sub1 = Tokenize("(SELECT name AS name, name AS object_id, 'U' AS type FROM sqlite_master WHERE type = 'table' AND substr(name, 1, 2) <> '__')")
-                t.InsertRange(i, sub1)
-                i += sub1.Count
+                Dim objectsQuery = Tokenize("(SELECT name AS name, name AS object_id, 'U' AS type FROM sqlite_master WHERE type = 'table' AND substr(name, 1, 2) <> '__')")
+                t.InsertRange(i, objectsQuery)
+                i += objectsQuery.Count
                 Continue While
             End If
             If i + 3 < t.Count AndAlso t(i).Isw("OBJECT_ID") AndAlso t(i + 1).IsOp("(") AndAlso t(i + 2).Kind = TK.Str Then
