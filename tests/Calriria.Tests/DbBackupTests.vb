@@ -9,7 +9,7 @@ Public Class DbBackupTests
         MyBase.New(server)
     End Sub
 
-    ' Dbbind.Popola is a Friend class of the data layer; the backup part reads FILELISTONLY through its own SqlManage.
+    ' Dbbind.Popola is a Friend class of the data layer; SqlBackup reads FILELISTONLY through its own SqlManage.
     Private Shared Function Popola(sql As String, ByRef err As String) As DataTable
         Dim t = GetType(Query.Connessione).Assembly.GetType("dbutility.CalriRia.Database.Query.Dbbind")
         Dim args As Object() = {sql, err}
