@@ -10,9 +10,9 @@ root=$PWD
 source scripts/services.sh "$root/run"
 trap stop_services EXIT
 export MONO_IOMAP=all LANG=it_IT.UTF-8
-x=""; [ -z "${DISPLAY:-}" ] && x="xvfb-run -a"
+xvfb=""; [ -z "${DISPLAY:-}" ] && xvfb="xvfb-run -a"
 # The program looks for BookRevolution.exe.zip and .config in its working folder.
 cd bin/BookRevolution
 # When a newer version is published the program starts the updater and ends: wait for it before the servers stop
 # (only for this run's updater, whose command line names this folder's Aggiornamento.exe).
-$x bash -c 'mono BookRevolution.exe "$@"; while pgrep -f "$(pwd -P)/Aggiornamento.exe" >/dev/null; do sleep 1; done' start "$@"
+$xvfb bash -c 'mono BookRevolution.exe "$@"; while pgrep -f "$(pwd -P)/Aggiornamento.exe" >/dev/null; do sleep 1; done' start "$@"

@@ -9,8 +9,8 @@ source scripts/services.sh
 trap stop_services EXIT
 mkdir -p run
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-x=""; [ -z "${DISPLAY:-}" ] && x="xvfb-run -a"
-timeout 900 $x mono "$runner" tests/Calriria.Tests/bin/Debug/Calriria.Tests.dll -xml run/test-results.xml -noshadow 2>&1 | tee run/test-output.txt
+xvfb=""; [ -z "${DISPLAY:-}" ] && xvfb="xvfb-run -a"
+timeout 900 $xvfb mono "$runner" tests/Calriria.Tests/bin/Debug/Calriria.Tests.dll -xml run/test-results.xml -noshadow 2>&1 | tee run/test-output.txt
 rc=${PIPESTATUS[0]}
 total=$(grep -o 'Total: [0-9]*' run/test-output.txt | tail -1 | grep -o '[0-9]*')
 failed=$(grep -o 'Failed: [0-9]*' run/test-output.txt | tail -1 | grep -o '[0-9]*')
