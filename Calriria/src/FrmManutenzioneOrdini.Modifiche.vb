@@ -40,10 +40,10 @@ Partial Public Class FrmManutenzioneOrdini
             _Fkstato = -1
             PopolaDettaglioPerEditore(_CodDistributore)
             For j As Integer = 0 To _DtOrdiniPerEditore.Rows.Count - 1
-                Dim _cddis As Integer = _DtOrdiniPerEditore.Rows(j)("CodDistr").ToString()
-                Dim _distrib = New ANADIS0F(_cddis)
-                Dim _CodEd = New ANEDI0F(_DtOrdiniPerEditore.Rows(j)("CodED").ToString())
-                Dim _Ordine = New TBL_ORDINI With {.CODED = _CodEd.CODED}
+                Dim _CodDistr As Integer = _DtOrdiniPerEditore.Rows(j)("CodDistr").ToString()
+                Dim _distrib = New ANADIS0F(_CodDistr)
+                Dim _Editore = New ANEDI0F(_DtOrdiniPerEditore.Rows(j)("CodED").ToString())
+                Dim _Ordine = New TBL_ORDINI With {.CODED = _Editore.CODED}
 
 
                 ' Must read _DataSelezionata before it is reloaded from the combo below, because
@@ -89,10 +89,10 @@ Partial Public Class FrmManutenzioneOrdini
         ' _DtOrdiniPerEditore is not rebuilt here. It must already hold the publishers of the
         ' current DGVOrdini row, or other publishers' orders are moved.
         For j As Integer = 0 To _DtOrdiniPerEditore.Rows.Count - 1
-            Dim _cddis As Integer = _DtOrdiniPerEditore.Rows(j)("CodDistr").ToString()
-            Dim _distrib = New ANADIS0F(_cddis)
-            Dim _CodEd = New ANEDI0F(_DtOrdiniPerEditore.Rows(j)("CodED").ToString())
-            Dim _Ordine = New TBL_ORDINI With {.CODED = _CodEd.CODED}
+            Dim _CodDistr As Integer = _DtOrdiniPerEditore.Rows(j)("CodDistr").ToString()
+            Dim _distrib = New ANADIS0F(_CodDistr)
+            Dim _Editore = New ANEDI0F(_DtOrdiniPerEditore.Rows(j)("CodED").ToString())
+            Dim _Ordine = New TBL_ORDINI With {.CODED = _Editore.CODED}
 
 
             _Ordine.DATAORD = CDate(_DataSelezionata)
@@ -511,8 +511,8 @@ Partial Public Class FrmManutenzioneOrdini
                     _NewOrdine("FkAnalib") = _lib.CDPAR
                     _NewOrdine("FkMat") = _lib.CODMAT
                     _NewOrdine("CODED") = _lib.CODED
-                    Dim _CodEd = New ANEDI0F(_lib.CODED)
-                    _NewOrdine("CodDistr") = _CodEd.DISTRIB
+                    Dim _Editore = New ANEDI0F(_lib.CODED)
+                    _NewOrdine("CodDistr") = _Editore.DISTRIB
 
                     'Qta Ordinata sono la differenza
                     _NewOrdine("QtaOrd") = _DeltaOrdini
@@ -559,20 +559,20 @@ Partial Public Class FrmManutenzioneOrdini
     End Sub
 
     Private Sub T_CopiaCodiceBarra_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles T_CopiaCodiceBarra.Click
-        Dim _strinte = String.Empty
+        Dim _ElencoIsbn = String.Empty
         Clipboard.Clear()
         With Me.IGridDettaglio.SelectedRows
             For i As Integer = 0 To .Count - 1
                 Me.Cursor = Cursors.WaitCursor
                 ' Builds one ISBN per line, each ending with a line break.
-                _strinte += .Item(i).Cells.Item("ISBN").Value.ToString.Trim & vbCrLf
+                _ElencoIsbn += .Item(i).Cells.Item("ISBN").Value.ToString.Trim & vbCrLf
             Next i
         End With
         Me.Cursor = Cursors.Arrow
         Try
             ' With no rows selected the text is empty, which Clipboard.SetText rejects, so the
             ' catch shows its message. A clipboard held by another process also ends up there.
-            Clipboard.SetText(_strinte)
+            Clipboard.SetText(_ElencoIsbn)
         Catch ex As Exception
             MessageBox.Show("Memoria esaurita. Riprovare  " & vbCrLf & "ERR :", _
                             "Errore", _

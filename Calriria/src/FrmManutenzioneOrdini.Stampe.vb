@@ -258,16 +258,16 @@ Partial Public Class FrmManutenzioneOrdini
                         If _Edi.RAGGEDI > 0 Then
 
                             ' leggo la tabella di tracciato record
-                            Dim _TracciatoRecrod As New APP_TRACCIATORECORD
-                            _TracciatoRecrod.CodRed = _Edi.RAGGEDI
+                            Dim _TracciatoRecord As New APP_TRACCIATORECORD
+                            _TracciatoRecord.CodRed = _Edi.RAGGEDI
 
-                            Dim _TrRed As DataTable = _TracciatoRecrod.GetMenu_AsDataTable(_TracciatoRecrod, _pErrore)
+                            Dim _DtTracciato As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
                             'leggere file path  da tabella di tracciato record
-                            If Not _TrRed Is Nothing AndAlso _TrRed.Rows.Count > 0 Then
+                            If Not _DtTracciato Is Nothing AndAlso _DtTracciato.Rows.Count > 0 Then
 
-                                _FilePath = _TrRed.Rows(0)("FilePath").ToString.Trim
+                                _FilePath = _DtTracciato.Rows(0)("FilePath").ToString.Trim
 
-                                _NomeFilePerEsportazione = _TrRed.Rows(0)("NomeFile").ToString.Trim
+                                _NomeFilePerEsportazione = _DtTracciato.Rows(0)("NomeFile").ToString.Trim
 
                                 CancellaFileDelGiorno()
 
@@ -289,9 +289,9 @@ Partial Public Class FrmManutenzioneOrdini
                             Dim _TracciatoRecord As New APP_TRACCIATORECORD
                             _TracciatoRecord.CodRed = _Edi.RAGGEDI
 
-                            Dim _Trace As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
+                            Dim _DtTracciato As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
                             'leggere file path  da tabella di tracciato record
-                            If Not _Trace Is Nothing AndAlso _Trace.Rows.Count > 0 Then
+                            If Not _DtTracciato Is Nothing AndAlso _DtTracciato.Rows.Count > 0 Then
 
                                 ' The shared DefaultView is reset and then filtered on one
                                 ' publisher, so that ToTable below returns only that publisher's
@@ -304,8 +304,8 @@ Partial Public Class FrmManutenzioneOrdini
 
                                 Dt.RowFilter = Query
 
-                                _FilePath = _Trace.Rows(0)("FilePath").ToString.Trim
-                                _NomeFilePerEsportazione = _Trace.Rows(0)("NomeFile").ToString.Trim
+                                _FilePath = _DtTracciato.Rows(0)("FilePath").ToString.Trim
+                                _NomeFilePerEsportazione = _DtTracciato.Rows(0)("NomeFile").ToString.Trim
                                 _CodDistr = DGvOrdiniConEditore.SelectedRows(0).Cells("CodDistr").Value
 
                                 EsportaFile(_FilePath, _Distr.CodCli, _NomeFilePerEsportazione, Dt.ToTable, _PathEsportazione)
@@ -387,21 +387,21 @@ Partial Public Class FrmManutenzioneOrdini
 
                 For Each RiEvasa As DataRow In _DtDettaglio.Rows
 
-                    Dim Singolono As New TBL_ORDINI
+                    Dim Singolo As New TBL_ORDINI
 
                     ' The records are looked up by _DataSelezionata, while the print above uses
                     ' the combo's value.
-                    Singolono.CodDistr = _CodDistr
+                    Singolo.CodDistr = _CodDistr
 
-                    Singolono.Isbn = RiEvasa("Isbn").ToString.Trim.ToUpper
+                    Singolo.Isbn = RiEvasa("Isbn").ToString.Trim.ToUpper
 
-                    Singolono.DATAINS = Nothing
+                    Singolo.DATAINS = Nothing
 
-                    Singolono.DATAMOD = Nothing
+                    Singolo.DATAMOD = Nothing
 
-                    Singolono.DATAORD = _DataSelezionata
+                    Singolo.DATAORD = _DataSelezionata
 
-                    Dim DtSingolo As DataTable = Singolono._GetRecord_AsDataTable(Singolono, _pErrore, False)
+                    Dim DtSingolo As DataTable = Singolo._GetRecord_AsDataTable(Singolo, _pErrore, False)
 
                     If Not DtSingolo Is Nothing AndAlso DtSingolo.Rows.Count > 0 Then
 
@@ -410,21 +410,21 @@ Partial Public Class FrmManutenzioneOrdini
 
                             ' Each record is reloaded by Id before it is modified, so the update
                             ' starts from the stored record.
-                            Singolono = New TBL_ORDINI(DtSingolo.Rows(lk)("Id"), _pErrore)
+                            Singolo = New TBL_ORDINI(DtSingolo.Rows(lk)("Id"), _pErrore)
 
                             ' Records already in status 600 keep their status. Every other
                             ' matching record goes to 500, and all of them are flagged as printed.
-                            If Not Singolono.FK_STATO = 600 Then
+                            If Not Singolo.FK_STATO = 600 Then
 
-                                Singolono.FK_STATO = 500
+                                Singolo.FK_STATO = 500
 
-                                Singolono.STATO = "Ordine Evaso"
+                                Singolo.STATO = "Ordine Evaso"
 
                             End If
 
-                            Singolono.isStampato = True
+                            Singolo.isStampato = True
 
-                            Singolono._ModificaById(Singolono, _pErrore)
+                            Singolo._ModificaById(Singolo, _pErrore)
 
 
                         Next
@@ -713,10 +713,10 @@ Partial Public Class FrmManutenzioneOrdini
                         ' leggo il path nella tabella di tracciato record
                         _TracciatoRecord.CodRed = _Edi.RAGGEDI
 
-                        Dim _Trace As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
+                        Dim _DtTracciato As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
 
                         'leggere file path  da tabella di tracciato record
-                        If Not _Trace Is Nothing AndAlso _Trace.Rows.Count > 0 Then
+                        If Not _DtTracciato Is Nothing AndAlso _DtTracciato.Rows.Count > 0 Then
 
                             Dim Dt As DataView = _DtDettaglio.DefaultView
 
@@ -725,9 +725,9 @@ Partial Public Class FrmManutenzioneOrdini
 
                             Dt.RowFilter = Query
 
-                            _FilePath = _Trace.Rows(0)("FilePath").ToString.Trim
+                            _FilePath = _DtTracciato.Rows(0)("FilePath").ToString.Trim
 
-                            _NomeFilePerEsportazione = _Trace.Rows(0)("NomeFile").ToString.Trim
+                            _NomeFilePerEsportazione = _DtTracciato.Rows(0)("NomeFile").ToString.Trim
 
                             ' The distributor is the row chosen by SelezionaRigaOrdine.
                             Dim _CodDistr As Integer = DGvOrdiniConEditore.SelectedRows(0).Cells("CodDistr").Value
@@ -821,13 +821,13 @@ Partial Public Class FrmManutenzioneOrdini
             ' _DataSelezionata.
             _Ord.DATAORD = CDate(ComboDateOrdini.SelectedValue.ToString.Trim)
 
-            Dim _DtTest As DataTable = _Ord._GetRecordJoinLibriGroupBy_AsDataTable(_Ord, StatoOrdineIn_Arr, IntArray_CodiceLibro, _pErrore, False)
+            Dim _DtOrdiniLibri As DataTable = _Ord._GetRecordJoinLibriGroupBy_AsDataTable(_Ord, StatoOrdineIn_Arr, IntArray_CodiceLibro, _pErrore, False)
 
-            For Each fy As DataRow In _DtTest.Rows
+            For Each RigaLibro As DataRow In _DtOrdiniLibri.Rows
 
                 Dim Singolo As New TBL_ORDINI
 
-                Singolo.Isbn = fy("Isbn").ToString.Trim.ToUpper
+                Singolo.Isbn = RigaLibro("Isbn").ToString.Trim.ToUpper
 
                 Singolo.DATAINS = Nothing
 
@@ -835,7 +835,7 @@ Partial Public Class FrmManutenzioneOrdini
 
                 Singolo.DATAORD = CDate(_DataSelezionata)
 
-                Singolo.FkPrenotazine = fy("FkPrenotazione")
+                Singolo.FkPrenotazine = RigaLibro("FkPrenotazione")
 
                 Dim DtSingolo As DataTable = Singolo._GetRecord_AsDataTable(Singolo, _pErrore, False)
 
