@@ -49,13 +49,13 @@ Public Class FrmElencoScuoleCheAdottanoLibro
 
 
         ' Aggiungere le eventuali istruzioni di costruzione dopo la chiamata a InitializeComponent().
-        Dim nAnagScuola As New ANADO0F
+        Dim oAdozione As New ANADO0F
 
-        nAnagScuola.CODLIB = iCodLib
+        oAdozione.CODLIB = iCodLib
 
         ' The data is read once here and the rows depend on CODLIB. Load only binds it to the
         ' grid.
-        _DtGenerico = nAnagScuola.GetElencoScuoleConAdozioneRicerca_AsDataTable(nAnagScuola, PublicVariabili._pErrore, False)
+        _DtGenerico = oAdozione.GetElencoScuoleConAdozioneRicerca_AsDataTable(oAdozione, PublicVariabili._pErrore, False)
 
         _Titolo = "Mappa Scuola in cui è adottato il libro <b> " & iTitoloLibro & "</b>"
         _TipoRicerca = "TIPO_SCUOLECONADOZIONE"
@@ -69,14 +69,14 @@ Public Class FrmElencoScuoleCheAdottanoLibro
     ''' <summary>
     ''' Form Load del Form
     ''' </summary>
-    Private Sub FrmCercaScuole_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmElencoScuoleCheAdottanoLibro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.lblTitolo.Text = _Titolo
         Filter()
     End Sub
 
 #End Region
 
-    Private Sub FrmCercaScuole_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
+    Private Sub FrmElencoScuoleCheAdottanoLibro_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
         ' With a call stack present only Esci is offered. A double click on the grid still reaches
         ' cmdSeleziona_Click.
         If Not PublicVariabili.StackChiamateBanco Is Nothing AndAlso PublicVariabili.StackChiamateBanco.Count > 0 Then
@@ -231,7 +231,7 @@ Public Class FrmElencoScuoleCheAdottanoLibro
     ''' <summary>
     ''' Cancella Coda prima della chiusura
     ''' </summary>
-    Private Sub FrmCercaScuole_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmElencoScuoleCheAdottanoLibro_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Runs on every close, including the Close from CmdEsci. The queue is deleted first, then
         ' MostraFormCoda is called.
         PublicVariabili._cStack.DeleteCoda()

@@ -269,12 +269,12 @@ Public Class FrmFatturazione
         NumDoc = objFaReso._GetNextNumeroFattura(Now.Year, "NOTA CREDITO", _pErrore) + 1
 
 
-        Dim ds As New DataTable("Carico")
-        Dim objScarico As New dbutility.CalriRia.Database.Mapping.TBL_CARICO()
-        objScarico._GetSchema(ds, _pErrore)
+        Dim dtCarico As New DataTable("Carico")
+        Dim objCarico As New dbutility.CalriRia.Database.Mapping.TBL_CARICO()
+        objCarico._GetSchema(dtCarico, _pErrore)
 
         ' Every stock row of this credit note shares this one document number.
-        Dim NDoc As Integer = objScarico._getMaxNumeroDocumento_Reso()
+        Dim NDoc As Integer = objCarico._getMaxNumeroDocumento_Reso()
 
         ' Columns are copied by position, so the first columns of TSchema must be in the same
         ' order as those of TDatiFatt.
@@ -301,28 +301,28 @@ Public Class FrmFatturazione
             ' Only lines tied to a booking put items back into stock. The quantity comes from the
             ' booking, as new copies, with used and sample set to 0.
             If CInt(rowFa("fkPrenotazione").ToString) > 0 Then
-                Dim objDistrib As New dbutility.CalriRia.Database.Mapping.ANLIB0F(rowFa("ISBN").ToString.Trim)
+                Dim objLibro As New dbutility.CalriRia.Database.Mapping.ANLIB0F(rowFa("ISBN").ToString.Trim)
                 Dim objPrenotazione As New dbutility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI(CInt(rowFa("fkPrenotazione").ToString))
 
-                Dim ecr As DataRow
-                ecr = ds.NewRow()
+                Dim rowCarico As DataRow
+                rowCarico = dtCarico.NewRow()
 
-                ecr("DataIns") = Now
-                ecr("NDOC") = NDoc
-                ecr("ISBN") = rowFa("ISBN")
-                ecr("FK_ANALIB") = objDistrib.CDPAR
-                ecr("QTA_NUOVO") = objPrenotazione.Quantita
-                ecr("QTA_USATO") = 0
-                ecr("QTA_SAGGIO") = 0
-                ecr("PREZZO") = objDistrib.EURO
-                ecr("FKDISTRIB") = -1
-                ecr("idutente") = Utente.IdUtente
-                ecr("PROVENIENZA") = "RESO MAGAZZINO"
-                ecr("ANNO") = Now.Year
-                ecr("DataDocumento") = Now
-                ecr("TIPO_OPERAZIONE") = "CAR"
-                ecr("FK_CODCLI") = CInt(rowFa("IDCLIENTE").ToString)
-                ds.Rows.Add(ecr)
+                rowCarico("DataIns") = Now
+                rowCarico("NDOC") = NDoc
+                rowCarico("ISBN") = rowFa("ISBN")
+                rowCarico("FK_ANALIB") = objLibro.CDPAR
+                rowCarico("QTA_NUOVO") = objPrenotazione.Quantita
+                rowCarico("QTA_USATO") = 0
+                rowCarico("QTA_SAGGIO") = 0
+                rowCarico("PREZZO") = objLibro.EURO
+                rowCarico("FKDISTRIB") = -1
+                rowCarico("idutente") = Utente.IdUtente
+                rowCarico("PROVENIENZA") = "RESO MAGAZZINO"
+                rowCarico("ANNO") = Now.Year
+                rowCarico("DataDocumento") = Now
+                rowCarico("TIPO_OPERAZIONE") = "CAR"
+                rowCarico("FK_CODCLI") = CInt(rowFa("IDCLIENTE").ToString)
+                dtCarico.Rows.Add(rowCarico)
             End If
 
         Next
@@ -345,8 +345,8 @@ Public Class FrmFatturazione
 
         _pErrore = ""
         ' When no line had a booking, no stock movement is written.
-        If Not ds Is Nothing AndAlso ds.Rows.Count > 0 Then
-            objScarico._InserisciMassivo(ds, _pErrore)
+        If Not dtCarico Is Nothing AndAlso dtCarico.Rows.Count > 0 Then
+            objCarico._InserisciMassivo(dtCarico, _pErrore)
         End If
 
         _pErrore = ""

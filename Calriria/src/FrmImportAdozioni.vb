@@ -44,15 +44,15 @@ Public Class FrmImportAdozioni
         ' Distinct school codes, so each school's old adoptions are deleted once and before any
         ' insert. Deleting inside the insert loop would also remove rows already inserted for that
         ' school.
-        Dim dtx As DataTable = _ds.Tables(0).DefaultView.ToTable(True, "CodScuola")
+        Dim dtScuole As DataTable = _ds.Tables(0).DefaultView.ToTable(True, "CodScuola")
         Dim ix As Integer
-        Dim ANSCU0F As ANSCU0F
-        For ix = 0 To dtx.Rows.Count - 1
-            ANSCU0F = New ANSCU0F(dtx.Rows(ix).Item("CodScuola").ToString, False)
+        Dim oScuola As ANSCU0F
+        For ix = 0 To dtScuole.Rows.Count - 1
+            oScuola = New ANSCU0F(dtScuole.Rows(ix).Item("CodScuola").ToString, False)
             ' A CodScu of 0 is neither cleared here nor created below, which only handles negative
             ' codes.
-            If ANSCU0F.CodScu > 0 Then
-                _ANADO0F._Cancella_bYCodiceScuola(ANSCU0F.CodScu, _pErrore)
+            If oScuola.CodScu > 0 Then
+                _ANADO0F._Cancella_bYCodiceScuola(oScuola.CodScu, _pErrore)
 
             End If
         Next

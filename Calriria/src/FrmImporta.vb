@@ -28,10 +28,10 @@ Public Class FrmImporta
         _Classe = iClasse
         _Sezione = iSezione
         _CodSpe = iCodSpe
-        Dim TabellaAnagrafica As New dbutility.CalriRia.Database.Mapping.ANSCU0F
+        Dim TabellaScuole As New dbutility.CalriRia.Database.Mapping.ANSCU0F
         ' The list of schools with adoptions is loaded once here; ConnettiComboScuole works on a
         ' copy of it each time.
-        _DtSoloScuoleConAdozione = TabellaAnagrafica.GetElencoScuoleConAdozione_AsDataTable(PublicVariabili._pErrore)
+        _DtSoloScuoleConAdozione = TabellaScuole.GetElencoScuoleConAdozione_AsDataTable(PublicVariabili._pErrore)
     End Sub
 
     Private Sub FrmImporta_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -107,13 +107,13 @@ Public Class FrmImporta
         Dim i As Integer = 0
         Dim ElementoScelto As Integer = 0
         Dim DtElenco As DataTable
-        Dim TabellaLibri As New dbutility.CalriRia.Database.Mapping.ANADO0F
+        Dim TabellaAdozioni As New dbutility.CalriRia.Database.Mapping.ANADO0F
         ' Requires a selected grid row; CmdSalva is enabled by SelectionChanged.
-        TabellaLibri.CODSCU = IGridRisultato.SelectedRows(0).Cells("CODSCU").Value
-        TabellaLibri.SEZ = IGridRisultato.SelectedRows(0).Cells("SEZ").Value
-        TabellaLibri.CLASSE = IGridRisultato.SelectedRows(0).Cells("CLASSE").Value
-        TabellaLibri.SPE = IGridRisultato.SelectedRows(0).Cells("SPE").Value
-        DtElenco = TabellaLibri.GetRecord_AsDataTable(TabellaLibri, PublicVariabili._pErrore)
+        TabellaAdozioni.CODSCU = IGridRisultato.SelectedRows(0).Cells("CODSCU").Value
+        TabellaAdozioni.SEZ = IGridRisultato.SelectedRows(0).Cells("SEZ").Value
+        TabellaAdozioni.CLASSE = IGridRisultato.SelectedRows(0).Cells("CLASSE").Value
+        TabellaAdozioni.SPE = IGridRisultato.SelectedRows(0).Cells("SPE").Value
+        DtElenco = TabellaAdozioni.GetRecord_AsDataTable(TabellaAdozioni, PublicVariabili._pErrore)
         ' The array grows by one per adoption, so ElementoScelto is always i + 1. With no
         ' adoptions the array is left as it was.
         For i = 0 To DtElenco.Rows.Count - 1
