@@ -174,7 +174,7 @@ Public Class FrmMagazzino
             System.Windows.Forms.MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        Dim f As New FrmSchedaLibro(CInt(cAnlib.CDPAR))
+        Dim f As New FrmSchedaLibro(cAnlib.CDPAR)
         f.ShowDialog()
         f.Dispose()
     End Sub
@@ -482,7 +482,6 @@ Public Class FrmMagazzino
                 ' The document number is prefilled here and kept across the lines of the same
                 ' load, since Svuotacampi(False) leaves it.
                 TxtNumDoc.Text = _cMagazzino._getMaxNumeroDocumento
-                Dim ppromozione_in As String = String.Empty
                 GrCarico.Enabled = True
                 GrDocCarico.Enabled = True
                 txtISBN.Focus()
@@ -753,7 +752,7 @@ Public Class FrmMagazzino
             _cStack.addItem("FrmSchedaLibro")
 
         End If
-        Dim f As New FrmSchedaLibro(CInt(cAnlib.CDPAR))
+        Dim f As New FrmSchedaLibro(cAnlib.CDPAR)
         f.ShowDialog()
         f.Dispose()
     End Sub
