@@ -174,22 +174,22 @@ Public Class FrmNuovoOrdineRiassortimento
 
     Private Sub Btn_CercaComuni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_CercaComuni.Click
         'Apertura Maschera per ricerca Comuni Generica e Generalizzata
-        Dim myFrmFncds As New FrmCercaGenerico("Cerca Comune", "Seleziona un COMUNE e Clicca su <b>SELEZIONA</b>", TxtComune.Text.Trim.ToUpper, "TIPO_COMUNE_ACCESS")
-        myFrmFncds.ShowDialog()
+        Dim myFrmComuni As New FrmCercaGenerico("Cerca Comune", "Seleziona un COMUNE e Clicca su <b>SELEZIONA</b>", TxtComune.Text.Trim.ToUpper, "TIPO_COMUNE_ACCESS")
+        myFrmComuni.ShowDialog()
         ' A cancelled search clears the commune filter.
-        If Not myFrmFncds._Selezionato Then
+        If Not myFrmComuni._Selezionato Then
             _CodComuneRicerca = -1
             TxtComune.Text = ""
-            myFrmFncds.Close()
-            myFrmFncds.Dispose()
+            myFrmComuni.Close()
+            myFrmComuni.Dispose()
             Exit Sub
         End If
 
         'Else 
-        _CodComuneRicerca = CInt(myFrmFncds._Codicestr)
-        TxtComune.Text = myFrmFncds._Descrizione1
-        myFrmFncds.Close()
-        myFrmFncds.Dispose()
+        _CodComuneRicerca = CInt(myFrmComuni._Codicestr)
+        TxtComune.Text = myFrmComuni._Descrizione1
+        myFrmComuni.Close()
+        myFrmComuni.Dispose()
         Exit Sub
 
 

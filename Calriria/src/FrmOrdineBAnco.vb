@@ -607,7 +607,7 @@ Public Class FrmOrdineBAnco
     ''' are not copied. Any error in this handler is swallowed.
     ''' </summary>
     Private Sub IGridRisultato_AfterCommitEdit(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGAfterCommitEditEventArgs) Handles IGridRisultato.AfterCommitEdit
-        Dim RigPeration As Boolean = False
+        Dim OperazioneInCorso As Boolean = False
         Try
 
 
@@ -646,7 +646,7 @@ Public Class FrmOrdineBAnco
         Catch ex As Exception
 
         End Try
-        If RigPeration Then
+        If OperazioneInCorso Then
             Me.lblWait.Visible = True
 
         Else
@@ -833,7 +833,7 @@ Public Class FrmOrdineBAnco
     ''' followed by the current year. If customer 9999 is missing, it is created from the company
     ''' settings. TEL is left unset if TelUff1 cannot be read.
     ''' </summary>
-    Public Sub New(ByVal iisB As String)
+    Public Sub New(ByVal iIsbn As String)
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -843,7 +843,7 @@ Public Class FrmOrdineBAnco
         _cPrenotazioni._GetSchemaFrontEnd(_DtFrontEnd, PublicVariabili._pErrore)
         _cPrenotazioni._GetSchema(_DtOrdiniInsert, PublicVariabili._pErrore)
         _cSwapMagazzino.DataINS = "01" & "/" & "01" & "/" & Now.Year()
-        _Isbn = iisB
+        _Isbn = iIsbn
 
         _InLoading = False
 
@@ -870,7 +870,7 @@ Public Class FrmOrdineBAnco
     ''' The ISBN from the caller is applied here rather than in New, so the lookup and any "not
     ''' found" message run with the form already on screen.
     ''' </summary>
-    Private Sub FrmVenditeMultiple_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmOrdineBAnco_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         TxtIsbn.Text = _Isbn
         TxtIsbn.Focus()
 

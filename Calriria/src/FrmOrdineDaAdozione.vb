@@ -339,10 +339,10 @@ Public Class FrmOrdineDaAdozione
         Cursor = Cursors.WaitCursor
         Enabled = False
 
-        Dim aTable As New TBL_ORDINI
+        Dim objOrdini As New TBL_ORDINI
 
         Dim CampiDB As DataTable = Nothing
-        aTable._GetSchema(CampiDB, PublicVariabili._pErrore)
+        objOrdini._GetSchema(CampiDB, PublicVariabili._pErrore)
 
         For Riga = 0 To IGridRisultato.Rows.Count - 1
 
@@ -397,7 +397,7 @@ Public Class FrmOrdineDaAdozione
         ' This is cleared so that a shown error message comes from this insert only.
         PublicVariabili._pErrore = ""
         ' On failure the form stays open with the ticks kept, so the save can be retried.
-        If Not aTable._InsertMassivo(CampiDB, PublicVariabili._pErrore) Then
+        If Not objOrdini._InsertMassivo(CampiDB, PublicVariabili._pErrore) Then
             MessageBox.Show(PublicVariabili._pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Cursor = Cursors.Arrow
             Enabled = True
