@@ -527,7 +527,7 @@ Partial Public Class FrmManutenzioneOrdini
                     _NewOrdine("DataRic") = DBNull.Value
                     _NewOrdine("DataInvio") = DBNull.Value
                     _NewOrdine("Istampato") = 0
-                    _NewOrdine("FKStato") = 100
+                    _NewOrdine("FKStato") = OrdiniSQL.STATO_ORDINE.CARICATO
                     _NewOrdine("Stato") = "Ordine Da Riassortimento"
                     _NewOrdine("IdUser") = Utente.IdUtente
                     _DtOrdiniManutenzione.Rows.Add(_NewOrdine)

@@ -203,7 +203,7 @@ Public Class FrmPrenotaDaBanco
                 newRow("Caparra2") = 0 : newRow("DataCaparra2") = Convert.DBNull
                 newRow("Caparra3") = 0 : newRow("DataCaparra3") = Convert.DBNull
 
-                newRow("FKSTATO") = 0
+                newRow("FKSTATO") = Strutture.Prenotazioni.Stato.INSERITO
                 newRow("STATO") = "Prenotato"
                 _DtPrenotazioni.Rows.Add(newRow)
                 _DtPrenotazioni.AcceptChanges()
