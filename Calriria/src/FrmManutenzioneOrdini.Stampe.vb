@@ -60,9 +60,9 @@ Partial Public Class FrmManutenzioneOrdini
 
         End If
 
-        ' _Attesa is always one more than the number of codes stored so far, so it is the length
-        ' to resize to for the next code.
-        Dim _Attesa As Integer = 1
+        ' _ProssimaLunghezza is always one more than the number of codes stored so far, so it is the
+        ' length to resize to for the next code.
+        Dim _ProssimaLunghezza As Integer = 1
 
         lblWait.Visible = True
 
@@ -75,7 +75,7 @@ Partial Public Class FrmManutenzioneOrdini
         Dim riga As Integer
         ' This loop collects each publisher code once. _ArrayCodDistr keeps, at the same index,
         ' the distributor of the row where that publisher first appeared. For example, rows with
-        ' CODED 5, 7, 5 give {5, 7}, and _Attesa ends at 3.
+        ' CODED 5, 7, 5 give {5, 7}, and _ProssimaLunghezza ends at 3.
         For riga = 0 To DGvOrdiniConEditore.RowCount - 1
 
             Me.lblWait.Text = "... OPERAZIONE IN CORSO ATTENDERE ..  ITERAZIONE RECORD" & (riga + 1).ToString
@@ -89,29 +89,29 @@ Partial Public Class FrmManutenzioneOrdini
             'verifico se un codice esiste gia nella lista in caso contrario lo incremento
             If _ArrayCodEditore Is Nothing OrElse _ArrayCodEditore.Length = 0 Then
 
-                Array.Resize(_ArrayCodEditore, _Attesa)
+                Array.Resize(_ArrayCodEditore, _ProssimaLunghezza)
 
-                Array.Resize(_ArrayCodDistr, _Attesa)
+                Array.Resize(_ArrayCodDistr, _ProssimaLunghezza)
 
-                _ArrayCodEditore(_Attesa - 1) = _CodEd
+                _ArrayCodEditore(_ProssimaLunghezza - 1) = _CodEd
 
-                _ArrayCodDistr(_Attesa - 1) = _CodDistrRiga
+                _ArrayCodDistr(_ProssimaLunghezza - 1) = _CodDistrRiga
 
-                _Attesa = _Attesa + 1
+                _ProssimaLunghezza = _ProssimaLunghezza + 1
 
             Else
 
                 If Not _ArrayCodEditore.Contains(_CodEd) Then
 
-                    Array.Resize(_ArrayCodEditore, _Attesa)
+                    Array.Resize(_ArrayCodEditore, _ProssimaLunghezza)
 
-                    Array.Resize(_ArrayCodDistr, _Attesa)
+                    Array.Resize(_ArrayCodDistr, _ProssimaLunghezza)
 
-                    _ArrayCodEditore(_Attesa - 1) = _CodEd
+                    _ArrayCodEditore(_ProssimaLunghezza - 1) = _CodEd
 
-                    _ArrayCodDistr(_Attesa - 1) = _CodDistrRiga
+                    _ArrayCodDistr(_ProssimaLunghezza - 1) = _CodDistrRiga
 
-                    _Attesa = _Attesa + 1
+                    _ProssimaLunghezza = _ProssimaLunghezza + 1
 
                 End If
 
