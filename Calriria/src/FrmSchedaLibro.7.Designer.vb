@@ -1,4 +1,0 @@
-Partial Class FrmSchedaLibro
-    Inherits DevComponents.DotNetBar.Office2007Form
-
-End Class
