@@ -120,11 +120,11 @@ Public Class FrmPrenotazioni
         End Try
         CancellaRiga(Risposta)
 
-        Dim x As New TBL_PRENOTAZIONI
+        Dim oPrenotazioni As New TBL_PRENOTAZIONI
         _pErrore = ""
         ' Reloads the table after deletion so that the grid and filters reflect the removed or
         ' cancelled rows.
-        _Tprenotazioni = x._GetElencoPrenotazioniGroupBy_asDataTable(x, _pErrore, False)
+        _Tprenotazioni = oPrenotazioni._GetElencoPrenotazioniGroupBy_asDataTable(oPrenotazioni, _pErrore, False)
         _dataViewPrenotazioni = _Tprenotazioni.DefaultView
         ConnettiDataGrid()
         ApplicaFiltri()
@@ -223,9 +223,9 @@ Public Class FrmPrenotazioni
         ' The form stays disabled until the order form closes and the list is reloaded.
         Me.Enabled = False
         Me.Cursor = Cursors.WaitCursor
-        Dim oFrmOrdini As New TBL_ORDINI
+        Dim oOrdini As New TBL_ORDINI
         Dim oFrprenotazione As New TBL_PRENOTAZIONI
-        oFrmOrdini._GetSchemaFrontEnd(dati_prenotazioni, _pErrore)
+        oOrdini._GetSchemaFrontEnd(dati_prenotazioni, _pErrore)
 
         Dim listAccettati() As Integer = Nothing
         Dim Dat As Date = "01/01/1900"
@@ -234,7 +234,7 @@ Public Class FrmPrenotazioni
         listAccettati(1) = 10
         oFrprenotazione.DataPrenotazione = Dat
         oFrprenotazione.CodCli = SelezionaRiga()
-        dati_prenotazioni = oFrmOrdini._GetElencoPrenotazioniJOIN_asDataTable(oFrprenotazione, listAccettati, -1, _pErrore, False)
+        dati_prenotazioni = oOrdini._GetElencoPrenotazioniJOIN_asDataTable(oFrprenotazione, listAccettati, -1, _pErrore, False)
         Dim objFrmOrdini As New FrmSalvataggioOrdini(dati_prenotazioni, "GENORDINI")
         objFrmOrdini.ShowDialog()
         EffettuaAggiorna()
@@ -313,15 +313,15 @@ Public Class FrmPrenotazioni
             CP_Caricamento.Value += 1
             Application.DoEvents()
         Next
-        Dim Ritga As DataRow
-        Ritga = TbStati.NewRow
+        Dim RigaTutte As DataRow
+        RigaTutte = TbStati.NewRow
 
         ' The "show all" entry is inserted after the auto-complete list is built, so it is never
         ' suggested while typing.
-        Ritga.Item("ID") = -1
-        Ritga.Item("DESCRIZIONE") = "Tutte le Prenotazioni"
+        RigaTutte.Item("ID") = -1
+        RigaTutte.Item("DESCRIZIONE") = "Tutte le Prenotazioni"
 
-        TbStati.Rows.InsertAt(Ritga, 0)
+        TbStati.Rows.InsertAt(RigaTutte, 0)
         ' AcceptChanges is called so the inserted row is not left pending when the table is bound
         ' to the combo.
         TbStati.AcceptChanges()
@@ -333,9 +333,9 @@ Public Class FrmPrenotazioni
         CP_Caricamento.Value += 1
         Application.DoEvents()
 
-        Dim x As New TBL_PRENOTAZIONI
+        Dim oPrenotazioni As New TBL_PRENOTAZIONI
         _pErrore = ""
-        _Tprenotazioni = x._GetElencoPrenotazioniGroupBy_asDataTable(x, _pErrore, False)
+        _Tprenotazioni = oPrenotazioni._GetElencoPrenotazioniGroupBy_asDataTable(oPrenotazioni, _pErrore, False)
         _dataViewPrenotazioni = _Tprenotazioni.DefaultView
         CP_Caricamento.Value += 1
         Application.DoEvents()
@@ -345,9 +345,9 @@ Public Class FrmPrenotazioni
         CP_Caricamento.Visible = True
         LabelXWait.Visible = True
         Application.DoEvents()
-        Dim x As New TBL_PRENOTAZIONI
+        Dim oPrenotazioni As New TBL_PRENOTAZIONI
         _pErrore = ""
-        _Tprenotazioni = x._GetElencoPrenotazioniGroupBy_asDataTable(x, _pErrore, False)
+        _Tprenotazioni = oPrenotazioni._GetElencoPrenotazioniGroupBy_asDataTable(oPrenotazioni, _pErrore, False)
         _dataViewPrenotazioni = _Tprenotazioni.DefaultView
         ApplicaFiltri()
         CP_Caricamento.Value = 0
@@ -577,9 +577,9 @@ Public Class FrmPrenotazioni
         objPrenota._AllineaPrezziConLibri(_pErrore)
         Dim frmaddPren As New FrmAddPrenotazione2(Risposta)
         frmaddPren.ShowDialog()
-        Dim x As New TBL_PRENOTAZIONI
+        Dim oPrenotazioni As New TBL_PRENOTAZIONI
         _pErrore = ""
-        _Tprenotazioni = x._GetElencoPrenotazioniGroupBy_asDataTable(x, _pErrore, False)
+        _Tprenotazioni = oPrenotazioni._GetElencoPrenotazioniGroupBy_asDataTable(oPrenotazioni, _pErrore, False)
         _dataViewPrenotazioni = _Tprenotazioni.DefaultView
         ConnettiDataGrid()
         ApplicaFiltri()
@@ -610,7 +610,7 @@ Public Class FrmPrenotazioni
     ''' <summary>
     ''' The filter is reapplied on every keystroke.
     ''' </summary>
-    Private Sub txtEditore_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCliente.TextChanged
+    Private Sub TxtCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCliente.TextChanged
         ApplicaFiltri()
     End Sub
     Private Sub TxtCliente_ButtonCustomClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtCliente.ButtonCustomClick
