@@ -185,12 +185,12 @@ Public Class FrmRicercaLibro
                 DatiAdozione.SPE = CInt(ComboClasseSpec.SelectedValue)
             Else
                 'NESSUNA CLASSE SELEZIONATA
-                DatiAdozione.SPE = CInt(-1)
+                DatiAdozione.SPE = -1
             End If
 
         Else
             'NESSUNA CLASSE SELEZIONATA 
-            DatiAdozione.SPE = CInt(-1)
+            DatiAdozione.SPE = -1
         End If
 
 
@@ -282,68 +282,68 @@ Public Class FrmRicercaLibro
 
     Private Sub LayOutGriglia()
         IGridRisultato.BeginUpdate()
-        Dim RowCtrl As Integer = 0
-        For RowCtrl = 0 To IGridRisultato.Cols.Count - 1
+        Dim ColCtrl As Integer = 0
+        For ColCtrl = 0 To IGridRisultato.Cols.Count - 1
             ' Columns are matched by their upper-cased header text. Every column not listed is
             ' hidden, but hidden columns such as CDPAR and CODMAT keep their values, which
             ' ValidaSelezione reads.
-            Select Case IGridRisultato.Cols(RowCtrl).Text.ToString().ToUpper()
+            Select Case IGridRisultato.Cols(ColCtrl).Text.ToString().ToUpper()
                 Case "SEL" 'flag di selezione 
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Selezionato"
-                    IGridRisultato.Cols(RowCtrl).CellStyle.Type = TenTec.Windows.iGridLib.iGCellType.Check
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Selezionato"
+                    IGridRisultato.Cols(ColCtrl).CellStyle.Type = TenTec.Windows.iGridLib.iGCellType.Check
                 Case "AUTORE"
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Autore"
-                    IGridRisultato.Cols(RowCtrl).Width = 130
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Autore"
+                    IGridRisultato.Cols(ColCtrl).Width = 130
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case "TITOLO"
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Titolo"
-                    IGridRisultato.Cols(RowCtrl).Width = 200
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Titolo"
+                    IGridRisultato.Cols(ColCtrl).Width = 200
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case "EDITORE"
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Editore"
-                    IGridRisultato.Cols(RowCtrl).Width = 130
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Editore"
+                    IGridRisultato.Cols(ColCtrl).Width = 130
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case "MATERIA"
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Materia"
-                    IGridRisultato.Cols(RowCtrl).Width = 110
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Materia"
+                    IGridRisultato.Cols(ColCtrl).Width = 110
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case "NOVITA"
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Anno"
-                    IGridRisultato.Cols(RowCtrl).Width = 50
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Anno"
+                    IGridRisultato.Cols(ColCtrl).Width = 50
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case "CLASSE" 'solo se tra and ricerca per scuola
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Cl."
-                    IGridRisultato.Cols(RowCtrl).Width = 30
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Cl."
+                    IGridRisultato.Cols(ColCtrl).Width = 30
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case "SEZ" 'solo se tra and ricerca per scuola
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Sez."
-                    IGridRisultato.Cols(RowCtrl).Width = 40
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Sez."
+                    IGridRisultato.Cols(ColCtrl).Width = 40
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case "EURO"
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "Prezzo"
-                    IGridRisultato.Cols(RowCtrl).CellStyle.TextAlign = TenTec.Windows.iGridLib.iGContentAlignment.MiddleRight
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
-                    IGridRisultato.Cols(RowCtrl).Width = 70
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "Prezzo"
+                    IGridRisultato.Cols(ColCtrl).CellStyle.TextAlign = TenTec.Windows.iGridLib.iGContentAlignment.MiddleRight
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Width = 70
                     ' The price shows with a euro sign and two decimals. For example, 1234.5 gives
                     ' €1,234.50, with separators taken from the current culture.
-                    IGridRisultato.Cols(RowCtrl).CellStyle.FormatString = "{0:€#,##0.00}"
+                    IGridRisultato.Cols(ColCtrl).CellStyle.FormatString = "{0:€#,##0.00}"
                 Case "CODISBN"
-                    IGridRisultato.Cols(RowCtrl).Visible = True
-                    IGridRisultato.Cols(RowCtrl).Text = "ISBN"
-                    IGridRisultato.Cols(RowCtrl).Width = 90
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = True
+                    IGridRisultato.Cols(ColCtrl).Text = "ISBN"
+                    IGridRisultato.Cols(ColCtrl).Width = 90
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
                 Case Else
-                    IGridRisultato.Cols(RowCtrl).Visible = False
-                    IGridRisultato.Cols(RowCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
+                    IGridRisultato.Cols(ColCtrl).Visible = False
+                    IGridRisultato.Cols(ColCtrl).CellStyle.ReadOnly = TenTec.Windows.iGridLib.iGBool.False
             End Select
         Next
         IGridRisultato.EndUpdate()
