@@ -17,11 +17,11 @@ Public Class FrmRicercaLibroSenzaScuola
     ''' </summary>
     Public _oSetLibriSel() As Strutture.Adozioni.Ricerca = Nothing
 
-    Private Sub FrmRicercaLibro_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmRicercaLibroSenzaScuola_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Call UCercaLibro.Inizializza()
     End Sub
 
-    Private Sub FrmRicercaLibro_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmRicercaLibroSenzaScuola_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Focus is set in Shown, not Load, because a control can only take focus once the form is
         ' visible.
         Call UCercaLibro.SettaFocus()

@@ -34,7 +34,7 @@ Public Class FrmSalvataggioOrdini
 
     End Sub
 
-    Private Sub FrmSalvataggioPrenotazioni_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSalvataggioOrdini_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' The save runs on the first tick, 1500 ms after Load, so the form is painted before the
         ' blocking work starts.
         Tstart.Enabled = True

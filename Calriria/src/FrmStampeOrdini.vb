@@ -46,10 +46,7 @@ Public Class FrmStampeOrdini
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
-    ''' <summary>
-    ''' Handles MyBase.Load binds this handler to the form's Load event, whatever its name.
-    ''' </summary>
-    Private Sub FrmStampePrenotazioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmStampeOrdini_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim PathNelProgetto As String = PublicDir.PathXSD.Trim()
         If _Title.Trim.Length > 0 Then Me.Text = _Title Else Me.Text = "Stampa"
         Dim fl As Calriria.FileUtility.Utility
