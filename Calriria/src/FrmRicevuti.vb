@@ -93,17 +93,17 @@ Public Class FrmRicevuti
     End Sub
     Private Function AvviaRicerca() As DataTable
         Dim Prenot As New TBL_PRENOTAZIONI
-        Dim L As New ANLIB0F
-        L.AUTORE = UCercaLibro.GetAutore
-        L.TITOLO = UCercaLibro.GetTitoloLibro
-        L.CODISBN = UCercaLibro.GetCodiceISBN
+        Dim oLibro As New ANLIB0F
+        oLibro.AUTORE = UCercaLibro.GetAutore
+        oLibro.TITOLO = UCercaLibro.GetTitoloLibro
+        oLibro.CODISBN = UCercaLibro.GetCodiceISBN
 
         Dim CodED As String = UCercaLibro.GetCodiceEditore.ToString()
         Dim CodMat As String = UCercaLibro.GetCodiceMateria.ToString()
         ' A code of "0" from the search control leaves CODED unset, so the publisher does not
         ' narrow the query.
-        If Not CodED.Trim = "0" Then L.CODED = UCercaLibro.GetCodiceEditore
-        If Not CodMat.Trim = "0" Then L.CODMAT = UCercaLibro.GetCodiceMateria
+        If Not CodED.Trim = "0" Then oLibro.CODED = UCercaLibro.GetCodiceEditore
+        If Not CodMat.Trim = "0" Then oLibro.CODMAT = UCercaLibro.GetCodiceMateria
 
         ' Solo quelle da Ordinare E Ordinati 
         Dim StatoPrenotazione() As Int32
@@ -112,7 +112,7 @@ Public Class FrmRicevuti
         StatoPrenotazione(1) = 110
 
         _pErrore = ""
-        Return Prenot._GetElencoPrenotazioniDaRicevere(L, StatoPrenotazione, _pErrore, True)
+        Return Prenot._GetElencoPrenotazioniDaRicevere(oLibro, StatoPrenotazione, _pErrore, True)
     End Function
     Private Sub LayOutGriglia()
         Dim i As Int32 = 0

@@ -315,12 +315,12 @@ Public Class FrmRicevutoPrenotazione
 
                 Dim uRow_TblCarico As DataRow = DTCarico.NewRow
 
-                Dim uIdPagato As Integer = IGridRisultato.Rows(_index).Cells("ID").Value
+                Dim uIdPrenotazione As Integer = IGridRisultato.Rows(_index).Cells("ID").Value
                 Dim QtaRicevuto As Integer = IGridRisultato.Rows(_index).Cells("QUANTITA").Value
                 Dim FkAnalib As Integer = IGridRisultato.Rows(_index).Cells("FkANALIB").Value
                 Dim CodCli As Integer = IGridRisultato.Rows(_index).Cells("CODCLI").Value
 
-                Dim uPrenotazione As New dbUtility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI(uIdPagato)
+                Dim uPrenotazione As New dbUtility.CalriRia.Database.Mapping.TBL_PRENOTAZIONI(uIdPrenotazione)
                 ' ** gestione Libri 
                 uRow_TblCarico("QTA_NUOVO") = QtaRicevuto
                 uRow_TblCarico("QTA_USATO") = 0
@@ -331,8 +331,8 @@ Public Class FrmRicevutoPrenotazione
                 uRow_TblCarico("ISBN") = IGridRisultato.Rows(_index).Cells("isbn").Value.ToString
                 ' The stock price comes from the book record for the ISBN, not from the price
                 ' shown on the form.
-                Dim uEuro As New ANLIB0F((IGridRisultato.Rows(_index).Cells("isbn").Value).ToString)
-                uRow_TblCarico("PREZZO") = uEuro.EURO
+                Dim uLibro As New ANLIB0F((IGridRisultato.Rows(_index).Cells("isbn").Value).ToString)
+                uRow_TblCarico("PREZZO") = uLibro.EURO
                 uRow_TblCarico("idutente") = Utente.IdUtente
                 uRow_TblCarico("PROVENIENZA") = "RICEVUTO DA PRENOTAZIONE"
                 ' -1 marks the receipt as having no distributor.
@@ -453,7 +453,7 @@ Public Class FrmRicevutoPrenotazione
                 uPrenotazione._Modifica(uPrenotazione, PublicVariabili._pErrore)
 
                 Dim uOrd As New TBL_ORDINI()
-                uOrd.FkPrenotazine = uIdPagato
+                uOrd.FkPrenotazine = uIdPrenotazione
                 ' The order is marked received (600) only when nothing is left unserved. Otherwise
                 ' its status fields are left unset, but QtaRic and the dates are still written.
                 If _QtaNonEvasa = 0 Then
