@@ -34,7 +34,7 @@ Public Class FrmSalvataggio_AnaEdi_Distrib
             'MODIFICO IL DISTRIBUTORE NELLA TBL_ORDINI
             Dim objOrd As New TBL_ORDINI
 
-            objOrd._ModificaParametricoLibero(" update tbl_Ordini     Set CodDistr='" & objDistrib.DISTRIB.ToString.Trim.Replace("'", "''") & "'   where CodEd=" & CInt(R("CODED".ToString.Trim)),
+            objOrd._ModificaParametricoLibero(" update tbl_Ordini     Set CodDistr='" & objDistrib.DISTRIB.ToString.Trim.Replace("'", "''") & "'   where CodEd=" & CInt(R("CODED")),
                                               PublicVariabili._pErrore)
             'MODIFICO NEL FILE EDI
             objDistrib._ModificaDISTRIB(objDistrib.CODED, objDistrib.DISTRIB, PublicVariabili._pErrore)
