@@ -93,9 +93,9 @@ Public Class FrmSalvataggioOrdini
     ''' Reloads the order by id and changes only QtaOrd.
     ''' </summary>
     Private Sub ModificaOrdineManutenzione(ByVal r As DataRow)
-        Dim r1 As New Database.Mapping.TBL_ORDINI(r("id").ToString, PublicVariabili._pErrore)
-        r1.QtaOrd = r("QtaOrd")
-        r1._ModificaById(r1, PublicVariabili._pErrore)
+        Dim oOrdine As New Database.Mapping.TBL_ORDINI(r("id").ToString, PublicVariabili._pErrore)
+        oOrdine.QtaOrd = r("QtaOrd")
+        oOrdine._ModificaById(oOrdine, PublicVariabili._pErrore)
     End Sub
 
     Private Sub Salvaltaggio_Riassortimento()

@@ -23,67 +23,67 @@ Public Class FrmSalvataggioPrenotazioni
         Tstart.Enabled = True
     End Sub
     Private Sub SoloInserisci()
-        Dim ikk As Integer = 0
+        Dim iRiga As Integer = 0
         Dim Istato As String = If(_VCaparra1 > 0, "Prenotato Con Caparra", "Prenotato")
         Dim IfkStato As Integer = If(_VCaparra1 > 0, 10, 0)
         For Each iDR As DataRow In _dtRigheDaSalvare.Rows
             ' The work runs on the UI thread, so DoEvents lets the progress label repaint between
             ' rows.
             Application.DoEvents()
-            LblMessaggio.Text = "Caricamento Riga " & (ikk + 1).ToString & " di " & _dtRigheDaSalvare.Rows.Count
+            LblMessaggio.Text = "Caricamento Riga " & (iRiga + 1).ToString & " di " & _dtRigheDaSalvare.Rows.Count
             iDR("Stato") = Istato
             iDR("FkStato") = IfkStato
             iDR("dataRicevuto") = System.Convert.DBNull
-            ikk = ikk + 1
+            iRiga = iRiga + 1
         Next
         Application.DoEvents()
         LblMessaggio.Text = "Inserimento Dati"
         _CPrenotazioni._InserisciMassivo(_dtRigheDaSalvare, _pErrore)
     End Sub
     Private Sub AppendInserimento()
-        Dim ikk As Integer = 0
+        Dim iRiga As Integer = 0
         Dim Istato As String = "Prenotato"
         Dim IfkStato As Integer = 0
         For Each iDR As DataRow In _dtRigheDaSalvare.Rows
             ' Only the first row picks the state, but it is never reset, so with a deposit above
             ' zero every new row gets Prenotato Con Caparra with FkStato 10.
-            If ikk = 0 Then
+            If iRiga = 0 Then
                 If _VCaparra1 > 0 Then
                     Istato = "Prenotato Con Caparra"
                     IfkStato = 10
                 End If
             End If
             Application.DoEvents()
-            LblMessaggio.Text = "Inserimento Riga " & (ikk + 1).ToString & " di " & _dtRigheDaSalvare.Rows.Count
+            LblMessaggio.Text = "Inserimento Riga " & (iRiga + 1).ToString & " di " & _dtRigheDaSalvare.Rows.Count
             iDR("FkStato") = IfkStato
             iDR("Stato") = Istato
             iDR("DataRicevuto") = System.Convert.DBNull
-            ikk = ikk + 1
+            iRiga = iRiga + 1
         Next
         Application.DoEvents()
         LblMessaggio.Text = "Inserimento Dati"
         _CPrenotazioni._InserisciMassivo(_dtRigheDaSalvare, _pErrore)
     End Sub
     Private Sub UpdateRighe()
-        Dim ikk As Integer = 0
+        Dim iRiga As Integer = 0
         Dim Istato As String = ""
         Dim IfkStato As Integer = -1
         For Each iDR As DataRow In _dtRigheDaModificare.Rows
             Istato = ""
             IfkStato = -1
             Application.DoEvents()
-            LblMessaggio.Text = "Modifica Riga " & (ikk + 1).ToString & " di " & _dtRigheDaModificare.Rows.Count
+            LblMessaggio.Text = "Modifica Riga " & (iRiga + 1).ToString & " di " & _dtRigheDaModificare.Rows.Count
             ' Each row is reloaded by its id; only Totale and Quantita are taken from the table,
             ' so the stored state is kept.
-            Dim iCPrD As New TBL_PRENOTAZIONI(CInt(iDR("id").ToString))
-            iCPrD.Totale = CDbl(iDR("Totale"))
-            iCPrD.Quantita = CInt(iDR("Quantita"))
+            Dim iPrenotazione As New TBL_PRENOTAZIONI(CInt(iDR("id").ToString))
+            iPrenotazione.Totale = CDbl(iDR("Totale"))
+            iPrenotazione.Quantita = CInt(iDR("Quantita"))
             If IfkStato >= 0 Then
-                iCPrD.FkStato = IfkStato
-                iCPrD.Stato = Istato
+                iPrenotazione.FkStato = IfkStato
+                iPrenotazione.Stato = Istato
             End If
-            iCPrD._Modifica(iCPrD, _pErrore)
-            ikk = ikk + 1
+            iPrenotazione._Modifica(iPrenotazione, _pErrore)
+            iRiga = iRiga + 1
         Next
     End Sub
     Private Sub Salvataggio()
