@@ -39,7 +39,7 @@ Public Class FrmSceltaTabellaPassaggioAnno
     ''' Locks the checkboxes and lists every unchecked archive as one to delete. Conferma and
     ''' Annulla stay enabled until one of them is clicked.
     ''' </summary>
-    Private Sub cmdSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAvanti.Click
+    Private Sub cmdAvanti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAvanti.Click
         Panel_Check.Enabled = False
         cmdConferma.Enabled = True
         cmdAnnulla.Enabled = True
@@ -253,10 +253,10 @@ Public Class FrmSceltaTabellaPassaggioAnno
 
         tbl_saldi.GetSchema(dt, _pErrore)
 
-        For change As Integer = 0 To _DataView.Count - 1
+        For indiceLibro As Integer = 0 To _DataView.Count - 1
             ' CDPAR must be numeric, because CInt throws on an empty or non-numeric value.
-            codpar = CInt(_DataView(change).Item("CDPAR").ToString.Trim)
-            lblISBN.Text = _DataView(change).Item("CODISBN").ToString.Trim
+            codpar = CInt(_DataView(indiceLibro).Item("CDPAR").ToString.Trim)
+            lblISBN.Text = _DataView(indiceLibro).Item("CODISBN").ToString.Trim
             tprenotazioni.Isbn = lblISBN.Text
 
             Dim row As DataRow = dt.NewRow
@@ -360,8 +360,8 @@ Public Class FrmSceltaTabellaPassaggioAnno
                         row("Venduto_2") = 0
                         row("Venduto_3") = 0
                     Else
-                        ' The first list gives the origins counted as loaded. The second list, at
-                        ' 884, gives those counted as sold.
+                        ' The first list gives the origins counted as loaded. The second list
+                        ' gives those counted as sold.
                         Dim ArrayIn_String As String = "'RIASSORTIMENTO','MAGAZZINO','BANCO','PRENOTAZIONE A CLIENTE','RICEVUTO DA PRENOTAZIONE'"
                         _t_carico.isbn = lblISBN.Text
                         _pErrore = ""
@@ -408,7 +408,7 @@ Public Class FrmSceltaTabellaPassaggioAnno
 
             dt.Rows.Add(row)
             ' Progress counter shown to the user, starting at 1 for the first title.
-            lblArchiaviati.Text = change + 1
+            lblArchiaviati.Text = indiceLibro + 1
             Application.DoEvents()
         Next
         _Segnalibro += Now.ToString
