@@ -166,7 +166,7 @@ Public Class FrmTabellaSconti
           IGridSconti.Enabled = False
      End Sub
      Private Function SalvaAnagrafica() As Boolean
-          Dim idsede As Integer = -1
+          Dim idSconto As Integer = -1
           Dim idriga As Integer = -1
           Dim Osconti As New DIZ_SCONTI
 
@@ -185,11 +185,11 @@ Public Class FrmTabellaSconti
 
           Select Case StatoForm
                Case "INSERIMENTO"
-                    Dim idComp_OUT As String = ""
-                    ' On failure idComp_OUT carries the text shown after "Errore".
-                    Dim ris_out As Boolean = Osconti._Inserisci(Osconti, idComp_OUT)
+                    Dim erroreInserimento As String = ""
+                    ' On failure erroreInserimento carries the text shown after "Errore".
+                    Dim ris_out As Boolean = Osconti._Inserisci(Osconti, erroreInserimento)
                     If Not (ris_out) Then
-                         MessageBox.Show("Attenzione !!! " & vbNewLine & "L'inserimento non è andato a buon fine" & vbNewLine & "Controllare La connessione al Server " & vbNewLine & "Errore : " & idComp_OUT, "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                         MessageBox.Show("Attenzione !!! " & vbNewLine & "L'inserimento non è andato a buon fine" & vbNewLine & "Controllare La connessione al Server " & vbNewLine & "Errore : " & erroreInserimento, "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                          Return False
                     End If
                     _pErrore = ""
@@ -200,10 +200,10 @@ Public Class FrmTabellaSconti
                Case "MODIFICA"
                     ' The id and row index are read before ConnettiDataGrid reloads the grid,
                     ' because the reload replaces the rows.
-                    idsede = CType(IGridSconti.SelectedRows.Item(0).Cells("id").Value, Integer)
+                    idSconto = CType(IGridSconti.SelectedRows.Item(0).Cells("id").Value, Integer)
                     idriga = IGridSconti.SelectedRows.Item(0).Index
                     _pErrore = ""
-                    Osconti.id = idsede
+                    Osconti.id = idSconto
                     If Not (Osconti._Modifica(Osconti, _pErrore)) Then
                          MessageBox.Show("Attenzione !!! " & vbNewLine & "La modifica di " & Osconti.Denominazione & " non è andato a buon fine" & vbNewLine & "Controllare La connessione al Server ", "Errore ", MessageBoxButtons.OK, MessageBoxIcon.Error)
                          Return False
@@ -226,9 +226,9 @@ Public Class FrmTabellaSconti
                Case "MODIFICA"
                     IGridSconti.CurRow = (IGridSconti.Rows(idriga))
                     IGridSconti.Rows(idriga).Selected = True
-                    ' Passing idsede reloads the fields by id, even if the row at idriga now holds
+                    ' Passing idSconto reloads the fields by id, even if the row at idriga now holds
                     ' a different record.
-                    SelezionaRiga(idsede)
+                    SelezionaRiga(idSconto)
                     Return True
           End Select
      End Function
@@ -353,7 +353,7 @@ Public Class FrmTabellaSconti
      '______________________________________
      '        ROW CHANGE DATAGRID
      '______________________________________
-     Private Sub DGVClienti_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IGridSconti.SelectionChanged
+     Private Sub IGridSconti_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IGridSconti.SelectionChanged
           ' In every state other than "RICERCA" a selection change reloads the fields from the
           ' database.
           If (StatoForm = "RICERCA") Then Exit Sub

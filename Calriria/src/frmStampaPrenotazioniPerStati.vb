@@ -76,9 +76,9 @@ Public Class frmStampaPrenotazioniPerStati
             _aData = Me.dDataA.Value
         End If
         '*****************************************************
-        Dim f2 As New FrmStampePrenotazioni(_TipoStampa, _arStato, _DiciturastatoSintetico, _dadata, _aData)
+        Dim frmStampe As New FrmStampePrenotazioni(_TipoStampa, _arStato, _DiciturastatoSintetico, _dadata, _aData)
         Me.Cursor = Cursors.Arrow
-        f2.ShowDialog()
+        frmStampe.ShowDialog()
         ' Closes after the report dialog, so each opening prints once.
         Me.Close()
     End Sub
