@@ -458,7 +458,7 @@ Public Class FrmPrenotazioni
         ' the loop below to skip rows in state 500. Answering Yes leaves the list as Nothing.
         If (MessageBox.Show("Si Desidera Cancellare anche le prenotazioni Eventualmente Evase ?", "Cancellazioni Evase ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No) Then
             Array.Resize(ListaCancellazioni, 1)
-            ListaCancellazioni(0) = 500
+            ListaCancellazioni(0) = Strutture.Prenotazioni.Stato.EVASO
         End If
 
         Dim Elenco_prenotazioni As DataTable = objPrenotazioni._GetElencoPrenotazioni_asDataTable(objPrenotazioni, _pErrore, False, True, ListaCancellazioni)

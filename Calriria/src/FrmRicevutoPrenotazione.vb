@@ -431,13 +431,13 @@ Public Class FrmRicevutoPrenotazione
                     ' delivered (500) at once, while customer reservations move to received (200).
                     ' Both still get a stock receipt row.
                     Case 9999
-                        uPrenotazione.FkStato = 500
+                        uPrenotazione.FkStato = Strutture.Prenotazioni.Stato.EVASO
                         uPrenotazione.Stato = "Prenotazione Evasa"
                         uPrenotazione.DataConsegna = Now
 
 
                     Case Else
-                        uPrenotazione.FkStato = 200
+                        uPrenotazione.FkStato = Strutture.Prenotazioni.Stato.RICEVUTO
                         uPrenotazione.Stato = "Ricevuto"
 
                 End Select

@@ -427,7 +427,7 @@ Public Class FrmVendita
         ' modifica stato ordine
 
         Dim objPren As New TBL_PRENOTAZIONI(iID_Prenotazione)
-        objPren.FkStato = 500
+        objPren.FkStato = Strutture.Prenotazioni.Stato.EVASO
         objPren.Stato = "Prenotazione Evasa"
         ' A year before 1900 is taken as an unset date, so an existing receive date is kept. The
         ' order below copies this value into DATARIC.
