@@ -188,7 +188,7 @@ Public Class FrmImviaRichiesta
         _pErrore = ""
         ' A failed send is shown as a warning only. The caller is not told, so registration
         ' continues.
-        If Not SendMail.i(False, PublicSmtpServer.ServerSmtp, _
+        If Not SendMail.Invia(False, PublicSmtpServer.ServerSmtp, _
                        PublicSmtpServer.UserSmtp, _
                        PublicSmtpServer.PwdSmtp, PublicSmtpServer.PortSmtp, " Book Revolution", _pErrore) Then
             System.Windows.Forms.MessageBox.Show("invio Mail non Riuscito Per la richiesta di Acquisto" & vbCrLf & "Errore : " & _pErrore, "Attenzione", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
@@ -226,7 +226,7 @@ Public Class FrmImviaRichiesta
         MyPriority = System.Net.Mail.MailPriority.High
         Dim SendMail As New SendMail("richieste@fornitore.example", "Richiesta Acquisto", Messaggio, MyPriority)
         _pErrore = ""
-        If Not SendMail.i(False, PublicSmtpServer.ServerSmtp, _
+        If Not SendMail.Invia(False, PublicSmtpServer.ServerSmtp, _
                        PublicSmtpServer.UserSmtp, _
                        PublicSmtpServer.PwdSmtp, PublicSmtpServer.PortSmtp, " Book Revolution", _pErrore) Then
             System.Windows.Forms.MessageBox.Show("invio Mail non Riuscito Per la richiesta di Acquisto" & vbCrLf & "Errore : " & _pErrore, "Attenzione", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)

@@ -532,7 +532,7 @@ Public Class FrmRicevutoPrenotazione
 
                         ' A failed send shows a message and the loop carries on with the next row.
                         ' The save is not stopped.
-                        If Not uMail.i(False, InfoAzienda._cAppConfig.ServerSmtp, InfoAzienda._cAppConfig.UserSmtp, InfoAzienda._cAppConfig.PwdSmtp, InfoAzienda._cAppConfig.PortSmtp, InfoAzienda._cAppConfig.RagSoc, PublicVariabili._pErrore) Then
+                        If Not uMail.Invia(False, InfoAzienda._cAppConfig.ServerSmtp, InfoAzienda._cAppConfig.UserSmtp, InfoAzienda._cAppConfig.PwdSmtp, InfoAzienda._cAppConfig.PortSmtp, InfoAzienda._cAppConfig.RagSoc, PublicVariabili._pErrore) Then
                             MessageBox.Show("invio Mail non Riuscito al cliente " & _DwClienti(0)("NOME") & vbCrLf & "Errore : " & PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         End If
 

@@ -39,7 +39,7 @@ Public Class SendMail
     ''' <param name="iErrore">Tornato String di errore da visualizzare appena failed</param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Overloads Function i(ByVal FlagSendToCalriria As Boolean, ByVal iServerSmtp As String, ByVal iUserSmtp As String, ByVal iPwdSmtp As String, ByVal iPortSmtp As Integer, ByVal iNomeMittente As String, ByRef iErrore As String) As Boolean
+    Public Overloads Function Invia(ByVal FlagSendToCalriria As Boolean, ByVal iServerSmtp As String, ByVal iUserSmtp As String, ByVal iPwdSmtp As String, ByVal iPortSmtp As Integer, ByVal iNomeMittente As String, ByRef iErrore As String) As Boolean
 
         Dim Msg As New System.Net.Mail.MailMessage()
         ' From is set only when server, user and password are all given. The user name doubles as
