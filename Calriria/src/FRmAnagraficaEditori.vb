@@ -509,7 +509,7 @@ Public Class FRmAnagraficaEditori
         oTempTracciti.CodRed = _Anagrafica.RAGGEDI
         oTempTracciti._DeleteByCodRed(oTempTracciti, PublicVariabili._pErrore)
         oTempTracciti.NomeFile = "ZANICH.ord"
-        dt = oTempTracciti.GetMenu_AsDataTable(oTempTracciti, _pErrore)
+        dt = oTempTracciti.GetRecord_AsDataTable(oTempTracciti, _pErrore)
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
           oTempTracciti.FilePath = "Zanichelli.xml"
           oTempTracciti.NomeFile = "ZANICH.ord"
@@ -522,7 +522,7 @@ Public Class FRmAnagraficaEditori
         oTempTracciti.CodRed = _Anagrafica.RAGGEDI
         oTempTracciti._DeleteByCodRed(oTempTracciti, PublicVariabili._pErrore)
         oTempTracciti.NomeFile = "ATLAS.ord"
-        dt = oTempTracciti.GetMenu_AsDataTable(oTempTracciti, _pErrore)
+        dt = oTempTracciti.GetRecord_AsDataTable(oTempTracciti, _pErrore)
         if dt is nothing orelse dt.rows.count = 0 Then
           oTempTracciti.filepath = "ATLAS.xml"
           oTempTracciti.NomeFile="ATLAS.ord"
@@ -535,7 +535,7 @@ Public Class FRmAnagraficaEditori
         oTempTracciti.CodRed = _Anagrafica.RAGGEDI
         oTempTracciti._DeleteByCodRed(oTempTracciti, PublicVariabili._pErrore)
         oTempTracciti.NomeFile = "DEAGO.Ord"
-        dt = oTempTracciti.GetMenu_AsDataTable(oTempTracciti, _pErrore)
+        dt = oTempTracciti.GetRecord_AsDataTable(oTempTracciti, _pErrore)
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
           oTempTracciti.FilePath = "DeAgo.xml"
           oTempTracciti.NomeFile = "DEAGO.Ord"
@@ -548,7 +548,7 @@ Public Class FRmAnagraficaEditori
         oTempTracciti.CodRed = _Anagrafica.RAGGEDI
         oTempTracciti._DeleteByCodRed(oTempTracciti, PublicVariabili._pErrore)
         oTempTracciti.NomeFile = "LOESCHER.Ord"
-        dt = oTempTracciti.GetMenu_AsDataTable(oTempTracciti, _pErrore)
+        dt = oTempTracciti.GetRecord_AsDataTable(oTempTracciti, _pErrore)
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
           oTempTracciti._DeleteByCodRed(oTempTracciti, PublicVariabili._pErrore)
           oTempTracciti.FilePath = "Loesher.xml"
@@ -562,7 +562,7 @@ Public Class FRmAnagraficaEditori
         oTempTracciti.CodRed = _Anagrafica.RAGGEDI
         oTempTracciti._DeleteByCodRed(oTempTracciti, PublicVariabili._pErrore)
         oTempTracciti.NomeFile = "BOOK.csv"
-        dt = oTempTracciti.GetMenu_AsDataTable(oTempTracciti, _pErrore)
+        dt = oTempTracciti.GetRecord_AsDataTable(oTempTracciti, _pErrore)
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
           oTempTracciti.FilePath = "BOOK.xml"
           oTempTracciti.NomeFile = "BOOK.csv"
@@ -581,7 +581,7 @@ Public Class FRmAnagraficaEditori
     ' The shared list was emptied just above and is rebuilt from the table, so the matching in
     ' SelezionaRiga sees the rows saved here.
     Dim ApptracciatoreRecord As New APP_TRACCIATORECORD
-    Dim dtListaTraciati As DataTable = ApptracciatoreRecord.GetMenu_AsDataTable(ApptracciatoreRecord, _pErrore)
+    Dim dtListaTraciati As DataTable = ApptracciatoreRecord.GetRecord_AsDataTable(ApptracciatoreRecord, _pErrore)
     For index As Integer = 0 To dtListaTraciati.Rows.Count - 1
       Dim TempEle As New Strutture.TracciatiRecord.Editori.Tracciati
       TempEle.id = dtListaTraciati.Rows(index)("id")

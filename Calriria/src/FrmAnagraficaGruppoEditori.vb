@@ -404,7 +404,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile.CodRed = Ianagrafica.CODRED
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "EDUMOND1.CSV"
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 ' The lookup uses the fields set on _TipoFile. The insert runs only when it
                 ' returns Nothing or no rows.
@@ -424,7 +424,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile.CodRed = Ianagrafica.CODRED
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "EDUMOND2.CSV"
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "EDUMOND2.Xml"
@@ -440,7 +440,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "ZANICH.ord"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "Zanichelli.xml"
@@ -457,7 +457,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "ATLAS.ord"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "ATLAS.xml"
@@ -474,7 +474,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "DEAGO.Ord"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "DeAgo.xml"
@@ -490,7 +490,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "LOESCHER.Ord"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
@@ -507,7 +507,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "BOOK.csv"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "BOOK.xml"
@@ -523,7 +523,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "BOOK.txt"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "BOOK_TXT.xml"
@@ -539,7 +539,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "RCS.CSV"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "RCS.xml"
@@ -555,7 +555,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "RCS_8.CSV"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "RCS_8.xml"
@@ -572,7 +572,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "PEARSON.CSV"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "PEARSON.xml"
@@ -588,7 +588,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "LeaWeb.CSV"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "LeaWeb.xml"
@@ -604,7 +604,7 @@ Public Class FrmAnagraficaGruppoEditori
                 _TipoFile._DeleteByCodRed(_TipoFile, _pErrore)
                 _TipoFile.NomeFile = "ARNOLDO.XLS"
 
-                Dim dts As DataTable = _TipoFile.GetMenu_AsDataTable(_TipoFile, _pErrore)
+                Dim dts As DataTable = _TipoFile.GetRecord_AsDataTable(_TipoFile, _pErrore)
 
                 If dts Is Nothing OrElse dts.Rows.Count = 0 Then
                     _TipoFile.FilePath = "ARNOLDO.XLS"
@@ -621,7 +621,7 @@ Public Class FrmAnagraficaGruppoEditori
         InfoTracciati.ListaTracciati.Clear()
 
         Dim _ElencoTracciati As New APP_TRACCIATORECORD
-        Dim dts1 As DataTable = _ElencoTracciati.GetMenu_AsDataTable(_ElencoTracciati, _pErrore)
+        Dim dts1 As DataTable = _ElencoTracciati.GetRecord_AsDataTable(_ElencoTracciati, _pErrore)
 
         For i = 0 To dts1.Rows.Count - 1
 

@@ -137,12 +137,12 @@ Partial Public Class FrmBanco
     End Sub
 
     Private Sub popolaAdozioni(ByVal iCodiceLibro As Integer)
-        TxtComuneInCorso.Text = ObjAdozioni.GetCountAdozioni_AsDataTable_2("", iCodiceLibro, InfoAzienda.IdComuniLavoro, "", False, False, PublicVariabili._pErrore)
-        TxtProInCorso.Text = ObjAdozioni.GetCountAdozioni_AsDataTable_2("", iCodiceLibro, InfoAzienda.IdComuniLavoro, InfoAzienda.IdProvinciaLavoro, True, False, PublicVariabili._pErrore)
+        TxtComuneInCorso.Text = ObjAdozioni.GetCountAdozioni_2("", iCodiceLibro, InfoAzienda.IdComuniLavoro, "", False, False, PublicVariabili._pErrore)
+        TxtProInCorso.Text = ObjAdozioni.GetCountAdozioni_2("", iCodiceLibro, InfoAzienda.IdComuniLavoro, InfoAzienda.IdProvinciaLavoro, True, False, PublicVariabili._pErrore)
         ' Province count minus town count, so this box holds the province excluding the town. For
         ' example, province 12 and town 5 show 7 here.
         TxtProInCorso.Text = CInt(TxtProInCorso.Text) - CInt(TxtComuneInCorso.Text)
-        TxtPersonaliInCorso.Text = ObjAdozioni.GetCountAdozioni_AsDataTable_2("", iCodiceLibro, "", InfoAzienda.IdProvinciaLavoro, False, True, PublicVariabili._pErrore)
+        TxtPersonaliInCorso.Text = ObjAdozioni.GetCountAdozioni_2("", iCodiceLibro, "", InfoAzienda.IdProvinciaLavoro, False, True, PublicVariabili._pErrore)
         ' Town plus the province remainder gives back the full province count, 12 in the example
         ' above. Personal adoptions are not added to this total.
         TxtTotaliInCorso.Text = CInt(TxtComuneInCorso.Text) + CInt(TxtProInCorso.Text)

@@ -42,7 +42,7 @@ Public Class FrmControlloStampaOrdini
                 _pathFile = "X"
                 _NomeFileEsportazione = "X"
             Case Else
-                Dim dttb As DataTable = _ObjTracciato.GetMenu_AsDataTable(_ObjTracciato, PublicVariabili._pErrore)
+                Dim dttb As DataTable = _ObjTracciato.GetRecord_AsDataTable(_ObjTracciato, PublicVariabili._pErrore)
                 If Not dttb Is Nothing AndAlso dttb.Rows.Count > 0 Then
                     GrEsportazioneFile.Enabled = True
                     _pathFile = dttb.Rows(0)("FilePath").ToString().Trim

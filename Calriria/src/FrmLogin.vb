@@ -311,7 +311,7 @@ Public Class FrmLogin
     Private Sub CaricaStruttura()
 
         Dim _APP_TRACCIATORECORD_map As New dbutility.CalriRia.Database.Mapping.APP_TRACCIATORECORD
-        Dim dt As DataTable = _APP_TRACCIATORECORD_map.GetMenu_AsDataTable(_APP_TRACCIATORECORD_map, _pErrore)
+        Dim dt As DataTable = _APP_TRACCIATORECORD_map.GetRecord_AsDataTable(_APP_TRACCIATORECORD_map, _pErrore)
 
         If dt Is Nothing Then Exit Sub
 

@@ -261,7 +261,7 @@ Partial Public Class FrmManutenzioneOrdini
                             Dim _TracciatoRecord As New APP_TRACCIATORECORD
                             _TracciatoRecord.CodRed = _Edi.RAGGEDI
 
-                            Dim _DtTracciato As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
+                            Dim _DtTracciato As DataTable = _TracciatoRecord.GetRecord_AsDataTable(_TracciatoRecord, _pErrore)
                             'leggere file path  da tabella di tracciato record
                             If Not _DtTracciato Is Nothing AndAlso _DtTracciato.Rows.Count > 0 Then
 
@@ -289,7 +289,7 @@ Partial Public Class FrmManutenzioneOrdini
                             Dim _TracciatoRecord As New APP_TRACCIATORECORD
                             _TracciatoRecord.CodRed = _Edi.RAGGEDI
 
-                            Dim _DtTracciato As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
+                            Dim _DtTracciato As DataTable = _TracciatoRecord.GetRecord_AsDataTable(_TracciatoRecord, _pErrore)
                             'leggere file path  da tabella di tracciato record
                             If Not _DtTracciato Is Nothing AndAlso _DtTracciato.Rows.Count > 0 Then
 
@@ -713,7 +713,7 @@ Partial Public Class FrmManutenzioneOrdini
                         ' leggo il path nella tabella di tracciato record
                         _TracciatoRecord.CodRed = _Edi.RAGGEDI
 
-                        Dim _DtTracciato As DataTable = _TracciatoRecord.GetMenu_AsDataTable(_TracciatoRecord, _pErrore)
+                        Dim _DtTracciato As DataTable = _TracciatoRecord.GetRecord_AsDataTable(_TracciatoRecord, _pErrore)
 
                         'leggere file path  da tabella di tracciato record
                         If Not _DtTracciato Is Nothing AndAlso _DtTracciato.Rows.Count > 0 Then

@@ -266,9 +266,9 @@ Public Class FrmSceltaTabellaPassaggioAnno
             ' query.
             dvadozioni.RowFilter = " CODLIB=" & codpar
             If dvadozioni.Count > 0 Then
-                row("adozioniComuni") = anadoclass.GetCountAdozioni_AsDataTable_2("", codpar, InfoAzienda.IdComuniLavoro, "", False, False, _pErrore)
-                row("AdozioniProv") = anadoclass.GetCountAdozioni_AsDataTable_2("", codpar, InfoAzienda.IdComuniLavoro, InfoAzienda.IdProvinciaLavoro, True, False, _pErrore)
-                row("AdozioniPers") = anadoclass.GetCountAdozioni_AsDataTable_2("", codpar, "", InfoAzienda.IdProvinciaLavoro, False, True, _pErrore)
+                row("adozioniComuni") = anadoclass.GetCountAdozioni_2("", codpar, InfoAzienda.IdComuniLavoro, "", False, False, _pErrore)
+                row("AdozioniProv") = anadoclass.GetCountAdozioni_2("", codpar, InfoAzienda.IdComuniLavoro, InfoAzienda.IdProvinciaLavoro, True, False, _pErrore)
+                row("AdozioniPers") = anadoclass.GetCountAdozioni_2("", codpar, "", InfoAzienda.IdProvinciaLavoro, False, True, _pErrore)
             Else
                 row("adozioniComuni") = 0
                 row("AdozioniProv") = 0

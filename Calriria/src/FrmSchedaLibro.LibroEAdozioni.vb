@@ -129,13 +129,13 @@ Partial Public Class FrmSchedaLibro
     End If
   End Sub
   Private Sub PopolaAdozioni()
-    Me.TxtComuneInCorso.Text = ObjAdozioni.GetCountAdozioni_AsDataTable_2("", _CDPAR, InfoAzienda.IdComuniLavoro, "", False, False, _pErrore)
-    Me.TxtProInCorso.Text = ObjAdozioni.GetCountAdozioni_AsDataTable_2("", _CDPAR, InfoAzienda.IdComuniLavoro, InfoAzienda.IdProvinciaLavoro, True, False, _pErrore)
+    Me.TxtComuneInCorso.Text = ObjAdozioni.GetCountAdozioni_2("", _CDPAR, InfoAzienda.IdComuniLavoro, "", False, False, _pErrore)
+    Me.TxtProInCorso.Text = ObjAdozioni.GetCountAdozioni_2("", _CDPAR, InfoAzienda.IdComuniLavoro, InfoAzienda.IdProvinciaLavoro, True, False, _pErrore)
     ' The province count includes the town's adoptions, so the town count is subtracted to leave
     ' the rest of the province, e.g. 12 in the province and 5 in town gives 7. CInt throws if
     ' either text is not a number.
     Me.TxtProInCorso.Text = CInt(Me.TxtProInCorso.Text) - CInt(Me.TxtComuneInCorso.Text)
-    Me.TxtPersonaliInCorso.Text = ObjAdozioni.GetCountAdozioni_AsDataTable_2("", _CDPAR, "", InfoAzienda.IdProvinciaLavoro, False, True, _pErrore)
+    Me.TxtPersonaliInCorso.Text = ObjAdozioni.GetCountAdozioni_2("", _CDPAR, "", InfoAzienda.IdProvinciaLavoro, False, True, _pErrore)
     ' This must run after the subtraction above, so the total is town plus the rest of the
     ' province, the same as the original province count (5 + 7 = 12). Personal adoptions are not
     ' added.

@@ -789,7 +789,7 @@ Public Class FrmSplashvb
     Private Sub CaricaStruttura()
 
         Dim oStrutturaTracciati As New APP_TRACCIATORECORD()
-        Dim dt As DataTable = oStrutturaTracciati.GetMenu_AsDataTable(oStrutturaTracciati, _pErrore)
+        Dim dt As DataTable = oStrutturaTracciati.GetRecord_AsDataTable(oStrutturaTracciati, _pErrore)
         If dt Is Nothing Then Exit Sub
         For i = 0 To dt.Rows.Count - 1
             Dim datiTracciati As New TracciatiRecord.Editori.Tracciati()

@@ -82,7 +82,7 @@ Public Class ANADO0F
     ''' Returns a count, not a table. Commune and province are passed as strings here, while
     ''' GetElencoScuolePerAdozioneLibro takes them as Integer.
     ''' </summary>
-    Public Function GetCountAdozioni_AsDataTable_2(ByVal isbn As String, ByVal iCdPAr As Integer, ByVal iidComune As String, ByVal iidProvincia As String, ByVal iFlagEscludiComuneDaProvincia As Boolean, ByVal iFlagPersonali As Boolean, ByRef Err As String) As Integer
+    Public Function GetCountAdozioni_2(ByVal isbn As String, ByVal iCdPAr As Integer, ByVal iidComune As String, ByVal iidProvincia As String, ByVal iFlagEscludiComuneDaProvincia As Boolean, ByVal iFlagPersonali As Boolean, ByRef Err As String) As Integer
         Dim db As New Query.ANADO0F
         Return db.GetCountAdozioni_2(isbn, iCdPAr, iidComune, iidProvincia, iFlagEscludiComuneDaProvincia, iFlagPersonali, Err)
     End Function

@@ -60,7 +60,7 @@ Public Class APP_TRACCIATORECORD
     Public IsProprietario As Boolean = True
     Public NomeFile As String = ""
 
-    Public Function GetMenu_AsDataTable(ByVal iclasse As APP_TRACCIATORECORD, ByRef Err As String) As DataTable
+    Public Function GetRecord_AsDataTable(ByVal iclasse As APP_TRACCIATORECORD, ByRef Err As String) As DataTable
         Dim cRecord As New TracciatoRecord
         Return cRecord.GetRecord(iclasse, Err)
     End Function
