@@ -187,7 +187,7 @@ Partial Public Class FrmAddPrenotazione2
         For i = 0 To _DtPrenotazioniFrontEnd.Rows.Count - 1
             ' Only rows whose FKstato is 200 count toward the delivery total; every other state is
             ' skipped.
-            If _DtPrenotazioniFrontEnd.Rows(i).Item("FKstato") = 200 Then
+            If _DtPrenotazioniFrontEnd.Rows(i).Item("FKstato") = Strutture.Prenotazioni.Stato.RICEVUTO Then
                 TotConsegna += Convert.ToDouble(_DtPrenotazioniFrontEnd.Rows(i).Item("Totale").ToString.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
             End If
         Next

@@ -150,7 +150,7 @@ Partial Public Class FrmAddPrenotazione2
         End If
         ' Delivery needs a saved reservation, a customer and a readable state other than 500.
         ' States are read only when ID is above zero.
-        If (Id > 0) AndAlso _CodCli >= 0 AndAlso stato >= 0 AndAlso stato <> 500 Then
+        If (Id > 0) AndAlso _CodCli >= 0 AndAlso stato >= 0 AndAlso stato <> Strutture.Prenotazioni.Stato.EVASO Then
             TConsenga.Enabled = True
             TConsegnaTutto.Enabled = True
             T_ConsegnaSingolo.Enabled = True
@@ -163,7 +163,7 @@ Partial Public Class FrmAddPrenotazione2
         Try
             Dim statoprenotazione As Object = iGrow.Cells("Fkstato").Value
             ' Cancel is off for states 900 and 500, and also when the state cannot be read.
-            If statoprenotazione = 900 OrElse statoprenotazione = 500 Then
+            If statoprenotazione = 900 OrElse statoprenotazione = Strutture.Prenotazioni.Stato.EVASO Then
                 TCancella.Enabled = False
                 T_EliminaCodiciSel.Enabled = False
             Else

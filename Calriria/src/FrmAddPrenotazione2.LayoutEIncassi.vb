@@ -128,9 +128,9 @@ Partial Public Class FrmAddPrenotazione2
             ' yellow for 200 and white otherwise.
             If Me.IGridPrenotazione.Rows(i).Cells("STATO").Value.ToString.Trim.Length > 0 Then
                 Select Case Me.IGridPrenotazione.Rows(i).Cells("FKSTATO").Value
-                    Case 500
+                    Case Strutture.Prenotazioni.Stato.EVASO
                         Me.IGridPrenotazione.Rows(i).BackColor = Color.LightBlue
-                    Case 200
+                    Case Strutture.Prenotazioni.Stato.RICEVUTO
                         Me.IGridPrenotazione.Rows(i).BackColor = Color.LightYellow
                     Case Else
                         Me.IGridPrenotazione.Rows(i).BackColor = Color.White
