@@ -48,7 +48,7 @@ Public Class FrmAddCarico
         Dim _CAzienda As New dbutility.CalriRia.Database.Mapping.ANACLI0F(9999)
         If _CAzienda.CODCLI < 0 Then
             _CAzienda.CODCLI = 9999
-            _CAzienda.TIPO = 0
+            _CAzienda.TIPO = Strutture.TCliente.Cliente
             _CAzienda.NOME = _cAppConfig.RagSoc
             ' The Try stops a missing office phone setting from blocking creation of the record.
             Try

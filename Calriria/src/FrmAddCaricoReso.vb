@@ -46,7 +46,7 @@ Public Class FrmAddCaricoReso
         Dim cCliente As New ANACLI0F(9999)
         If cCliente.CODCLI < 0 Then
             cCliente.CODCLI = 9999
-            cCliente.TIPO = 0
+            cCliente.TIPO = Strutture.TCliente.Cliente
             cCliente.NOME = InfoAzienda._cAppConfig.RagSoc
             ' A missing office phone leaves TEL unset instead of stopping the form from opening.
             Try

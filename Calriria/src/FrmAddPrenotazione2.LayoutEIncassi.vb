@@ -186,7 +186,7 @@ Partial Public Class FrmAddPrenotazione2
                 ' Its name is taken from the combo text.
                 _CodCli = _CodCli + 1
                 _Ana.CODCLI = _CodCli
-                _Ana.TIPO = 0
+                _Ana.TIPO = Strutture.TCliente.Cliente
                 _Ana.NOME = Me.ComboCliente.Text
                 _Ana._Inserisci(_Ana, PublicVariabili._pErrore)
                 ' Hiding the checkbox makes _vai True below, whatever the checkbox was set to.

@@ -72,7 +72,7 @@ Partial Public Class FrmAnagraficaCli2
     ''' customer is inserted, so new customers match this list.
     ''' </summary>
     Private Sub CaricaClienti()
-        ObjClienti.TIPO = 0
+        ObjClienti.TIPO = Strutture.TCliente.Cliente
         TAnagrafica = ObjClienti.GetRecord_AsDataTable(ObjClienti, PublicVariabili._pErrore, False)
     End Sub
     ''' <summary>
@@ -372,7 +372,7 @@ Partial Public Class FrmAnagraficaCli2
         Dim objCli As New ANACLI0F
         Select Case StatoForm
             Case "INSERIMENTO"
-                objCli.TIPO = 0
+                objCli.TIPO = Strutture.TCliente.Cliente
                 objCli = Me.UAnagraficaCli.GetValori(objCli)
                 objCli = Me.UIndirizzo.GetValori(objCli)
                 objCli = Me.UExtra.GetValori(objCli)

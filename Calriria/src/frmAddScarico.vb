@@ -72,7 +72,7 @@ Public Class frmAddScarico
         Dim cAnagrafic As New ANACLI0F(9999)
         If cAnagrafic.CODCLI < 0 Then
             cAnagrafic.CODCLI = 9999
-            cAnagrafic.TIPO = CStr(0)
+            cAnagrafic.TIPO = Strutture.TCliente.Cliente
             cAnagrafic.NOME = _cAppConfig.RagSoc
             ' If reading the office phone throws, the error is swallowed and TEL keeps whatever
             ' the new record already held.
