@@ -200,7 +200,7 @@ Partial Public Class FrmAddPrenotazione2
     ''' Fills the customer combo with names and autocomplete, and selects the given customer.
     ''' </summary>
     Private Sub ConnettiClienti(ByVal iCodiceCliente As Integer)
-        Dim h As New AutoCompleteStringCollection
+        Dim ElencoNomi As New AutoCompleteStringCollection
         Dim ANAtable As ANACLI0F
         Dim sqldt As DataTable
         Dim rw As DataRow
@@ -237,7 +237,7 @@ Partial Public Class FrmAddPrenotazione2
         System.Windows.Forms.Application.DoEvents()
 
         For Each rw In sqldt.Rows
-            h.Add(CType(rw("NOME"), String))
+            ElencoNomi.Add(CType(rw("NOME"), String))
         Next
 
         CP_Caricamento.Value += 1
@@ -245,7 +245,7 @@ Partial Public Class FrmAddPrenotazione2
 
         ComboCliente.AutoCompleteMode = AutoCompleteMode.SuggestAppend
         ComboCliente.AutoCompleteSource = AutoCompleteSource.ListItems
-        ComboCliente.AutoCompleteCustomSource = h
+        ComboCliente.AutoCompleteCustomSource = ElencoNomi
         ' DataSource is set after ValueMember and DisplayMember, so binding uses these columns.
         ComboCliente.DataSource = sqldt
 
@@ -260,8 +260,8 @@ Partial Public Class FrmAddPrenotazione2
 
             ComboCliente.SelectedValue = iCodiceCliente
             UExtra.Focus()
-            Dim c As ANACLI0F = New ANACLI0F(CInt(ComboCliente.SelectedItem("CodCLi")))
-            DpercSconto.Value = c.Sconto1
+            Dim Cliente As ANACLI0F = New ANACLI0F(CInt(ComboCliente.SelectedItem("CodCLi")))
+            DpercSconto.Value = Cliente.Sconto1
 
             TInserisci.Enabled = True
             TInserisciDaPreno.Enabled = True

@@ -25,13 +25,13 @@ Partial Public Class FrmAddPrenotazione2
         Dim i As Integer = 0
 
         Me.Cursor = Cursors.WaitCursor
-        Dim rc_c As New FrmCercaLibriSoloAdozione
+        Dim FormRicerca As New FrmCercaLibriSoloAdozione
         Me.Cursor = Cursors.Arrow
-        rc_c.ShowDialog()
-        Dim RisultatoRicerca() As Strutture.Prenotazioni.Ricerca = rc_c._oSetLibriSel
+        FormRicerca.ShowDialog()
+        Dim RisultatoRicerca() As Strutture.Prenotazioni.Ricerca = FormRicerca._oSetLibriSel
         ' The selection is read before the dialog is closed and disposed.
-        rc_c.Close()
-        rc_c.Dispose()
+        FormRicerca.Close()
+        FormRicerca.Dispose()
 
         ' A cancelled or empty search leaves the form and the saved flag unchanged.
         If RisultatoRicerca Is Nothing Then Exit Sub
@@ -246,7 +246,7 @@ Partial Public Class FrmAddPrenotazione2
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSalva_Esci.Click
+    Private Sub TSalva_Esci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSalva_Esci.Click
         If ComboCliente.SelectedItem IsNot Nothing Then _CodCli = ComboCliente.SelectedItem("codcli")
 
         If ComboCliente.SelectedItem Is Nothing OrElse _CodCli < 0 Then

@@ -69,26 +69,26 @@ Partial Public Class FrmAddPrenotazione2
                                 Next
                             End If
                             If Not trovato Then
-                                Dim NewRowApi As DataRow
-                                NewRowApi = _DtPrenotazioniDaAggionare.NewRow
-                                NewRowApi("ID") = idExist
-                                NewRowApi("CODCLI") = _CodCli
-                                NewRowApi("DENOMINAZIONE") = ComboCliente.SelectedItem("nome").ToString.Trim.ToUpper
-                                NewRowApi("ISBN") = dr("ISBN")
-                                NewRowApi("FkANALIB") = fkAnaLib
-                                NewRowApi("FKmat") = dr("FkMat")
-                                NewRowApi("Materia") = dr("Materia")
-                                NewRowApi("Quantita") = dr("Quantita")
-                                NewRowApi("PzzoUnitario") = dr("PzzoUnitario")
-                                NewRowApi("Sconto") = dr("Sconto")
-                                NewRowApi("Totale") = dr("Totale")
-                                NewRowApi("DataPrenotazione") = dr("DataPrenotazione")
-                                NewRowApi("DataOrdine") = dr("DataOrdine")
-                                NewRowApi("DataConsegna") = dr("DataConsegna")
-                                NewRowApi("FKSTATO") = dr("FKSTATO")
-                                NewRowApi("STATO") = dr("STATO")
+                                Dim RigaDaAggiornare As DataRow
+                                RigaDaAggiornare = _DtPrenotazioniDaAggionare.NewRow
+                                RigaDaAggiornare("ID") = idExist
+                                RigaDaAggiornare("CODCLI") = _CodCli
+                                RigaDaAggiornare("DENOMINAZIONE") = ComboCliente.SelectedItem("nome").ToString.Trim.ToUpper
+                                RigaDaAggiornare("ISBN") = dr("ISBN")
+                                RigaDaAggiornare("FkANALIB") = fkAnaLib
+                                RigaDaAggiornare("FKmat") = dr("FkMat")
+                                RigaDaAggiornare("Materia") = dr("Materia")
+                                RigaDaAggiornare("Quantita") = dr("Quantita")
+                                RigaDaAggiornare("PzzoUnitario") = dr("PzzoUnitario")
+                                RigaDaAggiornare("Sconto") = dr("Sconto")
+                                RigaDaAggiornare("Totale") = dr("Totale")
+                                RigaDaAggiornare("DataPrenotazione") = dr("DataPrenotazione")
+                                RigaDaAggiornare("DataOrdine") = dr("DataOrdine")
+                                RigaDaAggiornare("DataConsegna") = dr("DataConsegna")
+                                RigaDaAggiornare("FKSTATO") = dr("FKSTATO")
+                                RigaDaAggiornare("STATO") = dr("STATO")
 
-                                _DtPrenotazioniDaAggionare.Rows.Add(NewRowApi)
+                                _DtPrenotazioniDaAggionare.Rows.Add(RigaDaAggiornare)
                             End If
                         End If
                         _DtPrenotazioniDaAggionare.AcceptChanges()
@@ -177,7 +177,7 @@ Partial Public Class FrmAddPrenotazione2
         End Try
     End Sub
 
-    Private Sub cmdSeleziona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNuovo.Click
+    Private Sub cmdNuovo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNuovo.Click
         Dim _FrmAnagrafica As CalriRia.FrmAnagraficaCli2 = New CalriRia.FrmAnagraficaCli2(True)
         _FrmAnagrafica.ShowDialog()
         Dim cod As Integer
@@ -356,27 +356,27 @@ Partial Public Class FrmAddPrenotazione2
 
                         TotgrandTotale += dr("PzzoUnitario") - dr("PzzoUnitario") * (dr("Sconto") / 100)
                         If AggiornaRigaInSospeso(dr) Then Exit For
-                        Dim NewRowApi As DataRow
-                        NewRowApi = _DtPrenotazioniDaAggionare.NewRow
-                        NewRowApi("ID") = dr("ID")
-                        NewRowApi("CODCLI") = ComboCliente.SelectedItem("codcli")
-                        NewRowApi("DENOMINAZIONE") = ComboCliente.SelectedItem("nome")
-                        NewRowApi("ISBN") = dr("Isbn")
-                        NewRowApi("FkANALIB") = _SetLibriSel(i).IdLibro
-                        NewRowApi("FkMat") = _SetLibriSel(i).IdMateria
-                        NewRowApi("Materia") = _SetLibriSel(i).Materia
-                        NewRowApi("Quantita") = dr("Quantita")
-                        NewRowApi("PzzoUnitario") = dr("PzzoUnitario")
-                        NewRowApi("Sconto") = dr("Sconto")
-                        NewRowApi("Totale") = dr("Totale")
-                        NewRowApi("DataPrenotazione") = dr("DataPrenotazione")
-                        NewRowApi("DataOrdine") = dr("DataOrdine")
-                        NewRowApi("DataConsegna") = dr("DataConsegna")
-                        NewRowApi("FKSTATO") = dr("FKSTATO")
-                        NewRowApi("STATO") = dr("STATO")
+                        Dim RigaDaAggiornare As DataRow
+                        RigaDaAggiornare = _DtPrenotazioniDaAggionare.NewRow
+                        RigaDaAggiornare("ID") = dr("ID")
+                        RigaDaAggiornare("CODCLI") = ComboCliente.SelectedItem("codcli")
+                        RigaDaAggiornare("DENOMINAZIONE") = ComboCliente.SelectedItem("nome")
+                        RigaDaAggiornare("ISBN") = dr("Isbn")
+                        RigaDaAggiornare("FkANALIB") = _SetLibriSel(i).IdLibro
+                        RigaDaAggiornare("FkMat") = _SetLibriSel(i).IdMateria
+                        RigaDaAggiornare("Materia") = _SetLibriSel(i).Materia
+                        RigaDaAggiornare("Quantita") = dr("Quantita")
+                        RigaDaAggiornare("PzzoUnitario") = dr("PzzoUnitario")
+                        RigaDaAggiornare("Sconto") = dr("Sconto")
+                        RigaDaAggiornare("Totale") = dr("Totale")
+                        RigaDaAggiornare("DataPrenotazione") = dr("DataPrenotazione")
+                        RigaDaAggiornare("DataOrdine") = dr("DataOrdine")
+                        RigaDaAggiornare("DataConsegna") = dr("DataConsegna")
+                        RigaDaAggiornare("FKSTATO") = dr("FKSTATO")
+                        RigaDaAggiornare("STATO") = dr("STATO")
 
                         ' A full copy of the row is queued for update when none is queued yet.
-                        _DtPrenotazioniDaAggionare.Rows.Add(NewRowApi)
+                        _DtPrenotazioniDaAggionare.Rows.Add(RigaDaAggiornare)
                         Exit For
                     End If
                 Next

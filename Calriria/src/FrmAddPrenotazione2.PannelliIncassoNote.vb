@@ -10,19 +10,19 @@ Partial Public Class FrmAddPrenotazione2
     Inherits DevComponents.DotNetBar.OfficeForm
 
     Private Sub Button_Positivo_Click(sender As System.Object, e As System.EventArgs) Handles Button_Positivo.Click
-        Dim tqu As Double = 0
+        Dim ValorePrecedente As Double = 0
         Dim Salvato As Boolean
-        Dim ITI As New TBL_INCASSI
+        Dim Incasso As New TBL_INCASSI
         If _idIncasso > 0 Then
-            ITI = New TBL_INCASSI(_idIncasso)
+            Incasso = New TBL_INCASSI(_idIncasso)
             ' Keep the amount as it was before this save. The reversing register row needs it
             ' after the field is overwritten.
-            tqu = ITI.Incasso '' PER CALCOLO ''
+            ValorePrecedente = Incasso.Incasso '' PER CALCOLO ''
         End If
-        ITI.DataIncasso = dDataIncasso_Ins.Value
-        ITI.FkCliente = _CodCli
+        Incasso.DataIncasso = dDataIncasso_Ins.Value
+        Incasso.FkCliente = _CodCli
 
-        ITI.Incasso = Dins_Incasso.Value
+        Incasso.Incasso = Dins_Incasso.Value
         ' -1 marks a new payment. An existing payment is loaded when the id is positive.
         If _idIncasso < 0 Then
             Dim PR As New TBL_PRENOTAZIONI
@@ -32,7 +32,7 @@ Partial Public Class FrmAddPrenotazione2
             ' made either.
             Dim tb = PR._GetParametrico(" TOP 1 Id", "CodCli =" & PR.CodCli, PublicVariabili._pErrore)
             If Not tb Is Nothing AndAlso tb.Rows.Count = 1 Then
-                ITI.FkPrenotazione = tb.Rows(0).Item("id")
+                Incasso.FkPrenotazione = tb.Rows(0).Item("id")
             Else
 
                 MessageBox.Show("Attenzione !!! " & vbCrLf & "non esiste alcuna prenotazione salvata per il Cliente Corrente" & vbCrLf & "Nel caso si stia inserendo una nuova prenotazione, Salvarla prima e poi Inserire gli incassi relativi", "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -42,11 +42,11 @@ Partial Public Class FrmAddPrenotazione2
             PublicVariabili._pErrore = ""
             ' The insert retries without the time when the first try fails, and that first
             ' error text stays set, so the result tells whether the payment was saved.
-            Salvato = ITI._insirisci(ITI, ":", PublicVariabili._pErrore)
+            Salvato = Incasso._insirisci(Incasso, ":", PublicVariabili._pErrore)
 
         Else
             PublicVariabili._pErrore = ""
-            Salvato = ITI._Modifica(ITI, PublicVariabili._pErrore)
+            Salvato = Incasso._Modifica(Incasso, PublicVariabili._pErrore)
         End If
         If Not Salvato Then
             MessageBox.Show(PublicVariabili._pErrore, "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -107,10 +107,10 @@ Partial Public Class FrmAddPrenotazione2
             drCassa("TipoOperazione") = "PRENOTAZIONE"
             drCassa("DataCassa") = dDataIncasso_Ins.Value
             drCassa("Qta") = 1
-            drCassa("pzzounitario") = -tqu
+            drCassa("pzzounitario") = -ValorePrecedente
             ' Reversing row for an edit: the amount saved before the change goes in negated. Old
             ' 50 and new 80 give rows of +80 and -50, so the register moves by a net +30.
-            drCassa("Tot") = -tqu
+            drCassa("Tot") = -ValorePrecedente
             drCassa("Descrizione") = "MODIFICA CAPARRA"
             drCassa("DettaglioDescrizione") = "modifica Incasso Per Prenotazione : " & Me.ComboCliente.SelectedItem("NOME").ToString
             drCassa("TipoPagamento") = "CONTANTI"
@@ -149,10 +149,10 @@ Partial Public Class FrmAddPrenotazione2
 
     Private Sub CmdSalvanote_Click(sender As Object, e As EventArgs) Handles CmdSalvanote.Click
         PublicVariabili._pErrore = ""
-        Dim lc As New ANACLI0F(_CodCli)
-        lc.NOTE = TxtNoteCliente.Text
+        Dim Cliente As New ANACLI0F(_CodCli)
+        Cliente.NOTE = TxtNoteCliente.Text
         ' A failed update returns 0; only a failed connection also sets the error text.
-        If lc._Modifica(lc, PublicVariabili._pErrore) = 0 Then
+        If Cliente._Modifica(Cliente, PublicVariabili._pErrore) = 0 Then
             MessageBox.Show("Note non salvate" & vbCrLf & PublicVariabili._pErrore, "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
