@@ -213,7 +213,7 @@ Partial Public Class FrmAnagraficaCli2
             ' Columns are matched on their upper-cased header text, and any column not listed here
             ' is hidden.
             For i = 0 To Me.IGridincassi.Cols.Count - 1
-                Select Case CType(Me.IGridincassi.Cols(i).Text, String).ToUpper
+                Select Case Me.IGridincassi.Cols(i).Text.ToUpper
 
                     Case "INCASSO"
                         Me.IGridincassi.Cols(i).Text = "incasso"
@@ -242,7 +242,7 @@ Partial Public Class FrmAnagraficaCli2
 
             dTotIncassi.Value = 0
             If Not idT Is Nothing AndAlso idT.Rows.Count > 0 Then
-                Dim TMPTOT As Double = 0
+                Dim TotaleIncassi As Double = 0
                 For R = 0 To Me.IGridincassi.Rows.Count - 1
                     ' Amounts above zero are green and zero or negative amounts are coral. The
                     ' total adds all of them, so 50 + 30 + (-20) gives 60.
@@ -253,9 +253,9 @@ Partial Public Class FrmAnagraficaCli2
                         Me.IGridincassi.Rows(R).Cells("Incasso").BackColor = Color.LightCoral
                         Me.IGridincassi.Rows(R).Cells("Incasso").ForeColor = Color.Black
                     End If
-                    TMPTOT = TMPTOT + Me.IGridincassi.Rows(R).Cells("Incasso").Value
+                    TotaleIncassi = TotaleIncassi + Me.IGridincassi.Rows(R).Cells("Incasso").Value
                 Next
-                dTotIncassi.Value = TMPTOT
+                dTotIncassi.Value = TotaleIncassi
 
             End If
         End If

@@ -64,9 +64,9 @@ Partial Public Class FrmAnagraficaCli2
         If (Me.Label_Titolo_Incassi.Text.Split("-")(1).Contains("INS") = True) Then
 
             _pErrore = ""
-            Dim Incassi As New dbutility.CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
+            Dim CassaGiornaliera As New dbutility.CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
             Dim DtInsMovimentazione As New System.Data.DataTable("Cassa")
-            Incassi._GetSchema(DtInsMovimentazione, _pErrore)
+            CassaGiornaliera._GetSchema(DtInsMovimentazione, _pErrore)
             Dim row1 As DataRow = DtInsMovimentazione.NewRow
             row1("ID") = 1
             row1("IdRiferimento") = Me.DgvClienti.SelectedRows(0).Cells("CODCLI").Value
@@ -83,11 +83,11 @@ Partial Public Class FrmAnagraficaCli2
             row1("IdUser") = IdUtente
             DtInsMovimentazione.Rows.Add(row1)
 
-            Incassi._InserisciMassivo(DtInsMovimentazione, _pErrore)
+            CassaGiornaliera._InserisciMassivo(DtInsMovimentazione, _pErrore)
         Else
-            Dim Incassi As New dbutility.CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
+            Dim CassaGiornaliera As New dbutility.CalriRia.Database.Mapping.TBL_CASSAGIORNALIERA
             Dim DtInsMovimentazione As New System.Data.DataTable("Cassa")
-            Incassi._GetSchema(DtInsMovimentazione, _pErrore)
+            CassaGiornaliera._GetSchema(DtInsMovimentazione, _pErrore)
             Dim row1 As DataRow = DtInsMovimentazione.NewRow
             row1("ID") = 1
             row1("IdRiferimento") = Me.DgvClienti.SelectedRows(0).Cells("CODCLI").Value
@@ -107,23 +107,23 @@ Partial Public Class FrmAnagraficaCli2
             ' On an edit, the register gets the new amount plus this row with Tot set to minus the
             ' old amount. For example, changing 100 to 150 logs +150 and -100, a net change of
             ' +50.
-            Dim row10 As DataRow = DtInsMovimentazione.NewRow
-            row10("ID") = 1
-            row10("IdRiferimento") = Me.DgvClienti.SelectedRows(0).Cells("CODCLI").Value
-            row10("TipoOperazione") = "PRENOTAZIONE"
-            row10("DataCassa") = dDataIncasso_Ins.Value
-            row10("Qta") = 1
-            row10("pzzounitario") = -ValorePrecedente
-            row10("Tot") = -ValorePrecedente
-            row10("Descrizione") = ("MODIFICA CAPARRA")
-            row10("DettaglioDescrizione") = "modifica Incasso Per Prenotazione : " & Me.DgvClienti.SelectedRows(0).Cells("Nome").Value.ToString.ToUpper
+            Dim RigaStorno As DataRow = DtInsMovimentazione.NewRow
+            RigaStorno("ID") = 1
+            RigaStorno("IdRiferimento") = Me.DgvClienti.SelectedRows(0).Cells("CODCLI").Value
+            RigaStorno("TipoOperazione") = "PRENOTAZIONE"
+            RigaStorno("DataCassa") = dDataIncasso_Ins.Value
+            RigaStorno("Qta") = 1
+            RigaStorno("pzzounitario") = -ValorePrecedente
+            RigaStorno("Tot") = -ValorePrecedente
+            RigaStorno("Descrizione") = ("MODIFICA CAPARRA")
+            RigaStorno("DettaglioDescrizione") = "modifica Incasso Per Prenotazione : " & Me.DgvClienti.SelectedRows(0).Cells("Nome").Value.ToString.ToUpper
 
-            row10("TipoPagamento") = "CONTANTI"
-            row10("Anno") = Now.Year
-            row10("IdUser") = IdUtente
-            DtInsMovimentazione.Rows.Add(row10)
+            RigaStorno("TipoPagamento") = "CONTANTI"
+            RigaStorno("Anno") = Now.Year
+            RigaStorno("IdUser") = IdUtente
+            DtInsMovimentazione.Rows.Add(RigaStorno)
 
-            Incassi._InserisciMassivo(DtInsMovimentazione, _pErrore)
+            CassaGiornaliera._InserisciMassivo(DtInsMovimentazione, _pErrore)
         End If
 
         ' Reset the id so the next save is treated as a new deposit.
@@ -146,11 +146,11 @@ Partial Public Class FrmAnagraficaCli2
     ''' <summary>
     ''' The search runs again on every keystroke.
     ''' </summary>
-    Private Sub txtEditore_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNominativo.TextChanged
+    Private Sub txtNominativo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNominativo.TextChanged
         EseguiRicerca()
 
     End Sub
-    Private Sub TxtDistributore_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCodFis.TextChanged
+    Private Sub TxtCodFis_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCodFis.TextChanged
         EseguiRicerca()
 
     End Sub

@@ -289,8 +289,8 @@ Partial Public Class FrmAnagraficaCli2
             DgvClienti.CurRow = DgvClienti.Rows(0)
         Else
             ' The value returned for the selected customer is passed to the booking form.
-            Dim IdPreno As Integer = SelezionaRiga(0)
-            Dim nPrenotazioni As FrmAddPrenotazione2 = New FrmAddPrenotazione2(IdPreno)
+            Dim CodiceCliente As Integer = SelezionaRiga(0)
+            Dim nPrenotazioni As FrmAddPrenotazione2 = New FrmAddPrenotazione2(CodiceCliente)
             nPrenotazioni.ShowDialog()
         End If
 
