@@ -781,7 +781,7 @@ Public Class FrmAddCarico
 
                         _DtCaricoMagazzino.Rows(i).Item("QTA_NUOVO") = IGridCarico.CurrentRow.Cells("QTA_NUOVO").Value
                         _DtCaricoMagazzino.Rows(i).Item("QTA_USATO") = IGridCarico.CurrentRow.Cells("QTA_USATO").Value
-                        _DtCaricoMagazzino.Rows(i).Item("QTA_SAGGIO") = _IGridCarico.CurrentRow.Cells("QTA_SAGGIO").Value
+                        _DtCaricoMagazzino.Rows(i).Item("QTA_SAGGIO") = IGridCarico.CurrentRow.Cells("QTA_SAGGIO").Value
                         _DtCaricoMagazzino.AcceptChanges()
 
                         _DtCaricoMagazzinoFrontEnd.Rows(i).Item("QTA_NUOVO") = IGridCarico.CurrentRow.Cells("QTA_NUOVO").Value

@@ -155,9 +155,7 @@ Public Class FrmAddCaricoReso
             MessageBox.Show("Errore durante il salvataggio del reso" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        Dim ors As String = Me.INumerazione.Value.ToString
-        Dim Df As System.Data.DataTable = Me._DtCaricoMagazzino
-        Dim FStampa As FrmStampeOrdini = New FrmStampeOrdini("RESODACLIENTE", Df, -1, "", -1, "Stampa Reso (DA CLIENTE) N° " & ors, False, False)
+        Dim FStampa As FrmStampeOrdini = New FrmStampeOrdini("RESODACLIENTE", Me._DtCaricoMagazzino, -1, "", -1, "Stampa Reso (DA CLIENTE) N° " & Me.INumerazione.Value.ToString, False, False)
         FStampa.ShowDialog()
 
         ' Till entries are written only after the print dialog is closed, and after the stock
@@ -714,10 +712,10 @@ Public Class FrmAddCaricoReso
     End Sub
 
     Private Sub Dgv_Righe_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles IGridCarico.CellEndEdit
-        Dim oColumn As DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell = TryCast(IGridCarico.CurrentCell, DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell)
-        If Not oColumn Is Nothing Then
-            Dim x As DevComponents.DotNetBar.Controls.DataGridViewDoubleInputColumn = TryCast(IGridCarico.Columns(e.ColumnIndex), DevComponents.DotNetBar.Controls.DataGridViewDoubleInputColumn)
-            If Not x Is Nothing Then
+        Dim _DCell As DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell = TryCast(IGridCarico.CurrentCell, DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell)
+        If Not _DCell Is Nothing Then
+            Dim _DCol As DevComponents.DotNetBar.Controls.DataGridViewDoubleInputColumn = TryCast(IGridCarico.Columns(e.ColumnIndex), DevComponents.DotNetBar.Controls.DataGridViewDoubleInputColumn)
+            If Not _DCol Is Nothing Then
 
                 ' Finds the edited book by ISBN and writes the grid quantities into both tables at
                 ' the same index.
@@ -726,7 +724,7 @@ Public Class FrmAddCaricoReso
                     If _DtCaricoMagazzino.Rows(cnt).Item("ISBN").ToString = isbn Then
                         _DtCaricoMagazzino.Rows(cnt).Item("QTA_NUOVO") = IGridCarico.CurrentRow.Cells("QTA_NUOVO").Value
                         _DtCaricoMagazzino.Rows(cnt).Item("QTA_USATO") = IGridCarico.CurrentRow.Cells("QTA_USATO").Value
-                        _DtCaricoMagazzino.Rows(cnt).Item("QTA_SAGGIO") = _IGridCarico.CurrentRow.Cells("QTA_SAGGIO").Value
+                        _DtCaricoMagazzino.Rows(cnt).Item("QTA_SAGGIO") = IGridCarico.CurrentRow.Cells("QTA_SAGGIO").Value
                         _DtCaricoMagazzino.AcceptChanges()
                         _DtCaricoMagazzinoFrontEnd.Rows(cnt).Item("QTA_NUOVO") = IGridCarico.CurrentRow.Cells("QTA_NUOVO").Value
                         _DtCaricoMagazzinoFrontEnd.Rows(cnt).Item("QTA_USATO") = IGridCarico.CurrentRow.Cells("QTA_USATO").Value
@@ -743,8 +741,8 @@ Public Class FrmAddCaricoReso
 
     Private Sub CmdSchedaLibro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSchedaLibro.Click
         Dim CDISBN As String = Me.txtISBN.Text.Trim
-        Dim CIdmat As New ANLIB0F(CDISBN)
-        If CIdmat.CDPAR < 0 Then
+        Dim cLibro As New ANLIB0F(CDISBN)
+        If cLibro.CDPAR < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf _
                         & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -756,7 +754,7 @@ Public Class FrmAddCaricoReso
                 _cStack.addItem("FrmSchedaLibro")
             End If
 
-            Dim oFrmSchedaLibro As New FrmSchedaLibro(CIdmat.CDPAR)
+            Dim oFrmSchedaLibro As New FrmSchedaLibro(cLibro.CDPAR)
             oFrmSchedaLibro.ShowDialog()
         End If
 
