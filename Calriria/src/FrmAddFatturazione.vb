@@ -73,8 +73,7 @@ Public Class FrmAddFatturazione
                     ' The filter is cleared and then set to one ISBN. pDWlibri(0) requires that
                     ' ISBN to be in the catalogue view; with no match the index fails.
                     pDWlibri.RowFilter = ""
-                    Dim criterio As String = "CODISBN='" & dtPrenotazioni.Rows(irw)("ISBN") & "'"
-                    pDWlibri.RowFilter = criterio
+                    pDWlibri.RowFilter = "CODISBN='" & dtPrenotazioni.Rows(irw)("ISBN") & "'"
 
 
                     Dim NRow As DataRow
@@ -91,7 +90,7 @@ Public Class FrmAddFatturazione
                     NRow.Item("Provincia") = _cCliente.PRO
 
                     NRow.Item("Cap") = _cCliente.CAP.ToString
-                    If _cCliente.CODFIS.ToString.ToString.Trim.Length > 0 Then
+                    If _cCliente.CODFIS.ToString.Trim.Length > 0 Then
                         NRow.Item("pIVA") = _cCliente.CODFIS.ToString
                     End If
 
@@ -404,7 +403,7 @@ Public Class FrmAddFatturazione
         NRow.Item("Provincia") = _cCliente.PRO
 
         NRow.Item("Cap") = _cCliente.CAP.ToString
-        If _cCliente.CODFIS.ToString.ToString.Trim.Length > 0 Then
+        If _cCliente.CODFIS.ToString.Trim.Length > 0 Then
             NRow.Item("pIVA") = _cCliente.CODFIS.ToString
         End If
 
@@ -472,21 +471,20 @@ Public Class FrmAddFatturazione
 
         ' The selection is read after the dialog closes. Nothing or an empty array leaves the
         ' invoice unchanged.
-        Dim aListprenotazioni As Strutture.Prenotazioni.Ricerca() = _frmRicerca._oSetLibriSel
+        Dim LibriSelezionati As Strutture.Prenotazioni.Ricerca() = _frmRicerca._oSetLibriSel
         _frmRicerca.Close()
         _frmRicerca.Dispose()
-        If aListprenotazioni Is Nothing Then
+        If LibriSelezionati Is Nothing Then
             Exit Sub
         End If
-        If aListprenotazioni.Length = 0 Then
+        If LibriSelezionati.Length = 0 Then
             Exit Sub
         End If
 
 
-        For irw As Integer = 0 To aListprenotazioni.Length - 1
+        For irw As Integer = 0 To LibriSelezionati.Length - 1
             pDWlibri.RowFilter = ""
-            Dim criterio As String = "CODISBN='" & aListprenotazioni(irw).Isbn & "'"
-            pDWlibri.RowFilter = criterio
+            pDWlibri.RowFilter = "CODISBN='" & LibriSelezionati(irw).Isbn & "'"
 
 
             Dim NRow As DataRow
@@ -503,12 +501,12 @@ Public Class FrmAddFatturazione
             NRow.Item("Provincia") = _cCliente.PRO
 
             NRow.Item("Cap") = _cCliente.CAP.ToString
-            If _cCliente.CODFIS.ToString.ToString.Trim.Length > 0 Then
+            If _cCliente.CODFIS.ToString.Trim.Length > 0 Then
                 NRow.Item("pIVA") = _cCliente.CODFIS.ToString
             End If
 
             NRow.Item("DicuturaIva") = "Operazione fuori campo IVA,IVA assolta dall'editore a norma dello articolo 74 comma 1 lettera C del DPR n°633 del 26/10/1972"
-            NRow.Item("ISBN") = aListprenotazioni(irw).Isbn.Trim
+            NRow.Item("ISBN") = LibriSelezionati(irw).Isbn.Trim
             NRow.Item("Articolo") = pDWlibri(0)("CODISBN") & "-" & pDWlibri(0)("TITOLO")
             ' Catalogue lines start with quantity 1, no discount, rate 4 and no reservation link.
             NRow.Item("QTA") = 1
@@ -549,7 +547,6 @@ Public Class FrmAddFatturazione
         FrmRic.ShowDialog()
         ' An id below 0 means no customer was selected, and the displayed data is cleared.
         _idCliente = FrmRic._id
-        Dim iDesc As String = FrmRic._Descrizione1
         FrmRic.Close()
 
 

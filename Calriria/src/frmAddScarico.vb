@@ -179,10 +179,9 @@ Public Class frmAddScarico
             MessageBox.Show("Errore durante il salvataggio del reso" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        Dim mNumeroRigaDaStampare As String = INumerazione.Value.ToString
         ' The print window is modal, so SalvaCassa runs only after it closes. The stock rows are
         ' already saved by then.
-        Dim mChildrenForm As New FrmStampeOrdini("RESODAMAGAZINO", _DtCaricoMagazzino, -1, "", -1, "Stampa Reso (Fornitore) N° " & mNumeroRigaDaStampare, False, False)
+        Dim mChildrenForm As New FrmStampeOrdini("RESODAMAGAZINO", _DtCaricoMagazzino, -1, "", -1, "Stampa Reso (Fornitore) N° " & INumerazione.Value.ToString, False, False)
         mChildrenForm.ShowDialog()
         mChildrenForm.Dispose()
         SalvaCassa()
@@ -629,7 +628,7 @@ Ultimo:
             Exit Sub
         End If
         ' Answering No still clears the input fields.
-        If MessageBox.Show("Sicuro di voler Cancellare il Carico del Libro " & CStr(IGridCarico.SelectedRows(0).Cells("TITOLO").Value.ToString) & "?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
+        If MessageBox.Show("Sicuro di voler Cancellare il Carico del Libro " & IGridCarico.SelectedRows(0).Cells("TITOLO").Value.ToString & "?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
             Call Svuotacampi(False)
             txtISBN.Focus()
             Exit Sub
