@@ -69,61 +69,61 @@ Public Class FrmAddLibro
     End Sub
 
     Private Sub PopolaCampi()
-        Dim c As New Mapping.ANLIB0F(_CDPar)
-        TxtAutore.Text = c.AUTORE
-        txtIsbn.Text = c.CODISBN
-        TxtTitolo.Text = c.TITOLO
+        Dim cLib As New Mapping.ANLIB0F(_CDPar)
+        TxtAutore.Text = cLib.AUTORE
+        txtIsbn.Text = cLib.CODISBN
+        TxtTitolo.Text = cLib.TITOLO
 
         ' These defaults are the same codes Inserisci and Modifica write when the placeholder is
         ' chosen. They also keep CInt below from failing on an empty TIPLIB.
-        If c.TIPLIB.Trim.Length = 0 Then c.TIPLIB = "10"
-        If c.TIPSCU.Trim.Length = 0 Then c.TIPSCU = "-"
+        If cLib.TIPLIB.Trim.Length = 0 Then cLib.TIPLIB = "10"
+        If cLib.TIPSCU.Trim.Length = 0 Then cLib.TIPSCU = "-"
 
-        Dim tc As New Mapping.DIZ_COLLANA(CInt(c.TIPLIB), _pErrore)
-        Dim tp As New Mapping.DIZ_TIPOSCUOLE(c.TIPSCU, _pErrore)
+        Dim cCollana As New Mapping.DIZ_COLLANA(CInt(cLib.TIPLIB), _pErrore)
+        Dim cTipoScuola As New Mapping.DIZ_TIPOSCUOLE(cLib.TIPSCU, _pErrore)
 
-        cmbEditore.SelectedValue = c.CODED
-        CmbMateria.SelectedValue = c.CODMAT
-        cmbCollana.SelectedValue = tc.Codice
-        CmbtipoScuola.SelectedValue = tp.Codice
+        cmbEditore.SelectedValue = cLib.CODED
+        CmbMateria.SelectedValue = cLib.CODMAT
+        cmbCollana.SelectedValue = cCollana.Codice
+        CmbtipoScuola.SelectedValue = cTipoScuola.Codice
 
 
         ' Only the first letter is read. Any other letter leaves the status selection unchanged.
-        If c.ESAURITO.Trim.Length > 0 Then
-            If c.ESAURITO.StartsWith("E") Then
+        If cLib.ESAURITO.Trim.Length > 0 Then
+            If cLib.ESAURITO.StartsWith("E") Then
                 cmbEsaurito.SelectedIndex = 1
-            ElseIf c.ESAURITO.StartsWith("F") Then
+            ElseIf cLib.ESAURITO.StartsWith("F") Then
                 cmbEsaurito.SelectedIndex = 2
             End If
         End If
 
         ' ESAURITO packs the status letter with the last digits of the edition year. For example,
         ' "E5" gives 2005 and "F12" gives 2012. A single letter carries no year.
-        If c.ESAURITO.Trim.Length > 0 Then
-            Select Case c.ESAURITO.Trim.Length
+        If cLib.ESAURITO.Trim.Length > 0 Then
+            Select Case cLib.ESAURITO.Trim.Length
                 Case 1
                     'Nn esiste l'ediz
                 Case 2
-                    iEdizione.Value = CInt("200" & c.ESAURITO.Substring(1, 1))
+                    iEdizione.Value = CInt("200" & cLib.ESAURITO.Substring(1, 1))
 
                 Case 3
-                    iEdizione.Value = CInt("20" & c.ESAURITO.Substring(1, 2))
+                    iEdizione.Value = CInt("20" & cLib.ESAURITO.Substring(1, 2))
             End Select
         End If
 
 
-        IPg1.Value = c.PAGINE
-        iPg2.Value = c.PAGINE1
-        DPrezzo.Value = c.EURO
+        IPg1.Value = cLib.PAGINE
+        iPg2.Value = cLib.PAGINE1
+        DPrezzo.Value = cLib.EURO
         ' A non-empty NOVITA overrides any edition year decoded from ESAURITO above.
-        If c.NOVITA.Trim.Length > 0 Then iEdizione.Value = CInt(c.NOVITA)
+        If cLib.NOVITA.Trim.Length > 0 Then iEdizione.Value = CInt(cLib.NOVITA)
 
 
-        Cl1.Checked = c.CL1
-        Cl2.Checked = c.CL2
-        Cl3.Checked = c.CL3
-        Cl4.Checked = c.CL4
-        Cl5.Checked = c.CL5
+        Cl1.Checked = cLib.CL1
+        Cl2.Checked = cLib.CL2
+        Cl3.Checked = cLib.CL3
+        Cl4.Checked = cLib.CL4
+        Cl5.Checked = cLib.CL5
 
     End Sub
     ''' <summary>
@@ -307,9 +307,9 @@ Public Class FrmAddLibro
 
         ' The new key is the current maximum plus one. For example, a maximum of 4120 gives CDPAR
         ' 4121.
-        Dim CdOne As Integer = 0
-        QLib.GetMaxCODICE(CdOne, _pErrore)
-        dr("CDPAR") = CdOne + 1
+        Dim MaxCdPar As Integer = 0
+        QLib.GetMaxCODICE(MaxCdPar, _pErrore)
+        dr("CDPAR") = MaxCdPar + 1
         dr("CODAGG") = 0
 
         dr("AUTORE") = TxtAutore.Text.Trim.ToUpper
@@ -527,8 +527,8 @@ Public Class FrmAddLibro
 
     Private Sub CmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
         ' Answering No returns to the form with nothing changed.
-        Dim c As DialogResult = MessageBox.Show("Si sta abbandonando la maschera senza salvare " & ControlChars.NewLine & "Continuare ?", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If c = Windows.Forms.DialogResult.No Then
+        Dim Risposta As DialogResult = MessageBox.Show("Si sta abbandonando la maschera senza salvare " & ControlChars.NewLine & "Continuare ?", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If Risposta = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
         _Esito = False

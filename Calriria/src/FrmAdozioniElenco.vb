@@ -58,14 +58,14 @@ Public Class FrmAdozioniElenco
         If Me._idComune < 0 Then
             PublicVariabili._pErrore = ""
             dtScuoleZona = _CAdozioni.GetElencoScuolePerAdozioneLibro(Me._codiceLibro, CInt(InfoAzienda.IdComuniLavoro.Split(",")(0)), -1, PublicVariabili._pErrore)
-            For Each rico As DataRow In dtScuoleZona.Rows
+            For Each ScuolaZona As DataRow In dtScuoleZona.Rows
                 ' Matches every row of that school, so a school with several classes or sections
                 ' is dropped whole.
-                Dim dddds() As DataRow = _dtAdozioni.Select(" CODSCU = " & rico("CODSCU"))
+                Dim RigheScuola() As DataRow = _dtAdozioni.Select(" CODSCU = " & ScuolaZona("CODSCU"))
                 Try
-                    If dddds.Length > 0 Then
-                        For Hh As Integer = 0 To dddds.Length - 1
-                            _dtAdozioni.Rows.Remove(dddds(Hh))
+                    If RigheScuola.Length > 0 Then
+                        For Indice As Integer = 0 To RigheScuola.Length - 1
+                            _dtAdozioni.Rows.Remove(RigheScuola(Indice))
                         Next
                     End If
                 Catch ex As Exception

@@ -85,10 +85,9 @@ Public Class FrmAdozioniPerClassi
         ConnettiComboScuole()
         InizializzaStartForm()
         _InLoading = False
-        Dim imp As New dbutility.CalriRia.Database.Mapping.ANADO0F
-        Dim i As Integer = imp.GetCount(_pErrore)
+        Dim cAdozioni As New dbutility.CalriRia.Database.Mapping.ANADO0F
         ' When there are no adoption records at all, the school finder opens at once.
-        If i = 0 Then
+        If cAdozioni.GetCount(_pErrore) = 0 Then
             AvviaCercaScuolaNoAdizione()
         End If
         If _FlagMDI Then
@@ -459,8 +458,8 @@ Public Class FrmAdozioniPerClassi
                         If Not _DtAdozioni Is Nothing AndAlso _DtAdozioni.Rows.Count > 0 Then
                             ' Single quotes are doubled so that an ISBN containing a quote keeps
                             ' the Select filter expression valid.
-                            Dim isRicerca As DataRow() = _DtAdozioni.Select("CODISBN='" & Convert.ToString(IGridRisultato.Rows(i).Cells("CODISBN").Value).Replace("'", "''") & "'")
-                            If isRicerca.Length > 0 Then
+                            Dim RigheTrovate As DataRow() = _DtAdozioni.Select("CODISBN='" & Convert.ToString(IGridRisultato.Rows(i).Cells("CODISBN").Value).Replace("'", "''") & "'")
+                            If RigheTrovate.Length > 0 Then
                                 IGridRisultato.Rows(i).BackColor = Color.Yellow
                             End If
                         End If
@@ -979,21 +978,21 @@ Public Class FrmAdozioniPerClassi
             wScuole = TxtScuola.Text
             wCodScuole = CInt(ComboScuole.SelectedValue)
         End If
-        Dim iFormRicercaLibro As New FrmImporta(TxtScuola.Text, _
+        Dim iFormImporta As New FrmImporta(TxtScuola.Text, _
                                                 CInt(ComboScuole.SelectedValue), _
                                                 TxtClasse_2strip.Text, _
                                                 TxtSez_2Strip.Text, _
                                                 CInt(ComboSpec_2Strip.SelectedValue))
-        iFormRicercaLibro.ShowDialog()
-        Dim iSetLibriSel As Calriria.Strutture.Adozioni.Ricerca() = iFormRicercaLibro._oSetLibriSel
+        iFormImporta.ShowDialog()
+        Dim iSetLibriSel As Calriria.Strutture.Adozioni.Ricerca() = iFormImporta._oSetLibriSel
         If iSetLibriSel Is Nothing OrElse iSetLibriSel.Length = 0 Then
-            iFormRicercaLibro.Dispose()
+            iFormImporta.Dispose()
             Me.Cursor = Cursors.Arrow
             Exit Sub
         End If
         T_Salva.Enabled = True
-        iFormRicercaLibro.Close()
-        iFormRicercaLibro.Dispose()
+        iFormImporta.Close()
+        iFormImporta.Dispose()
         InserisciNellastruttura(iSetLibriSel)
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -1156,7 +1155,7 @@ Public Class FrmAdozioniPerClassi
     End Sub
 
     Private Sub T_CopiaCodiceBarra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_CopiaCodiceBarra.Click
-        Dim iTotalil As String = String.Empty
+        Dim testo As String = String.Empty
         If IGridRisultato.SelectedRows.Count = 0 Then
             MessageBox.Show("Selezionare una Riga ", "Nessuna Selezione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
@@ -1166,7 +1165,7 @@ Public Class FrmAdozioniPerClassi
 
         For i = 0 To IGridRisultato.SelectedRows.Count - 1
             Me.Cursor = Cursors.WaitCursor
-            iTotalil &= IGridRisultato.SelectedRows(i).Cells("CODISBN").Value.ToString() & vbCrLf
+            testo &= IGridRisultato.SelectedRows(i).Cells("CODISBN").Value.ToString() & vbCrLf
             ' Because of Exit For, only the first selected row's ISBN is copied, followed by CR
             ' LF.
             Exit For
@@ -1175,7 +1174,7 @@ Public Class FrmAdozioniPerClassi
         Try
             ' Clipboard.SetText throws when another process holds the clipboard. The clipboard is
             ' then cleared.
-            Clipboard.SetText(iTotalil)
+            Clipboard.SetText(testo)
         Catch ex As Exception
 
             MessageBox.Show("Memoria esaurita. Riprovare  " & vbCrLf & "ERR :" & ex.ToString, "Errore", MessageBoxButtons.OK)

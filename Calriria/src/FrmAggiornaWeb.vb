@@ -280,9 +280,9 @@ Public Class FrmAggiornaWeb
 
         If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
             For Each drRowErr As DataRow In dt.Rows
-                Dim ANLIB0FDel As New dbutility.CalriRia.Database.Mapping.ANEDI0F
+                Dim ANEDI0FDel As New dbutility.CalriRia.Database.Mapping.ANEDI0F
                 _pErrore = ""
-                ANLIB0FDel._Cancella_ByCodedNoModificato(drRowErr("CodEd").ToString, _pErrore)
+                ANEDI0FDel._Cancella_ByCodedNoModificato(drRowErr("CodEd").ToString, _pErrore)
                 RegistraErrore()
             Next
         End If
@@ -431,10 +431,10 @@ Public Class FrmAggiornaWeb
 
 
         _pErrore = ""
-        Dim objAnaRed As New dbutility.CalriRia.Database.Mapping.ANADIS0F
+        Dim objAnaDis As New dbutility.CalriRia.Database.Mapping.ANADIS0F
 
         ' Only the rows chosen by _Cancella_Arezzo are removed before the insert.
-        objAnaRed._Cancella_Arezzo(_pErrore)
+        objAnaDis._Cancella_Arezzo(_pErrore)
         RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
@@ -442,7 +442,7 @@ Public Class FrmAggiornaWeb
         Application.DoEvents()
         _pErrore = ""
 
-        objAnaRed._InsertMassivo(TblDistributori, _pErrore)
+        objAnaDis._InsertMassivo(TblDistributori, _pErrore)
         RegistraErrore()
 
 
@@ -656,8 +656,8 @@ Public Class FrmAggiornaWeb
             ' once the loop ends.
             view1 = PublicDataTable.pLibri.DefaultView
             For Each drPrenota As DataRow In dtPrenota.Rows
-                Dim iId As Integer
-                iId = -1
+                Dim iFkMat As Integer
+                iFkMat = -1
 
                 ' An exception on one row ends only that row's update. The loop and the progress
                 ' counter carry on with the next row.
@@ -681,11 +681,11 @@ Public Class FrmAggiornaWeb
                         Try
                             ' A codmat that cannot be converted to Integer is written as FkMat =
                             ' -1.
-                            iId = CInt(view1(0)("codmat"))
+                            iFkMat = CInt(view1(0)("codmat"))
                         Catch ex As Exception
-                            iId = -1
+                            iFkMat = -1
                         End Try
-                        _sqlString = _sqlString & iId.ToString
+                        _sqlString = _sqlString & iFkMat.ToString
 
                         _sqlString = _sqlString & ", FkAnalib=" & sCdPar
 
@@ -699,9 +699,9 @@ Public Class FrmAggiornaWeb
                         ObjPren._ModificaParametricoLibero(_sqlString, _pErrore)
                         RegistraErrore()
 
-                        ' iId keeps the value set for the reservation update, so orders receive
+                        ' iFkMat keeps the value set for the reservation update, so orders receive
                         ' the same FkMat, including -1.
-                        _sqlString = " Update tbl_ordini  Set ISBN='" & view1(0)("CODISBN").ToString.Trim.Replace("'", "''") & "'   , FkMat=" & iId
+                        _sqlString = " Update tbl_ordini  Set ISBN='" & view1(0)("CODISBN").ToString.Trim.Replace("'", "''") & "'   , FkMat=" & iFkMat
                         _sqlString += " , FKANALIB=" & sCdPar
 
                         _sqlString += " WHERE isbn='" & drPrenota("codisbn").ToString.Replace("'", "''") & "'"
@@ -758,7 +758,6 @@ Public Class FrmAggiornaWeb
 
 
         Application.DoEvents()
-        Dim Filgf As String = ""
         Dim oLic As New WS_BOOK1.LicenzeSblocco_Book
         oLic.CodiceKey = InfoAzienda._cAppConfig.CodiceMacchina
         Dim objBOOK As New WS_BOOK1.Service
@@ -799,17 +798,17 @@ Public Class FrmAggiornaWeb
         _pErrore = ""
 
 
-        Dim dtCasa As New DataTable("SCuola")
-        Dim objAnaRed As New dbutility.CalriRia.Database.Mapping.ANSCU0F
+        Dim dtScuole As New DataTable("SCuola")
+        Dim objAnaScu As New dbutility.CalriRia.Database.Mapping.ANSCU0F
 
-        ' GetSchema gives dtCasa the columns of ANSCU0F. Every column name assigned in the loop
+        ' GetSchema gives dtScuole the columns of ANSCU0F. Every column name assigned in the loop
         ' must exist there, or the assignment throws.
-        objAnaRed.GetSchema(dtCasa, _pErrore)
+        objAnaScu.GetSchema(dtScuole, _pErrore)
 
 
         For i As Integer = 0 To _Tabella.Rows.Count - 1
 
-            Dim yourNewRow As DataRow = dtCasa.NewRow()
+            Dim yourNewRow As DataRow = dtScuole.NewRow()
 
             yourNewRow("Utente") = ""
             yourNewRow("Data") = DBNull.Value
@@ -841,7 +840,7 @@ Public Class FrmAggiornaWeb
             yourNewRow("Codagg") = 0
 
 
-            dtCasa.Rows.Add(yourNewRow)
+            dtScuole.Rows.Add(yourNewRow)
 
         Next
 
@@ -852,7 +851,7 @@ Public Class FrmAggiornaWeb
         _pErrore = ""
         _sErroriAggiornamento = ""
 
-        objAnaRed._CancellaTutti(_pErrore)
+        objAnaScu._CancellaTutti(_pErrore)
         RegistraErrore()
 
         Label_Messaggistica.Text = "Salvataggio in Corso ... "
@@ -860,7 +859,7 @@ Public Class FrmAggiornaWeb
         Application.DoEvents()
         _pErrore = ""
 
-        objAnaRed._InsertMassivo(dtCasa, _pErrore)
+        objAnaScu._InsertMassivo(dtScuole, _pErrore)
         RegistraErrore()
         Label_Messaggistica.Text = "Salvataggio Scuole Terminato ... "
         lblTitolo.Refresh()
