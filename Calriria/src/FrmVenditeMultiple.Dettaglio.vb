@@ -213,12 +213,12 @@ Partial Public Class FrmVenditeMultiple
                                               ByVal FlagInserimentoDaRicerca As Boolean) As Integer
         Me._cSwapMagazzino.isbn = Iisbn
         Me._cSwapMagazzino.DataINS = "01/01/" & Now.Year
-        Dim iReader As DataTable = Me._cSwapMagazzino._GetConteggiProvenienzaIN(Me._cSwapMagazzino, "", "", _pErrore)
+        Dim dtConteggi As DataTable = Me._cSwapMagazzino._GetConteggiProvenienzaIN(Me._cSwapMagazzino, "", "", _pErrore)
         Dim iQt1, iqt2, iqt3 As Integer
         ' A blank column counts as 0.
-        iQt1 = IIf(iReader.Rows(0)(0).ToString.Trim.Length > 0, iReader.Rows(0)(0), 0)
-        iqt2 = IIf(iReader.Rows(0)(1).ToString.Trim.Length > 0, iReader.Rows(0)(1), 0)
-        iqt3 = IIf(iReader.Rows(0)(2).ToString.Trim.Length > 0, iReader.Rows(0)(2), 0)
+        iQt1 = IIf(dtConteggi.Rows(0)(0).ToString.Trim.Length > 0, dtConteggi.Rows(0)(0), 0)
+        iqt2 = IIf(dtConteggi.Rows(0)(1).ToString.Trim.Length > 0, dtConteggi.Rows(0)(1), 0)
+        iqt3 = IIf(dtConteggi.Rows(0)(2).ToString.Trim.Length > 0, dtConteggi.Rows(0)(2), 0)
 
 
         Dim iQtaMagazzino As Integer = iQt1 + iqt2 + iqt3
@@ -361,7 +361,7 @@ Partial Public Class FrmVenditeMultiple
                              ByVal IFlagDaRicerca As Boolean)
 
         Dim iCountRighe As Integer = 0
-        Dim objA As New ANLIB0F(iCdPar)
+        Dim oLibro As New ANLIB0F(iCdPar)
         If Not _HashIdLibri Is Nothing Then
             iCountRighe = _HashIdLibri.Count
         End If
@@ -404,7 +404,7 @@ Partial Public Class FrmVenditeMultiple
 
                 iQtaFinale = r("Qta_Nuovo") + r("Qta_Usato") + r("Qta_Saggio")
                 r("Tot") = iQtaFinale * prezzo
-                r("Prezzo") = objA.EURO
+                r("Prezzo") = oLibro.EURO
                 ' Here Prezzo is the list price and PREZZO_SCONTATO the discounted unit price. In
                 ' _DtMagazinoInsert, Prezzo holds the line total instead.
                 r("PREZZO_SCONTATO") = prezzo
@@ -459,18 +459,18 @@ Partial Public Class FrmVenditeMultiple
     ''' beats new. With none checked the code is 0.
     ''' </summary>
     Private Sub InserisciRiga()
-        Dim iQta As Integer = 0
+        Dim iTipoQta As Integer = 0
         Dim iQtaCassa As Integer = 0
         If Me.CkQta1.Checked = True Then
-            iQta = 1
+            iTipoQta = 1
         End If
         If Me.ckQta2.Checked = True Then
-            iQta = 2
+            iTipoQta = 2
         End If
         If Me.CkQta3.Checked = True Then
-            iQta = 3
+            iTipoQta = 3
         End If
-        Inserisci(Me._ObjLibro.CDPAR, iQta, Me.iQta.Value, Me.Dprezzo.Value, True, False)
+        Inserisci(Me._ObjLibro.CDPAR, iTipoQta, Me.iQta.Value, Me.Dprezzo.Value, True, False)
 
         If Me.cmdSalva.Enabled = False Then
             Me.cmdSalva.Enabled = True

@@ -151,11 +151,11 @@ Partial Public Class FrmVenditeMultiple
 
         Else 'elemento gia' aggiunto-->aggiorno le qta 
 
-            Dim ietem As Integer = iCdPar
+            Dim iKeyCode As Integer = iCdPar
             ' The hash guarantees at most one front-end row per book, so the first match is the
             ' only one.
             For Each r As Object In _DtFrontEnd.Rows
-                If r("Fk_AnaLib") = ietem Then
+                If r("Fk_AnaLib") = iKeyCode Then
                     Dim qta As Integer = 0
                     Select Case itipoQta
                         Case 1 ' nuovo
@@ -188,8 +188,7 @@ Partial Public Class FrmVenditeMultiple
             ' Only quantities are merged into the warehouse row. Its price, discount and date stay
             ' as first inserted.
             For Each row1 As Object In _DtMagazinoInsert.Rows
-                If row1("Fk_AnaLib") = ietem Then
-                    Dim metti As Integer = 0
+                If row1("Fk_AnaLib") = iKeyCode Then
                     Select Case itipoQta
                         Case 1 ' nuovo
                             row1("Qta_Nuovo") += iQuantita

@@ -12,7 +12,7 @@ Partial Public Class FrmVenditeMultiple
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub CmdModifica_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdVendiEStampa.Click
+    Private Sub cmdVendiEStampa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdVendiEStampa.Click
 
         If IGridRisultato.Rows.Count = 0 Then
 
@@ -30,9 +30,9 @@ Partial Public Class FrmVenditeMultiple
             If Not Vendi() Then Exit Sub ' Vendo 
 
             ' Stampo
-            Dim otab As New FrmStampaVendita("VENDITABANCO", _DtFrontEnd, "Vendita Al Banco", TxtNumDoc.Text, dDataCarico.Value)
+            Dim oFrmStampaVendita As New FrmStampaVendita("VENDITABANCO", _DtFrontEnd, "Vendita Al Banco", TxtNumDoc.Text, dDataCarico.Value)
 
-            otab.ShowDialog()
+            oFrmStampaVendita.ShowDialog()
 
             Me.Cursor = Cursors.Arrow
 
@@ -48,26 +48,26 @@ Partial Public Class FrmVenditeMultiple
     Private Sub CmdSchedaLibro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSchedaLibro.Click
         ' Visualizzo Scheda Libro 
 
-        Dim iRow As Integer = -1
+        Dim idLibro As Integer = -1
         If TxtIsbn.Text.Trim.Length > 0 Then
 
             ' When ISBN text is present, the book loaded by ISBN takes precedence over the grid
             ' selection.
-            iRow = _ObjLibro.CDPAR
+            idLibro = _ObjLibro.CDPAR
 
         Else
 
-            iRow = SelezionaRiga(0)
+            idLibro = SelezionaRiga(0)
 
         End If
 
-        If iRow < 0 Then
+        If idLibro < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
         PublicVariabili._cStack.addItem("FrmSchedaLibro")
-        Dim oSchedaLibro As New FrmSchedaLibro(iRow)
+        Dim oSchedaLibro As New FrmSchedaLibro(idLibro)
 
         oSchedaLibro.ShowDialog()
 
@@ -240,10 +240,10 @@ Partial Public Class FrmVenditeMultiple
             Me.Cursor = Cursors.WaitCursor
             lblWait.Visible = True
 
-            Dim otab As New FrmStampaVendita("VENDITABANCO", _DtFrontEnd, "Vendita Al Banco", TxtNumDoc.Text, dDataCarico.Value)
+            Dim oFrmStampaVendita As New FrmStampaVendita("VENDITABANCO", _DtFrontEnd, "Vendita Al Banco", TxtNumDoc.Text, dDataCarico.Value)
 
 
-            otab.ShowDialog()
+            oFrmStampaVendita.ShowDialog()
             Me.Cursor = Cursors.Arrow
 
             lblWait.Visible = False
@@ -260,12 +260,12 @@ Partial Public Class FrmVenditeMultiple
 
 
             ' L'ho deciso qui 
-            Dim iProgr As Integer = -1
+            Dim codCliOrdine As Integer = -1
             ' The order is a cash row for every item, then AggiustaQta, then the stock insert of
             ' _DtMagazinoInsert.
             For i As Integer = 0 To _DtFrontEnd.Rows.Count - 1
                 ' vado a fare il giro 
-                Me.InserisciCassa(iProgr, _DtFrontEnd.Rows(i))
+                Me.InserisciCassa(codCliOrdine, _DtFrontEnd.Rows(i))
 
             Next
             ' Aggiusto le quantità 

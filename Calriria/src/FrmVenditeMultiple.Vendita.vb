@@ -11,7 +11,7 @@ Partial Public Class FrmVenditeMultiple
     Private Sub CancellaRiga()
 
         Dim row As TenTec.Windows.iGridLib.iGRow
-        Dim vecchiaLunghezzaSelezione As Integer
+        Dim vecchioIndiceSelezione As Integer
         Dim selez As DataRow()
 
         If IGridRisultato.SelectedRows.Count = 0 Then
@@ -25,7 +25,7 @@ Partial Public Class FrmVenditeMultiple
 
         ' Kept so the row above the deleted one can be selected after rebinding, e.g. deleting row
         ' 3 selects row 2. Deleting row 0 leaves no selection.
-        vecchiaLunghezzaSelezione = row.Index
+        vecchioIndiceSelezione = row.Index
 
         ' The filter is built from the raw cell value, so Fk_Analib must be numeric. Only the
         ' first matching row in each table is removed.
@@ -53,11 +53,11 @@ Partial Public Class FrmVenditeMultiple
             Exit Sub
         End If
 
-        If vecchiaLunghezzaSelezione = 0 Then Exit Sub
+        If vecchioIndiceSelezione = 0 Then Exit Sub
         IGridRisultato.PerformAction(CType(13, TenTec.Windows.iGridLib.iGActions))
         IGridRisultato.PerformAction(CType(0, TenTec.Windows.iGridLib.iGActions))
 
-        IGridRisultato.Rows(vecchiaLunghezzaSelezione - 1).Selected = True
+        IGridRisultato.Rows(vecchioIndiceSelezione - 1).Selected = True
     End Sub
 
     Private Sub InserisciCassa(ByVal icodCli As Integer, ByVal r As DataRow)
@@ -69,7 +69,6 @@ Partial Public Class FrmVenditeMultiple
 
         Dim tipoVendita As String = ""
 
-        Dim idCliTemp As Integer = 0
 
         ' When more than one quantity is positive the last test wins, so saggio (3) beats usato
         ' (2), which beats nuovo (1). With none positive the type stays an empty string.
@@ -119,16 +118,15 @@ Partial Public Class FrmVenditeMultiple
 
     End Sub
     Private Sub Modifica()
-        Dim c As Integer = 0
-        Dim q As Integer = 0
+        Dim tipoQta As Integer = 0
 
 
         ' If several condition boxes are checked, the last one tested wins.
-        If CkQta1.Checked Then c = 1
-        If ckQta2.Checked Then c = 2
-        If CkQta3.Checked Then c = 3
+        If CkQta1.Checked Then tipoQta = 1
+        If ckQta2.Checked Then tipoQta = 2
+        If CkQta3.Checked Then tipoQta = 3
 
-        ModificaRiga(_ObjLibro.CDPAR, c, iQta.Value, Dprezzo.Value, CkInserissciSottoScorta.Checked, True, False)
+        ModificaRiga(_ObjLibro.CDPAR, tipoQta, iQta.Value, Dprezzo.Value, CkInserissciSottoScorta.Checked, True, False)
 
         If cmdSalva.Enabled = False Then
             cmdSalva.Enabled = True
@@ -151,8 +149,8 @@ Partial Public Class FrmVenditeMultiple
 
     End Sub
     Private Sub Modifica(ByVal indiceRiferimento As Integer, ByVal popolaGriglia As Boolean)
-        Dim c As Integer = 0
-        Dim q As Integer = 0
+        Dim tipoQta As Integer = 0
+        Dim qta As Integer = 0
         Dim prezzoScontato As Double = 0
         Dim idLibro As Integer = -1
 
@@ -163,29 +161,29 @@ Partial Public Class FrmVenditeMultiple
         ' The grid quantities decide condition and quantity. A later positive column overrides an
         ' earlier one.
         If IGridRisultato.Rows(indiceRiferimento).Cells("QTA_NUOVO").Value > 0 Then
-            c = 1
-            q = IGridRisultato.Rows(indiceRiferimento).Cells("QTA_NUOVO").Value
+            tipoQta = 1
+            qta = IGridRisultato.Rows(indiceRiferimento).Cells("QTA_NUOVO").Value
         End If
         If IGridRisultato.Rows(indiceRiferimento).Cells("QTA_USATO").Value > 0 Then
-            c = 2
-            q = IGridRisultato.Rows(indiceRiferimento).Cells("QTA_USATO").Value
+            tipoQta = 2
+            qta = IGridRisultato.Rows(indiceRiferimento).Cells("QTA_USATO").Value
         End If
         If IGridRisultato.Rows(indiceRiferimento).Cells("QTA_SAGGIO").Value > 0 Then
-            c = 3
-            q = IGridRisultato.Rows(indiceRiferimento).Cells("QTA_SAGGIO").Value
+            tipoQta = 3
+            qta = IGridRisultato.Rows(indiceRiferimento).Cells("QTA_SAGGIO").Value
         End If
 
         ' Discounted price is list price minus the tier percentage, e.g. EURO 20 with Tag 15 gives
         ' 20 - 3 = 17. When CDPAR is not above zero, or no quantity is positive, the price stays
         ' 0.
         If _ObjLibro.CDPAR > 0 Then
-            If c = 1 Then prezzoScontato = _ObjLibro.EURO - ((_ObjLibro.EURO * CkQta1.Tag) / 100)
-            If c = 2 Then prezzoScontato = _ObjLibro.EURO - ((_ObjLibro.EURO * ckQta2.Tag) / 100)
-            If c = 3 Then prezzoScontato = _ObjLibro.EURO - ((_ObjLibro.EURO * CkQta3.Tag) / 100)
+            If tipoQta = 1 Then prezzoScontato = _ObjLibro.EURO - ((_ObjLibro.EURO * CkQta1.Tag) / 100)
+            If tipoQta = 2 Then prezzoScontato = _ObjLibro.EURO - ((_ObjLibro.EURO * ckQta2.Tag) / 100)
+            If tipoQta = 3 Then prezzoScontato = _ObjLibro.EURO - ((_ObjLibro.EURO * CkQta3.Tag) / 100)
         End If
 
 
-        ModificaRiga(_ObjLibro.CDPAR, c, q, prezzoScontato, CkInserissciSottoScorta.Checked, popolaGriglia, False)
+        ModificaRiga(_ObjLibro.CDPAR, tipoQta, qta, prezzoScontato, CkInserissciSottoScorta.Checked, popolaGriglia, False)
 
         If cmdSalva.Enabled = False Then
             cmdSalva.Enabled = True
@@ -209,7 +207,7 @@ Partial Public Class FrmVenditeMultiple
     End Sub
     Private Function Vendi() As Boolean
 
-        Dim c As ANACLI0F
+        Dim cliente As ANACLI0F
         Dim codCliOrdine As Integer
         Dim dt As DataTable
         Dim objMag As ANLIB0F
@@ -217,24 +215,24 @@ Partial Public Class FrmVenditeMultiple
         ' Customer 9999 stands for the shop itself in counter sales. A CODCLI below zero after
         ' loading is treated as not found, so the record is created here as an occasional
         ' customer.
-        c = New ANACLI0F(9999)
+        cliente = New ANACLI0F(9999)
 
-        If c.CODCLI < 0 Then
-            c.CODCLI = 9999
-            c.TIPO = Strutture.TCliente.Cliente
-            c.NOME = _cAppConfig.RagSoc
+        If cliente.CODCLI < 0 Then
+            cliente.CODCLI = 9999
+            cliente.TIPO = Strutture.TCliente.Cliente
+            cliente.NOME = _cAppConfig.RagSoc
             ' The empty Catch lets the customer be created even when reading the office phone
             ' fails.
             Try
-                c.TEL = _cAppConfig.TelUff1.Trim
+                cliente.TEL = _cAppConfig.TelUff1.Trim
             Catch ex As Exception
 
             End Try
-            c.TEL2 = ""
-            c.Fax = _cAppConfig.TelFax.Trim
+            cliente.TEL2 = ""
+            cliente.Fax = _cAppConfig.TelFax.Trim
 
 
-            c._Inserisci(c, _pErrore)
+            cliente._Inserisci(cliente, _pErrore)
         End If
         codCliOrdine = -1
 
@@ -492,14 +490,13 @@ Partial Public Class FrmVenditeMultiple
                 ' row. Only the flag comes from the grid cell.
                 Case "SOTTOSCORTA"
                     If _IndiceGrigliaSelezionato >= 0 Then
-                        Dim c As Integer = 0
-                        Dim q As Integer = 0
+                        Dim tipoQta As Integer = 0
 
-                        If CkQta1.Checked Then c = 1
-                        If ckQta2.Checked Then c = 2
-                        If CkQta3.Checked Then c = 3
+                        If CkQta1.Checked Then tipoQta = 1
+                        If ckQta2.Checked Then tipoQta = 2
+                        If CkQta3.Checked Then tipoQta = 3
 
-                        ModificaRiga(_ObjLibro.CDPAR, c, iQta.Value, Dprezzo.Value, CBool(sender.Curcell.Value), True, False)
+                        ModificaRiga(_ObjLibro.CDPAR, tipoQta, iQta.Value, Dprezzo.Value, CBool(sender.Curcell.Value), True, False)
 
                         If cmdSalva.Enabled = False Then
                             cmdSalva.Enabled = True
