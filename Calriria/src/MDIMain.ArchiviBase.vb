@@ -271,9 +271,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_Banco_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SH_GestioneBanco.Click, BI_Banco.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto("frmBanco", False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto("frmBanco", False, False)
+        If _cIstanza Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         Dim ff As New FrmBanco
         ff.MdiParent = Me
@@ -310,9 +310,9 @@ Partial Public Class MDIMain
     End Sub
 
     Private Sub BI_Clienti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SH_Clienti.Click, BI_Clienti.Click
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaCli2.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaCli2.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaCli2
         ff.MdiParent = Me
@@ -323,9 +323,9 @@ Partial Public Class MDIMain
 
 
     Private Sub BI_Enti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_Enti.Click
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto("FrmAnagraficaEnte", False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto("FrmAnagraficaEnte", False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaEnte
         ff.MdiParent = Me
@@ -335,9 +335,9 @@ Partial Public Class MDIMain
     End Sub
 
     Private Sub BI_GruppiMaterie_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_GruppiMaterie.Click
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaGruppiMaterie.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaGruppiMaterie.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaGruppiMaterie
         ff.MdiParent = Me
@@ -347,9 +347,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_Materie_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_Materie.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaMaterie.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaMaterie.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaMaterie
         ff.MdiParent = Me
@@ -358,9 +358,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_AnaDistributori_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_AnaDistributori.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaDistributore.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaDistributore.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaDistributore
         ff.MdiParent = Me
@@ -370,9 +370,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_DistributoriGrossisti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_DistributoriGrossisti.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaDistributore.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaDistributore.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaDistributore
         ff.MdiParent = Me
@@ -383,9 +383,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_Editori_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_Editori.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto("FRmAnagraficaEditori", False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto("FRmAnagraficaEditori", False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FRmAnagraficaEditori
         ff.MdiParent = Me
@@ -396,9 +396,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_AnaEditori_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BI_AnaEditori.DoubleClick
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FRmAnagraficaEditori.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FRmAnagraficaEditori.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FRmAnagraficaEditori
         ff.MdiParent = Me
@@ -409,9 +409,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_GruppiEditoriali_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_GruppiEditoriali.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaGruppoEditori.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaGruppoEditori.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaGruppoEditori
         ff.MdiParent = Me
@@ -421,9 +421,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_TipiIstituti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_TipiIstituti.Click, Sh_TipoIstituti.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaTipoScuola.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaTipoScuola.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaTipoScuola
         ff.MdiParent = Me
@@ -445,9 +445,9 @@ Partial Public Class MDIMain
 
     Private Sub BI_Scuole_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_Scuole.Click, Sh_Scuole.Click
 
-        Dim _cermIstanza As Boolean
-        _cermIstanza = Finestra.VerificaFormAperto(FrmAnagraficaScuole.Name, False, False)
-        If _cermIstanza Then Exit Sub
+        Dim _cIstanza As Boolean
+        _cIstanza = Finestra.VerificaFormAperto(FrmAnagraficaScuole.Name, False, False)
+        If _cIstanza Then Exit Sub
 
         Dim ff As New FrmAnagraficaScuole
         ff.MdiParent = Me

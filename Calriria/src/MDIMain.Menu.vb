@@ -691,7 +691,7 @@ Partial Public Class MDIMain
 
 #End Region
 
-    Private Sub ButtonItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bi_ADministrator.Click
+    Private Sub Bi_ADministrator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bi_ADministrator.Click
         Dim _frmsuperuser As New FrmSuperUser
         ' The alignment form opens only when the super user dialog reports success. The result is
         ' read before Close and Dispose.
@@ -707,7 +707,7 @@ Partial Public Class MDIMain
         End If
     End Sub
 
-    Private Sub BI_AllineaPrezzi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_Mail_Ricevuto.Click
+    Private Sub BI_Mail_Ricevuto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BI_Mail_Ricevuto.Click
         Dim Frm As New FrmTemplateMail(1)
         Frm.ShowDialog()
     End Sub
