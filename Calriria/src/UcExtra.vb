@@ -201,7 +201,7 @@ Public Class UcExtra
     ''' Menu items are told apart by their designer Tag ("MOD", "SAVE", "REDO") and looked up by
     ''' Name, so renaming an item or changing its Tag needs the matching string changed here too.
     ''' </summary>
-    Private Sub radialMenu2_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RM_Operazioni.ItemClick
+    Private Sub RM_Operazioni_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RM_Operazioni.ItemClick
         Select Case sender.TAG
             Case "MOD"
                 ' Save and Modifica are swapped so only one of them is offered at a time; Annulla

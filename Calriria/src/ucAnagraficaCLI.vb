@@ -108,7 +108,7 @@ Public Class ucAnagraficaCli
 
         ' The name is upper-cased, so "TxtDenominazione" matches. Late binding on sender needs
         ' Option Strict Off.
-        Select Case DirectCast(sender, Object).name.ToString.ToUpper
+        Select Case sender.name.ToString.ToUpper
 
             Case "TXTDENOMINAZIONE"
                 If _TipoOperazione = "RICERCA" Then
