@@ -194,7 +194,7 @@ iDt As DataTable) As DataTable
 
         'SCRITTURA SCHEMA XML PER IL DOCUMENTO DI RESO 
         Dim iRow1 As DataRow
-        Dim objAnaDis As New ANACLI0F
+        Dim objAnaCli As New ANACLI0F
         Dim objAnalib As ANLIB0F
         Dim objedi As ANEDI0F
         If iDt Is Nothing OrElse iDt.Rows.Count = 0 Then
@@ -204,7 +204,7 @@ iDt As DataTable) As DataTable
                 ' The customer key is taken from the first row's FKDISTRIB and converted with
                 ' CInt. If conversion or lookup fails, the declaration-time ANACLI0F instance is
                 ' used for every row.
-                objAnaDis = New ANACLI0F(CInt(iDt.Rows(0).Item("FKDISTRIB")))
+                objAnaCli = New ANACLI0F(CInt(iDt.Rows(0).Item("FKDISTRIB")))
             Catch ex As Exception
 
             End Try
@@ -255,17 +255,17 @@ iDt As DataTable) As DataTable
                 iRow1("TEL") = InfoAzienda._cAppConfig.TelUff1 & IIf(InfoAzienda._cAppConfig.TelUff2.Trim.Length > 0, "/" + InfoAzienda._cAppConfig.TelUff2, "")
                 iRow1("FAX") = InfoAzienda._cAppConfig.TelFax
                 iRow1("Mail") = InfoAzienda._cAppConfig.Email
-                iRow1("CodiceCliente") = objAnaDis.CODCLI
+                iRow1("CodiceCliente") = objAnaCli.CODCLI
                 ' The customer's NOME fills NomeDistributore, where the distributor variants use
                 ' DESCRI.
-                iRow1("NomeDistributore") = objAnaDis.NOME
-                iRow1("INDIRIZZODistributore") = objAnaDis.INDI
-                iRow1("CAPDistributore") = objAnaDis.CAP
-                iRow1("COMUNEDistributore") = objAnaDis.COMUNE
-                iRow1("PROVINCIADistributore") = objAnaDis.PRO
-                iRow1("TELDistributore") = objAnaDis.TEL & IIf(objAnaDis.TEL2.Length > 0, "/" + objAnaDis.TEL2, "")
-                iRow1("FAXDistributore") = objAnaDis.FAX
-                iRow1("EMAILDistributore") = objAnaDis.EMAIL
+                iRow1("NomeDistributore") = objAnaCli.NOME
+                iRow1("INDIRIZZODistributore") = objAnaCli.INDI
+                iRow1("CAPDistributore") = objAnaCli.CAP
+                iRow1("COMUNEDistributore") = objAnaCli.COMUNE
+                iRow1("PROVINCIADistributore") = objAnaCli.PRO
+                iRow1("TELDistributore") = objAnaCli.TEL & IIf(objAnaCli.TEL2.Length > 0, "/" + objAnaCli.TEL2, "")
+                iRow1("FAXDistributore") = objAnaCli.FAX
+                iRow1("EMAILDistributore") = objAnaCli.EMAIL
                 iRow1("PrezzoUnitario") = objAnalib.EURO
                 ' Same absolute-quantity rule as the distributor return. A QTA_NUOVO of 0 gives a
                 ' total of 0.

@@ -229,13 +229,13 @@ Public Class Ordini
             iIdRows(i) = CInt(iDt.Rows(i)(0))
         Next
         'carica anche info del libro
-        Dim o As New TBL_ORDINI
-        o.DATAINS = Nothing
-        o.DATAMOD = Nothing
-        o.DATAORD = CDate(iDataOrdine)
+        Dim oOrdine As New TBL_ORDINI
+        oOrdine.DATAINS = Nothing
+        oOrdine.DATAMOD = Nothing
+        oOrdine.DATAORD = CDate(iDataOrdine)
         ' ANNO is the calendar year of the order date.
-        o.ANNO = CDate(iDataOrdine).Year
-        Dim Dtordini As DataTable = o._GetRecordJoinLibriGroupBy_PerStampaTuttiIRIghi_AsDataTable(o, iStatoOrdini, iIdRows, PublicVariabili._pErrore, False)
+        oOrdine.ANNO = CDate(iDataOrdine).Year
+        Dim Dtordini As DataTable = oOrdine._GetRecordJoinLibriGroupBy_PerStampaTuttiIRIghi_AsDataTable(oOrdine, iStatoOrdini, iIdRows, PublicVariabili._pErrore, False)
         Try
             Dtordini.Columns.Add("AZIENDA", Type.GetType("System.String"))
             Dtordini.Columns.Add("INDIRIZZO", Type.GetType("System.String"))
