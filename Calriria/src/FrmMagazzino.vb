@@ -42,7 +42,7 @@ Public Class FrmMagazzino
         ' configuration because every load row uses FK_CODCLI 9999.
         If cClienti.CODCLI < 0 Then
             cClienti.CODCLI = 9999
-            cClienti.TIPO = 0
+            cClienti.TIPO = Strutture.TCliente.Cliente
             cClienti.NOME = _cAppConfig.RagSoc
             ' Trim throws if TelUff1 is Nothing. The exception is swallowed so the client is still
             ' inserted.

@@ -36,7 +36,7 @@ Public Class FrmModAnagrafica
     Private Sub cmdSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSalva.Click
         'vado a salvare 
         Dim oCli As New dbutility.CalriRia.Database.Mapping.ANACLI0F(_CodCLi)
-        oCli.TIPO = 0
+        oCli.TIPO = Strutture.TCliente.Cliente
         oCli = UAnagraficaCli.GetValori(oCli)
         oCli = UIndirizzo.GetValori(oCli)
         PublicVariabili._pErrore = ""

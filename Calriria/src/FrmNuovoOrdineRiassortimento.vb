@@ -484,7 +484,7 @@ Public Class FrmNuovoOrdineRiassortimento
         'ora controllo che stia Prenotando per il Cliente Generico E Se non esiste lo creo
         If myCliente.CODCLI < 0 Then
             myCliente.CODCLI = 9999
-            myCliente.TIPO = 0
+            myCliente.TIPO = Strutture.TCliente.Cliente
             myCliente.NOME = InfoAzienda._cAppConfig.RagSoc
             Try
                 ' Trim on a missing phone number throws. In that case the Try leaves TEL unset.

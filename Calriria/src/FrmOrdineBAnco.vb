@@ -498,7 +498,7 @@ Public Class FrmOrdineBAnco
         Dim ClienteBanco As dbutility.CalriRia.Database.Mapping.ANACLI0F = New dbutility.CalriRia.Database.Mapping.ANACLI0F(9999)
         If ClienteBanco.CODCLI < 0 Then
 
-            ClienteBanco.TIPO = 0
+            ClienteBanco.TIPO = Strutture.TCliente.Cliente
             ClienteBanco.NOME = InfoAzienda._cAppConfig.RagSoc
             Try
                 ClienteBanco.TEL = InfoAzienda._cAppConfig.TelUff1.Trim
@@ -850,7 +850,7 @@ Public Class FrmOrdineBAnco
         Dim ClienteBanco As dbutility.CalriRia.Database.Mapping.ANACLI0F = New dbutility.CalriRia.Database.Mapping.ANACLI0F(9999)
         If ClienteBanco.CODCLI < 0 Then
             ClienteBanco.CODCLI = 9999
-            ClienteBanco.TIPO = 0
+            ClienteBanco.TIPO = Strutture.TCliente.Cliente
             ClienteBanco.NOME = InfoAzienda._cAppConfig.RagSoc
             Try
                 ClienteBanco.TEL = InfoAzienda._cAppConfig.TelUff1.Trim
