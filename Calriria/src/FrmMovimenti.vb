@@ -487,16 +487,16 @@ Public Class FrmMovimenti
             MessageBox.Show("Attenzione, il reso che si è selezionato, è un reso DA cliente non un reso A Fornitore", "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        Dim DataDocumento As String = Dgv_Movimenti.PrimaryGrid.SelectedRows(0).Cells("NDOC").Value.ToString()
-        Dim FiltraByDataDOc As DataView = DtMovimenti.DefaultView
+        Dim NumeroDocumento As String = Dgv_Movimenti.PrimaryGrid.SelectedRows(0).Cells("NDOC").Value.ToString()
+        Dim FiltraByNumeroDoc As DataView = DtMovimenti.DefaultView
         ' Single quotes are doubled so NDOC stays one string literal; for example, O'1 becomes
         ' 'O''1'. The filter stays on DtMovimenti.DefaultView until the reload below replaces the
         ' table.
-        FiltraByDataDOc.RowFilter = " NDOC ='" & DataDocumento.Trim().Replace("'", "''") & "'"
+        FiltraByNumeroDoc.RowFilter = " NDOC ='" & NumeroDocumento.Trim().Replace("'", "''") & "'"
         ' ToTable copies only the rows matching this NDOC for the print form.
-        Dim DtStampa As DataTable = FiltraByDataDOc.ToTable
+        Dim DtStampa As DataTable = FiltraByNumeroDoc.ToTable
         Dim printForm As FrmStampeOrdini
-        printForm = New Calriria.FrmStampeOrdini("RESODAMAGAZINO", DtStampa, -1, "", -1, "Stampa Reso (Fornitore) N° " & DataDocumento, False, False)
+        printForm = New Calriria.FrmStampeOrdini("RESODAMAGAZINO", DtStampa, -1, "", -1, "Stampa Reso (Fornitore) N° " & NumeroDocumento, False, False)
         printForm.ShowDialog()
         printForm.Dispose()
         ConnettiListaMovimenti()
@@ -512,14 +512,14 @@ Public Class FrmMovimenti
             MessageBox.Show("Attenzione, il reso che si è selezionato, è un reso DA cliente non un reso A Fornitore", "Attenzione ", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        Dim DataDocumento As String = Dgv_Movimenti.PrimaryGrid.SelectedRows(0).Cells("NDOC").Value.ToString()
-        Dim FiltraByDataDOc As DataView = DtMovimenti.DefaultView
+        Dim NumeroDocumento As String = Dgv_Movimenti.PrimaryGrid.SelectedRows(0).Cells("NDOC").Value.ToString()
+        Dim FiltraByNumeroDoc As DataView = DtMovimenti.DefaultView
         ' The quotes are doubled as in the supplier-return print. This filter is also cleared by
         ' the reload replacing DtMovimenti.
-        FiltraByDataDOc.RowFilter = " NDOC ='" & DataDocumento.Trim().Replace("'", "''") & "'"
-        Dim DtStampa As DataTable = FiltraByDataDOc.ToTable
+        FiltraByNumeroDoc.RowFilter = " NDOC ='" & NumeroDocumento.Trim().Replace("'", "''") & "'"
+        Dim DtStampa As DataTable = FiltraByNumeroDoc.ToTable
         Dim printForm As FrmStampeOrdini
-        printForm = New Calriria.FrmStampeOrdini("RESODACLIENTE", DtStampa, -1, "", -1, "Stampa Reso (DA CLIENTE) N° " & DataDocumento, False, False)
+        printForm = New Calriria.FrmStampeOrdini("RESODACLIENTE", DtStampa, -1, "", -1, "Stampa Reso (DA CLIENTE) N° " & NumeroDocumento, False, False)
         printForm.ShowDialog()
         printForm.Dispose()
         ConnettiListaMovimenti()
@@ -533,12 +533,12 @@ Public Class FrmMovimenti
 
         ' There is no FKDISTRIB test here. Enablement from the selection decides when this item is
         ' reachable.
-        Dim DataDocumento As String = Dgv_Movimenti.PrimaryGrid.SelectedRows(0).Cells("NDOC").Value.ToString()
-        Dim FiltraByDataDOc As DataView = DtMovimenti.DefaultView
-        FiltraByDataDOc.RowFilter = " NDOC ='" & DataDocumento.Trim().Replace("'", "''") & "'"
-        Dim DtStampa As DataTable = FiltraByDataDOc.ToTable
+        Dim NumeroDocumento As String = Dgv_Movimenti.PrimaryGrid.SelectedRows(0).Cells("NDOC").Value.ToString()
+        Dim FiltraByNumeroDoc As DataView = DtMovimenti.DefaultView
+        FiltraByNumeroDoc.RowFilter = " NDOC ='" & NumeroDocumento.Trim().Replace("'", "''") & "'"
+        Dim DtStampa As DataTable = FiltraByNumeroDoc.ToTable
         Dim printForm As FrmStampeOrdini
-        printForm = New Calriria.FrmStampeOrdini("DOCUEMENTODICARICO", DtStampa, -1, "", -1, "Stampa Documento di Carico N° " & DataDocumento, False, False)
+        printForm = New Calriria.FrmStampeOrdini("DOCUEMENTODICARICO", DtStampa, -1, "", -1, "Stampa Documento di Carico N° " & NumeroDocumento, False, False)
         printForm.ShowDialog()
         printForm.Dispose()
         ConnettiListaMovimenti()
