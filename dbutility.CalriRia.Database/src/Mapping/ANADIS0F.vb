@@ -322,14 +322,12 @@ Namespace Mapping
 
         Public Function _InsertMassivo(ByRef DtANADIS0F As Data.DataTable, ByRef Err As String) As Boolean
             Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim Result As Boolean
             Err = ""
 
             ' Err is cleared before the call, so any text left in it afterwards comes from this
             ' insert. The other wrappers do not clear it, so a message from an earlier call can
             ' remain in them.
-            Result = Dlg.InsertMassivo(DtANADIS0F, Err)
-            Return Result
+            Return Dlg.InsertMassivo(DtANADIS0F, Err)
         End Function
 
         Public Function _Inserisci(ByVal iRecord As ANADIS0F, ByRef Err As String) As Integer

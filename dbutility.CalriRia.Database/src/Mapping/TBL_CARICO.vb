@@ -183,10 +183,7 @@ Public Class TBL_CARICO
 
 
         Dim manipoPub As New Query.Tbl_Carico
-        Dim Dt_Pubblicazione As DataTable
-        Dt_Pubblicazione = manipoPub.GetMagazzino(iClasse, iErrore)
-
-        Return Dt_Pubblicazione
+        Return manipoPub.GetMagazzino(iClasse, iErrore)
 
     End Function
 
@@ -197,10 +194,7 @@ Public Class TBL_CARICO
     Public Function _GetConteggiProvenienzaIN(ByVal iClasse As TBL_CARICO, ByVal iProvenienza As String, ByVal iTipoOperazione As String, ByRef iErrore As String) As DataTable
 
         Dim manipoPub As New Query.Tbl_Carico
-        Dim Dt_Pubblicazione As DataTable
-        Dt_Pubblicazione = manipoPub.GetConteggiProvenienzaIN(iClasse, iProvenienza, iTipoOperazione, iErrore)
-
-        Return Dt_Pubblicazione
+        Return manipoPub.GetConteggiProvenienzaIN(iClasse, iProvenienza, iTipoOperazione, iErrore)
 
     End Function
 
@@ -208,20 +202,14 @@ Public Class TBL_CARICO
     Public Function _GetConteggi(ByVal iClasse As TBL_CARICO, ByRef iErrore As String) As DataTable
 
         Dim manipoPub As New Query.Tbl_Carico
-        Dim Dt_Pubblicazione As DataTable
-        Dt_Pubblicazione = manipoPub.GetConteggi(iClasse, iErrore)
-
-        Return Dt_Pubblicazione
+        Return manipoPub.GetConteggi(iClasse, iErrore)
 
     End Function
 
     Public Function _GetDettaglioCarico(ByVal iClasse As TBL_CARICO, ByRef iErrore As String) As DataTable
 
         Dim manipoPub As New Query.Tbl_Carico
-        Dim Dt_Pubblicazione As DataTable
-        Dt_Pubblicazione = manipoPub.GetDetailMagazzinoCarico(iClasse, iErrore)
-
-        Return Dt_Pubblicazione
+        Return manipoPub.GetDetailMagazzinoCarico(iClasse, iErrore)
 
     End Function
 

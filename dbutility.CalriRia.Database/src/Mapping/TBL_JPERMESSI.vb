@@ -98,10 +98,8 @@ Namespace Mapping
         End Function
 
         Public Function _Inserisci(ByVal iPermesso As TBL_JPERMESSI, ByRef Err As String) As Boolean
-            Dim Ris As Boolean
             Dim ObjDb As New Query.Tbl_jPermessi
-            Ris = ObjDb.Inserisci(iPermesso, Err)
-            Return Ris
+            Return ObjDb.Inserisci(iPermesso, Err)
         End Function
 
         Public Function _Cancella(ByVal idLogin As Integer, ByRef Err As String) As Boolean
