@@ -120,8 +120,8 @@ Namespace Mapping
             ' below leaves it untouched.
             CdPar = -1
             Dim Err As String = ""
-            Dim M0 As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim iTable As Data.DataTable = M0.GetRecord(iCODICE, Err)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Dim iTable As Data.DataTable = db.GetRecord(iCODICE, Err)
             ' When nothing is found, the error text is dropped and the object keeps its defaults.
             ' CODICE stays 0 and CdPar stays -1, which is how a caller can tell the load failed.
             If iTable Is Nothing OrElse iTable.Rows.Count = 0 Then
@@ -246,31 +246,31 @@ Namespace Mapping
         ''' reference unchanged.
         ''' </summary>
         Public Function GetRecordElenco_AsDataTable(ByVal iFilter As ANADIS0F, ByRef Err As String, ByVal IflagLike As Boolean) As Data.DataTable
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Return Dlg.GetRecordElenco(iFilter, Err, IflagLike)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Return db.GetRecordElenco(iFilter, Err, IflagLike)
         End Function
 
         Public Function GetRecord_AsDataTable(ByVal iFilter As ANADIS0F, ByRef Err As String, ByVal IflagLike As Boolean) As Data.DataTable
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Return Dlg.GetRecord(iFilter, Err, IflagLike)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Return db.GetRecord(iFilter, Err, IflagLike)
         End Function
 
         Public Function GetRecord_AsDataTable(ByVal iCodice As Double, ByRef Err As String) As Data.DataTable
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Return Dlg.GetRecord(iCodice, Err)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Return db.GetRecord(iCodice, Err)
         End Function
 
         Public Function GetRecordConAdozione_AsDataTable(ByVal iFilter As ANADIS0F, ByRef Err As String, ByVal iFlagLike As Boolean) As Data.DataTable
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Return Dlg.GetRecordConAdozione(iFilter, Err, iFlagLike)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Return db.GetRecordConAdozione(iFilter, Err, iFlagLike)
         End Function
         ''' <summary>
         ''' An empty or missing result gives an empty list, never Nothing.
         ''' </summary>
         Public Function GetRecord_Aslist(ByVal iFilter As ANADIS0F, ByRef Err As String, ByVal IflagLike As Boolean) As List(Of ANADIS0F)
             Dim Lista As New List(Of ANADIS0F)
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim iTable As Data.DataTable = Dlg.GetRecord(iFilter, Err, IflagLike)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Dim iTable As Data.DataTable = db.GetRecord(iFilter, Err, IflagLike)
             If iTable Is Nothing OrElse iTable.Rows.Count = 0 Then
                 Return Lista
             End If
@@ -321,18 +321,18 @@ Namespace Mapping
         End Function
 
         Public Function _InsertMassivo(ByRef DtANADIS0F As Data.DataTable, ByRef Err As String) As Boolean
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
             Err = ""
 
             ' Err is cleared before the call, so any text left in it afterwards comes from this
             ' insert. The other wrappers do not clear it, so a message from an earlier call can
             ' remain in them.
-            Return Dlg.InsertMassivo(DtANADIS0F, Err)
+            Return db.InsertMassivo(DtANADIS0F, Err)
         End Function
 
         Public Function _Inserisci(ByVal iRecord As ANADIS0F, ByRef Err As String) As Integer
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim OK As Boolean = Dlg.Inserisci(iRecord, Err)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Dim OK As Boolean = db.Inserisci(iRecord, Err)
             ' CInt of a Boolean gives -1 for True and 0 for False, so success comes back as -1,
             ' not 1. Callers should test for nonzero. The same applies to _Modifica, _Cancella and
             ' _Cancella_Arezzo.
@@ -340,20 +340,20 @@ Namespace Mapping
         End Function
 
         Public Function _Modifica(ByVal iRecord As ANADIS0F, ByRef Err As String) As Integer
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim OK As Boolean = Dlg.Modifica(iRecord, Err)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Dim OK As Boolean = db.Modifica(iRecord, Err)
             Return CInt(OK)
         End Function
 
         Public Function _Cancella(ByVal iFilter As ANADIS0F, ByVal bDeleteAll As Boolean, ByRef Err As String) As Integer
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim OK As Boolean = Dlg.Cancella(iFilter, bDeleteAll, Err)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Dim OK As Boolean = db.Cancella(iFilter, bDeleteAll, Err)
             Return CInt(OK)
         End Function
 
         Public Function _Cancella_Arezzo(ByRef Err As String) As Integer
-            Dim Dlg As New dbutility.CalriRia.Database.Query.ANADIS0F()
-            Dim OK As Boolean = Dlg.Cancella_Arezzo(Err)
+            Dim db As New dbutility.CalriRia.Database.Query.ANADIS0F()
+            Dim OK As Boolean = db.Cancella_Arezzo(Err)
             Return CInt(OK)
         End Function
 

@@ -39,8 +39,8 @@ Public Class ANMAT0F
 
         Dim Err As String = ""
 
-        Dim dqb As New Database.Query.ANMAT0F
-        Dim dtm As DataTable = dqb.GetRecord(COD, Err)
+        Dim db As New Database.Query.ANMAT0F
+        Dim dtm As DataTable = db.GetRecord(COD, Err)
         ' If no row is found, the fields keep their initializer values. COD is then 0, not the -1
         ' the parameterless constructor sets.
         If dtm Is Nothing OrElse dtm.Rows.Count = 0 Then

@@ -29,8 +29,8 @@ Public Class ANRDIS0F
 
         Dim Err As String = ""
 
-        Dim dqb As New Database.Query.ANRDIS0F
-        Dim dtm As DataTable = dqb.GetRecord(iID, Err)
+        Dim db As New Database.Query.ANRDIS0F
+        Dim dtm As DataTable = db.GetRecord(iID, Err)
         ' With no row, every field keeps its initializer, so CODED stays -1 rather than the 0 set
         ' by the parameterless constructor.
         If dtm Is Nothing OrElse dtm.Rows.Count = 0 Then Return

@@ -22,8 +22,8 @@ Public Class ANREDI0F
 
         Dim Err As String = ""
 
-        Dim dqb As New Database.Query.ANREDI0F
-        Dim dtm As DataTable = dqb.GetRecord(iCODRED, Err)
+        Dim db As New Database.Query.ANREDI0F
+        Dim dtm As DataTable = db.GetRecord(iCODRED, Err)
         ' Without a row, CODRED keeps -1 and CODAGG keeps 0.
         If dtm Is Nothing OrElse dtm.Rows.Count = 0 Then
             Return

@@ -12,16 +12,16 @@ Public Class App_FILTRICOMUNILAVORO
     Public Cap As String = ""
 
     Public Function _GetAllRecord(ByRef iErr As String) As DataTable
-        Dim m As New dbutility.CalriRia.Database.Query.AppFiltriComuniLavoro
-        Return m.GetRecord(iErr)
+        Dim db As New dbutility.CalriRia.Database.Query.AppFiltriComuniLavoro
+        Return db.GetRecord(iErr)
     End Function
     Public Function _Cancella(ByRef Err As String) As Boolean
-        Dim m As New dbutility.CalriRia.Database.Query.AppFiltriComuniLavoro
-        Return m.Cancella(Err)
+        Dim db As New dbutility.CalriRia.Database.Query.AppFiltriComuniLavoro
+        Return db.Cancella(Err)
     End Function
     Public Function _Inserisci(ByVal iFiltriComuniLavoro As App_FILTRICOMUNILAVORO, ByRef Err As String) As Boolean
-        Dim m As New dbutility.CalriRia.Database.Query.AppFiltriComuniLavoro
-        Return m.Inserisci(iFiltriComuniLavoro, Err)
+        Dim db As New dbutility.CalriRia.Database.Query.AppFiltriComuniLavoro
+        Return db.Inserisci(iFiltriComuniLavoro, Err)
     End Function
 End Class
 Public Class APP_MENU

@@ -152,8 +152,8 @@ Public Class TBL_CARICO
     Public Function _getMaxNumeroDocumento() As Integer
 
         Dim maxid As String
-        Dim maniphe As New Query.Tbl_Carico
-        maxid = maniphe.GetMaxDoc()
+        Dim manager As New Query.Tbl_Carico
+        maxid = manager.GetMaxDoc()
         Try
             Return ((CInt(maxid) + 1).ToString)
         Catch ex As Exception
@@ -169,8 +169,8 @@ Public Class TBL_CARICO
     Public Function _getMaxNumeroDocumento_Reso() As Integer
 
         Dim maxid As String
-        Dim maniphe As New Query.Tbl_Carico
-        maxid = maniphe.GetMaxDoc_RESO()
+        Dim manager As New Query.Tbl_Carico
+        maxid = manager.GetMaxDoc_RESO()
         Try
             Return ((CInt(maxid) + 1).ToString)
         Catch ex As Exception
@@ -182,8 +182,8 @@ Public Class TBL_CARICO
     Public Function _GetMagazzino(ByVal iClasse As TBL_CARICO, ByRef iErrore As String) As DataTable
 
 
-        Dim manipoPub As New Query.Tbl_Carico
-        Return manipoPub.GetMagazzino(iClasse, iErrore)
+        Dim manager As New Query.Tbl_Carico
+        Return manager.GetMagazzino(iClasse, iErrore)
 
     End Function
 
@@ -193,23 +193,23 @@ Public Class TBL_CARICO
     ''' </summary>
     Public Function _GetConteggiProvenienzaIN(ByVal iClasse As TBL_CARICO, ByVal iProvenienza As String, ByVal iTipoOperazione As String, ByRef iErrore As String) As DataTable
 
-        Dim manipoPub As New Query.Tbl_Carico
-        Return manipoPub.GetConteggiProvenienzaIN(iClasse, iProvenienza, iTipoOperazione, iErrore)
+        Dim manager As New Query.Tbl_Carico
+        Return manager.GetConteggiProvenienzaIN(iClasse, iProvenienza, iTipoOperazione, iErrore)
 
     End Function
 
 
     Public Function _GetConteggi(ByVal iClasse As TBL_CARICO, ByRef iErrore As String) As DataTable
 
-        Dim manipoPub As New Query.Tbl_Carico
-        Return manipoPub.GetConteggi(iClasse, iErrore)
+        Dim manager As New Query.Tbl_Carico
+        Return manager.GetConteggi(iClasse, iErrore)
 
     End Function
 
     Public Function _GetDettaglioCarico(ByVal iClasse As TBL_CARICO, ByRef iErrore As String) As DataTable
 
-        Dim manipoPub As New Query.Tbl_Carico
-        Return manipoPub.GetDetailMagazzinoCarico(iClasse, iErrore)
+        Dim manager As New Query.Tbl_Carico
+        Return manager.GetDetailMagazzinoCarico(iClasse, iErrore)
 
     End Function
 

@@ -35,8 +35,8 @@ Public Class TBL_INCASSI
 
         id = IId
 
-        Dim ManipoPre As New Query.Tbl_Incassi
-        dt = ManipoPre.GetRecord(Me, ErrStr)
+        Dim manager As New Query.Tbl_Incassi
+        dt = manager.GetRecord(Me, ErrStr)
         ' When no row is found, only id keeps the requested value. Every other field stays at its
         ' default.
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then Exit Sub
