@@ -221,7 +221,7 @@ Public Class TBL_CARICO
 
     End Function
 
-    Public Function _Modifica(ByVal iPrenotazione As TBL_CARICO, ByRef Err As String) As Boolean
+    Public Function _Modifica(ByVal iCarico As TBL_CARICO, ByRef Err As String) As Boolean
 
         Dim manager As New Query.Tbl_Carico
 

@@ -111,9 +111,9 @@ Public Class TBL_INCASSI
         End If
     End Function
 
-    Public Function _Modifica(ByVal iPrenotazione As TBL_INCASSI, ByRef Err As String) As Boolean
+    Public Function _Modifica(ByVal iIncasso As TBL_INCASSI, ByRef Err As String) As Boolean
         Dim manager As New Query.Tbl_Incassi
-        Return manager.Modifica(iPrenotazione, Err)
+        Return manager.Modifica(iIncasso, Err)
     End Function
 
     Public Function _Cancellla(ByVal iincasso As TBL_INCASSI, ByRef Err As String) As Boolean

@@ -64,14 +64,14 @@ Public Class Tbl_Fattuazioni
             Return Nothing
         End Try
     End Function
-    Public Function GetRecordBYFiltri(ByVal iPrenotazioni As TBL_FATTURAZIONE, ByVal iAnno As Int32, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
+    Public Function GetRecordBYFiltri(ByVal iFatturazione As TBL_FATTURAZIONE, ByVal iAnno As Int32, ByRef Err As String, ByVal iFlagLike As Boolean) As DataTable
         Dim sQuery As String = "Select id , NumeroDoc , TipoDocumento , RifFattura , IdCliente , Cliente , Indirizzo , Comune , " & _
                      "       Provincia , Cap , Piva , DicuturaIva , ISBN , Articolo , QTA , Importo , Scont , Iva  , " & vbTab & vbTab & _
                      "FkPrenotazione , Note , Datains , DataFattura , isPagata   From TBL_FATTURAZIONE  " & _
                      " Where Year(DataFattura)=" & iAnno
-        sQuery &= IIf(iPrenotazioni.id > 0, " And id=" & iPrenotazioni.id, "")
-        sQuery &= IIf(iPrenotazioni.NumeroDoc.Trim.Length > 0, " And NumeroDoc='" & iPrenotazioni.NumeroDoc.Replace("'", "''") & "'", "")
-        sQuery &= IIf(iPrenotazioni.TipoDocumento.Trim.Length > 0, " And TipoDocumento='" & iPrenotazioni.TipoDocumento.Replace("'", "''") & "'", "")
+        sQuery &= IIf(iFatturazione.id > 0, " And id=" & iFatturazione.id, "")
+        sQuery &= IIf(iFatturazione.NumeroDoc.Trim.Length > 0, " And NumeroDoc='" & iFatturazione.NumeroDoc.Replace("'", "''") & "'", "")
+        sQuery &= IIf(iFatturazione.TipoDocumento.Trim.Length > 0, " And TipoDocumento='" & iFatturazione.TipoDocumento.Replace("'", "''") & "'", "")
         Try
             Return Dbbind.Popola(sQuery, Err)
         Catch ex As Exception
@@ -416,10 +416,10 @@ Public Class Tbl_Fattuazioni
 #End Region
 
 #Region "Metodi di Delete"
-    Public Function CancellaByNumeroDoc(ByVal iPrenotazione As TBL_FATTURAZIONE, ByRef iErrore As String) As Boolean
+    Public Function CancellaByNumeroDoc(ByVal iFatturazione As TBL_FATTURAZIONE, ByRef iErrore As String) As Boolean
         Dim sQuery = "DElete TBL_FATTURAZIONE " & _
-                    " Where NumeroDoc='" & Replace(iPrenotazione.NumeroDoc, "'", "''") & "'  " & _
-                    " And TipoDocumento ='" & Replace(iPrenotazione.TipoDocumento, "'", "''") & "'"
+                    " Where NumeroDoc='" & Replace(iFatturazione.NumeroDoc, "'", "''") & "'  " & _
+                    " And TipoDocumento ='" & Replace(iFatturazione.TipoDocumento, "'", "''") & "'"
         Try
             Dim Conn As String = PublicVariabili.Connessione.VarConnectionString
             Dim cn As New SqlClient.SqlConnection
