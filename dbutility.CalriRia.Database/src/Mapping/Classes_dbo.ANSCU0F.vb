@@ -330,31 +330,31 @@ Namespace Mapping
             ' Row is untyped here, so every assignment below is a late-bound conversion. A DBNull
             ' in a non-string column throws and aborts the whole list; string columns read it as "".
             For Each row In dtRecord.Rows
-                Dim ETT As New ANSCU0F
-                ETT.Utente = row("Utente").ToString
-                ETT.Data = row("Data")
-                ETT.Ann = row("Ann").ToString
-                ETT.CodScu = row("CodScu")
-                ETT.CodMeccanografico = row("CodMeccanografico").ToString
-                ETT.Scuola = row("Scuola").ToString
-                ETT.Indi = row("Indi").ToString
-                ETT.Cap = row("Cap").ToString
-                ETT.IdComune = row("IdComune")
-                ETT.IdProvincia = row("IdProvincia")
-                ETT.Tel = row("Tel").ToString
-                ETT.Tel2 = row("Tel2").ToString
-                ETT.Fax = row("Fax").ToString
-                ETT.Email = row("Email").ToString
-                ETT.Internet = row("Internet").ToString
-                ETT.TipoIstituto = row("TipoIstituto").ToString
-                ETT.AdozioniPersonali = row("AdozioniPersonali")
-                ETT.Dis = row("Dis").ToString
-                ETT.Zona = row("Zona").ToString
-                ETT.ZonaAdo = row("ZonaAdo").ToString
-                ETT.AdoPer = row("AdoPer").ToString
+                Dim wScuola As New ANSCU0F
+                wScuola.Utente = row("Utente").ToString
+                wScuola.Data = row("Data")
+                wScuola.Ann = row("Ann").ToString
+                wScuola.CodScu = row("CodScu")
+                wScuola.CodMeccanografico = row("CodMeccanografico").ToString
+                wScuola.Scuola = row("Scuola").ToString
+                wScuola.Indi = row("Indi").ToString
+                wScuola.Cap = row("Cap").ToString
+                wScuola.IdComune = row("IdComune")
+                wScuola.IdProvincia = row("IdProvincia")
+                wScuola.Tel = row("Tel").ToString
+                wScuola.Tel2 = row("Tel2").ToString
+                wScuola.Fax = row("Fax").ToString
+                wScuola.Email = row("Email").ToString
+                wScuola.Internet = row("Internet").ToString
+                wScuola.TipoIstituto = row("TipoIstituto").ToString
+                wScuola.AdozioniPersonali = row("AdozioniPersonali")
+                wScuola.Dis = row("Dis").ToString
+                wScuola.Zona = row("Zona").ToString
+                wScuola.ZonaAdo = row("ZonaAdo").ToString
+                wScuola.AdoPer = row("AdoPer").ToString
                 ' CodAgg is required here, while the constructors tolerate its absence.
-                ETT.CodAgg = row("CodAgg")
-                dbList.Add(ETT)
+                wScuola.CodAgg = row("CodAgg")
+                dbList.Add(wScuola)
 
             Next
 

@@ -37,12 +37,12 @@ Public Class APP_MENU
         If res Is Nothing OrElse res.Rows.Count = 0 Then
             Return lMenu
         End If
-        For Each svr In res.Rows
+        For Each riga In res.Rows
             Dim iMenu As New APP_MENU
-            iMenu.id = svr("id")
-            iMenu.Padre = svr("Padre")
-            iMenu.Livello = svr("Livello")
-            iMenu.NomeMenu = svr("nomeMenu")
+            iMenu.id = riga("id")
+            iMenu.Padre = riga("Padre")
+            iMenu.Livello = riga("Livello")
+            iMenu.NomeMenu = riga("nomeMenu")
             lMenu.Add(iMenu)
         Next
         Return lMenu

@@ -8,13 +8,13 @@ Namespace Query
 Public Class ANEDI0F
     Public Function GetMaxCODICE(ByRef iResult As Integer, ByRef Err As String) As Boolean
         Dim ssql As String
-        Dim iDima As DataTable
+        Dim dtMax As DataTable
         ' Codes from 100000 up are kept apart from this count (GetRecordEditoriAlternativi and
         ' Cancella_RecordArezzo work on CODED>100000), so the maximum covers only the lower range.
         ssql = "SELECT MAX(CODED) FROM ANEDI0F WHERE CODED <100000"
-        iDima = Nothing
+        dtMax = Nothing
         Try
-            iDima = Dbbind.Popola(ssql, Err)
+            dtMax = Dbbind.Popola(ssql, Err)
         Catch ex As Exception
             Return False
         End Try
@@ -22,7 +22,7 @@ Public Class ANEDI0F
         ' a Nothing table, land here as 0 while the function still returns True. Only an exception
         ' from Popola gives False.
         Try
-            iResult = Convert.ToInt32(iDima.Rows(0).Item(0))
+            iResult = Convert.ToInt32(dtMax.Rows(0).Item(0))
         Catch ex As Exception
             iResult = 0
         End Try
