@@ -93,23 +93,23 @@ Public Class FrmPrenotazioni
         EffettuaAggiorna()
     End Sub
     Private Sub TDel_Click(sender As Object, e As EventArgs) Handles TDel.Click
-        Dim Risposta As Integer
+        Dim CodiceCliente As Integer
         If (IGridPrenotazione.SelectedRows.Count = 0) Then
             MessageBox.Show("Selezionare La riga per cui si vuole effettuare la cancellazione della Prenotazione", "Cancellazione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
-        Risposta = SelezionaRiga() 'Torno il codice cliente
+        CodiceCliente = SelezionaRiga() 'Torno il codice cliente
         ' -1 means a group header row was selected, so the selection moves to the row just below
         ' it, the first reservation of that group, and the client code is read again.
-        If Risposta = -1 Then
+        If CodiceCliente = -1 Then
             'non è una riga ma l'header di una gruppo , mi posizione sulla prossima
             Dim Posizione As Integer = IGridPrenotazione.SelectedRows(0).Index
             IGridPrenotazione.Rows(Posizione + 1).Selected = True
             IGridPrenotazione.PerformAction(TenTec.Windows.iGridLib.iGActions.MoveToFirstRow)
             IGridPrenotazione.PerformAction(TenTec.Windows.iGridLib.iGActions.ScrollBarDown)
             IGridPrenotazione.CurRow = IGridPrenotazione.Rows(Posizione + 1)
-            Risposta = SelezionaRiga()
+            CodiceCliente = SelezionaRiga()
 
         End If
         Dim StatoOkCancellazione As Integer
@@ -118,7 +118,7 @@ Public Class FrmPrenotazioni
         Catch ex As Exception
             Exit Sub
         End Try
-        CancellaRiga(Risposta)
+        CancellaRiga(CodiceCliente)
 
         Dim oPrenotazioni As New TBL_PRENOTAZIONI
         _pErrore = ""
@@ -130,10 +130,10 @@ Public Class FrmPrenotazioni
         ApplicaFiltri()
     End Sub
     Private Sub TModifica_Click(sender As Object, e As EventArgs) Handles TModifica.Click
-        Dim Risposta As Integer = SelezionaRiga() 'Torno il codice cliente
+        Dim CodiceCliente As Integer = SelezionaRiga() 'Torno il codice cliente
         Dim objPrenota As New TBL_PRENOTAZIONI
         objPrenota._AllineaPrezziConLibri(_pErrore)
-        Dim frmaddPren As New FrmAddPrenotazione2(Risposta)
+        Dim frmaddPren As New FrmAddPrenotazione2(CodiceCliente)
         frmaddPren.ShowDialog()
         EffettuaAggiorna()
     End Sub
@@ -175,19 +175,19 @@ Public Class FrmPrenotazioni
 
     Private Sub T_Fatturazione_Click(sender As Object, e As EventArgs) Handles T_Fatturazione.Click
         Dim i As Integer = 0
-        Dim Condition As Object = Nothing
+        Dim StatoRiga As Object = Nothing
         _pErrore = ""
         Dim CodiceCliente As Integer = SelezionaRiga()
-        Dim Objcli As New TBL_PRENOTAZIONI()
+        Dim oPrenotazioniCliente As New TBL_PRENOTAZIONI()
 
-        Objcli.CodCli = CodiceCliente
+        oPrenotazioniCliente.CodCli = CodiceCliente
         If (CodiceCliente = -1) Then
             MessageBox.Show("Si è cliccato sulla testata della denominazione " & vbCrLf & "si prega di cliccare su un riga della prenotazione ", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
 
         End If
 
-        Dim dati_prenotazioni As DataTable = Objcli._GetElencoPrenotazioniJOIN_asDataTable(Objcli, False, _pErrore, False)
+        Dim dati_prenotazioni As DataTable = oPrenotazioniCliente._GetElencoPrenotazioniJOIN_asDataTable(oPrenotazioniCliente, False, _pErrore, False)
         Dim IDREC_DATASOURCE() As Integer = Nothing
 
         Dim j As Integer = 1
@@ -199,11 +199,11 @@ Public Class FrmPrenotazioni
         End If
         For i = 0 To dati_prenotazioni.Rows.Count - 1
 
-            Condition = dati_prenotazioni.Rows(i)("FkStato")
+            StatoRiga = dati_prenotazioni.Rows(i)("FkStato")
 
             ' Only reservations in state 200 or 500 are handed to the invoice form. If none match,
             ' IDREC_DATASOURCE stays Nothing and the form opens with no reservation IDs.
-            If (Condition = 200 OrElse Condition = 500) Then
+            If (StatoRiga = 200 OrElse StatoRiga = 500) Then
                 ' The array grows by one for each match, and j is always the count of matches plus
                 ' one.
                 Array.Resize(IDREC_DATASOURCE, j)
@@ -559,23 +559,23 @@ Public Class FrmPrenotazioni
         SelezionaRiga()
     End Sub
     Private Sub IGridPrenotazione_DoubleClick(sender As Object, e As EventArgs) Handles IGridPrenotazione.DoubleClick
-        Dim Risposta As Integer = SelezionaRiga() 'Torno il codice cliente
+        Dim CodiceCliente As Integer = SelezionaRiga() 'Torno il codice cliente
         ' As in TDel_Click, a negative code means a group header row, and the selection moves to
         ' the row just below it.
-        If Risposta < 0 Then
+        If CodiceCliente < 0 Then
             'non è una riga ma l'header di una gruppo , mi posizione sulla prossima
             Dim Posizione As Integer = IGridPrenotazione.SelectedRows(0).Index
             IGridPrenotazione.Rows(Posizione + 1).Selected = True
             IGridPrenotazione.PerformAction(TenTec.Windows.iGridLib.iGActions.MoveToFirstRow)
             IGridPrenotazione.PerformAction(TenTec.Windows.iGridLib.iGActions.ScrollBarDown)
             IGridPrenotazione.CurRow = IGridPrenotazione.Rows(Posizione + 1)
-            Risposta = SelezionaRiga()
+            CodiceCliente = SelezionaRiga()
 
         End If
 
         Dim objPrenota As New TBL_PRENOTAZIONI
         objPrenota._AllineaPrezziConLibri(_pErrore)
-        Dim frmaddPren As New FrmAddPrenotazione2(Risposta)
+        Dim frmaddPren As New FrmAddPrenotazione2(CodiceCliente)
         frmaddPren.ShowDialog()
         Dim oPrenotazioni As New TBL_PRENOTAZIONI
         _pErrore = ""
