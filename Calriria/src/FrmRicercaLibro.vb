@@ -354,7 +354,7 @@ Public Class FrmRicercaLibro
 
 #Region " BLOCCO PER PULSANTI FORM "
 
-    Private Sub CmdEsciTS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
+    Private Sub CmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
         ' Nothing tells the calling form that the search was abandoned without a selection.
         _oSetLibriSel = Nothing
         Me.Hide()

@@ -236,7 +236,7 @@ Public Class FrmRicevuti
         Me.Dispose()
 
     End Sub
-    Private Sub CmdEsciTS2_Click(sender As Object, e As EventArgs) Handles CmdEsci.Click
+    Private Sub CmdEsci_Click(sender As Object, e As EventArgs) Handles CmdEsci.Click
         Me.Close()
         Me.Dispose()
 

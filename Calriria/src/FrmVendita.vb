@@ -148,7 +148,7 @@ Public Class FrmVendita
 
     End Sub
 
-    Private Sub txtCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCli.TextChanged
+    Private Sub TxtCli_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtCli.TextChanged
         Dim sFIltro As String = ""
 
         If Me.TxtCli.Text.Trim.Length > 0 Then

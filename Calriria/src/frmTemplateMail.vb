@@ -222,16 +222,16 @@ Public Class FrmTemplateMail
     End Sub
 
   
-    Private Sub TextBoxXSubjectMail_ButtonCustomClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMailOggetto.ButtonCustomClick
+    Private Sub txtMailOggetto_ButtonCustomClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMailOggetto.ButtonCustomClick
         Me.txtMailOggetto.Text = ""
     End Sub
 
-    Private Sub TextBoxXSendCcMail_ButtonCustomClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMailCC.ButtonCustomClick
+    Private Sub txtMailCC_ButtonCustomClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMailCC.ButtonCustomClick
         Me.txtMailCC.Text = ""
     End Sub
 
 
-    Private Sub TextBoxXSendToMail_ButtonCustomClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtMailTO.ButtonCustomClick
+    Private Sub TxtMailTO_ButtonCustomClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtMailTO.ButtonCustomClick
         Me.TxtMailTO.Text = ""
     End Sub
 End Class
