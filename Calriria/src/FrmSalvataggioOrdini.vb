@@ -145,24 +145,24 @@ Public Class FrmSalvataggioOrdini
                 Dim rowNuova As DataRow = _dtTabellaInserimento.NewRow
                 rowNuova("ID") = 1
                 rowNuova("NumeroOrdine") = 0
-                Dim str_campo As String = "CODCLI"
-                Dim str_campo1 As String = "Denominazione"
+                Dim campoCodiceCliente As String = "CODCLI"
+                Dim campoDenominazione As String = "Denominazione"
                 Try
                     Dim CS As Integer = r("CodCli")
                 Catch ex As Exception
-                    str_campo = "CodiceCliente"
+                    campoCodiceCliente = "CodiceCliente"
                 End Try
                 Try
                     Dim CS As String = r("Denominazione")
                 Catch ex As Exception
-                    str_campo1 = "DenominazioneCliente"
+                    campoDenominazione = "DenominazioneCliente"
                 End Try
 
-                rowNuova("CodiceCliente") = r(str_campo)
+                rowNuova("CodiceCliente") = r(campoCodiceCliente)
 
                 ' A customer code of zero or less means no customer, so the name is left empty.
-                If r(str_campo) > 0 Then
-                    rowNuova("DenominazioneCLiente") = r(str_campo1)
+                If r(campoCodiceCliente) > 0 Then
+                    rowNuova("DenominazioneCLiente") = r(campoDenominazione)
                 Else
                     rowNuova("DenominazioneCLiente") = ""
                 End If
@@ -380,7 +380,7 @@ Public Class FrmSalvataggioOrdini
             System.Windows.Forms.Application.DoEvents()
             ' QtaOrd is read as Integer for every row, even unmodified ones, so a DBNull here
             ' throws.
-            Dim valore As Integer = r("QtaOrd")
+            Dim qtaOrdinata As Integer = r("QtaOrd")
 
 
             LblMessaggio.Text = "Elaborazione Riga " & indR.ToString & " di " & _dtRigheDaSalvare.Rows.Count
@@ -395,7 +395,7 @@ Public Class FrmSalvataggioOrdini
                     Select Case CInt(r("isModificato").ToString)
                         Case 1
                             'Ordine nuovo
-                            InserisciOrdineManutenzione(dtInserimento, valore)
+                            InserisciOrdineManutenzione(dtInserimento, qtaOrdinata)
 
                         Case 2
                             ModificaOrdineManutenzione(r)

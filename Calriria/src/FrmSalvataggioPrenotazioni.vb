@@ -90,11 +90,11 @@ Public Class FrmSalvataggioPrenotazioni
         _pErrore = ""
         Application.DoEvents()
         LblMessaggio.Text = "Sincronizzazione Caparra "
-        Dim iACli0F As New ANACLI0F(_CodCli)
+        Dim oCliente As New ANACLI0F(_CodCli)
         ' The deposit is written before any reservation line, even when it is zero.
-        iACli0F.Caparra = _VCaparra1
+        oCliente.Caparra = _VCaparra1
         _pErrore = ""
-        iACli0F._Modifica(iACli0F, _pErrore)
+        oCliente._Modifica(oCliente, _pErrore)
         Dim tPrID As Integer = -1
         ' Stops the timer so this save runs once; both paths end by closing and disposing the
         ' form.
@@ -102,10 +102,10 @@ Public Class FrmSalvataggioPrenotazioni
         'Verifico se il cliente ha delle preNotazioni in corso --->senò mi mette essi in errore
         _CPrenotazioni = New TBL_PRENOTAZIONI
         _CPrenotazioni.CodCli = _CodCli
-        Dim idtTemp As DataTable = _CPrenotazioni._GetElencoPrenotazioni_asDataTable(_CPrenotazioni, _pErrore, False, False, Nothing)
+        Dim dtPrenotazioniCliente As DataTable = _CPrenotazioni._GetElencoPrenotazioni_asDataTable(_CPrenotazioni, _pErrore, False, False, Nothing)
         ' A customer with no reservations yet gets every new row as Prenotato with FkStato 0, or
         ' Prenotato Con Caparra with FkStato 10 when a deposit was given.
-        If idtTemp Is Nothing OrElse idtTemp.Rows.Count = 0 Then
+        If dtPrenotazioniCliente Is Nothing OrElse dtPrenotazioniCliente.Rows.Count = 0 Then
             SoloInserisci()
             Me.Close()
             Me.Dispose()
