@@ -98,7 +98,7 @@ Partial Public Class FrmSchedaLibro
     Private Sub PopolaMagazzino()
         ' Each origin is wrapped in single quotes and joined by commas. The whole string goes to
         ' the call as is, so keep that format when adding an origin.
-        Dim MagazzinoSCA As String = "'RIASSORTIMENTO','MAGAZZINO','BANCO','PRENOTAZIONE A CLIENTE','RICEVUTO DA PRENOTAZIONE'"
+        Dim Provenienze As String = "'RIASSORTIMENTO','MAGAZZINO','BANCO','PRENOTAZIONE A CLIENTE','RICEVUTO DA PRENOTAZIONE'"
         ObjMagazzino.isbn = txtIsbn.Text
         ' The period starts on 1 January of the current year, for example "01/01/2024". Day and
         ' month are both 01, so CDate reads the same date whether the culture puts the day or the
@@ -107,9 +107,9 @@ Partial Public Class FrmSchedaLibro
         _pErrore = ""
         ' The "CAR" call must run before the variable is reassigned below, because the same
         ' variable carries both origin lists.
-        DtMagazzinoCAR = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, MagazzinoSCA, "CAR", _pErrore)
-        MagazzinoSCA = "'CONSEGNA PRENOTAZIONE','VENDUTO AL BANCO'"
-        DtMagazzinoSCA = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, MagazzinoSCA, "SCA", _pErrore)
+        DtMagazzinoCAR = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, Provenienze, "CAR", _pErrore)
+        Provenienze = "'CONSEGNA PRENOTAZIONE','VENDUTO AL BANCO'"
+        DtMagazzinoSCA = ObjMagazzino._GetConteggiProvenienzaIN(ObjMagazzino, Provenienze, "SCA", _pErrore)
 
         ' Columns 0, 1 and 2 of the first row are read as new, used and sample. The result must
         ' have at least one row and three columns. A blank value, such as a DBNull turned to text,
