@@ -92,7 +92,7 @@ Public Class FrmAddCarico
     End Sub
 
     'Carico Database e imposto i dati 
-    Private Sub FrmMagazzino_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAddCarico_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         DDataDoc.Value = Now
 
@@ -130,7 +130,7 @@ Public Class FrmAddCarico
 
     End Sub
 
-    Private Sub FrmMagazzino_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmAddCarico_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.WindowState = FormWindowState.Normal
 
 
@@ -758,7 +758,7 @@ Public Class FrmAddCarico
         End If
     End Sub
 
-    Private Sub Dgv_Righe_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles IGridCarico.CellEndEdit
+    Private Sub IGridCarico_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles IGridCarico.CellEndEdit
         Dim _DCell As DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell
         _DCell = TryCast(IGridCarico.CurrentCell, DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell)
         If _DCell Is Nothing Then

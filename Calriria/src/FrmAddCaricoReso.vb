@@ -86,7 +86,7 @@ Public Class FrmAddCaricoReso
         End If
         CaricaDataTableAutoClienti()
     End Sub
-    Private Sub FrmMagazzino_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAddCaricoReso_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.DDataDoc.Value = Now
         ' Starts from the value returned by _getMaxNumeroDocumento. The field is disabled in the
         ' designer, so the user cannot change it.
@@ -108,7 +108,7 @@ Public Class FrmAddCaricoReso
         End If
     End Sub
 
-    Private Sub FrmMagazzino_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FrmAddCaricoReso_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.WindowState = FormWindowState.Normal
 
         If Me._IIsbnEsterno.Trim.Length > 0 Then
@@ -711,7 +711,7 @@ Public Class FrmAddCaricoReso
         txtISBN.Focus()
     End Sub
 
-    Private Sub Dgv_Righe_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles IGridCarico.CellEndEdit
+    Private Sub IGridCarico_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles IGridCarico.CellEndEdit
         Dim _DCell As DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell = TryCast(IGridCarico.CurrentCell, DevComponents.DotNetBar.Controls.DataGridViewDoubleInputCell)
         If Not _DCell Is Nothing Then
             Dim _DCol As DevComponents.DotNetBar.Controls.DataGridViewDoubleInputColumn = TryCast(IGridCarico.Columns(e.ColumnIndex), DevComponents.DotNetBar.Controls.DataGridViewDoubleInputColumn)

@@ -161,7 +161,7 @@ Public Class FrmAdozioniPerClassi
         Me.Enabled = True
     End Sub
 
-    Private Sub CmdEsciTS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
+    Private Sub CmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
         Me.Close()
         Me.Dispose()
     End Sub

@@ -111,7 +111,7 @@ Public Class frmAddScarico
         CaricaDataTableAutoComplete()
     End Sub
 #End Region
-    Private Sub FrmMagazzino_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmAddScarico_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Each document type has its own counter, so a supplier return and an ordinary unload can
         ' carry the same number.
         DDataDoc.Value = Now
@@ -139,7 +139,7 @@ Public Class frmAddScarico
         End If
     End Sub
 
-    Private Sub FrmMagazzino_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+    Private Sub frmAddScarico_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         Me.WindowState = Windows.Forms.FormWindowState.Normal
 
         If _IIsbnEsterno.Trim.Length > 0 Then
@@ -645,7 +645,7 @@ Ultimo:
         txtISBN.Focus()
         Exit Sub
     End Sub
-    Private Sub Dgv_Righe_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles IGridCarico.CellEndEdit
+    Private Sub IGridCarico_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles IGridCarico.CellEndEdit
         Dim Currentcell As DataGridViewDoubleInputCell
         Dim CurrentColumn As DataGridViewDoubleInputColumn
         Dim ISBN As String
