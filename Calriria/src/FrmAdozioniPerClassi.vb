@@ -429,8 +429,8 @@ Public Class FrmAdozioniPerClassi
     End Sub
    
     Private Sub ControllaInserimenti()
-        Dim iTotalil As Integer = IGridRisultato.Rows.Count
-        Dim iTotalilCosto As Double = 0
+        Dim iNumeroTotale As Integer = IGridRisultato.Rows.Count
+        Dim iCostoTotale As Double = 0
 
         Dim iNumeroDaAcquistare As Integer = 0
         Dim iCostoGgiaAcquistare As Double = 0
@@ -445,7 +445,7 @@ Public Class FrmAdozioniPerClassi
             ' Rows with an empty price count in lblTotNumero only. They add to no cost, get no
             ' colour and are never counted as to buy.
             If IGridRisultato.Rows(i).Cells("Euro").Value.ToString.Trim.Length > 0 Then
-                iTotalilCosto += IGridRisultato.Rows(i).Cells("Euro").Value
+                iCostoTotale += IGridRisultato.Rows(i).Cells("Euro").Value
 
                 ' Any error on a row is swallowed. That row keeps its price in the list total but
                 ' gets no colour and no to-buy count.
@@ -492,8 +492,8 @@ Public Class FrmAdozioniPerClassi
             lblTotDaAcquitare.Text = iNumeroDaAcquistare.ToString
             lblTotCostoDaAcquistare.Text = iCostoGgiaAcquistare.ToString
         End If
-        lblTotCosto.Text = iTotalilCosto.ToString.Trim
-        lblTotNumero.Text = iTotalil.ToString.Trim
+        lblTotCosto.Text = iCostoTotale.ToString.Trim
+        lblTotNumero.Text = iNumeroTotale.ToString.Trim
 
     End Sub
     Private Sub CreaSchemaAdozioni()
