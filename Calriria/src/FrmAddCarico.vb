@@ -395,8 +395,7 @@ Public Class FrmAddCarico
         ' compared in upper case.
         For i = 0 To IGridCarico.ColumnCount - 1
 
-            Dim _ColName As String = IGridCarico.Columns(i).Name.ToUpper
-            Select Case _ColName
+            Select Case IGridCarico.Columns(i).Name.ToUpper
 
 
                 Case "ISBN"
@@ -803,8 +802,7 @@ Public Class FrmAddCarico
 
     Private Sub CmdSchedaLibro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSchedaLibro.Click
 
-        Dim iIsbn As String = txtISBN.Text.Trim
-        Dim _cLibro As New dbutility.CalriRia.Database.Mapping.ANLIB0F(iIsbn)
+        Dim _cLibro As New dbutility.CalriRia.Database.Mapping.ANLIB0F(txtISBN.Text.Trim)
 
         If _cLibro.CDPAR < 0 Then
 

@@ -548,8 +548,7 @@ Public Class FrmAddCaricoReso
         _DwAutcompletamentoClienti = _DtClienti.DefaultView
         ' Prefix match on the upper-cased text, with quotes doubled so a name containing an
         ' apostrophe does not break the filter.
-        Dim StrFiltro As String = "  NOME Like '" & EscapeLike(Me.txtCliente.Text.Replace("'", "''").ToUpper) & "%'"
-        _DwAutcompletamentoClienti.RowFilter = StrFiltro
+        _DwAutcompletamentoClienti.RowFilter = "  NOME Like '" & EscapeLike(Me.txtCliente.Text.Replace("'", "''").ToUpper) & "%'"
         Select Case _DwAutcompletamentoClienti.Count
             ' No match shows a message but leaves _idCliente as it was, so an earlier selection
             ' still counts.
@@ -740,8 +739,7 @@ Public Class FrmAddCaricoReso
     End Sub
 
     Private Sub CmdSchedaLibro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSchedaLibro.Click
-        Dim CDISBN As String = Me.txtISBN.Text.Trim
-        Dim cLibro As New ANLIB0F(CDISBN)
+        Dim cLibro As New ANLIB0F(Me.txtISBN.Text.Trim)
         If cLibro.CDPAR < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf _
                         & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)

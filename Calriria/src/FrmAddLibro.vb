@@ -512,9 +512,8 @@ Public Class FrmAddLibro
             Dim dv As DataView = PublicDataTable.pLibri.DefaultView
             ' Single quotes are doubled so an ISBN containing one cannot break the RowFilter
             ' expression.
-            Dim FilterExpr As String = " CODISBN='" & txtIsbn.Text.Trim.Replace("'", "''") & "'"
             ' The filter is set on the DefaultView of the shared pLibri table, not on a new view.
-            dv.RowFilter = FilterExpr
+            dv.RowFilter = " CODISBN='" & txtIsbn.Text.Trim.Replace("'", "''") & "'"
 
             If dv.Count > 0 Then
                 MessageBox.Show("Attenzione " & ControlChars.NewLine & "Il Codice ISBN " & txtIsbn.Text & " Corrisponde al Libro " & ControlChars.NewLine & dv(0).Row("Titolo").ToString & " già prensente in archivio", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -665,8 +665,7 @@ Public Class FrmAggiornaWeb
 
                     ' Single quotes are doubled because the ISBN is placed inside a quoted literal
                     ' of the DataView filter expression.
-                    Dim StrRowFilter As String = " codisbn ='" & drPrenota("codisbn").ToString.Replace("'", "''") & "'"
-                    view1.RowFilter = StrRowFilter
+                    view1.RowFilter = " codisbn ='" & drPrenota("codisbn").ToString.Replace("'", "''") & "'"
 
                     If view1.Count > 0 Then
 

@@ -537,8 +537,7 @@ Partial Public Class FrmAnagraficaCli2
     ''' </summary>
     Private Sub DgvClienti_ColHdrClick(ByVal sender As Object, ByVal e As TenTec.Windows.iGridLib.iGColHdrClickEventArgs) Handles DgvClienti.ColHdrClick
 
-        Dim Col As Integer = e.ColIndex
-        If Col <> -1 Then Exit Sub
+        If e.ColIndex <> -1 Then Exit Sub
 
         If DgvClienti.Rows.Count > 0 Then
             If DgvClienti.SelectedRows.Count = 0 Then

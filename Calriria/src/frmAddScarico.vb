@@ -677,8 +677,7 @@ Ultimo:
 
     Private Sub CmdSchedaLibro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSchedaLibro.Click
         ' Looks up the book from the ISBN box, not from the selected grid row.
-        Dim Isbn As String = txtISBN.Text.Trim
-        Dim cLibri As New ANLIB0F(Isbn)
+        Dim cLibri As New ANLIB0F(txtISBN.Text.Trim)
         If cLibri.CDPAR < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
