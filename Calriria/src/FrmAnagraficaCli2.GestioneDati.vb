@@ -213,7 +213,7 @@ Partial Public Class FrmAnagraficaCli2
             ' Columns are matched on their upper-cased header text, and any column not listed here
             ' is hidden.
             For i = 0 To Me.IGridincassi.Cols.Count - 1
-                Select Case Me.IGridincassi.Cols(i).Text.ToUpper
+                Select Case CType(Me.IGridincassi.Cols(i).Text, String).ToUpper
 
                     Case "INCASSO"
                         Me.IGridincassi.Cols(i).Text = "incasso"
