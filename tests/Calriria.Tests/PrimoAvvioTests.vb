@@ -107,7 +107,7 @@ Public Class PrimoAvvioTests
         End Using
     End Sub
 
-    ''' <summary>the first start of an unregistered install offers the purchase; the licence service refuses it and
+    ''' <summary>The first start of an unregistered install offers the purchase; the licence service refuses it and
     ''' the install stays unregistered.</summary>
     <Fact>
     Public Sub PrimoAvvio_AcquistoOffertoERifiutatoDalServizioLicenze()
