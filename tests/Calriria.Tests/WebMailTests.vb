@@ -3,7 +3,7 @@
 Public Class WebMailTests
 
     <Fact>
-    Public Sub SendMail_i_ConsegnaLaMailAlServerSmtpLocale()
+    Public Sub SendMail_Invia_ConsegnaLaMailAlServerSmtpLocale()
         Dim oggetto As String = "Libro arrivato " & Guid.NewGuid().ToString("N")
         Dim porta As Integer = CInt(If(Environment.GetEnvironmentVariable("SMTP_PORT"), "8025"))
         Dim err As String = ""
@@ -15,7 +15,7 @@ Public Class WebMailTests
     End Sub
 
     <Fact>
-    Public Sub SendMail_i_SenzaTestoNonInvia()
+    Public Sub SendMail_Invia_SenzaTestoNonInvia()
         Dim err As String = ""
         Assert.False(New Calriria.SendMail("cliente@example.com", "Vuota", "", System.Net.Mail.MailPriority.Normal).Invia(False, "127.0.0.1", "libreria@localhost", "pwd", 8025, "Libreria", err))
         Assert.Equal("", err)
