@@ -190,15 +190,15 @@ Public Class FrmInviaDB
         sFile = "BCK_" + Me.m_SqlManage.Database + "_" + Me.m_NomeFiliale + "_" + Date.Now.ToString("ddMMyyyy_HHmmss") + ".bak"
         ' Doubling ] keeps the bracketed name intact, and doubling ' keeps the quoted literals
         ' intact.
-        Dim sStr As String = "BACKUP DATABASE [" & Me.m_SqlManage.Database.Replace("]", "]]") & "] "
-        sStr &= "TO DISK = '" & sFile.Replace("'", "''") & "' "
-        sStr &= "WITH NOFORMAT, NOINIT,  NAME = N'" & Me.m_SqlManage.Database.Replace("'", "''") & "-Full Database Backup', "
+        Dim sQuery As String = "BACKUP DATABASE [" & Me.m_SqlManage.Database.Replace("]", "]]") & "] "
+        sQuery &= "TO DISK = '" & sFile.Replace("'", "''") & "' "
+        sQuery &= "WITH NOFORMAT, NOINIT,  NAME = N'" & Me.m_SqlManage.Database.Replace("'", "''") & "-Full Database Backup', "
         ' STATS = 10 reports progress every 10 percent. CHECKSUM verifies page checksums while the
         ' backup is written.
-        sStr &= "SKIP, NOREWIND, NOUNLOAD,  STATS = 10, CHECKSUM "
+        sQuery &= "SKIP, NOREWIND, NOUNLOAD,  STATS = 10, CHECKSUM "
         Dim dsSql As New DataSet
 
-        If Not Me.m_SqlManage.ExecQuery(sStr, dsSql, "BackupQuery", sErr) Then
+        If Not Me.m_SqlManage.ExecQuery(sQuery, dsSql, "BackupQuery", sErr) Then
             Return False
         Else
             sFileBackup = sFile
@@ -214,51 +214,51 @@ Public Class FrmInviaDB
 
         ' Returns one row per file in the backup. Below, the first row is read as the data file
         ' and the second as the log file.
-        Dim sStr As String = "RESTORE FILELISTONLY "
-        sStr &= "FROM DISK = '" & sFileBackup.Replace("'", "''") & "' "
+        Dim sQuery As String = "RESTORE FILELISTONLY "
+        sQuery &= "FROM DISK = '" & sFileBackup.Replace("'", "''") & "' "
         Dim dsSql As New DataSet
 
-        If Not Me.m_SqlManage.ExecQuery(sStr, dsSql, "GetRestoreDetails", sErr) Then
+        If Not Me.m_SqlManage.ExecQuery(sQuery, dsSql, "GetRestoreDetails", sErr) Then
             Return False
         End If
 
         'RITORNO I PARAMETRI
-        Dim rw As DataRow
-        Dim rw2 As DataRow
+        Dim objRowDb As DataRow
+        Dim objRowLog As DataRow
         Try
-            rw = dsSql.Tables("GetRestoreDetails").Rows(0)
+            objRowDb = dsSql.Tables("GetRestoreDetails").Rows(0)
         Catch ex As Exception
 
         End Try
         sLogicalNameDb = ""
         Try
-            sLogicalNameDb = rw("LogicalName").ToString
+            sLogicalNameDb = objRowDb("LogicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del LogicalName Db"
             Return False
         End Try
         sPhysicalNameDb = ""
         Try
-            sPhysicalNameDb = rw("PhysicalName").ToString
+            sPhysicalNameDb = objRowDb("PhysicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del PhysicalName Db"
             Return False
         End Try
         Try
-            rw2 = dsSql.Tables("GetRestoreDetails").Rows(1)
+            objRowLog = dsSql.Tables("GetRestoreDetails").Rows(1)
         Catch ex As Exception
 
         End Try
         sLogicalNameLog = ""
         Try
-            sLogicalNameLog = rw2("LogicalName").ToString
+            sLogicalNameLog = objRowLog("LogicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del LogicalName Log"
             Return False
         End Try
         sPhysicalNameLog = ""
         Try
-            sPhysicalNameLog = rw2("PhysicalName").ToString
+            sPhysicalNameLog = objRowLog("PhysicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del PhysicalName Log"
             Return False
