@@ -215,8 +215,8 @@ Public Class FormNuovoAnno
     Private Function GetRestoreDetails(ByVal sFileBackup As String, ByRef sLogicalNameDb As String, ByRef sPhysicalNameDb As String, ByRef sLogicalNameLog As String, ByRef sPhysicalNameLog As String, ByRef sErr As String) As Boolean
 
         Dim Dataset As New DataSet
-        Dim DtDB As DataRow
-        Dim DtLog As DataRow
+        Dim objRowDb As DataRow
+        Dim objRowLog As DataRow
 
 
         ' Determinazione Numero e path del file di LOG e DB.
@@ -232,7 +232,7 @@ Public Class FormNuovoAnno
         Try
 
             ' Recupero i nomi logici ed fisici del DB 
-            DtDB = Dataset.Tables("GetRestoreDetails").Rows(0)
+            objRowDb = Dataset.Tables("GetRestoreDetails").Rows(0)
         Catch ex As Exception
 
         End Try
@@ -240,14 +240,14 @@ Public Class FormNuovoAnno
         ' DB
         sLogicalNameDb = ""
         Try
-            sLogicalNameDb = DtDB.Item("LogicalName").ToString
+            sLogicalNameDb = objRowDb.Item("LogicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del LogicalName Db"
             Return False
         End Try
         sPhysicalNameDb = ""
         Try
-            sPhysicalNameDb = DtDB.Item("PhysicalName").ToString
+            sPhysicalNameDb = objRowDb.Item("PhysicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del PhysicalName Db"
             Return False
@@ -255,7 +255,7 @@ Public Class FormNuovoAnno
 
         Try
             ' Recupero i nomi logici ed fisici del LOG
-            DtLog = Dataset.Tables("GetRestoreDetails").Rows(1)
+            objRowLog = Dataset.Tables("GetRestoreDetails").Rows(1)
         Catch ex As Exception
 
         End Try
@@ -263,14 +263,14 @@ Public Class FormNuovoAnno
         ' LOG
         sLogicalNameLog = ""
         Try
-            sLogicalNameLog = DtLog.Item("LogicalName").ToString
+            sLogicalNameLog = objRowLog.Item("LogicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del LogicalName Log"
             Return False
         End Try
         sPhysicalNameLog = ""
         Try
-            sPhysicalNameLog = DtLog.Item("PhysicalName").ToString
+            sPhysicalNameLog = objRowLog.Item("PhysicalName").ToString
         Catch ex As Exception
             sErr = "Errore durante il tentatico di lettura del PhysicalName Log"
             Return False
@@ -331,7 +331,7 @@ Public Class FormNuovoAnno
 
     Private Function RunClearTabelle(ByRef sErr As String) As Boolean
 
-        Dim beditclienti As Boolean = False
+        Dim bClientiSvuotati As Boolean = False
 
         ' A Nothing or empty list skips the clearing step and counts as success.
         If ArrayTabelleDaCancellare Is Nothing Then
@@ -390,7 +390,7 @@ Public Class FormNuovoAnno
             Select Case ArrayTabelleDaCancellare(i).ToString.Trim.ToUpper
 
                 Case "ANACLI0F"
-                    beditclienti = True
+                    bClientiSvuotati = True
 
 
             End Select
@@ -398,7 +398,7 @@ Public Class FormNuovoAnno
         Next
 
         ' Customer counters are reset only when ANACLI0F was not among the tables cleared.
-        If beditclienti = False Then
+        If bClientiSvuotati = False Then
             If Not UPDATE_TABELLA_CLIENTI(sErr) Then
                 Return False
             End If
