@@ -350,7 +350,7 @@ Public Class FormNuovoAnno
 
             ' Only these tables keep the current year's rows. Any other table in the list is
             ' emptied completely.
-            Select Case ArrayTabelleDaCancellare(i).ToString.ToUpper
+            Select Case ArrayTabelleDaCancellare(i).ToUpper
 
                 Case "TBL_PRENOTAZIONI"
                     ' The year is concatenated before the day and month, so in 2025 the limit
@@ -387,7 +387,7 @@ Public Class FormNuovoAnno
             End If
 
             ' The name is matched ignoring case and surrounding spaces.
-            Select Case ArrayTabelleDaCancellare(i).ToString.Trim.ToUpper
+            Select Case ArrayTabelleDaCancellare(i).Trim.ToUpper
 
                 Case "ANACLI0F"
                     bClientiSvuotati = True
