@@ -325,12 +325,12 @@ Public Class FormScaricaDB
 
     Private Function GetFileSize(ByVal sFilename As String, ByRef iSize As Integer) As Boolean
         Dim sFileSource As String
-        Dim sDest As String
+        Dim sDirFtp As String
 
         sFileSource = m_sFTPServer
         If sFileSource.EndsWith("/") = False Then sFileSource &= "/"
         sFileSource &= m_sFTPDirectory
-        sDest = sFileSource
+        sDirFtp = sFileSource
         If sFileSource.EndsWith("/") = False Then sFileSource &= "/"
         sFileSource &= sFilename.Trim
 
@@ -440,12 +440,12 @@ Public Class FormScaricaDB
     Private Function LoadFtpFiles(ByVal sCodiceFiliale As String) As Boolean
 
         Dim sFileSource As String
-        Dim sDest As String
+        Dim sDirFtp As String
 
         sFileSource = m_sFTPServer
         If sFileSource.EndsWith("/") = False Then sFileSource &= "/"
         sFileSource &= m_sFTPDirectory
-        sDest = sFileSource
+        sDirFtp = sFileSource
         If sFileSource.EndsWith("/") = False Then sFileSource &= "/"
         ' For branch code "05" the request lists "*05_*.zip". The FTP server does the wildcard
         ' matching.
@@ -867,13 +867,13 @@ Public Class FormScaricaDB
         End If
 
 
-        Dim sDest As String
+        Dim sDirFtp As String
         Dim sUrl As String
 
-        sDest = Me.m_sFTPServer
-        If sDest.EndsWith("/") = False Then sDest &= "/"
-        sDest &= Me.m_sFTPDirectory
-        sUrl = sDest
+        sDirFtp = Me.m_sFTPServer
+        If sDirFtp.EndsWith("/") = False Then sDirFtp &= "/"
+        sDirFtp &= Me.m_sFTPDirectory
+        sUrl = sDirFtp
         If sUrl.EndsWith("/") = False Then sUrl &= "/"
         sUrl &= sFileSource.Trim
 
