@@ -37,10 +37,8 @@ Public Class FrmDownload
     End Sub
 
     Public Function AutoUpdate(ByVal RemotePath As String, ByVal PathLocale As String) As Boolean
-        Dim UrlRemoto As String
         Dim Aggiornato As Boolean
         Dim FileElenco As String = "file.Dat"
-        UrlRemoto = RemotePath
         Aggiornato = False
         Dim Contenuto As String
         Dim Lettore As StreamReader
@@ -50,7 +48,7 @@ Public Class FrmDownload
         Try
             ProgressBarX1.Value = 30
             Client = New WebClient()
-            Lettore = New StreamReader(Client.OpenRead(UrlRemoto & FileElenco))
+            Lettore = New StreamReader(Client.OpenRead(RemotePath & FileElenco))
             ProgressBarX1.Value = 35
             Contenuto = Lettore.ReadToEnd()
             Lettore.Close()
