@@ -316,12 +316,12 @@ Partial Public Class SqlContext
         If s(0).Isw("INSERT") Then
             Dim k = If(s.Count > 1 AndAlso s(1).Isw("INTO"), 2, 1)
             If k + 1 < s.Count AndAlso s(k + 1).IsOp("(") Then
-                Dim c1 = CloseParen(s, k + 1)
-                Dim cols = SplitTop(s.GetRange(k + 2, c1 - k - 2))
-                Dim vAt = c1 + 1
+                Dim colsClose = CloseParen(s, k + 1)
+                Dim cols = SplitTop(s.GetRange(k + 2, colsClose - k - 2))
+                Dim vAt = colsClose + 1
                 If vAt + 1 < s.Count AndAlso s(vAt).Isw("VALUES") AndAlso s(vAt + 1).IsOp("(") Then
-                    Dim c2 = CloseParen(s, vAt + 1)
-                    Dim vals = SplitTop(s.GetRange(vAt + 2, c2 - vAt - 2))
+                    Dim valsClose = CloseParen(s, vAt + 1)
+                    Dim vals = SplitTop(s.GetRange(vAt + 2, valsClose - vAt - 2))
                     For q = 0 To Math.Min(cols.Count, vals.Count) - 1
                         If cols(q).Count = 1 AndAlso vals(q).Count = 1 AndAlso vals(q)(0).Text.StartsWith("@") AndAlso IsDateColumn(cols(q)(0).Text) Then res.Add(vals(q)(0).Text)
                     Next
