@@ -26,7 +26,7 @@ Namespace GestoreForm.Controlli
                     ctr.Enabled = False
                 Else
                     ' The edit branch does not set Enabled. A combo disabled earlier stays
-                    ' disabled until PutTextBox_RW is called with False.
+                    ' disabled until PutComboBox_RW is called with False.
                     ctr.BackColor = Calriria.Costanti.Colori.TestoAbilitatoBackColor
                     ctr.ForeColor = Calriria.Costanti.Colori.TestoAbilitatoForeColor
                 End If
@@ -52,7 +52,7 @@ Namespace GestoreForm.Controlli
         ''' <param name="ctl"></param>
         ''' <param name="flagLettura"></param>
         ''' <remarks></remarks>
-        Public Shared Sub PutTextBox_RW(ByRef Ctl As Control, ByVal FlagLettura As Boolean)
+        Public Shared Sub PutComboBox_RW(ByRef Ctl As Control, ByVal FlagLettura As Boolean)
             ' Leggiamo ciò che è passato e testiamo che sia una textbox
             Dim ctr As ComboBox = TryCast(Ctl, ComboBox)
             If Not ctr Is Nothing Then
@@ -76,7 +76,7 @@ Namespace GestoreForm.Controlli
                     For i As Integer = 0 To Ctl.Controls.Count - 1
                         Dim ctrl As Control = Ctl.Controls(i)
                         ' Copied to a local because Ctl is ByRef; Ctl is never reassigned.
-                        PutTextBox_RW(ctrl, FlagLettura)
+                        PutComboBox_RW(ctrl, FlagLettura)
                     Next
                 End If
 
