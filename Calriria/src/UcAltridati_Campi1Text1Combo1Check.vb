@@ -77,7 +77,7 @@ Public Class UcAltridati_Campi1Text1Combo1Check
 
     Public Sub MettiInLettura(ByVal FlagLettura As Boolean, Optional ByVal StatoForm As String = "", Optional ByVal Codice As String = "")
 
-        GestoreForm.Controlli.CaselleTesto.PutTextBox_RW(CType(Me, Control), FlagLettura)
+        GestoreForm.Controlli.CaselleTesto.PutTextBox_RW(Me, FlagLettura)
         'Gestione Controllo Tab in stato di Sola Lettura
         Select Case StatoForm
             Case "INSERIMENTO"
