@@ -145,20 +145,20 @@ Public Class UCAltroCli
 
         _pErrore = ""
         _CEnti = New ANAENT0F
-        Dim Envenuto As DataTable = _CEnti.GetRecord_AsDataTable(_CEnti, _pErrore, False)
+        Dim dtEnti As DataTable = _CEnti.GetRecord_AsDataTable(_CEnti, _pErrore, False)
 
         ' Row 0 is a placeholder with CODENT -1: PulisciControlli selects it by that value, and
         ' the selection handler shows zero discounts for any negative code.
-        Dim newRow As DataRow = Envenuto.NewRow()
+        Dim newRow As DataRow = dtEnti.NewRow()
         newRow.Item("CODENT") = -1
         newRow.Item("ENTE") = "- NESSUN ENTE ASSOCIATO -"
-        Envenuto.Rows.InsertAt(newRow, 0)
+        dtEnti.Rows.InsertAt(newRow, 0)
 
 
         ' Value and display members are set before DataSource so binding uses them at once.
         Me.ComboEnte.ValueMember = "CODENT"
         Me.ComboEnte.DisplayMember = "ENTE"
-        Me.ComboEnte.DataSource = Envenuto
+        Me.ComboEnte.DataSource = dtEnti
 
     End Sub
 
