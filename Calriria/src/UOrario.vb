@@ -35,14 +35,14 @@ Public Class UOrario
         Set(ByVal value As String)
             ' A value without ":" leaves both fields unchanged.
             If value.Contains(":") Then
-                Dim a() = value.Split(":")
-                If a(0).Trim.Length = 0 Then a(0) = "0"
-                If a(1).Trim.Length = 0 Then a(1) = "00"
+                Dim parti() = value.Split(":")
+                If parti(0).Trim.Length = 0 Then parti(0) = "0"
+                If parti(1).Trim.Length = 0 Then parti(1) = "00"
 
                 ' Out-of-range parts wrap and are not zero-padded: "25:75" becomes "1:15", "08:05"
                 ' becomes "8:5".
-                TxtBoxOra.Text = (CInt(a(0).ToString) Mod 24).ToString
-                TxtMinuti.Text = (CInt(a(1).ToString) Mod 60).ToString
+                TxtBoxOra.Text = (CInt(parti(0).ToString) Mod 24).ToString
+                TxtMinuti.Text = (CInt(parti(1).ToString) Mod 60).ToString
                 TxtBoxOra_LostFocus(TxtBoxOra, EventArgs.Empty)
             End If
         End Set
