@@ -49,18 +49,18 @@ Partial Public Class MDIMain
     ''' </summary>
     Private Sub BntAssistenza_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BntAssistenza.Click
 
-        Dim myP As System.Diagnostics.Process()
-        Dim pp As System.Diagnostics.Process
+        Dim processi As System.Diagnostics.Process()
+        Dim processo As System.Diagnostics.Process
         Dim _Generic As FileUtility.Generic
-        myP = Process.GetProcesses()
-        For Each pp In myP
+        processi = Process.GetProcesses()
+        For Each processo In processi
 
             Try
-                If pp.ProcessName.ToUpper.StartsWith("SUPREMO") Then
-                    pp.Kill()
+                If processo.ProcessName.ToUpper.StartsWith("SUPREMO") Then
+                    processo.Kill()
                     ' Waiting for exit ensures the tool is gone before the support file opens; a
                     ' failure is ignored so the remaining processes are still checked.
-                    pp.WaitForExit()
+                    processo.WaitForExit()
                 End If
             Catch ex As Exception
 
