@@ -31,7 +31,7 @@ Partial Public Class FrmVenditeMultiple
         Dim row As DataRow
         Dim rowfrontend As DataRow
         Dim Numrighe As Integer = 0
-        Dim item As New ANLIB0F(iCdPar)
+        Dim oLibro As New ANLIB0F(iCdPar)
 
         If _HashIdLibri IsNot Nothing Then
             Numrighe = _HashIdLibri.Count
@@ -52,7 +52,7 @@ Partial Public Class FrmVenditeMultiple
 
             row("DataIns") = Now
             row("NDoc") = TxtNumDoc.Text
-            row("ISBN") = item.CODISBN
+            row("ISBN") = oLibro.CODISBN
             row("Fk_Analib") = iCdPar
             Select Case itipoQta
                 Case 1 ' nuovo
@@ -85,10 +85,10 @@ Partial Public Class FrmVenditeMultiple
             '   _DtFrontEnd
             '------------------------
 
-            rowfrontend("Isbn") = item.CODISBN
+            rowfrontend("Isbn") = oLibro.CODISBN
             rowfrontend("Fk_ANALIB") = iCdPar
-            rowfrontend("Titolo") = item.TITOLO
-            rowfrontend("Autore") = item.AUTORE
+            rowfrontend("Titolo") = oLibro.TITOLO
+            rowfrontend("Autore") = oLibro.AUTORE
 
             Select Case itipoQta
                 Case 1 ' nuovo
@@ -129,14 +129,14 @@ Partial Public Class FrmVenditeMultiple
             If IFlagDaRicerca = False Then
                 rowfrontend("SottoScorta") = CkInserissciSottoScorta.Checked
             Else
-                Call popolaMagazzino(item.CODISBN, IFlagDaRicerca)
+                Call popolaMagazzino(oLibro.CODISBN, IFlagDaRicerca)
                 rowfrontend("SottoScorta") = False
             End If
 
             rowfrontend("Giacenza1") = iGiacenza1.Value
             rowfrontend("Giacenza2") = iGiacenza2.Value
             rowfrontend("Giacenza3") = iGiacenza3.Value
-            rowfrontend("Prezzo") = item.EURO
+            rowfrontend("Prezzo") = oLibro.EURO
             rowfrontend("PREZZO_SCONTATO") = prezzo
             rowfrontend("Tot") = iQuantita * prezzo
             ' ConnettiGriglia recomputes this total from the Tot column. So this running sum only

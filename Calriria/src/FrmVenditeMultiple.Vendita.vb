@@ -210,7 +210,7 @@ Partial Public Class FrmVenditeMultiple
         Dim cliente As ANACLI0F
         Dim codCliOrdine As Integer
         Dim dt As DataTable
-        Dim objMag As ANLIB0F
+        Dim oLibro As ANLIB0F
 
         ' Customer 9999 stands for the shop itself in counter sales. A CODCLI below zero after
         ' loading is treated as not found, so the record is created here as an occasional
@@ -252,7 +252,7 @@ Partial Public Class FrmVenditeMultiple
             ' quantity 1 at list price EURO with no discount, whatever quantity was sold.
             If _DtFrontEnd.Rows(i)("SottoScorta") = True Then
                 Dim row As DataRow
-                objMag = New ANLIB0F(CInt(_DtFrontEnd.Rows(i)("Fk_ANALIB").ToString))
+                oLibro = New ANLIB0F(CInt(_DtFrontEnd.Rows(i)("Fk_ANALIB").ToString))
 
                 row = dt.NewRow
                 row("ID") = 0
@@ -261,15 +261,15 @@ Partial Public Class FrmVenditeMultiple
                 row("ISBN") = _DtFrontEnd.Rows(i)("ISBN")
                 row("FkAnalib") = _DtFrontEnd.Rows(i)("Fk_ANALIB")
                 ' An empty CODMAT is stored as -1 in FkMat.
-                If objMag.CODMAT.ToString.Trim.Length > 0 Then
-                    row("FkMat") = objMag.CODMAT
+                If oLibro.CODMAT.ToString.Trim.Length > 0 Then
+                    row("FkMat") = oLibro.CODMAT
                 Else
                     row("FkMat") = -1
                 End If
                 row("QUANTITA") = 1
-                row("PzzoUnitario") = objMag.EURO
+                row("PzzoUnitario") = oLibro.EURO
                 row("Sconto") = 0
-                row("TOTALE") = objMag.EURO * 1
+                row("TOTALE") = oLibro.EURO * 1
                 row("DataPrenotazione") = Now
                 row("DataOrdine") = Convert.DBNull
                 row("DataRicevuto") = Convert.DBNull
@@ -311,15 +311,15 @@ Partial Public Class FrmVenditeMultiple
         If _InLoading Then Exit Sub
         Dim sIndex As Integer = cmbSconti.SelectedIndex
 
-        Dim dtTemp As DataTable
+        Dim dtSconti As DataTable
 
-        dtTemp = cmbSconti.DataSource
+        dtSconti = cmbSconti.DataSource
 
         ' The Tag of each condition checkbox holds the chosen tier's discount percentage for new,
         ' used and sample copies. Every price formula reads the percentage from there.
-        CkQta1.Tag = dtTemp.Rows(sIndex)("Sconto1")
-        ckQta2.Tag = dtTemp.Rows(sIndex)("Sconto2")
-        CkQta3.Tag = dtTemp.Rows(sIndex)("Sconto3")
+        CkQta1.Tag = dtSconti.Rows(sIndex)("Sconto1")
+        ckQta2.Tag = dtSconti.Rows(sIndex)("Sconto2")
+        CkQta3.Tag = dtSconti.Rows(sIndex)("Sconto3")
 
 
         If _ObjLibro.CDPAR > 0 Then
