@@ -26,22 +26,22 @@ Public Class UCEconomiaAnagrafica
     ''' than Yes returns False without asking the next question; True means saving may go on.
     ''' </summary>
     Public Function ControllaValidita(ByRef Err As String) As Boolean
-        Dim MsgBoxEsisteMarker As String = "Attenzione !!!" & vbCrLf & "Il campo XXX non puo avere valore vuoto "
+        Dim testoMessaggio As String = "Attenzione !!!" & vbCrLf & "Il campo XXX non puo avere valore vuoto "
         Dim sDenominazione As String = ""
         Dim iErr As Boolean = True
 
         If DSconto.Value = 0 Then
-            MsgBoxEsisteMarker = "Attenzione " & vbCrLf & _
+            testoMessaggio = "Attenzione " & vbCrLf & _
                                     "Si è impostato un prezzo per adulto pari a 0. Si desidera continuare con il salvataggio?"
-            If MessageBox.Show(MsgBoxEsisteMarker, "Prezzo pari a 0 ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show(testoMessaggio, "Prezzo pari a 0 ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
                 Return False
             End If
         End If
 
         If EIncasso1.Value = 0 Then
-            MsgBoxEsisteMarker = "Attenzione " & vbCrLf & _
+            testoMessaggio = "Attenzione " & vbCrLf & _
                                     "Si è impostato un prezzo per Bambino pari a 0. Si desidera continuare con il salvataggio?"
-            If MessageBox.Show(MsgBoxEsisteMarker, "Prezzo pari a 0 ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show(testoMessaggio, "Prezzo pari a 0 ", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
                 Return False
             End If
         End If
