@@ -145,8 +145,8 @@ Public Class UcAnagrafica3Campi
 
         Select Case (_TipoInterfaccia)
             Case "TIPO_LIBROxTITOLO"
-                Dim CTipoLibro As New dbutility.CalriRia.Database.Mapping.ANLIB0F
-                _DtAutocompletamento = CTipoLibro.GetRecord_AsDataTable(CTipoLibro, PublicVariabili._pErrore, False)
+                Dim oLibro As New dbutility.CalriRia.Database.Mapping.ANLIB0F
+                _DtAutocompletamento = oLibro.GetRecord_AsDataTable(oLibro, PublicVariabili._pErrore, False)
                 If Not _DtAutocompletamento Is Nothing Then
                     For Each Row As DataRow In _DtAutocompletamento.Rows
                         AutoCompletamentoAutori.Add(Row("Autore").ToString)
@@ -183,20 +183,20 @@ Public Class UcAnagrafica3Campi
             Case "TXTCAMPO1", "TXTCAMPO2"
                 Select Case (_TipoInterfaccia)
                     Case "TIPO_LIBROxTITOLO"
-                        Dim CercaExOrdine() As DataRow = Nothing
-                        Dim CercaExOggetto() As DataRow = Nothing
+                        Dim righeAutore() As DataRow = Nothing
+                        Dim righeTitolo() As DataRow = Nothing
 
                         If Not _DtAutocompletamento Is Nothing Then
                             Try
                                 ' Quotes are doubled to fit the filter literal, so O'Brien becomes
                                 ' 'O''BRIEN'.
-                                CercaExOrdine = _DtAutocompletamento.Select("Autore = '" & txtCampo1.Text.Replace("'", "''").ToUpper & "'")
+                                righeAutore = _DtAutocompletamento.Select("Autore = '" & txtCampo1.Text.Replace("'", "''").ToUpper & "'")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                CercaExOggetto = _DtAutocompletamento.Select("Titolo = '" & txtCampo2.Text.Replace("'", "''").ToUpper & "'")
+                                righeTitolo = _DtAutocompletamento.Select("Titolo = '" & txtCampo2.Text.Replace("'", "''").ToUpper & "'")
                             Catch ex As Exception
 
                             End Try
@@ -205,15 +205,15 @@ Public Class UcAnagrafica3Campi
                             TxtCodice.Text = ""
                             ' Author and title must each match some catalogue row, possibly
                             ' different rows. Only then is the record looked up by both together.
-                            If Not CercaExOrdine Is Nothing AndAlso CercaExOrdine.Length <> 0 AndAlso Not CercaExOggetto Is Nothing AndAlso CercaExOggetto.Length <> 0 Then
-                                Dim CMag As New dbutility.CalriRia.Database.Mapping.ANLIB0F
-                                If (TxtCodice.Text.Length > 0) AndAlso (TxtCodice.Text <> "@") Then CMag.CDPAR = TxtCodice.Text.Trim
-                                CMag.AUTORE = txtCampo1.Text.ToUpper
-                                CMag.TITOLO = txtCampo2.Text.ToUpper
+                            If Not righeAutore Is Nothing AndAlso righeAutore.Length <> 0 AndAlso Not righeTitolo Is Nothing AndAlso righeTitolo.Length <> 0 Then
+                                Dim oLibro As New dbutility.CalriRia.Database.Mapping.ANLIB0F
+                                If (TxtCodice.Text.Length > 0) AndAlso (TxtCodice.Text <> "@") Then oLibro.CDPAR = TxtCodice.Text.Trim
+                                oLibro.AUTORE = txtCampo1.Text.ToUpper
+                                oLibro.TITOLO = txtCampo2.Text.ToUpper
                                 ' An empty author or title stops the lookup and raises no event.
-                                If CMag.AUTORE.Trim.Length = 0 OrElse CMag.TITOLO.Trim.Length = 0 Then _ExecRaiseEvent = False : Return
+                                If oLibro.AUTORE.Trim.Length = 0 OrElse oLibro.TITOLO.Trim.Length = 0 Then _ExecRaiseEvent = False : Return
 
-                                Dim Dt As DataTable = CMag.GetRecord_AsDataTable(CMag, PublicVariabili._pErrore, True)
+                                Dim Dt As DataTable = oLibro.GetRecord_AsDataTable(oLibro, PublicVariabili._pErrore, True)
 
                                 If (Dt Is Nothing) Then
                                     ' SetExecRaiseEvent sets both flags to True, and
