@@ -26,7 +26,7 @@ Public Class Ordini
     Public Sub NormalizzaISBN()
 
         'vado a recuperare il codice isbn da mettere nell'ordine
-        Dim miaview As DataView = New DataView(PublicDataTable.pLibri)  'view che riferisce  pLibri
+        Dim vistaLibri As DataView = New DataView(PublicDataTable.pLibri)  'view che riferisce  pLibri
         Dim _cdpar As Integer
         Dim _id As Integer
         Dim filtro As String = ""
@@ -35,7 +35,7 @@ Public Class Ordini
         ' lines already updated.
         For i As Integer = 0 To dtOrdiniNULL.Rows.Count - 1
 
-            miaview.RowFilter = "" 'disfo il filtro
+            vistaLibri.RowFilter = "" 'disfo il filtro
 
             ' A DBNull FkAnalib or ID throws on the Integer conversion and stops the remaining
             ' lines.
@@ -44,15 +44,15 @@ Public Class Ordini
 
 
             filtro = " CDPAR=" & _cdpar
-            miaview.RowFilter = filtro
+            vistaLibri.RowFilter = filtro
 
             ' Lines whose product is not in the catalogue view stay null and are picked up again
             ' by a later instance.
-            If miaview.Count > 0 Then 'è= 0 quando il prodotto nel mag.appena creato
+            If vistaLibri.Count > 0 Then 'è= 0 quando il prodotto nel mag.appena creato
 
                 PublicVariabili._pErrore = ""
                 cOrdini = New dbutility.CalriRia.Database.Mapping.tbl_Ordini(_id, PublicVariabili._pErrore)
-                cOrdini.Isbn = miaview(0)("CODISBN")
+                cOrdini.Isbn = vistaLibri(0)("CODISBN")
                 PublicVariabili._pErrore = ""
                 cOrdini._ModificaParametricoLibero(" Update TBL_ORDINI  set ISBN='" & cOrdini.Isbn.Trim.Replace("'", "''") & "' WHERE ID=" & cOrdini.ID, PublicVariabili._pErrore)
 

@@ -24,13 +24,13 @@ Public Class Prenotazioni
 #End Region
 
     Public Sub NormalizzaISBN()
-        Dim miaview As DataView = New DataView(PublicDataTable.pLibri)  'view che riferisce  pLibri
+        Dim vistaLibri As DataView = New DataView(PublicDataTable.pLibri)  'view che riferisce  pLibri
         Dim _cdpar As Integer
         Dim _id As Integer
         Dim filtro As String = ""
         For i As Integer = 0 To DtPRenotazioniNull.Rows.Count - 1
 
-            miaview.RowFilter = "" 'disfo il filtro
+            vistaLibri.RowFilter = "" 'disfo il filtro
 
             ' A null FkAnalib or ID cannot convert to Integer and throws, which ends the whole
             ' loop.
@@ -39,14 +39,14 @@ Public Class Prenotazioni
 
 
             filtro = " CDPAR=" & _cdpar
-            miaview.RowFilter = filtro
+            vistaLibri.RowFilter = filtro
 
             ' If several catalogue rows share the same CDPAR, the ISBN comes from the first row in
             ' view order.
-            If miaview.Count > 0 Then 'è= 0 quando il prodotto nel mag.appena creato
+            If vistaLibri.Count > 0 Then 'è= 0 quando il prodotto nel mag.appena creato
 
                 cPrenotazioni = New dbutility.CalriRia.Database.Mapping.tbl_Prenotazioni(_id)
-                cPrenotazioni.Isbn = miaview(0)("CODISBN")
+                cPrenotazioni.Isbn = vistaLibri(0)("CODISBN")
                 PublicVariabili._pErrore = ""
                 ' Single quotes are doubled so that an ISBN containing one stays inside the SQL
                 ' string literal.
