@@ -11,7 +11,7 @@ Partial Public Class FrmBanco
 
         Dim CdPar As Integer
 
-        ' A negative row means nothing is selected; the card opens only for a valid row.
+        ' A negative code means nothing is selected; the card opens only for a valid book code.
         CdPar = SelezionaRiga(0)
         If CdPar < 0 Then
             MessageBox.Show("Attenzione " & vbCrLf & "Selezionare una riga", "Selezione Mancante", MessageBoxButtons.OK, MessageBoxIcon.Information)

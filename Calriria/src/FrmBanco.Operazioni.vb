@@ -221,19 +221,19 @@ Partial Public Class FrmBanco
 
 
     Private Sub lblTotAdozioni_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblTotAdozioni.Click
-        Dim Lsede As String = ""
+        Dim Ltitolo As String = ""
         If DgvLibri.PrimaryGrid.SelectedRowCount = 0 Then
             'Le casistiche sono o piu righe selezionate o manuale
             MessageBox.Show("Selezionare la riga per cui si intende visualizzare il dettaglio delle adozioni", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
-        Lsede = DgvLibri.PrimaryGrid.SelectedRows(0).Cells(3).Value.ToString
+        Ltitolo = DgvLibri.PrimaryGrid.SelectedRows(0).Cells(3).Value.ToString
 
         ' The check compares the text with "0" exactly, so any other text, including empty, still
         ' opens the detail window.
         If TxtTotaliInCorso.Text.Trim = "0" Then
-            MessageBox.Show("Non risulta nessuna nessuna adozione per il libro selezionato" & vbCrLf & Lsede, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Non risulta nessuna nessuna adozione per il libro selezionato" & vbCrLf & Ltitolo, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
@@ -244,8 +244,8 @@ Partial Public Class FrmBanco
 
         Dim Mcodiceisbn As String = DgvLibri.PrimaryGrid.SelectedRows(0).Cells("CODISBN").Value
         Dim Meditore As String = DgvLibri.PrimaryGrid.SelectedRows(0).Cells("EDITORE").Value
-        Dim Mtitolo As String = DgvLibri.PrimaryGrid.SelectedRows(0).Cells(2).Value
-        Dim fadozioni As New FrmAdozioniElenco(cdpar, Mcodiceisbn, Lsede, Mtitolo, Meditore)
+        Dim Mautore As String = DgvLibri.PrimaryGrid.SelectedRows(0).Cells(2).Value
+        Dim fadozioni As New FrmAdozioniElenco(cdpar, Mcodiceisbn, Ltitolo, Mautore, Meditore)
         fadozioni.ShowDialog()
 
     End Sub
