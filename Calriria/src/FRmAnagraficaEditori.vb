@@ -706,13 +706,13 @@ Public Class FRmAnagraficaEditori
 
   Private Sub TDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TDel.Click
 
-    Dim Fornitori As String = String.Empty
+    Dim NomeEditore As String = String.Empty
 
     Try
       ' The publisher is the one selected in the grid, read by SelezionaRiga; with none selected nothing happens.
       If SelezionaRiga(0) <= 0 Then Exit Sub
-      Fornitori = TxtDenominazione.Text
-      If MessageBox.Show("Sicuro di voler cancellare l'editore " & Fornitori & " ?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+      NomeEditore = TxtDenominazione.Text
+      If MessageBox.Show("Sicuro di voler cancellare l'editore " & NomeEditore & " ?", "Cancellazione", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
       Dim oEditore As New ANEDI0F()
       oEditore.CODED = _CodiceEditoreSelezionato
       oEditore._Cancella(oEditore, False, PublicVariabili._pErrore)
