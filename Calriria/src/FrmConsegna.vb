@@ -220,7 +220,7 @@ Public Class FrmConsegna
         Dim objCliBST As New dbutility.CalriRia.Database.Mapping.ANACLI0F(9999)
         If objCliBST.CODCLI < 0 Then
             objCliBST.CODCLI = 9999
-            objCliBST.TIPO = 0
+            objCliBST.TIPO = Strutture.TCliente.Cliente
             objCliBST.NOME = InfoAzienda._cAppConfig.RagSoc
             ' An error reading TelUff1 is swallowed and TEL stays unset, so the client is still
             ' inserted.
