@@ -55,20 +55,7 @@ Partial Public Class FrmAddPrenotazione2
                         ' Saved reservations go to the update table: an existing entry with the
                         ' same ID is overwritten, otherwise a full copy of the row is queued.
                         If idExist > 0 Then
-                            Dim trovato As Boolean = False
-                            If Not _DtPrenotazioniDaAggionare Is Nothing AndAlso _DtPrenotazioniDaAggionare.Rows.Count > 0 Then
-                                Dim i As Integer = 0
-                                Dim numvalore As Integer = _DtPrenotazioniDaAggionare.Rows.Count - 1
-                                For i = 0 To numvalore
-                                    If _DtPrenotazioniDaAggionare.Rows(i)("ID") = idExist Then
-                                        _DtPrenotazioniDaAggionare.Rows(i)("quantita") = dr("Quantita")
-                                        _DtPrenotazioniDaAggionare.Rows(i)("Totale") = dr("Totale")
-                                        trovato = True
-                                        Exit For
-                                    End If
-                                Next
-                            End If
-                            If Not trovato Then
+                            If Not AggiornaRigaInSospeso(dr) Then
                                 Dim RigaDaAggiornare As DataRow
                                 RigaDaAggiornare = _DtPrenotazioniDaAggionare.NewRow
                                 RigaDaAggiornare("ID") = idExist
