@@ -45,6 +45,17 @@ Public Class DbAvvioTests
     End Sub
 
     <Fact>
+    Public Sub Materie_JoinEscludeLaMateriaSenzaGruppo()
+        Dim err As String = ""
+        Dim m As New Mapping.ANMAT0F()
+        m.COD = 8 : m.CODMATERIA = 9801 : m.DESCRI = "Senza gruppo" : m.SIGLA = "SG" : m.UTENTE = "admin" : m.ANN = "26" : m.PRIORITA = "1"
+        Assert.True(New Query.ANMAT0F().Inserisci(m, err), err)
+        Dim filtro As New Mapping.ANMAT0F()
+        filtro.CODMATERIA = 9801
+        Assert.Equal(0, filtro.GetRecordJoin_AsDataTable(filtro, err, False).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub Incassi_InseritoConOraELetto()
         Dim err As String = ""
         Dim inc As New Mapping.TBL_INCASSI()

@@ -93,7 +93,7 @@ Public Class ANMAT0F
     End Function
     Public Function GetRecordJoin_AsDataTable(ByVal iFilter As ANMAT0F, ByRef Err As String, ByVal IFlagLike As Boolean) As DataTable
         Dim db As New Database.Query.ANMAT0F
-        Return db.GetRecord(iFilter, Err, IFlagLike)
+        Return db.GetRecordJoin(iFilter, Err, IFlagLike)
     End Function
     Public Function GetRecord_Aslist(ByVal iFilter As ANMAT0F, ByRef Err As String, ByVal IFlagLike As Boolean) As List(Of ANMAT0F)
 
