@@ -56,6 +56,16 @@ Public Class DbAvvioTests
     End Sub
 
     <Fact>
+    Public Sub Ordini_FiltroSenzaCodiceDistributore()
+        Dim err As String = ""
+        Esegui("INSERT INTO TBL_ORDINI (NumeroOrdine, CodiceCliente, DenominazioneCLiente, ISBN, FkAnalib, FkMat, CODED, CodDistr, QtaOrd, QtaRic, FKPrenotazione, DataIns, DataMod, ANNO, DataOrd, FKStato, Stato, IdUser, IsStampato) " &
+               "VALUES (0, 12, 'Rossi Mario', '9788800000901', 0, 0, 73, '73', 2, 0, -1, @p0, @p0, 2026, @p0, 50, 'Ordinato', 1, 0)", New Date(2026, 12, 1))
+        Dim filtro As New Mapping.TBL_ORDINI()
+        filtro.Isbn = "9788800000901" : filtro.DATAORD = Nothing
+        Assert.Equal(1, filtro._GetElencoOrdini_asDataTable(filtro, err, False).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub Incassi_InseritoConOraELetto()
         Dim err As String = ""
         Dim inc As New Mapping.TBL_INCASSI()

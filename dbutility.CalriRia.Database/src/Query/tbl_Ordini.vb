@@ -83,7 +83,7 @@ Namespace Query
             sqlQuery &= IIf(iOrdini.FkAnalib > 0, " And FkANALIB=" & iOrdini.FkAnalib, "")
             sqlQuery &= IIf(iOrdini.FkMAt > 0, " And FkMat=" & iOrdini.FkMAt, "")
             sqlQuery &= IIf(iOrdini.FK_STATO >= 0, " And FKStato=" & iOrdini.FK_STATO, "")
-            sqlQuery &= IIf(iOrdini.CodDistr >= 0, " And CodDistr=" & iOrdini.CodDistr, "")
+            sqlQuery &= IIf(iOrdini.CodDistr.Trim.Length > 0, " And CodDistr='" & iOrdini.CodDistr.Trim.Replace("'", "''") & "'", "")
             sqlQuery &= IIf(iOrdini.DenominazioneCLiente.Trim.Length > 0, IIf(iFlagLike, " And Upper(Ltrim(Rtrim(DenominazioneCLiente))) like '" & iOrdini.DenominazioneCLiente.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(DenominazioneCLiente))) = '" & iOrdini.DenominazioneCLiente.ToUpper.Replace("'", "''") & "'"), "")
             sqlQuery &= IIf(iOrdini.Isbn.Trim.Length > 0, IIf(iFlagLike, " And Upper(Ltrim(Rtrim(Isbn))) like '" & iOrdini.Isbn.Trim.ToUpper.Replace("'", "''") & "%'", " And Upper(Ltrim(Rtrim(Isbn))) = '" & iOrdini.Isbn.Trim.ToUpper.Replace("'", "''") & "'"), "")
             If iOrdini.DATAORD.Year > 2000 Then
