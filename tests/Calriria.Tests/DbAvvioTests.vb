@@ -66,6 +66,16 @@ Public Class DbAvvioTests
     End Sub
 
     <Fact>
+    Public Sub Ordini_ContatiPerTuttiIClienti()
+        Dim err As String = ""
+        For Each cliente In {12, -1}
+            Esegui("INSERT INTO TBL_ORDINI (NumeroOrdine, CodiceCliente, DenominazioneCLiente, ISBN, FkAnalib, FkMat, CODED, CodDistr, QtaOrd, QtaRic, FKPrenotazione, DataIns, DataMod, ANNO, DataOrd, FKStato, Stato, IdUser, IsStampato) " &
+                   "VALUES (0, @p0, '', '9788800000918', 0, 0, 73, '73', 2, 0, -1, @p1, @p1, 2026, @p1, 50, 'Ordinato', 1, 0)", cliente, New Date(2026, 12, 1))
+        Next
+        Assert.Equal(4, New Mapping.TBL_ORDINI()._GetCountOrdini("9788800000918", -1, "NULL", err))
+    End Sub
+
+    <Fact>
     Public Sub Incassi_InseritoConOraELetto()
         Dim err As String = ""
         Dim inc As New Mapping.TBL_INCASSI()

@@ -316,8 +316,8 @@ Namespace Query
             Dim sqlQuery As String = "   SELECT "
             Select Case iCondizioneCliente.Trim.ToUpper
                 Case "NULL"
-
-                Case "<<", ">>", "9999"
+                    sqlQuery &= " SUM(QTAORD) "
+                Case Else
                     sqlQuery &= " SUM(QTAORD) "
             End Select
             sqlQuery &= "    From Tbl_Ordini" & _
