@@ -145,11 +145,13 @@ Public Class FrmSceltaTabellaPassaggioAnno
         Me.Hide()
 
         If Not backup.Connect(_share, _dbaz, _utenza, _pwd, _error) Then
+            InfoAzienda._cAppConfig._AggiornaAnnoScolastico(InfoAzienda._cAppConfig.AnnoScolastico, InfoAzienda._cAppConfig.Key, _pErrore)
             BookMessageBox.ShowError("Connessione", _error)
             Exit Sub
         End If
         '''''''''''''''INSERIMENTO DI UNA TABELLA FACOLTATIVA DA BACKUPPARE ( ES. ANALCI0F )
         If Not backup.EseguiNuovoAnno(_error, ArrayTabella) Then
+            InfoAzienda._cAppConfig._AggiornaAnnoScolastico(InfoAzienda._cAppConfig.AnnoScolastico, InfoAzienda._cAppConfig.Key, _pErrore)
             BookMessageBox.ShowError("Backup", _error)
             Exit Sub
         End If
