@@ -140,8 +140,8 @@ Public Class FrmSceltaTabellaPassaggioAnno
 
         Dim _share As String = VarNomeIstanza
         Dim _dbaz As String = VarNameDb
-        Dim _utenza As String = "sa"
-        Dim _pwd As String = "<DB_PASSWORD>"
+        Dim _utenza As String = New SqlClient.SqlConnectionStringBuilder(VarConnectionString).UserID
+        Dim _pwd As String = New SqlClient.SqlConnectionStringBuilder(VarConnectionString).Password
         Me.Hide()
 
         If Not backup.Connect(_share, _dbaz, _utenza, _pwd, _error) Then
