@@ -98,8 +98,9 @@ Partial Public Class FrmManutenzioneOrdini
             Case "Pearson.Xml", "LeaWeb.Xml", "LeaWeb.xml", "PEARSON.xml"
                 Dim lSpedizione As New dbutility.CalriRia.Database.Mapping.APP_CONTATORI_TRACCIATI(PublicVariabili._pErrore)
                 ' Every row in this batch carries the same order number, one above the stored
-                ' counter.
+                ' counter. Rows appended to today's file keep the stored number, that of the file.
                 Dim lContPearson As Integer = lSpedizione.PEARSON + 1
+                If lAppendOrdini = True Then lContPearson = lSpedizione.PEARSON
                 Dim lProgPearson As String = "LL"
                 Dim j As Integer
                 For j = 0 To iDtRighe.Rows.Count - 1
