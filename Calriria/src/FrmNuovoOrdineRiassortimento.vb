@@ -472,7 +472,8 @@ Public Class FrmNuovoOrdineRiassortimento
         CmdCerca.Enabled = False
 
         ' The buttons are left disabled here. CmdCerca_Click enables Cerca and Esci again after
-        ' its search, and Salva comes back with the next committed quantity edit.
+        ' its search, and Salva comes back with the next committed quantity edit. A failed
+        ' insert enables all three again at the end.
         CmdEsci.Enabled = False
         cmdSalva.Enabled = False
 
@@ -563,6 +564,14 @@ Public Class FrmNuovoOrdineRiassortimento
         _pErrore = ""
 
         AvviaSalvataggio = iTabPrenotazioni._InserisciMassivo(myDtOrdine, _pErrore)
+        If Not AvviaSalvataggio Then
+            lblMessaggio.Visible = False
+            Me.Cursor = Cursors.Arrow
+            CmdCerca.Enabled = True
+            CmdEsci.Enabled = True
+            cmdSalva.Enabled = True
+            BookMessageBox.ShowAlert("Attenzione", _pErrore)
+        End If
 
     End Function
 

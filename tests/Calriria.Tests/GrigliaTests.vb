@@ -40,6 +40,30 @@ Public Class GrigliaTests
     End Sub
 
     <Fact>
+    Public Sub Riassortimento_SalvataggioFallito_AvvisaERiattivaIComandi()
+        InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
+        Using frm As New FrmNuovoOrdineRiassortimento
+            frm.Show()
+            Imposta(frm, "TabFiltri", "SelectedTabIndex", 1)
+            Imposta(frm, "CkEditore_LibriAdottati", "Checked", False)
+            Imposta(frm, "ComboEditore", "SelectedValue", 8181)
+            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            Digita(Griglia(frm, "iGridRisultato"), 1, "Qta", "2", Keys.Enter)
+            ' The server is out of reach when Salva is clicked.
+            UsaDatabase("Data Source=127.0.0.1,1;Initial Catalog=DbBookRev;User Id=sa;Password=sa;Connect Timeout=2")
+            Dim avvisi = 0
+            Pilota.Esegui(Sub() Chiama(frm, "cmdSalva_Click", Nothing, EventArgs.Empty), Function(f, p) ChiudiAvviso()(f, p) AndAlso Threading.Interlocked.Increment(avvisi) > 0)
+            UsaDatabase(Server.ConnectionString())
+            Assert.Equal(1, avvisi)
+            For Each comando In {"CmdCerca", "CmdEsci", "cmdSalva"}
+                Assert.True(CType(Controllo(frm, comando), Control).Enabled, comando)
+            Next
+            Assert.Equal(Cursors.Arrow, frm.Cursor)
+            Assert.True(frm.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ElencoPrenotazioni_FatturazioneSullaTestataDiGruppo_AvvisaEResta()
         Using frm As New FrmPrenotazioni
             frm.Show()
