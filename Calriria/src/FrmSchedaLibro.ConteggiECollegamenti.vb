@@ -51,7 +51,7 @@ Partial Public Class FrmSchedaLibro
         ObjPrenotazioni.Isbn = txtIsbn.Text
         TxtInPrenotazione_InCorso.Text = ObjPrenotazioni._GetCountPrenotazioni_asDataTable(ObjPrenotazioni, _pErrore, False)
         txtricevuto_inCorso.Text = ObjOrdini._GetCountOrdini(txtIsbn.Text.Trim, 600, ">>", _pErrore)
-        TxtOrdinato_incorso.Text = ObjOrdini._GetCountOrdini(txtIsbn.Text.Trim, 500, ">>", _pErrore)
+        TxtOrdinato_incorso.Text = ObjOrdini._GetCountOrdini(txtIsbn.Text.Trim, 50, ">>", _pErrore)
         txtconsegnato_incorso.Text = ObjOrdini._GetCountOrdini(txtIsbn.Text.Trim, 500, ">>", _pErrore)
         ' Open reservations plus ordered plus received, minus delivered. For example, 4 + 2 + 1 -
         ' 3 = 4. All four boxes must hold whole numbers for CInt.
