@@ -270,6 +270,8 @@ Public Class FrmRicevutoPrenotazione
 
         PublicVariabili._pErrore = ""
         Dim _cTemplate As New TBL_TEMPLATE_MAIL(iIDMailTemplate, PublicVariabili._pErrore)
+        ' I messaggi delle scritture fallite, resi al chiamante alla fine
+        Dim uErrore As String = ""
 
         ' A CODCLI below zero after loading 9999 means no such client exists, so the shop account
         ' is created from the company settings before the loop needs it.
@@ -286,7 +288,7 @@ Public Class FrmRicevutoPrenotazione
             End Try
             _cACC.TEL2 = ""
             _cACC.Fax = InfoAzienda._cAppConfig.TelFax.Trim
-            _cACC._Inserisci(_cACC, PublicVariabili._pErrore)
+            If Not CBool(_cACC._Inserisci(_cACC, PublicVariabili._pErrore)) Then uErrore &= PublicVariabili._pErrore
         End If
 
         CP_Caricamento.Value += 1
@@ -422,7 +424,7 @@ Public Class FrmRicevutoPrenotazione
 
                     PublicVariabili._pErrore = ""
                     _DTInserisciPerNonEvasi.Rows.Add(_newRowPreno)
-                    uPrenotazione._InserisciMassivo(_DTInserisciPerNonEvasi, PublicVariabili._pErrore)
+                    If Not uPrenotazione._InserisciMassivo(_DTInserisciPerNonEvasi, PublicVariabili._pErrore) Then uErrore &= PublicVariabili._pErrore
                 End If
 
                 'Totale QUANTITA RICEVUTA ' **** torna in giacenza 
@@ -450,7 +452,7 @@ Public Class FrmRicevutoPrenotazione
                 LabelXWait.Text = " Modifica stato prenotazione "
                 Application.DoEvents()
 
-                uPrenotazione._Modifica(uPrenotazione, PublicVariabili._pErrore)
+                If Not uPrenotazione._Modifica(uPrenotazione, PublicVariabili._pErrore) Then uErrore &= PublicVariabili._pErrore
 
                 Dim uOrd As New TBL_ORDINI()
                 uOrd.FkPrenotazine = uIdPrenotazione
@@ -473,7 +475,7 @@ Public Class FrmRicevutoPrenotazione
                 Application.DoEvents()
 
                 PublicVariabili._pErrore = ""
-                uOrd._ModificaByPrenotazione(uOrd, PublicVariabili._pErrore)
+                If Not CBool(uOrd._ModificaByPrenotazione(uOrd, PublicVariabili._pErrore)) Then uErrore &= PublicVariabili._pErrore
 
 
                 '*************************************** SEZIONE NVIO MAIL 09/09/2021
@@ -554,15 +556,16 @@ Public Class FrmRicevutoPrenotazione
 
         Next
 
-        ' CmdOK_Click judges success from _pErrore after Salvataggio returns, so any message left
-        ' by the calls inside the loop is cleared here. Only the bulk stock insert's result
-        ' reaches the caller.
+        ' CmdOK_Click judges success from _pErrore after Salvataggio returns. The messages left
+        ' inside the loop are cleared here, a failed mail's included; the failed writes, kept in
+        ' uErrore, reach the caller with the bulk stock insert's result.
         PublicVariabili._pErrore = ""
         ' All stock receipt rows are written in one call, after every reservation and order has
         ' been updated. With no row selected, nothing is written to TBL_CARICO.
         If Not DTCarico Is Nothing AndAlso DTCarico.Rows.Count > 0 Then
             uLoadtbl_Carico._InserisciMassivo(DTCarico, PublicVariabili._pErrore)
         End If
+        PublicVariabili._pErrore = uErrore & PublicVariabili._pErrore
 
         Cursor = Cursors.Arrow
         Enabled = True

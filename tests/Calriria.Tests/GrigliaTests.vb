@@ -229,6 +229,32 @@ Public Class GrigliaTests
         End Using
     End Sub
 
+    ''' <summary>Gestione Ricevuto, the server out of reach while the booking is marked received: the form says so and stays open.</summary>
+    <Fact>
+    Public Sub RicevutoPrenotazione_PrenotazioneNonAggiornata_MostraLErrore()
+        If Conta("SELECT COUNT(*) FROM ANLIB0F WHERE CDPAR = 818104") = 0 Then
+            Esegui("INSERT INTO ANLIB0F (CDPAR, AUTORE, TITOLO, CODMAT, CODED, CODISBN, EURO, ESPORT) VALUES (818104, 'ROSSI', 'FISICA QUATTRO', 0, 8181, '9788800818104', 10, 0)")
+        End If
+        Esegui("INSERT INTO TBL_PRENOTAZIONI (CODCLI, DENOMINAZIONE, Isbn, FkANALIB, FkMat, Materia, Quantita, PzzoUnitario, Sconto, Totale, DataPrenotazione, FKSTATO, STATO, Caparra1, Caparra2, Caparra3) " &
+               "VALUES (8181, 'GRIGI ADA', '9788800818104', 818104, 0, '', 1, 10, 0, 10, @p0, 100, 'Ordinato', 0, 0, 0)", Date.Today)
+        InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
+        Dim frm As New FrmRicevutoPrenotazione("ROSSI", "EDITRICE GRIGLIA", "FISICA QUATTRO", "9788800818104", "10", 1)
+        Try
+            frm.Show()
+            Application.DoEvents()
+            ' The server does not answer while the booking's state is written, and answers again for the rest.
+            Dim attesa As Control = frm.Controls.Find("LabelXWait", True)(0)
+            AddHandler attesa.TextChanged, Sub() UsaDatabase(If(attesa.Text = " Modifica stato prenotazione ", "Data Source=127.0.0.1,1;Initial Catalog=DbBookRev;User Id=sa;Password=sa;Connect Timeout=1;", Server.ConnectionString()))
+            Pilota.Esegui(Sub() Chiama(frm, "CmdOK_Click", frm, EventArgs.Empty))
+            UsaDatabase(Server.ConnectionString())
+            Assert.Equal(100, Conta("SELECT FKSTATO FROM TBL_PRENOTAZIONI WHERE Isbn = '9788800818104'"))
+            Assert.False(frm.IsDisposed)
+        Finally
+            UsaDatabase(Server.ConnectionString())
+            frm.Dispose()
+        End Try
+    End Sub
+
     ' The dark pixels the grid draws in a cell (a tick shows as some).
     Private Shared Function Scuri(g As DataGridView, colonna As String, riga As Integer) As Integer
         Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns(colonna).Index, riga, False)
