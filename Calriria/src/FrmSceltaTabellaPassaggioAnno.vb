@@ -294,16 +294,16 @@ Public Class FrmSceltaTabellaPassaggioAnno
                 row("OrdiniDaRiass") = 0
             Else
                 dvordini.RowFilter = filterstring
-                dvordini.RowFilter = " ISBN='" & lblISBN.Text & "' AND Fkstato= " & 500 & " AND CodiceCliente>0 and not codicecliente=9999"
+                dvordini.RowFilter = " ISBN='" & lblISBN.Text & "' AND Fkstato= " & 50 & " AND CodiceCliente>0 and not codicecliente=9999"
                 If dvordini.Count > 0 Then
-                    row("Ordinati") = torder._GetCountOrdini(lblISBN.Text, 500, ">>", _pErrore)
+                    row("Ordinati") = torder._GetCountOrdini(lblISBN.Text, 50, ">>", _pErrore)
                 Else
                     row("Ordinati") = 0
                 End If
                 dvordini.RowFilter = filterstring
-                dvordini.RowFilter = " ISBN='" & lblISBN.Text & "' AND Fkstato= " & 200 & " AND CodiceCliente>0 and not codicecliente=9999"
+                dvordini.RowFilter = " ISBN='" & lblISBN.Text & "' AND Fkstato= " & 600 & " AND CodiceCliente>0 and not codicecliente=9999"
                 If dvordini.Count > 0 Then
-                    row("Ricevutu") = torder._GetCountOrdini(lblISBN.Text, 200, ">>", _pErrore)
+                    row("Ricevutu") = torder._GetCountOrdini(lblISBN.Text, 600, ">>", _pErrore)
                 Else
                     row("Ricevutu") = 0
                 End If
