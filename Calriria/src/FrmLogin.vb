@@ -170,8 +170,8 @@ Public Class FrmLogin
             ds_VercionXMlFile.Dispose()
 
         End If
-        ConnessioneString = ConnessioneString.Replace("@u", "sa")
-        ConnessioneString = ConnessioneString.Replace("@p", "<DB_PASSWORD>")
+        ConnessioneString = ConnessioneString.Replace("@u", If(System.Configuration.ConfigurationManager.AppSettings("UtenteSql"), "sa"))
+        ConnessioneString = ConnessioneString.Replace("@p", If(System.Configuration.ConfigurationManager.AppSettings("PasswordSql"), "<password>"))
 
         VarNomeServer = ConnessioneString.Split("\")(0).Split("=")(1)
 

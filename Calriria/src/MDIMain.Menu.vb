@@ -415,8 +415,8 @@ Partial Public Class MDIMain
         Dim Bk As New SqlBackup.Backup
         Dim _Server As String = VarNomeIstanza
         Dim _NomeDb As String = VarNameDb
-        Dim _User As String = "sa"
-        Dim _pwd As String = "<DB_PASSWORD>"
+        Dim _User As String = New SqlClient.SqlConnectionStringBuilder(VarConnectionString).UserID
+        Dim _pwd As String = New SqlClient.SqlConnectionStringBuilder(VarConnectionString).Password
         ' On connection failure the message comes back in _MsgErrore and no backup is attempted.
         If Bk.Connect(_Server, _NomeDb, _User, _pwd, _MsgErrore) = False Then
             MessageBox.Show(_MsgErrore, "Connessione", MessageBoxButtons.OK, MessageBoxIcon.Error)
