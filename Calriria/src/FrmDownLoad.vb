@@ -78,7 +78,7 @@ Public Class FrmDownLoad
         Dim sigla1 As String = _ReportLocaleRelativo.Replace("\", "/").Split("/")(0)
         Select Case sigla1
             Case "XTR"
-                If Not Directory.Exists(PublicDir.PathApplicazione & sigla1) Then
+                If Not Directory.Exists(PublicDir.PathVarReport & sigla1) Then
                     Directory.CreateDirectory(PublicDir.PathVarReport & sigla1)
                 End If
             Case Else

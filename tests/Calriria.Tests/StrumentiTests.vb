@@ -179,6 +179,35 @@ Public Class StrumentiTests
         End Try
     End Sub
 
+    ''' <summary>A template (XTR) whose folder is missing below the reports, though the program's folder has one, is still written there.</summary>
+    <Fact>
+    Public Sub DownloadTemplate_CartellaCreataDoveSiScrive()
+        Dim relativo = "XTR/Mod_Prova_" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".xtr"
+        Dim remoto = Path.Combine(CartellaRun, "ftp", "calriria.net", "BOOKREV", relativo)
+        Directory.CreateDirectory(Path.GetDirectoryName(remoto))
+        File.WriteAllText(remoto, "template scaricato")
+        Ftp.GetField("ServerFtp").SetValue(Nothing, "127.0.0.1:" & If(Environment.GetEnvironmentVariable("FTP_PORT"), "2121"))
+        Ftp.GetField("UserFtp").SetValue(Nothing, "bookrev")
+        Ftp.GetField("PwdFtp").SetValue(Nothing, "bookrev")
+        Dim predefinito = PublicDir.PathVarReport
+        Dim applicazione = PublicDir.PathApplicazione
+        PublicDir.PathApplicazione = _cartella
+        PublicDir.PathVarReport = _cartella & "Report" & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(_cartella & "XTR")
+        Directory.CreateDirectory(PublicDir.PathVarReport)
+        Try
+            Using fd As New FrmDownLoad(PublicDir.PathVarReport & relativo, relativo)
+                Titoli(Sub() fd.ShowDialog())
+                Assert.Equal("OK", fd._Stato)
+            End Using
+            Assert.Equal("template scaricato", File.ReadAllText(PublicDir.PathVarReport & relativo))
+        Finally
+            PublicDir.PathVarReport = predefinito
+            PublicDir.PathApplicazione = applicazione
+            Directory.Delete(_cartella, True)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The splash's version check offers the version that the HTTP server publishes (Ver.xml, here newer than the
     ''' program's); answered Yes it starts the updater beside the program and ends, so the updater is started here as it
