@@ -194,8 +194,10 @@ Public Class frmCalcolaCF
             _pErrore = iselezione._ErroreSearch
             ' The outputs are read before Close.
             iselezione.Close()
-            ' If the selection is cancelled, the earlier text and code stay as they were.
+            ' If the selection is cancelled, the typed text stays and the code is cleared, so
+            ' Calcola looks that text up again.
             If Not iSelezionato Then
+                _CodiceCatastale = ""
                 If _pErrore.Trim.Length > 0 Then MessageBox.Show("Attenzione!!! " & vbCrLf & _pErrore, "Selezione :Errore ", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 _CodiceCatastale = iCodice_Out
