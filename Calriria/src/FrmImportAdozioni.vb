@@ -23,6 +23,7 @@ Public Class FrmImportAdozioni
         Try
             _connessioneDatabaseACCESS.ConnectionString = _StringaConnessioneACCESS
             _connessioneDatabaseACCESS.Open()
+            _connessioneDatabaseACCESS.Close()
 
         Catch ex As System.Data.OleDb.OleDbException
             MessageBox.Show("Errore Occorso nell'apertura della connessione", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -30,7 +31,8 @@ Public Class FrmImportAdozioni
         End Try
 
 
-        ' The first connection only checks that the file opens. Reads use this second one.
+        ' The first connection only checks that the file opens, and is closed at once. Reads use
+        ' this second one.
         Dim _oleConn As New OleDb.OleDbConnection(_StringaConnessioneACCESS)
         _oleConn.Open()
         Dim _OleDap As New OleDb.OleDbDataAdapter("SELECT * FROM ADOZIONI", _oleConn)
