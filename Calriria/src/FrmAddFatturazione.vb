@@ -351,9 +351,9 @@ Public Class FrmAddFatturazione
                 MessageBox.Show("Nessuna Riga Selezionata", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
-            ' The grid row index is used directly as the DtFattura row index. This holds only
-            ' while the grid shows the table rows in their own order.
-            Dim iRow As Integer = DGVElencoClienti.SelectedRows(0).Index
+            ' The grid row is mapped to its DtFattura row through the bound DataRowView, so a
+            ' grid sorted by a column header still removes the row that is selected.
+            Dim iRow As Integer = DtFattura.Rows.IndexOf(CType(DGVElencoClienti.SelectedRows(0).DataBoundItem, DataRowView).Row)
             lTotale = lTotale - (DtFattura.Rows(iRow)("Importo") * DtFattura.Rows(iRow)("qta"))
             LblTot.Text = lTotale.ToString.Trim
             LblTot.Refresh()
