@@ -816,6 +816,11 @@ Public Class FrmAdozioniPerClassi
         Else
             ANASPEOF.SPE = ComboScuole.SelectedItem("TipoIstituto").ToString.Trim
         End If
+        ' With only schools that have adoptions, the specialisations come from the adoptions of
+        ' this school, class and section.
+        ANADO0F.CLASSE = TxtClasse.Text.Trim.ToUpper
+        ANADO0F.SEZ = TxtSezione.Text.Trim.ToUpper
+        ANADO0F.CODSCU = CInt(ComboScuole.SelectedValue)
 
         Dim indtElencoSpecializzazioni As New DataTable("SPE")
         If Not CkRicercaPerScuola.Checked Then
