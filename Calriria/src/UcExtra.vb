@@ -3,6 +3,7 @@ Public Class UcExtra
     Private _TipoOperazione As String = ""
     Private _TipoInterfaccia As String = ""
     Private _IdAnagrafica As Integer = -1
+    Private _TipoAnagrafica As Type = GetType(dbutility.CalriRia.Database.Mapping.ANACLI0F)
     ''' <summary>
     ''' Only the entity, publisher and distributor types hide the website field, because their
     ''' records have no Internet field. Any other value leaves visibility unchanged but is still
@@ -84,8 +85,9 @@ Public Class UcExtra
     End Function
 
     ''' <summary>
-    ''' Each popola overload fills the boxes and keeps the record's key in _IdAnagrafica for SAVE
-    ''' and REDO. The overloads without a website leave TXTSITOINTERNET as it was.
+    ''' Each popola overload fills the boxes and keeps the record's key in _IdAnagrafica and its
+    ''' kind in _TipoAnagrafica for SAVE and REDO. The overloads without a website leave
+    ''' TXTSITOINTERNET as it was.
     ''' </summary>
     Function popola(ByVal IAnagrafica As dbutility.CalriRia.Database.Mapping.ANACLI0F) As dbutility.CalriRia.Database.Mapping.ANACLI0F
         TXTSITOINTERNET.Text = IAnagrafica.INTERNET
@@ -94,6 +96,7 @@ Public Class UcExtra
         TxtFax.Text = IAnagrafica.Fax
         TxtCel.Text = IAnagrafica.TEL2
         _IdAnagrafica = IAnagrafica.CODCLI
+        _TipoAnagrafica = IAnagrafica.GetType
         Return IAnagrafica
 
     End Function
@@ -103,6 +106,7 @@ Public Class UcExtra
         TxtFax.Text = IAnagrafica.FAX
         TxtCel.Text = IAnagrafica.TEL2
         _IdAnagrafica = IAnagrafica.CODENT
+        _TipoAnagrafica = IAnagrafica.GetType
         Return IAnagrafica
     End Function
     Function popola(ByVal IAnagrafica As dbutility.CalriRia.Database.Mapping.ANADIS0F) As dbutility.CalriRia.Database.Mapping.ANADIS0F
@@ -111,6 +115,7 @@ Public Class UcExtra
         TxtFax.Text = IAnagrafica.FAX
         TxtCel.Text = IAnagrafica.TEL2
         _IdAnagrafica = IAnagrafica.CODICE
+        _TipoAnagrafica = IAnagrafica.GetType
         Return IAnagrafica
     End Function
     Function popola(ByVal IAnagrafica As dbutility.CalriRia.Database.Mapping.ANEDI0F) As dbutility.CalriRia.Database.Mapping.ANEDI0F
@@ -119,6 +124,7 @@ Public Class UcExtra
         TxtFax.Text = IAnagrafica.FAX
         TxtCel.Text = IAnagrafica.TEL2
         _IdAnagrafica = IAnagrafica.CODED
+        _TipoAnagrafica = IAnagrafica.GetType
         Return IAnagrafica
     End Function
     Function popola(ByVal IAnagrafica As dbutility.CalriRia.Database.Mapping.ANSCU0F) As dbutility.CalriRia.Database.Mapping.ANSCU0F
@@ -128,6 +134,7 @@ Public Class UcExtra
         TxtFax.Text = IAnagrafica.Fax
         TxtCel.Text = IAnagrafica.Tel2
         _IdAnagrafica = IAnagrafica.CodScu
+        _TipoAnagrafica = IAnagrafica.GetType
         Return IAnagrafica
     End Function
     ''' <summary>
@@ -229,14 +236,10 @@ Public Class UcExtra
             Case "SAVE"
                 RM_Operazioni.Items("RadialSAVE").Visible = False
                 RM_Operazioni.Items("RadialMODIFICA").Visible = True
-                ' SAVE always writes through an ANACLI0F keyed by _IdAnagrafica, the code taken
-                ' from the last popola call; before any popola it is -1.
-                Dim ianagrafica As New dbutility.CalriRia.Database.Mapping.ANACLI0F(_IdAnagrafica)
-                ianagrafica.TEL = Me.TxtTelefono.Text
-                ianagrafica.TEL2 = Me.TxtCel.Text
-                ianagrafica.EMAIL = Me.TXTEMAIL.Text
-                ianagrafica.INTERNET = Me.TXTSITOINTERNET.Text
-                ianagrafica.Fax = Me.TxtFax.Text
+                ' SAVE writes through a record of the kind and code taken from the last popola call
+                ' (an ANACLI0F with code -1 before any); GetValori copies the boxes of that kind.
+                Dim ianagrafica As Object = Activator.CreateInstance(_TipoAnagrafica, _IdAnagrafica)
+                GetValori(ianagrafica)
                 ianagrafica._Modifica(ianagrafica, _pErrore)
                 Me.TxtTelefono.BackColor = Color.White
                 Me.TxtTelefono.ForeColor = Color.Black
@@ -264,9 +267,9 @@ Public Class UcExtra
                 Me.TXTEMAIL.ReadOnly = True
                 Me.TxtFax.ReadOnly = True
                 Me.TXTSITOINTERNET.ReadOnly = True
-                ' Undo drops the typed text by reloading the record for _IdAnagrafica and passing
-                ' it back through popola.
-                Dim ianagrafica As New dbutility.CalriRia.Database.Mapping.ANACLI0F(_IdAnagrafica)
+                ' Undo drops the typed text by reloading the record of _TipoAnagrafica for
+                ' _IdAnagrafica and passing it back through popola.
+                Dim ianagrafica As Object = Activator.CreateInstance(_TipoAnagrafica, _IdAnagrafica)
                 popola(ianagrafica)
                 Me.TxtTelefono.BackColor = Color.White
                 Me.TxtTelefono.ForeColor = Color.Black
