@@ -197,7 +197,7 @@ Namespace Query
 
         Public Function GetRecordElencoScuoleConAdozione(ByRef Err As String) As DataTable
 
-            Dim sSQL As String = "SELECT distinct ANSCU0F.CODSCU ,ANSCU0F.SCUOLA, Scuola + ' - ' + Comune Scuola_Comune  FROM ANSCU0F,ANADO0F,Comune   " & _
+            Dim sSQL As String = "SELECT distinct ANSCU0F.CODSCU ,ANSCU0F.SCUOLA, Scuola + ' - ' + Comune Scuola_Comune, Comune, ANSCU0F.TipoIstituto  FROM ANSCU0F,ANADO0F,Comune   " & _
             "WHERE ANSCU0F.codscu=ANADO0F.CODSCU " & _
             "  AND ANSCU0F.IdComune=Comune.IdComune  " & _
             "  And isnull(ANADO0F.IdAdozioni,0)>0"
