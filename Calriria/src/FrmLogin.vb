@@ -170,8 +170,8 @@ Public Class FrmLogin
             ds_VercionXMlFile.Dispose()
 
         End If
-        ConnessioneString = ConnessioneString.Replace("@u", If(System.Configuration.ConfigurationManager.AppSettings("UtenteSql"), "sa"))
-        ConnessioneString = ConnessioneString.Replace("@p", If(System.Configuration.ConfigurationManager.AppSettings("PasswordSql"), "<password>"))
+        ConnessioneString = ConnessioneString.Replace("@u", UtenteSql)
+        ConnessioneString = ConnessioneString.Replace("@p", PasswordSql)
 
         VarNomeServer = ConnessioneString.Split("\")(0).Split("=")(1)
 

@@ -91,8 +91,8 @@ Public Class FrmSplashvb
         End If
 
 
-        strSql = strSql.Replace("@u", If(System.Configuration.ConfigurationManager.AppSettings("UtenteSql"), "sa"))
-        strSql = strSql.Replace("@p", If(System.Configuration.ConfigurationManager.AppSettings("PasswordSql"), "<password>"))
+        strSql = strSql.Replace("@u", UtenteSql)
+        strSql = strSql.Replace("@p", PasswordSql)
 
 
         VarNomeServer = strSql.Split("\")(0).Split("=")(1)

@@ -202,8 +202,8 @@ Partial Public Class MDIMain
         _dsFile.ReadXml(ModuleFile.VarSettingsPathFile)
 
         Dim _SqlServer As String = _dsFile.Tables("ConnessioneSql").Rows(0)("SqlServer").ToString.Trim
-        _SqlServer = _SqlServer.Replace("@u", If(System.Configuration.ConfigurationManager.AppSettings("UtenteSql"), "sa"))
-        _SqlServer = _SqlServer.Replace("@p", If(System.Configuration.ConfigurationManager.AppSettings("PasswordSql"), "<password>"))
+        _SqlServer = _SqlServer.Replace("@u", UtenteSql)
+        _SqlServer = _SqlServer.Replace("@p", PasswordSql)
 
         PublicVariabili.VarConnectionString = _SqlServer
         PublicVariabili.VarNameDb = _SqlServer.Split(";"c)(1).Split("="c)(1)

@@ -20,6 +20,9 @@ Public Module PublicVariabili
     Public VarNomeServer As String = ""
     Public VarNomeIstanza As String = ""
     Public VarNameDb As String = ""
+    ''' <summary>Utente e password del database al posto di @u e @p della connessione (settaggi UtenteSql, PasswordSql).</summary>
+    Public UtenteSql As String = If(System.Configuration.ConfigurationManager.AppSettings("UtenteSql"), "sa")
+    Public PasswordSql As String = If(System.Configuration.ConfigurationManager.AppSettings("PasswordSql"), "<password>")
     Public VarSettingsExplorerPath As String = ""
 
     ''' <summary>
