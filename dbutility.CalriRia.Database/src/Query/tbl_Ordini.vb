@@ -313,13 +313,7 @@ Namespace Query
         End Function
         Public Function GetCountOrdini(ByVal iiSbn As String, ByVal iFkStato As Integer, ByVal iCondizioneCliente As String, ByRef Err As String) As Integer
             Dim Risultati As Integer
-            Dim sqlQuery As String = "   SELECT "
-            Select Case iCondizioneCliente.Trim.ToUpper
-                Case "NULL"
-                    sqlQuery &= " SUM(QTAORD) "
-                Case Else
-                    sqlQuery &= " SUM(QTAORD) "
-            End Select
+            Dim sqlQuery As String = "   SELECT  SUM(QTAORD) "
             sqlQuery &= "    From Tbl_Ordini" & _
             "    Where ISBN='" & iiSbn.Trim.Replace("'", "''") & "'"
 
