@@ -6,6 +6,9 @@ Imports dbutility.CalriRia.Database
 Public Class GrigliaTests
     Inherits DbTestBase
 
+    ' A database address where nothing answers.
+    Private Const ServerAssente As String = "Data Source=127.0.0.1,1;Initial Catalog=DbBookRev;User Id=sa;Password=sa;Connect Timeout=1;"
+
     Public Sub New(server As SqlServerFixture)
         MyBase.New(server)
         If Conta("SELECT COUNT(*) FROM ANEDI0F WHERE CODED = 8181") = 0 Then
@@ -50,7 +53,7 @@ Public Class GrigliaTests
             Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
             Digita(Griglia(frm, "iGridRisultato"), 1, "Qta", "2", Keys.Enter)
             ' The server is out of reach when Salva is clicked.
-            UsaDatabase("Data Source=127.0.0.1,1;Initial Catalog=DbBookRev;User Id=sa;Password=sa;Connect Timeout=2")
+            UsaDatabase(ServerAssente)
             Dim avvisi = 0
             Pilota.Esegui(Sub() Chiama(frm, "cmdSalva_Click", Nothing, EventArgs.Empty), Function(f, p) ChiudiAvviso()(f, p) AndAlso Threading.Interlocked.Increment(avvisi) > 0)
             UsaDatabase(Server.ConnectionString())
@@ -244,7 +247,7 @@ Public Class GrigliaTests
             Application.DoEvents()
             ' The server does not answer while the booking's state is written, and answers again for the rest.
             Dim attesa As Control = frm.Controls.Find("LabelXWait", True)(0)
-            AddHandler attesa.TextChanged, Sub() UsaDatabase(If(attesa.Text = " Modifica stato prenotazione ", "Data Source=127.0.0.1,1;Initial Catalog=DbBookRev;User Id=sa;Password=sa;Connect Timeout=1;", Server.ConnectionString()))
+            AddHandler attesa.TextChanged, Sub() UsaDatabase(If(attesa.Text = " Modifica stato prenotazione ", ServerAssente, Server.ConnectionString()))
             Pilota.Esegui(Sub() Chiama(frm, "CmdOK_Click", frm, EventArgs.Empty))
             UsaDatabase(Server.ConnectionString())
             Assert.Equal(100, Conta("SELECT FKSTATO FROM TBL_PRENOTAZIONI WHERE Isbn = '9788800818104'"))
