@@ -50,4 +50,21 @@ Public Class DbScritturaTests
         Dim codici = {New Mapping.ANLIB0F("9788800000048").CDPAR, New Mapping.ANLIB0F("9788800000055").CDPAR}.OrderBy(Function(x) x).ToArray()
         Assert.Equal({100251, 100252}, codici)
     End Sub
+
+    <Fact>
+    Public Sub Adozione_EAbbinamento_ModificatiInUnCampoDelFiltro()
+        Dim err As String = ""
+        Dim a As New Mapping.ANADO0F()
+        a.ANN = "26" : a.NPROG = 9838 : a.CODSCU = 1 : a.CODLIB = 501 : a.CODED = 3 : a.CLASSE = "1" : a.SEZ = "A" : a.SPE = 0 : a.IdAdozioni = 9838
+        Assert.True(New Query.ANADO0F().Inserisci(a, err), err)
+        a.CLASSE = "2"
+        Assert.True(New Query.ANADO0F().Modifica(a, err), err)
+        Assert.Equal(1, Conta("SELECT COUNT(*) FROM ANADO0F WHERE NPROG = 9838 AND CLASSE = '2'"))
+        Dim r As New Mapping.ANRDIS0F()
+        r.ID = 9838 : r.DATA = New Date(2026, 9, 1) : r.CODED = 3 : r.CODICE = 4 : r.TIPSCU = "MM" : r.IDPROVINCIA = 51 : r.DISPRO = "D"
+        Assert.True(New Query.ANRDIS0F().Inserisci(r, err), err)
+        r.CODED = 5
+        Assert.True(New Query.ANRDIS0F().Modifica(r, err), err)
+        Assert.Equal(5, New Mapping.ANRDIS0F(9838).CODED)
+    End Sub
 End Class

@@ -466,9 +466,8 @@ Public Class ANADO0F
     End Function
 
     ''' <summary>
-    ''' Updates every column from iRecord. The WHERE clause is built from the same record, so rows
-    ''' are matched on every non-empty field of iRecord, including the ones being written. Returns
-    ''' True even when no row matched, because the affected-row count is not read.
+    ''' Updates every column from iRecord on the rows whose NPROG is iRecord.NPROG. Returns True
+    ''' even when no row matched, because the affected-row count is not read.
     ''' </summary>
     Public Function Modifica(ByVal iRecord As Mapping.ANADO0F, ByRef Err As String) As Boolean
 
@@ -495,9 +494,9 @@ Public Class ANADO0F
                 " Tipologia = '" & iRecord.Tipologia.Replace("'", "''") & "', " & _
                 " IdAdozioni = " & iRecord.IdAdozioni.ToString
 
-        Dim myWhere As String = CreateWhereCond(iRecord)
+        Dim myWhere As String = IIf(iRecord.NPROG > 0, " AND (NPROG=" & iRecord.NPROG & ")", "")
 
-        ' When the record gives no filter field, nothing is updated and the method returns False.
+        ' When the record has no NPROG above 0, nothing is updated and the method returns False.
         ' This keeps an empty record from rewriting the whole table.
         If Not String.IsNullOrEmpty(myWhere) Then
             ' NPROG = NPROG is never true for a row whose NPROG is NULL, so such rows are never

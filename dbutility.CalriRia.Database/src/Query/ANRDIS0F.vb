@@ -120,7 +120,7 @@ Namespace Query
 		Public Function Modifica(ByVal iRecord As Mapping.ANRDIS0F, ByRef Err As String) As Boolean
 			Dim sSQL As String
 			sSQL = "UPDATE ANRDIS0F SET ID = " & iRecord.ID.ToString & ", DATA = '" & iRecord.DATA.ToString("yyyyMMdd") & "', CODED = " & iRecord.CODED.ToString & ", CODICE = " & iRecord.CODICE.ToString & ", TIPSCU = '" & iRecord.TIPSCU.Replace("'", "''") & "', IDPROVINCIA = " & iRecord.IDPROVINCIA.ToString & ", DISPRO = '" & iRecord.DISPRO.Replace("'", "''") & "'"
-			Dim sWhere As String = CreateWhereCond(iRecord)
+			Dim sWhere As String = IIf(iRecord.ID > 0, " AND (ID=" & iRecord.ID & ")", "")
 			If Not String.IsNullOrEmpty(sWhere) Then
 				sSQL += "WHERE ((ID = ID) "
 				sSQL += sWhere
