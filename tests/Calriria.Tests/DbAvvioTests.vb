@@ -124,4 +124,29 @@ Public Class DbAvvioTests
         Assert.Null(New Mapping.TBL_PRENOTAZIONI()._GetParametrico(" * ", " ColonnaCheNonCe = 1", err))
         Assert.Contains("Invalid column name 'ColonnaCheNonCe'", err)
     End Sub
+
+    ''' <summary>A book (code cdpar, its publisher and distributor the same code) and its orders, given as pairs of quantity ordered and received.</summary>
+    Private Function LibroConOrdini(cdpar As Integer, isbn As String, ParamArray qta As Integer()) As Mapping.TBL_ORDINI
+        Esegui("INSERT INTO ANADIS0F (CODICE, DESCRI) VALUES (@p0, 'DISTRIBUTORE')", cdpar)
+        Esegui("INSERT INTO ANEDI0F (CODED, EDITORE, DISTRIB) VALUES (@p0, 'EDITORE', @p0)", cdpar)
+        Esegui("INSERT INTO ANLIB0F (CDPAR, TITOLO, AUTORE, CODED, CODISBN, EURO, NOVITA, ESPORT) VALUES (@p0, 'TITOLO', 'AUTORE', @p0, @p1, 10, '26', 0)", cdpar, isbn)
+        For i = 0 To qta.Length - 1 Step 2
+            Esegui("INSERT INTO TBL_ORDINI (NumeroOrdine, CodiceCliente, DenominazioneCLiente, ISBN, FkAnalib, FkMat, CODED, CodDistr, QtaOrd, QtaRic, FKPrenotazione, DataIns, DataMod, ANNO, DataOrd, FKStato, Stato, IdUser, IsStampato) " &
+                   "VALUES (0, 12, 'ROSSI MARIO', @p0, @p1, 0, @p1, @p1, @p2, @p3, -1, @p4, @p4, 2026, @p4, 50, 'Ordinato', 1, 0)", isbn, cdpar, qta(i), qta(i + 1), New Date(2026, 12, 1))
+        Next
+        Dim filtro As New Mapping.TBL_ORDINI()
+        filtro.Isbn = isbn : filtro.DATAINS = Nothing : filtro.DATAMOD = Nothing : filtro.DATAORD = Nothing : filtro.ANNO = 0
+        Return filtro
+    End Function
+
+    <Fact>
+    Public Sub Ordini_RaggruppatiPerLibroSommanoLeQuantita()
+        Dim err As String = ""
+        Dim filtro = LibroConOrdini(9849, "9788800004900", 2, 0, 3, 1)
+        For Each dt In {filtro._GetRecordJoinLibriGroupBy_AsDataTable(filtro, Nothing, Nothing, err, False), filtro._GetRecordJoinLibriGroupByDettaglio_AsDataTable(filtro, Nothing, Nothing, err, False)}
+            Assert.True(dt IsNot Nothing, err)
+            Dim riga = dt.Rows.Cast(Of DataRow)().Single()
+            Assert.Equal({5, 1, 4}, {CInt(riga("QtaOrd")), CInt(riga("QtaRic")), CInt(riga("QtaDaOrd"))})
+        Next
+    End Sub
 End Class

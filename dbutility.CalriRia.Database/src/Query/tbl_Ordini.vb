@@ -173,7 +173,7 @@ Namespace Query
             End If
 
             sqlQuery &= " Group by  isbn,Anlib0F.Autore, Anlib0F.Titolo ,ANEDI0F.Editore,ANEDI0F.Distrib," & _
-                        "            Anlib0F.Euro, QtaOrd , QtaRic,Anlib0F.NOVITA,Tbl_Ordini.FKPrenotazione "
+                        "            Anlib0F.Euro, Anlib0F.NOVITA,Tbl_Ordini.FKPrenotazione "
             Try
                 Risultati = Dbbind.Popola(sqlQuery, Err)
             Catch ex As Exception
@@ -275,7 +275,7 @@ Namespace Query
             End If
 
             sqlQuery &= " Group by  isbn,Anlib0F.Autore, Anlib0F.Titolo ,ANEDI0F.CODED,ANEDI0F.Editore,ANEDI0F.Distrib," & _
-                        "            Anlib0F.Euro,  QtaRic,Anlib0F.NOVITA"
+                        "            Anlib0F.Euro,  Anlib0F.NOVITA"
             Try
                 Risultati = Dbbind.Popola(sqlQuery, Err)
             Catch ex As Exception
