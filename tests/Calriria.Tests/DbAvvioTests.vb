@@ -140,6 +140,16 @@ Public Class DbAvvioTests
     End Function
 
     <Fact>
+    Public Sub Ordini_CercatiPerInizioDellIsbnConIlLibro()
+        Dim err As String = ""
+        Dim filtro = LibroConOrdini(9839, "9788800003900", 2, 0)
+        filtro.Isbn = "97888000039"
+        Dim dt = filtro._GetRecordJoinLibri_AsDataTable(filtro, err, True)
+        Assert.True(dt IsNot Nothing, err)
+        Assert.Equal("TITOLO", dt.Rows.Cast(Of DataRow)().Single()("Titolo").ToString())
+    End Sub
+
+    <Fact>
     Public Sub Ordini_RaggruppatiPerLibroSommanoLeQuantita()
         Dim err As String = ""
         Dim filtro = LibroConOrdini(9849, "9788800004900", 2, 0, 3, 1)
