@@ -125,6 +125,18 @@ Public Class DbAvvioTests
         Assert.Contains("Invalid column name 'ColonnaCheNonCe'", err)
     End Sub
 
+    <Fact>
+    Public Sub Abbinamenti_JoinConGliEditoriFiltratoPerEditore()
+        Dim err As String = ""
+        Esegui("INSERT INTO ANEDI0F (CODED, EDITORE) VALUES (9828, 'EDITORE 28')")
+        Esegui("INSERT INTO ANRDIS0F (id, Data, CODED, CODICE, TIPSCU, IDPROVINCIA, DISPRO) VALUES (9828, @p0, 9828, 4, 'MM', 51, 'D')", New Date(2026, 9, 1))
+        Dim filtro As New Mapping.ANRDIS0F()
+        filtro.CODED = 9828
+        Dim dt = filtro.GetRecordJoinANAEDI(filtro, err)
+        Assert.True(dt IsNot Nothing, err)
+        Assert.Equal("EDITORE 28", dt.Rows.Cast(Of DataRow)().Single()("EDITORE").ToString())
+    End Sub
+
     ''' <summary>A book (code cdpar, its publisher and distributor the same code) and its orders, given as pairs of quantity ordered and received.</summary>
     Private Function LibroConOrdini(cdpar As Integer, isbn As String, ParamArray qta As Integer()) As Mapping.TBL_ORDINI
         Esegui("INSERT INTO ANADIS0F (CODICE, DESCRI) VALUES (@p0, 'DISTRIBUTORE')", cdpar)

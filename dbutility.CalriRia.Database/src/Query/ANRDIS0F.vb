@@ -7,7 +7,7 @@ Namespace Query
 			Dim sReturn As String = String.Empty
 			sReturn += IIf(iFilter.ID > 0, " AND (ID=" & iFilter.ID & ")", "")
 			sReturn += IIf(iFilter.IDPROVINCIA > 0, " AND (IDPROVINCIA=" & iFilter.IDPROVINCIA & ")", "")
-			sReturn += IIf(iFilter.CODED > 0, " AND (coded=" & iFilter.CODED & ")", "")
+			sReturn += IIf(iFilter.CODED > 0, " AND (ANRDIS0F.coded=" & iFilter.CODED & ")", "")
 			Return sReturn
 		End Function
 		Public Function GetRecord(ByVal ID As Int32, ByRef Err As String) As DataTable
