@@ -137,6 +137,12 @@ Public Class DbAvvioTests
         Assert.Equal("EDITORE 28", dt.Rows.Cast(Of DataRow)().Single()("EDITORE").ToString())
     End Sub
 
+    <Fact>
+    Public Sub Istituto_LettoPerCodice()
+        Dim cod = Conta("SELECT Cod FROM ISTITUTO WHERE Tipo = 'PS'")
+        Assert.Equal("LICEO SCIENTIFICO", New Mapping.ISTITUTO(cod).Istituto)
+    End Sub
+
     ''' <summary>A book (code cdpar, its publisher and distributor the same code) and its orders, given as pairs of quantity ordered and received.</summary>
     Private Function LibroConOrdini(cdpar As Integer, isbn As String, ParamArray qta As Integer()) As Mapping.TBL_ORDINI
         Esegui("INSERT INTO ANADIS0F (CODICE, DESCRI) VALUES (@p0, 'DISTRIBUTORE')", cdpar)

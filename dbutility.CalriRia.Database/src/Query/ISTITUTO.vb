@@ -7,6 +7,7 @@ Namespace Query
             Dim sCritWhere As String = String.Empty
             sCritWhere += IIf(iFilter.Istituto.Trim().Length > 0, IIf(iFlagLike = True, "AND (LTRIM(RTRIM(UPPER(Istituto))) Like '" & iFilter.Istituto.Replace("'", "''").ToUpper + "%')", " AND (LTRIM(RTRIM(UPPER(Istituto)))='" & iFilter.Istituto.Replace("'", "''").ToUpper + "')"), "")
             sCritWhere += IIf(iFilter.Tipo.Trim().Length > 0, IIf(iFlagLike = True, "AND (LTRIM(RTRIM(UPPER(tipo))) Like '" & iFilter.Tipo.Replace("'", "''").ToUpper + "%')", " AND (LTRIM(RTRIM(UPPER(tipo)))='" & iFilter.Tipo.Replace("'", "''").ToUpper + "')"), "")
+            sCritWhere += IIf(iFilter.Cod > 0, " AND (Cod=" & iFilter.Cod & ")", "")
 
             Return sCritWhere
         End Function
