@@ -104,6 +104,12 @@ Public Class FrmSceltaTabellaPassaggioAnno
         ' AggiornaSaldi reads the orders, bookings and stock tables that are listed in
         ' ArrayTabella, so it runs before that list is handed to EseguiNuovoAnno.
         AggiornaSaldi()
+        ' Balances that were not written stop the year change before any archive is cleared.
+        If _pErrore.Length > 0 Then
+            Me.Hide()
+            BookMessageBox.ShowError("Saldi", _pErrore)
+            Exit Sub
+        End If
 
         'PER TUTTE LE TABELLE
         '100- marzo 2011inserita cancellazione e creazione nuove tabelle 
@@ -414,7 +420,9 @@ Public Class FrmSceltaTabellaPassaggioAnno
             Application.DoEvents()
         Next
         _Segnalibro += Now.ToString
-        ' The whole year-end balance is written here in one bulk insert.
+        ' The whole year-end balance is written here in one bulk insert. Only its error is left in
+        ' _pErrore, which cmdConferma_Click reads.
+        _pErrore = ""
         tbl_saldi._InsertMassivo(dt, _pErrore)
     End Sub
 
