@@ -169,12 +169,15 @@ Public Class FrmImportAdozioni
             _rowAdo.Item("IdAdozioni") = _ds.Tables(0).Rows(ix)("IdAdozioni").ToString
             _StructureAdozioni.Rows.Add(_rowAdo)
             ' Every 100 rows are flushed and cleared. Rows.Clear keeps the columns from GetSchema,
-            ' so the table is reused for the next batch.
+            ' so the table is reused for the next batch. A batch that is not written stops the
+            ' import and keeps the source file.
             If _StructureAdozioni.Rows.Count = 100 Then
                 _pErrore = ""
                 _ANADO0F._InsertMassivo(_StructureAdozioni, _pErrore)
                 If _pErrore.Trim.Length > 0 Then
-
+                    MessageBox.Show("si sono rilevati problemi nell'inserimento delle adozioni" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    _oleConn.Close()
+                    Exit Sub
                 End If
 
                 _StructureAdozioni.Rows.Clear()
@@ -190,10 +193,14 @@ Public Class FrmImportAdozioni
         ' Flushes the last partial batch, for example the 50 rows left from 250.
         If Not _StructureAdozioni.Rows.Count = 0 Then
             _ANADO0F._InsertMassivo(_StructureAdozioni, _pErrore)
+            If _pErrore.Trim.Length > 0 Then
+                MessageBox.Show("si sono rilevati problemi nell'inserimento delle adozioni" & vbCrLf & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
         End If
         Dim _FileUtility As New FileUtility.Utility
-        ' Runs after the final insert, so an exception earlier in the import leaves the source
-        ' file in place.
+        ' Runs after the final insert, so an exception or a failed insert earlier in the import
+        ' leaves the source file in place.
         _FileUtility.DeleteFile(TextBoxXPercorso.Text, _pErrore)
         MessageBox.Show("Operazione Terminata", "ok", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.Close()
