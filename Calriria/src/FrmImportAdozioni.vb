@@ -132,9 +132,9 @@ Public Class FrmImportAdozioni
             _ANASPEOF.Descri = _ds.Tables(0).Rows(ix)("Combinazione").ToString.Trim
             _ANASPEOF.SPE = _ds.Tables(0).Rows(ix)("CodTipoScuola").ToString.Trim
             Dim _dt As DataTable = _ANASPEOF.GetRecord_AsDataTable(_ANASPEOF, _pErrore)
-            ' The specialization is matched on description and type code. With no match, SPE gets
-            ' the last code + 1. A result of 1 triggers the warning, but the value is still
-            ' stored.
+            ' The specialization is matched on description and type code. With no match, it is
+            ' added with the last code + 1, which SPE gets. A result of 1 triggers the warning, but
+            ' the value is still stored.
             If Not (_dt Is Nothing) AndAlso _dt.Rows.Count > 0 Then
                 _rowAdo.Item("SPE") = _dt.Rows(0).Item("COD")
             Else
@@ -146,6 +146,8 @@ Public Class FrmImportAdozioni
                 If icod = 1 Then
                     MessageBox.Show("si sono rilevati problemi nella tabella  Specializzazioni", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+                _ANASPEOF.Cod = icod
+                _ANASPEOF._Inserisci(_ANASPEOF, _pErrore)
                 _rowAdo.Item("SPE") = icod
             End If
             _rowAdo.Item("ADOZ") = ""
