@@ -23,8 +23,8 @@ Public Class FormScaricaDB
     Private m_sFTPDirectory As String = String.Empty
     Private m_sFTPUser As String = String.Empty
     Private m_sFTPPassword As String = String.Empty
-    Private m_iTotalSizeDownloaded As Integer = 0
-    Private m_iTotalSize As Integer = 0
+    Private m_iTotalSizeDownloaded As Long = 0
+    Private m_iTotalSize As Long = 0
     Private m_sNomeMaster As String = String.Empty
     Private m_sNomeFiliale As String = String.Empty
     Private m_dateStart As Date
@@ -323,7 +323,7 @@ Public Class FormScaricaDB
     End Function
 
 
-    Private Function GetFileSize(ByVal sFilename As String, ByRef iSize As Integer) As Boolean
+    Private Function GetFileSize(ByVal sFilename As String, ByRef iSize As Long) As Boolean
         Dim sFileSource As String
         Dim sDirFtp As String
 
@@ -341,8 +341,7 @@ Public Class FormScaricaDB
         request.Timeout = -1
         Dim response As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
         Try
-            ' ContentLength is a Long. A size above 2,147,483,647 bytes overflows the Integer, and
-            ' the function returns False.
+            ' ContentLength is a Long, so a file above 2 GB keeps its size.
             iSize = response.ContentLength
         Catch ex As Exception
             Return False
