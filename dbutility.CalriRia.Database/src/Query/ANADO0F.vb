@@ -206,13 +206,13 @@ Public Class ANADO0F
          " FROM ANSCU0F,ANADO0F,ANASPE0F WHERE ANSCU0F.CODSCU=ANADO0F.CODSCU  AND ANASPE0F.COD = ANADO0F.SPE"
         sSql &= IIf(iCdPar >= 0, " AND CODLIB=" & iCdPar, "")
         If Not iFlagEscludiComuneDaProvincia Then
-            ' iIdComune and iidProvincia may hold a comma-separated list of ids. A value that CInt
-            ' cannot convert throws, and the method then returns 0.
-            If iIdComune.Trim.Length > 0 AndAlso CInt(iIdComune) > 0 Then
+            ' iIdComune and iidProvincia may hold a comma-separated list of ids; the first one is
+            ' checked. A value that CInt cannot convert throws, and the method then returns 0.
+            If iIdComune.Trim.Length > 0 AndAlso CInt(iIdComune.Split(","c)(0)) > 0 Then
                 sSql &= " AND ANSCU0F.IdComune in (" & ListaInteri(iIdComune) & ")"
             End If
         Else
-            If iidProvincia.Trim.Length > 0 AndAlso CInt(iidProvincia) > 0 Then
+            If iidProvincia.Trim.Length > 0 AndAlso CInt(iidProvincia.Split(","c)(0)) > 0 Then
                 sSql &= " AND ANSCU0F.IdProvincia in (" & ListaInteri(iidProvincia) & ")"
             End If
         End If
