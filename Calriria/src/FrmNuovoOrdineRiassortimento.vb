@@ -653,12 +653,15 @@ Public Class FrmNuovoOrdineRiassortimento
                     AndAlso iGridRisultato.Rows(num).Cells("Qta").Value > 0 Then
 
                         ' Matching is by ISBN, and only the first matching row gets the quantity.
-                        ' If the new table holds the same ISBN twice, the second copy stays empty.
+                        ' If the new table holds the same ISBN twice, the second copy stays empty;
+                        ' a book the new table lacks has nowhere to take its quantity.
                         Dim myRowsArray As Data.DataRow() = _
                         _DtRicerca.Select("CODISBN='" & iGridRisultato.Rows(num).Cells("CODISBN").Value.ToString.Trim & "'")
 
-                        Dim myindice As Integer = _DtRicerca.Rows.IndexOf(myRowsArray(0))
-                        _DtRicerca.Rows(myindice)("Qta") = iGridRisultato.Rows(num).Cells("Qta").Value
+                        If myRowsArray.Length > 0 Then
+                            Dim myindice As Integer = _DtRicerca.Rows.IndexOf(myRowsArray(0))
+                            _DtRicerca.Rows(myindice)("Qta") = iGridRisultato.Rows(num).Cells("Qta").Value
+                        End If
                     End If
                 End If
             Next

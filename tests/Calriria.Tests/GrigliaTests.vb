@@ -66,6 +66,23 @@ Public Class GrigliaTests
         End Using
     End Sub
 
+    ''' <summary>Riassortimento: a quantity typed, another publisher chosen, then Compatta: the new list shows, without the book.</summary>
+    <Fact>
+    Public Sub Riassortimento_QuantitaDigitataPoiAltroEditoreECompatta_MostraLaNuovaLista()
+        Esegui("IF NOT EXISTS (SELECT 1 FROM ANEDI0F WHERE CODED = 8182) INSERT INTO ANEDI0F (CODED, EDITORE, DISTRIB) VALUES (8182, 'EDITRICE SENZA LIBRI', 0)")
+        Using frm As New FrmNuovoOrdineRiassortimento
+            frm.Show()
+            Imposta(frm, "TabFiltri", "SelectedTabIndex", 1)
+            Imposta(frm, "CkEditore_LibriAdottati", "Checked", False)
+            Imposta(frm, "ComboEditore", "SelectedValue", 8181)
+            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            Digita(Griglia(frm, "iGridRisultato"), 1, "Qta", "2", Keys.Enter)
+            Imposta(frm, "ComboEditore", "SelectedValue", 8182)
+            Chiama(frm, "cmdEspandiChiudu_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(0, Griglia(frm, "iGridRisultato").Rows.Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ElencoPrenotazioni_FatturazioneSullaTestataDiGruppo_AvvisaEResta()
         Using frm As New FrmPrenotazioni
