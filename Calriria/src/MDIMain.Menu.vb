@@ -512,16 +512,20 @@ Partial Public Class MDIMain
         If BookMessageBox.ShowQuestion("Chiusura Finestre", "Tutte le finestre eventualmente Aperte <b>Verranno chiuse!</b><br/> Continuare?", "", "") = System.Windows.Forms.DialogResult.No Then Exit Sub
 
         Dim _Frm As Form
+        ' An update form already open is brought forward instead of opening a second one.
         For Each _Frm In Application.OpenForms
             Select Case _Frm.Name.ToString.ToUpper
                 Case "FRMAGGIORNAWEB"
                     GestoreForm.Controlli.Finestra.MinimizzaTuttiForm(Me)
                     _Frm.WindowState = FormWindowState.Maximized
-                    Exit For
+                    Exit Sub
                 Case Else
                     'Nulla Da Fare
             End Select
         Next
+
+        ' The other windows are closed, as the question above says.
+        GestoreForm.Controlli.Finestra.ChiudiTUTTIForm(Me)
 
         Dim _Frmnew As New FrmAggiornaWeb(False)
         _Frmnew.MdiParent = Me

@@ -125,6 +125,35 @@ Public Class StrumentiTests
         Assert.Equal(prima, archivi())
     End Sub
 
+    ''' <summary>Aggiorna anagrafiche clicked twice (Si to its question) with another window open: that window is closed as
+    ''' the question says, and the second click brings the open refresh forward instead of opening another.</summary>
+    <Fact>
+    Public Sub AggiornaWeb_DueClic_UnaSolaFinestraELAltraChiusa()
+        Dim comuni = PublicDataTable.pFiltriComuniLavoro
+        PublicDataTable.pFiltriComuniLavoro = New DataTable()
+        PublicDataTable.pFiltriComuniLavoro.Columns.Add("IdProvincia")
+        PublicDataTable.pFiltriComuniLavoro.Rows.Add(51)
+        InfoAzienda.FlaAbilitaScaricoArchivi = True
+        Try
+            Using mdi As New MDIMain()
+                ' The main window shown without its start-up steps (login, licence, registration).
+                GetType(Form).GetEvent("Shown").RemoveEventHandler(mdi, [Delegate].CreateDelegate(GetType(EventHandler), mdi, "MDIMain_Shown"))
+                mdi.Show()
+                Dim altra As New Form With {.MdiParent = mdi}
+                altra.Show()
+                Dim clic = Sub() Pilota.Esegui(Sub() Chiama(mdi, "BI_AggiornaWeb_Click", mdi, EventArgs.Empty), Clicca("SI"))
+                clic()
+                Dim aggiorna = mdi.MdiChildren.OfType(Of FrmAggiornaWeb)().Single()
+                clic()
+                Assert.True(altra.IsDisposed)
+                Assert.Same(aggiorna, mdi.MdiChildren.OfType(Of FrmAggiornaWeb)().Single())
+            End Using
+        Finally
+            InfoAzienda.FlaAbilitaScaricoArchivi = False
+            PublicDataTable.pFiltriComuniLavoro = comuni
+        End Try
+    End Sub
+
     <Fact>
     Public Sub EsportaClientiInExcel_IntestazioniSonoLeDidascalie()
         Dim nome = "ABATE " & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
