@@ -179,7 +179,8 @@ Partial Public Class FrmSchedaLibro
             _cStack.addItem("FrmElencoPrenotazioni")
         End If
 
-        Dim RIC As New FrmElencoPrenotazioni("ELENCOMAGAZZINO_CARICO", _CDPAR, txtIsbn.Text)
+        ' The list of the supplier orders for bookings, the ones TxtOrdiniPren_InCorso counts.
+        Dim RIC As New FrmElencoPrenotazioni("ELENCOORDINI_PRENOTAZIONE_PERLIBRO", _CDPAR, txtIsbn.Text)
         ' ShowDialog blocks here until the list is closed.
         RIC.ShowDialog()
     End Sub
