@@ -50,7 +50,7 @@ Partial Public Class MDIMain
         ' is restored after the others are minimised; if none match, nothing happens.
         For Each _Frm In Application.OpenForms
             Select Case _Frm.Name.ToString.ToUpper
-                Case "FRMAGAZZINO"
+                Case "FRMMAGAZZINO"
                     GestoreForm.Controlli.Finestra.MinimizzaTuttiForm(Me)
                     ' This tab restores the form to normal size, while the other tabs maximise.
                     _Frm.WindowState = FormWindowState.Normal
