@@ -380,8 +380,10 @@ Public Class FrmNuovoOrdineRiassortimento
         If ComboDistributore.SelectedIndex > 0 Then myTabLibri.CODDIS = ComboDistributore.SelectedValue.ToString
 
         'controllo se devo prendere solo i libri spogliati
+        ' The active tab's own box decides, as in AvviaRicerca: the publisher's box is not read
+        ' for a search from the distributor tab.
 
-        Select Case CkEditore_LibriAdottati.Checked
+        Select Case If(TabFiltri.SelectedTabIndex = 2, CkDistributore_LibriAdottati, CkEditore_LibriAdottati).Checked
 
             Case False
                 'prendo tutti i libri dell'editore selezionato 

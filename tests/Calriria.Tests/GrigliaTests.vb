@@ -83,6 +83,18 @@ Public Class GrigliaTests
         End Using
     End Sub
 
+    ''' <summary>Riassortimento per distributore with "Solo Libri Adottati" unticked: the catalogue's books are listed.</summary>
+    <Fact>
+    Public Sub Riassortimento_PerDistributoreSenzaSoloAdottati_ElencaIlCatalogo()
+        Using frm As New FrmNuovoOrdineRiassortimento
+            frm.Show()
+            Imposta(frm, "TabFiltri", "SelectedTabIndex", 2)
+            Imposta(frm, "CkDistributore_LibriAdottati", "Checked", False)
+            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            Assert.Contains(Griglia(frm, "iGridRisultato").Rows.Cast(Of DataGridViewRow)(), Function(r) "9788800818101".Equals(r.Cells("CODISBN").Value))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ElencoPrenotazioni_FatturazioneSullaTestataDiGruppo_AvvisaEResta()
         Using frm As New FrmPrenotazioni
