@@ -234,14 +234,15 @@ Partial Public Class FrmSchedaLibro
             MessageBox.Show("Attenzione!!! " & vbCrLf & "E' Necessario Completare la scheda di registrazione", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
         End If
-        ' This writes back into InfoAzienda. For example, "5,7" is stored as "5", so any later
-        ' reader sees only the first province.
+        ' Only the first province is used, as in LblProvincia_Click; for example, "5,7" gives 5.
+        ' InfoAzienda keeps every working province.
+        Dim _IdProvinciaLavoro As String = InfoAzienda.IdProvinciaLavoro
         If InfoAzienda.IdProvinciaLavoro.Contains(",") = True Then
-            InfoAzienda.IdProvinciaLavoro = InfoAzienda.IdProvinciaLavoro.Split(",")(0)
+            _IdProvinciaLavoro = InfoAzienda.IdProvinciaLavoro.Split(",")(0)
         End If
 
         ' The comune position is -1, so the school search uses only the province.
-        Dim RIC As New FrmCercaScuole("TIPO_ADOZIONIPERLIBRO", _CDPAR, -1, CInt(InfoAzienda.IdProvinciaLavoro), True)
+        Dim RIC As New FrmCercaScuole("TIPO_ADOZIONIPERLIBRO", _CDPAR, -1, CInt(_IdProvinciaLavoro), True)
         RIC.ShowDialog()
     End Sub
     Private Sub lblInPrenotazione_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblInPrenotazione.Click
