@@ -148,9 +148,9 @@ Public Class FrmElencoPrenotazioni
         ' The data was already fetched in New. Load only binds it and applies the layout.
         Call Filter()
 
-        ' Any entry in StackChiamateBanco hides cmdSeleziona. When the count is zero the button
-        ' stays visible.
-        If StackChiamateBanco.Count > 0 Then
+        ' Any entry in StackChiamateBanco hides cmdSeleziona. When it is empty, or Nothing as
+        ' Gestione Banco leaves it when it opens, the button stays visible.
+        If StackChiamateBanco IsNot Nothing AndAlso StackChiamateBanco.Count > 0 Then
             cmdSeleziona.Visible = False
         End If
 
