@@ -224,8 +224,13 @@ Public Class FrmVendita
 
         ' The cash entry, stock movement and reservation update are separate calls made in this
         ' order. The reservation and order are only touched when the sale comes from a
-        ' reservation.
+        ' reservation. A failed call stops the sale with its message, before the next one.
+        PublicVariabili._pErrore = ""
         InserisciCassa(iCodCli, _iCdPar)
+        If PublicVariabili._pErrore <> "" Then
+            MessageBox.Show("Attenzione " & vbCrLf & "registrazione in cassa non eseguita: " & PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         PublicVariabili._pErrore = ""
         InserisciRigaCarico()
@@ -236,6 +241,10 @@ Public Class FrmVendita
 
         If Me.CkInPrenotazione.Checked = True Then
             ModificaPrenotazione(iID_Prenotazione, iCodCli)
+            If PublicVariabili._pErrore <> "" Then
+                MessageBox.Show("Attenzione " & vbCrLf & "prenotazione non aggiornata: " & PublicVariabili._pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
         End If
 
         Finally
@@ -371,6 +380,8 @@ Public Class FrmVendita
         dr("idutente") = Utente.IdUtente
         dr("ANNO") = Now.Year
 
+        ' Only this sale's row is written: a row left by a Salva that stopped is not sent again.
+        _DtMagazzino.Rows.Clear()
         _DtMagazzino.Rows.Add(dr)
         objMagazzino._InserisciMassivo(_DtMagazzino, PublicVariabili._pErrore)
     End Sub
@@ -412,6 +423,7 @@ Public Class FrmVendita
         dr("Anno") = Now.Year
         dr("IdUser") = Utente.IdUtente
 
+        _DtCassaGiornaliera.Rows.Clear()
         _DtCassaGiornaliera.Rows.Add(dr)
         If Not _DtCassaGiornaliera Is Nothing AndAlso _DtCassaGiornaliera.Rows.Count > 0 Then
             Me.oBJCassaGiornaliera._InserisciMassivo(_DtCassaGiornaliera, PublicVariabili._pErrore)
