@@ -326,7 +326,11 @@ Public Class FrmAddFatturazione
         Next
 
         _pErrore = ""
-        _cFattura._InserisciMassivo(DtFattura, _pErrore)
+        ' A failed save shows its message and leaves the form open, with nothing printed.
+        If Not _cFattura._InserisciMassivo(DtFattura, _pErrore) Then
+            MessageBox.Show("Attenzione !!!" & Chr(13) & Chr(10) & "La fattura non è stata salvata: " & _pErrore, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
 
         Dim FrmStampa As New FrmStampaFatture("FATTURACLIENTE", iFattura.Value.ToString, "FATTURA", "Stampa Fattura N°" & iFattura.Value.ToString & " del " & DOGGI.Value, DOGGI.Value.Year)
