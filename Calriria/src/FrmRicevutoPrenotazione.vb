@@ -480,7 +480,9 @@ Public Class FrmRicevutoPrenotazione
 
                 '*************************************** SEZIONE NVIO MAIL 09/09/2021
 
-                If _FlagSettaggiMail AndAlso IGridRisultato.Rows(_index).Cells("SEL").Value = True AndAlso Not uPrenotazione.CodCli = 9999 Then
+                ' A send-mail box left unticked (False) skips the mail; one never set (a single row, a
+                ' row ticked with Enter) still sends it.
+                If _FlagSettaggiMail AndAlso Not False.Equals(IGridRisultato.Rows(_index).Cells("INVIA").Value) AndAlso Not uPrenotazione.CodCli = 9999 Then
                     _DwClienti.RowFilter = ""
                     _DwClienti.RowFilter = " Codcli=" & uPrenotazione.CodCli
                     If _DwClienti.Count = 1 AndAlso _DwClienti(0)("EMAIL").ToString.Trim.Length > 0 Then
