@@ -183,7 +183,8 @@ Partial Public Class FrmVenditeMultiple
         End If
 
 
-        ModificaRiga(_ObjLibro.CDPAR, tipoQta, qta, prezzoScontato, CkInserissciSottoScorta.Checked, popolaGriglia, False)
+        ' The row keeps its own under-stock flag; the form's checkbox belongs to the selected row only.
+        ModificaRiga(_ObjLibro.CDPAR, tipoQta, qta, prezzoScontato, IGridRisultato.Rows(indiceRiferimento).Cells("SottoScorta").Value, popolaGriglia, False)
 
         If cmdSalva.Enabled = False Then
             cmdSalva.Enabled = True

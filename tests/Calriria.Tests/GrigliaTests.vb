@@ -287,6 +287,33 @@ Public Class GrigliaTests
         End Try
     End Sub
 
+    ''' <summary>Vendita Multipla, a book flagged Sotto Scorta and one not, then another discount table: each line keeps its
+    ''' own flag, so Salva books the restock of the flagged book only.</summary>
+    <Fact>
+    Public Sub VenditaMultipla_CambioTabellaSconti_OgniRigaTieneLaSuaSottoScorta()
+        If Conta("SELECT COUNT(*) FROM ANLIB0F WHERE CDPAR = 818105") = 0 Then
+            For Each l In {New Object() {818105, "9788800818105", "CHIMICA CINQUE"}, New Object() {818106, "9788800818106", "LATINO SEI"}}
+                Esegui("INSERT INTO ANLIB0F (CDPAR, AUTORE, TITOLO, CODMAT, CODED, CODISBN, EURO, ESPORT) VALUES (@p0, 'ROSSI', @p2, 0, 8181, @p1, 10, 0)", l)
+            Next
+        End If
+        If Conta("SELECT COUNT(*) FROM DIZ_SCONTI") < 2 Then Esegui("INSERT INTO DIZ_SCONTI (Denominazione, sconto1, SCONTO2, SCONTO3) VALUES ('GRIGLIA', 10, 10, 10)")
+        InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
+        Using frm As New FrmVenditeMultiple("")
+            frm.Show()
+            Application.DoEvents()
+            For Each riga In {New Object() {"9788800818105", True}, New Object() {"9788800818106", False}}
+                Imposta(frm, "CkInserissciSottoScorta", "Checked", riga(1))
+                Imposta(frm, "TxtIsbn", "Text", riga(0))
+                Chiama(frm, "cmdAdd_Click", frm, EventArgs.Empty)
+            Next
+            Imposta(frm, "cmbSconti", "SelectedIndex", 1)
+            Chiama(frm, "CmdSalva_Click", frm, EventArgs.Empty)
+        End Using
+        For Each l In {New Object() {818105, 1}, New Object() {818106, 0}}
+            Assert.Equal(CInt(l(1)), Conta("SELECT COUNT(*) FROM TBL_PRENOTAZIONI WHERE CODCLI = 9999 AND FKSTATO = 15 AND FkAnalib = @p0", l(0)))
+        Next
+    End Sub
+
     ' The dark pixels the grid draws in a cell (a tick shows as some).
     Private Shared Function Scuri(g As DataGridView, colonna As String, riga As Integer) As Integer
         Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns(colonna).Index, riga, False)
