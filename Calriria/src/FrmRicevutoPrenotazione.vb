@@ -739,12 +739,12 @@ Public Class FrmRicevutoPrenotazione
             Select Case colChiave
                 Case "SEL"
                     If IGridRisultato.CurRow.Cells("SEL").Value = True Then
-                        ' Each toggle here, on double click and on Enter moves the total by
-                        ' exactly one.
-                        _QtaAssegnata += 1
+                        ' Each toggle here, on double click and on Enter moves the total by the
+                        ' row's quantity, as the bulk selection sums it.
+                        _QtaAssegnata += IGridRisultato.CurRow.Cells("Quantita").Value
 
                     Else
-                        _QtaAssegnata -= 1
+                        _QtaAssegnata -= IGridRisultato.CurRow.Cells("Quantita").Value
                     End If
             End Select
             '****
@@ -770,10 +770,10 @@ Public Class FrmRicevutoPrenotazione
             IGridRisultato.Rows(_Index).Cells("sel").Value = False
             ' Double click also sets INVIA to match the new selection; the Enter key does not.
             IGridRisultato.Rows(_Index).Cells("INVIA").Value = False
-            _QtaAssegnata -= 1
+            _QtaAssegnata -= IGridRisultato.Rows(_Index).Cells("Quantita").Value
 
         Else
-            _QtaAssegnata += 1
+            _QtaAssegnata += IGridRisultato.Rows(_Index).Cells("Quantita").Value
             IGridRisultato.Rows(_Index).Cells("sel").Value = True
             IGridRisultato.Rows(_Index).Cells("INVIA").Value = True
         End If
@@ -796,9 +796,9 @@ Public Class FrmRicevutoPrenotazione
             _Index = IGridRisultato.CurRow.Index
             If IGridRisultato.Rows(_Index).Cells("sel").Value = True Then
                 IGridRisultato.Rows(_Index).Cells("sel").Value = False
-                _QtaAssegnata -= 1
+                _QtaAssegnata -= IGridRisultato.Rows(_Index).Cells("Quantita").Value
             Else
-                _QtaAssegnata += 1
+                _QtaAssegnata += IGridRisultato.Rows(_Index).Cells("Quantita").Value
                 IGridRisultato.Rows(_Index).Cells("sel").Value = True
             End If
 

@@ -250,13 +250,14 @@ Public Class GrigliaTests
         Using frm As New FrmRicevutoPrenotazione("ROSSI", "EDITRICE GRIGLIA", "FISICA TRE", "9788800818103", "10", 3)
             frm.Show()
             Application.DoEvents()
-            ' Selezionato is read-only: a click on the second row's box neither ticks nor counts it, a double click does both.
+            ' Selezionato is read-only: a click on the second row's box neither ticks nor counts it, a double click does both,
+            ' counting the row's 2 copies.
             Dim g As DataGridView = Griglia(frm, "IGridRisultato")
             Clicca(g, "SEL", 1)
             Assert.Equal(0, CInt(Controllo(frm, "iAssegnata").Value))
             Assert.Equal(Scuri(g, "SEL", 0), Scuri(g, "SEL", 1))
             Chiama(frm, "IGridRisultato_DoubleClick", Nothing, EventArgs.Empty)
-            Assert.Equal(1, CInt(Controllo(frm, "iAssegnata").Value))
+            Assert.Equal(2, CInt(Controllo(frm, "iAssegnata").Value))
             Assert.NotEqual(Scuri(g, "SEL", 0), Scuri(g, "SEL", 1))
         End Using
     End Sub
