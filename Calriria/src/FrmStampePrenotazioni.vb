@@ -114,7 +114,8 @@ Public Class FrmStampePrenotazioni
                                & "Il File di stampa richiesto non è installato sulla vostra macchina " & vbNewLine _
                                & "si desidera Scaricarlo ?", "File di Stampa Mancante", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
                 MessageBox.Show("Si è scelto di non scaricare il file ... L'elaborazione verrà interrotta", "Elaborazione interrotta", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Me.Dispose()
+                ' Here and below the form is closed, not disposed: the caller's ShowDialog is still
+                ' showing it, and a close inside Load ends that dialog at once.
                 Me.Close()
                 Exit Sub
             Else
@@ -138,12 +139,10 @@ Public Class FrmStampePrenotazioni
                 ' opened again after a download.
                 If Stato = "X" Then
                     MessageBox.Show(Messaggio, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Me.Dispose()
                     Me.Close()
                     Exit Sub
                 Else
                     MessageBox.Show(Messaggio, "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Me.Dispose()
                     Me.Close()
                     Exit Sub
                 End If
