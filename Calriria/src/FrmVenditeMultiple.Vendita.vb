@@ -244,9 +244,15 @@ Partial Public Class FrmVenditeMultiple
         ObjPrenotazioneTemp._GetSchema(dt, _pErrore)
 
         ' Each sold row writes its cash entry first. The warehouse movements and reorder bookings
-        ' follow in bulk after the loop.
+        ' follow in bulk after the loop. A failed write shows its message and stops the sale there.
         For i As Integer = 0 To _DtFrontEnd.Rows.Count - 1
+            _pErrore = ""
             InserisciCassa(codCliOrdine, _DtFrontEnd.Rows(i))
+            If _pErrore <> "" Then
+                lblWait.Visible = False
+                MessageBox.Show("Attenzione " & vbCrLf & "registrazione in cassa non eseguita: " & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End If
 
 
             ' Only rows flagged SottoScorta get a reorder booking. The booking is always for
@@ -302,7 +308,11 @@ Partial Public Class FrmVenditeMultiple
         End If
 
         If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
-            ObjPrenotazioneTemp._InserisciMassivo(dt, _pErrore)
+            If Not ObjPrenotazioneTemp._InserisciMassivo(dt, _pErrore) Then
+                lblWait.Visible = False
+                MessageBox.Show("Attenzione " & vbCrLf & "prenotazioni di riassortimento non inserite: " & _pErrore, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End If
         End If
 
         Return True

@@ -315,6 +315,27 @@ Public Class GrigliaTests
         Next
     End Sub
 
+    ''' <summary>Vendita Multipla while the till can't be written: the form says so and stays, the stock is not unloaded.</summary>
+    <Fact>
+    Public Sub VenditaMultipla_CassaNonScritta_AvvisaENonScaricaIlMagazzino()
+        If Conta("SELECT COUNT(*) FROM ANLIB0F WHERE CDPAR = 818107") = 0 Then Esegui("INSERT INTO ANLIB0F (CDPAR, AUTORE, TITOLO, CODMAT, CODED, CODISBN, EURO, ESPORT) VALUES (818107, 'ROSSI', 'GRECO SETTE', 0, 8181, '9788800818107', 10, 0)")
+        InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
+        Using frm As New FrmVenditeMultiple("")
+            frm.Show()
+            Application.DoEvents()
+            Imposta(frm, "TxtIsbn", "Text", "9788800818107")
+            Chiama(frm, "cmdAdd_Click", frm, EventArgs.Empty)
+            Esegui("ALTER TABLE TBL_CASSAGIORNALIERA DROP COLUMN Iduser")
+            Try
+                Pilota.Esegui(Sub() Chiama(frm, "CmdSalva_Click", frm, EventArgs.Empty))
+            Finally
+                Esegui("ALTER TABLE TBL_CASSAGIORNALIERA ADD Iduser int")
+            End Try
+            Assert.False(frm._Esito)
+        End Using
+        Assert.Equal(0, Conta("SELECT COUNT(*) FROM TBL_CARICO WHERE FK_ANALIB = 818107"))
+    End Sub
+
     ' The dark pixels the grid draws in a cell (a tick shows as some).
     Private Shared Function Scuri(g As DataGridView, colonna As String, riga As Integer) As Integer
         Dim r As Rectangle = g.GetCellDisplayRectangle(g.Columns(colonna).Index, riga, False)
