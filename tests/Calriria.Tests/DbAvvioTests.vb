@@ -177,4 +177,15 @@ Public Class DbAvvioTests
             Assert.Equal({5, 1, 4}, {CInt(riga("QtaOrd")), CInt(riga("QtaRic")), CInt(riga("QtaDaOrd"))})
         Next
     End Sub
+
+    <Fact>
+    Public Sub Ordini_RicevutoDellaPrenotazioneConLaSuaData()
+        Dim err As String = ""
+        Esegui("INSERT INTO TBL_ORDINI (NumeroOrdine, CodiceCliente, DenominazioneCLiente, ISBN, FkAnalib, FkMat, CODED, CodDistr, QtaOrd, QtaRic, FKPrenotazione, DataIns, DataMod, ANNO, DataOrd, FKStato, Stato, IdUser, IsStampato) " &
+               "VALUES (0, 12, 'ROSSI MARIO', '9788800009820', 9820, 0, 73, '73', 1, 0, 9820, @p0, @p0, 2026, @p0, 50, 'Ordinato', 1, 0)", New Date(2026, 11, 2))
+        Dim o As New Mapping.TBL_ORDINI()
+        o.FkPrenotazine = 9820 : o.FkAnalib = 9820 : o.CodiceCliente = 12 : o.QtaRic = 1 : o.FK_STATO = 600 : o.STATO = "Ricevuto" : o.DATARIC = New Date(2026, 12, 3)
+        o._ModificaByPrenotazione(o, err)
+        Assert.Equal(New Date(2026, 12, 3), CDate(New Mapping.TBL_ORDINI()._GetParametrico(" DataRic ", " FKPrenotazione = 9820", err).Rows(0)(0)))
+    End Sub
 End Class

@@ -798,7 +798,7 @@ Namespace Query
             Dim sqlQuery As String = "UPDATE TBL_ORDINI " & _
                                      " SET QtaRic=" & iRecord.QtaRic & _
                                      "    ,DataMod='" & Now.ToString("yyyyMMdd") & "'"
-            If iRecord.DATAORD.Year > 2001 Then sqlQuery &= "    ,DataRic='" & iRecord.DATAORD.ToString("yyyyMMdd") & "'"
+            If iRecord.DATARIC.Year > 2001 Then sqlQuery &= "    ,DataRic='" & iRecord.DATARIC.ToString("yyyyMMdd") & "'"
             If iRecord.FK_STATO > 0 Then
                 sqlQuery &= "    ,FKStato=" & iRecord.FK_STATO & _
                        "    ,Stato='" & iRecord.STATO.Trim.ToUpper.Replace("'", "''") & "'"
