@@ -28,11 +28,7 @@ Public Class GrigliaTests
     Public Sub Riassortimento_QuantitaDigitateConInvioETab_SalvaIlRiassortimentoDeiDueLibri()
         InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
         Using frm As New FrmNuovoOrdineRiassortimento
-            frm.Show()
-            Imposta(frm, "TabFiltri", "SelectedTabIndex", 1)
-            Imposta(frm, "CkEditore_LibriAdottati", "Checked", False)
-            Imposta(frm, "ComboEditore", "SelectedValue", 8181)
-            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            CercaCatalogoEditore(frm)
             ' Row 0 is the publisher's group row, the two books follow.
             Digita(Griglia(frm, "iGridRisultato"), 1, "Qta", "2", Keys.Enter)
             Digita(Griglia(frm, "iGridRisultato"), 2, "Qta", "3", Keys.Tab)
@@ -46,11 +42,7 @@ Public Class GrigliaTests
     Public Sub Riassortimento_SalvataggioFallito_AvvisaERiattivaIComandi()
         InfoAzienda._cAppConfig = New Mapping.APP_CONFIG(True, "")
         Using frm As New FrmNuovoOrdineRiassortimento
-            frm.Show()
-            Imposta(frm, "TabFiltri", "SelectedTabIndex", 1)
-            Imposta(frm, "CkEditore_LibriAdottati", "Checked", False)
-            Imposta(frm, "ComboEditore", "SelectedValue", 8181)
-            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            CercaCatalogoEditore(frm)
             Digita(Griglia(frm, "iGridRisultato"), 1, "Qta", "2", Keys.Enter)
             ' The server is out of reach when Salva is clicked.
             UsaDatabase(ServerAssente)
@@ -71,11 +63,7 @@ Public Class GrigliaTests
     Public Sub Riassortimento_QuantitaDigitataPoiAltroEditoreECompatta_MostraLaNuovaLista()
         Esegui("IF NOT EXISTS (SELECT 1 FROM ANEDI0F WHERE CODED = 8182) INSERT INTO ANEDI0F (CODED, EDITORE, DISTRIB) VALUES (8182, 'EDITRICE SENZA LIBRI', 0)")
         Using frm As New FrmNuovoOrdineRiassortimento
-            frm.Show()
-            Imposta(frm, "TabFiltri", "SelectedTabIndex", 1)
-            Imposta(frm, "CkEditore_LibriAdottati", "Checked", False)
-            Imposta(frm, "ComboEditore", "SelectedValue", 8181)
-            Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
+            CercaCatalogoEditore(frm)
             Digita(Griglia(frm, "iGridRisultato"), 1, "Qta", "2", Keys.Enter)
             Imposta(frm, "ComboEditore", "SelectedValue", 8182)
             Chiama(frm, "cmdEspandiChiudu_Click", Nothing, EventArgs.Empty)
@@ -325,15 +313,19 @@ Public Class GrigliaTests
             Application.DoEvents()
             Imposta(frm, "TxtIsbn", "Text", "9788800818107")
             Chiama(frm, "cmdAdd_Click", frm, EventArgs.Empty)
-            Esegui("ALTER TABLE TBL_CASSAGIORNALIERA DROP COLUMN Iduser")
-            Try
-                Pilota.Esegui(Sub() Chiama(frm, "CmdSalva_Click", frm, EventArgs.Empty))
-            Finally
-                Esegui("ALTER TABLE TBL_CASSAGIORNALIERA ADD Iduser int")
-            End Try
+            SenzaColonna("TBL_CASSAGIORNALIERA", "Iduser", "int", Sub() Pilota.Esegui(Sub() Chiama(frm, "CmdSalva_Click", frm, EventArgs.Empty)))
             Assert.False(frm._Esito)
         End Using
         Assert.Equal(0, Conta("SELECT COUNT(*) FROM TBL_CARICO WHERE FK_ANALIB = 818107"))
+    End Sub
+
+    ' Riassortimento shown and searched for publisher 8181's whole catalogue (Per Editore, Solo Libri Adottati unticked).
+    Private Shared Sub CercaCatalogoEditore(frm As FrmNuovoOrdineRiassortimento)
+        frm.Show()
+        Imposta(frm, "TabFiltri", "SelectedTabIndex", 1)
+        Imposta(frm, "CkEditore_LibriAdottati", "Checked", False)
+        Imposta(frm, "ComboEditore", "SelectedValue", 8181)
+        Chiama(frm, "CmdCerca_Click", Nothing, EventArgs.Empty)
     End Sub
 
     ' The dark pixels the grid draws in a cell (a tick shows as some).

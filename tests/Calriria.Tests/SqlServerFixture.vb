@@ -90,6 +90,17 @@ Public MustInherit Class DbTestBase
         End Using
     End Sub
 
+    ''' <summary>Runs azione while a column of a table is missing, so that a write to that table fails; the column
+    ''' (of type tipo) is added back afterwards.</summary>
+    Protected Sub SenzaColonna(tabella As String, colonna As String, tipo As String, azione As Action)
+        Esegui("ALTER TABLE " & tabella & " DROP COLUMN " & colonna)
+        Try
+            azione()
+        Finally
+            Esegui("ALTER TABLE " & tabella & " ADD " & colonna & " " & tipo)
+        End Try
+    End Sub
+
     ''' <summary>The first column of the first row of a query on the test database (a count, mostly).</summary>
     Protected Function Conta(sql As String, ParamArray valori As Object()) As Integer
         Using cn As New SqlClient.SqlConnection(Server.ConnectionString()), cmd As New SqlClient.SqlCommand(sql, cn)
