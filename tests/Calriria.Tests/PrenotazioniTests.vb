@@ -36,7 +36,8 @@ Public Class PrenotazioniTests
             ' Ins. da Adozioni: the school's two books come ticked, Conferma e Salva.
             Pilota.Esegui(Sub() Chiama(frm, "TInserisciDaPreno_Click", Nothing, EventArgs.Empty),
                           Function(f, p)
-                              If f Is frm Then Return False
+                              ' The search's Load lets the pilot in (DoEvents) before it fills the school list; the step waits for the list.
+                              If f Is frm OrElse DirectCast(Controlli(f).First(Function(c) c.Name = "ComboScuole"), ComboBox).Items.Count = 0 Then Return False
                               Imposta(f, "ComboScuole", "SelectedValue", Conta("SELECT CodScu FROM ANSCU0F WHERE CodMeccanografico = 'PREN1515'"))
                               Chiama(f, "CmdCerca_Click", Nothing, EventArgs.Empty)
                               Chiama(f, "Tsalva_Click", Nothing, EventArgs.Empty)
